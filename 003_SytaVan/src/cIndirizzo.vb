@@ -1,0 +1,18 @@
+''' <summary>
+''' Address parts as separate strings; CAP as text keeps leading zeros.
+''' </summary>
+Public Class cIndirizzo
+    Public Sub New()
+    End Sub
+
+    Public Property CAP As String
+
+    Public Property Indirizzo As String
+
+    Public Property Provincia As String
+
+    Public Property Comune As String
+
+    Public Property Stato As String
+
+End Class

@@ -1,0 +1,7 @@
+''' <summary>
+''' The list is Nothing until a caller assigns one.
+''' </summary>
+Public Class cGENERICOOperazioni
+    Public Property GENERICOOperazioni As List(Of cGENERICODesignProd1)
+
+End Class
