@@ -1,0 +1,157 @@
+' Stand-in for the DevExpress editor and container controls, each on its System.Windows.Forms
+' counterpart: text, button, check, combo and memo editors, panels, group boxes and tab pages.
+Imports System.ComponentModel
+
+Namespace DevExpress.XtraEditors
+    Public Class EditProperties
+        Inherits DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+        Public ReadOnly Property AppearanceDisabled As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceFocused As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceReadOnly As New DevExpress.Utils.AppearanceObject
+        Public Property DropDownRows As Integer = 7
+        Public Property Caption As String = ""
+        Public Property CheckStyle As DevExpress.XtraEditors.Controls.CheckStyles
+        Public Property PictureChecked As System.Drawing.Image
+        Public Property PictureUnchecked As System.Drawing.Image
+        Public ReadOnly Property ImageOptions As New ImageOptions
+        Public Property ValueChecked As Object = True
+        Public Property ValueUnchecked As Object = False
+        Public Property Mask As New MaskProperties
+        Public Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
+    End Class
+    Public Class ImageOptions
+        Public Property ImageChecked As System.Drawing.Image
+        Public Property ImageUnchecked As System.Drawing.Image
+    End Class
+    Public Class MaskProperties
+        Public Property EditMask As String = ""
+        Public Property UseMaskAsDisplayFormat As Boolean
+    End Class
+
+    ''' <summary>A text editor: a TextBox whose value is EditValue.</summary>
+    Public Class BaseEdit
+        Inherits TextBox
+        Public ReadOnly Property Properties As New EditProperties
+        Public Event EditValueChanged As EventHandler
+        Public Property EditValue As Object
+            Get
+                Return Text
+            End Get
+            Set(ByVal value As Object)
+                Text = If(value Is Nothing OrElse value Is DBNull.Value, "", value.ToString)
+            End Set
+        End Property
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            RaiseEvent EditValueChanged(Me, e)
+        End Sub
+    End Class
+
+    Public Class TextEdit
+        Inherits BaseEdit
+    End Class
+
+    Public Class ButtonEdit
+        Inherits TextEdit
+        Public Event ButtonClick As DevExpress.XtraEditors.Controls.ButtonPressedEventHandler
+        Public Sub PerformClick(ByVal button As DevExpress.XtraEditors.Controls.EditorButton)
+            RaiseEvent ButtonClick(Me, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(button))
+        End Sub
+    End Class
+
+    Public Class MemoEdit
+        Inherits TextEdit
+        Public Sub New()
+            Multiline = True
+            ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        End Sub
+    End Class
+
+    Public Class CheckEdit
+        Inherits CheckBox
+        Public ReadOnly Property Properties As New EditProperties
+        Public Property EditValue As Object
+            Get
+                Return If(Checked, Properties.ValueChecked, Properties.ValueUnchecked)
+            End Get
+            Set(ByVal value As Object)
+                Checked = value IsNot Nothing AndAlso value IsNot DBNull.Value AndAlso (value.Equals(Properties.ValueChecked) OrElse value.ToString = Properties.ValueChecked.ToString)
+            End Set
+        End Property
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            If Properties.Caption <> "" Then Text = Properties.Caption
+        End Sub
+    End Class
+
+    Public Class ComboBoxEdit
+        Inherits ComboBox
+        Public ReadOnly Property Properties As New EditProperties
+        Public Sub New()
+            DropDownStyle = ComboBoxStyle.DropDownList
+        End Sub
+        Public Property EditValue As Object
+            Get
+                Return If(SelectedValue, SelectedItem)
+            End Get
+            Set(ByVal value As Object)
+                If ValueMember <> "" Then SelectedValue = value Else SelectedItem = value
+            End Set
+        End Property
+    End Class
+
+    Public Class PanelControl
+        Inherits Panel
+        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+        Public Shadows Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
+    End Class
+
+    Public Class GroupControl
+        Inherits GroupBox
+        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+        Public Property TileIndex As Integer
+        Public Property Tile As Object
+    End Class
+
+    Public Class LabelControl
+        Inherits Label
+        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+    End Class
+
+    Public Class SimpleButton
+        Inherits Button
+        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraTab
+    Public Class XtraTabPage
+        Inherits TabPage
+        Public ReadOnly Property Appearance As New PageAppearance
+        Public Property PageEnabled As Boolean = True
+    End Class
+    Public Class PageAppearance
+        Public ReadOnly Property Header As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property PageClient As New DevExpress.Utils.AppearanceObject
+    End Class
+
+    Public Class XtraTabControl
+        Inherits TabControl
+        Public Property SelectedTabPageIndex As Integer
+            Get
+                Return SelectedIndex
+            End Get
+            Set(ByVal value As Integer)
+                SelectedIndex = value
+            End Set
+        End Property
+        Public Property SelectedTabPage As TabPage
+            Get
+                Return SelectedTab
+            End Get
+            Set(ByVal value As TabPage)
+                SelectedTab = value
+            End Set
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,562 @@
+' Stand-in for DevExpress.XtraGrid: a grid control that shows and edits the rows of its DataSource in a
+' DataGridView, through a view that keeps the focused row on the data's CurrencyManager (so it works
+' the same with or without a window) and raises the view events the parts handle.
+Imports System.ComponentModel
+
+Namespace DevExpress.XtraGrid
+    Public Enum ColumnFilterMode
+        Value
+        DisplayText
+    End Enum
+
+    Public Class GridEmbeddedNavigator
+        Public Property Name As String = ""
+    End Class
+
+    Public Class ViewCollection
+        Inherits List(Of Views.Base.BaseView)
+        Public Shadows Sub AddRange(ByVal views As Views.Base.BaseView())
+            MyBase.AddRange(views)
+        End Sub
+    End Class
+
+    Public Class GridControl
+        Inherits UserControl
+        Implements ISupportInitialize
+
+        Private dataSource_P As Object
+        Private mainView_P As Views.Base.BaseView
+        Public ReadOnly Table As New DataGridView
+
+        Public ReadOnly Property EmbeddedNavigator As New GridEmbeddedNavigator
+        Public ReadOnly Property ViewCollection As New ViewCollection
+        Public Property UseEmbeddedNavigator As Boolean
+        Public ReadOnly Property RepositoryItems As New List(Of DevExpress.XtraEditors.Repository.RepositoryItem)
+
+        Public Sub New()
+            Table.Dock = DockStyle.Fill
+            Table.AutoGenerateColumns = False
+            Table.RowHeadersWidth = 24
+            Table.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
+            Controls.Add(Table)
+        End Sub
+
+        Public Property MainView As Views.Base.BaseView
+            Get
+                Return mainView_P
+            End Get
+            Set(ByVal value As Views.Base.BaseView)
+                mainView_P = value
+                If value IsNot Nothing Then value.GridControl = Me
+            End Set
+        End Property
+
+        Public Property DataSource As Object
+            Get
+                Return dataSource_P
+            End Get
+            Set(ByVal value As Object)
+                dataSource_P = value
+                If mainView_P IsNot Nothing Then mainView_P.Bind(value)
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraGrid.Columns
+    Public Class OptionsColumn
+        Public Property AllowEdit As Boolean = True
+        Public Property AllowFocus As Boolean = True
+        Public Property [ReadOnly] As Boolean
+        Public Property AllowSort As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
+        Public Property AllowMove As Boolean = True
+        Public Property AllowSize As Boolean = True
+        Public Property AllowGroup As DevExpress.Utils.DefaultBoolean
+        Public Property FixedWidth As Boolean
+    End Class
+    Public Class OptionsColumnFilter
+        Public Property AllowFilter As Boolean = True
+        Public Property AllowAutoFilter As Boolean = True
+    End Class
+
+    Public Class GridColumn
+        Inherits Component
+
+        Private visible_P As Boolean
+        Public Property View As Views.Grid.GridView
+        Public Property Caption As String = ""
+        Public Property FieldName As String = ""
+        Public Property Name As String = ""
+        Public Property VisibleIndex As Integer = -1
+        Public Property Width As Integer = 75
+        Public Property FilterMode As ColumnFilterMode
+        Public Property ToolTip As String = ""
+        Public Property ColumnEdit As DevExpress.XtraEditors.Repository.RepositoryItem
+        Public Property DisplayFormat As New FormatInfo
+        Public ReadOnly Property AppearanceCell As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceHeader As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property OptionsColumn As New OptionsColumn
+        Public ReadOnly Property OptionsFilter As New OptionsColumnFilter
+
+        Public Property Visible As Boolean
+            Get
+                Return visible_P
+            End Get
+            Set(ByVal value As Boolean)
+                visible_P = value
+                If View IsNot Nothing Then View.RefreshColumns()
+            End Set
+        End Property
+
+        Public ReadOnly Property AbsoluteIndex As Integer
+            Get
+                If View Is Nothing Then Return -1
+                Return View.Columns.IndexOf(Me)
+            End Get
+        End Property
+    End Class
+
+    Public Class FormatInfo
+        Public Property FormatString As String = ""
+        Public Property FormatType As Integer
+    End Class
+
+    Public Class GridColumnCollection
+        Inherits List(Of GridColumn)
+        Private ReadOnly owner As Views.Grid.GridView
+        Public Sub New(ByVal owner As Views.Grid.GridView)
+            Me.owner = owner
+        End Sub
+        Public Shadows Sub AddRange(ByVal columns As GridColumn())
+            For Each c As GridColumn In columns
+                Add(c)
+            Next
+        End Sub
+        Public Shadows Sub Add(ByVal column As GridColumn)
+            column.View = owner
+            MyBase.Add(column)
+        End Sub
+        Default Public Overloads ReadOnly Property Item(ByVal fieldName As String) As GridColumn
+            Get
+                Return Find(Function(c) String.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase))
+            End Get
+        End Property
+        Public Function ColumnByFieldName(ByVal fieldName As String) As GridColumn
+            Return Item(fieldName)
+        End Function
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraGrid.Views.Base
+    Public Enum ShowFilterPanelMode
+        [Default]
+        ShowAlways
+        Never
+    End Enum
+
+    Public Class RowAllowEventArgs
+        Inherits EventArgs
+        Public Property Allow As Boolean = True
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Row As Object
+        Public Sub New(ByVal rowHandle As Integer, ByVal row As Object)
+            Me.RowHandle = rowHandle
+            Me.Row = row
+        End Sub
+    End Class
+    Public Delegate Sub RowAllowEventHandler(ByVal sender As Object, ByVal e As RowAllowEventArgs)
+
+    Public Class FocusedRowChangedEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property PrevFocusedRowHandle As Integer
+        Public ReadOnly Property FocusedRowHandle As Integer
+        Public Sub New(ByVal prevFocusedRowHandle As Integer, ByVal focusedRowHandle As Integer)
+            Me.PrevFocusedRowHandle = prevFocusedRowHandle
+            Me.FocusedRowHandle = focusedRowHandle
+        End Sub
+    End Class
+    Public Delegate Sub FocusedRowChangedEventHandler(ByVal sender As Object, ByVal e As FocusedRowChangedEventArgs)
+
+    Public Class CellValueChangedEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Column As Columns.GridColumn
+        Public ReadOnly Property Value As Object
+        Public Sub New(ByVal rowHandle As Integer, ByVal column As Columns.GridColumn, ByVal value As Object)
+            Me.RowHandle = rowHandle
+            Me.Column = column
+            Me.Value = value
+        End Sub
+    End Class
+    Public Delegate Sub CellValueChangedEventHandler(ByVal sender As Object, ByVal e As CellValueChangedEventArgs)
+
+    Public MustInherit Class BaseView
+        Inherits Component
+        Implements ISupportInitialize
+        Public Property Name As String = ""
+        Public Property GridControl As GridControl
+        Friend MustOverride Sub Bind(ByVal dataSource As Object)
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraGrid.Views.Grid
+    Public Enum GroupFooterShowMode
+        Hidden
+        VisibleIfExpanded
+        VisibleAlways
+    End Enum
+    Public Enum NewItemRowPosition
+        None
+        Top
+        Bottom
+    End Enum
+
+    Public Class InitNewRowEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property RowHandle As Integer
+        Public Sub New(ByVal rowHandle As Integer)
+            Me.RowHandle = rowHandle
+        End Sub
+    End Class
+    Public Delegate Sub InitNewRowEventHandler(ByVal sender As Object, ByVal e As InitNewRowEventArgs)
+
+    Public Class GridOptionsView
+        Public Property GroupFooterShowMode As GroupFooterShowMode
+        Public Property ColumnAutoWidth As Boolean = True
+        Public Property EnableAppearanceEvenRow As Boolean
+        Public Property EnableAppearanceOddRow As Boolean
+        Public Property NewItemRowPosition As NewItemRowPosition
+        Public Property ShowFilterPanelMode As Views.Base.ShowFilterPanelMode
+        Public Property ShowGroupPanel As Boolean = True
+        Public Property ShowIndicator As Boolean = True
+        Public Property ShowAutoFilterRow As Boolean
+        Public Property ShowFooter As Boolean
+        Public Property ShowColumnHeaders As Boolean = True
+        Public Property RowAutoHeight As Boolean
+    End Class
+    Public Class GridOptionsCustomization
+        Public Property AllowRowSizing As Boolean
+        Public Property AllowColumnMoving As Boolean = True
+        Public Property AllowFilter As Boolean = True
+        Public Property AllowGroup As Boolean = True
+        Public Property AllowSort As Boolean = True
+    End Class
+    Public Class GridOptionsNavigation
+        Public Property EnterMoveNextColumn As Boolean
+        Public Property UseTabKey As Boolean = True
+        Public Property AutoFocusNewRow As Boolean
+    End Class
+    Public Class GridOptionsSelection
+        Public Property EnableAppearanceFocusedRow As Boolean = True
+        Public Property EnableAppearanceFocusedCell As Boolean = True
+        Public Property MultiSelect As Boolean
+    End Class
+    Public Class GridOptionsBehavior
+        Public Property Editable As Boolean = True
+        Public Property AllowIncrementalSearch As Boolean
+    End Class
+
+    ''' <summary>
+    ''' The grid's view: its columns, the focused row (the CurrencyManager's position) and the row
+    ''' events. A row handle is the row's index in the bound list.
+    ''' </summary>
+    Public Class GridView
+        Inherits Views.Base.BaseView
+
+        Public Const InvalidRowHandle As Integer = Integer.MinValue + 1
+        Public Const NewItemRowHandle As Integer = Integer.MinValue + 2
+
+        Protected bs As BindingSource
+        Private lastPosition As Integer = -1
+        Private rowDirty As Boolean
+
+        Public ReadOnly Property Columns As Columns.GridColumnCollection
+        Public ReadOnly Property OptionsView As New GridOptionsView
+        Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
+        Public ReadOnly Property OptionsNavigation As New GridOptionsNavigation
+        Public ReadOnly Property OptionsSelection As New GridOptionsSelection
+        Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
+        Public Property ActiveFilterEnabled As Boolean = True
+        Public Property CustomizationFormBounds As System.Drawing.Rectangle
+        Public Property Enabled As Boolean = True
+        Public Property RowHeight As Integer
+        Public Property FocusedColumn As Columns.GridColumn
+        Public Property Editable As Boolean = True
+
+        Public Event FocusedRowChanged As Views.Base.FocusedRowChangedEventHandler
+        Public Event BeforeRowUpdate As Views.Base.RowAllowEventHandler
+        Public Event InitNewRow As InitNewRowEventHandler
+        Public Event CellValueChanged As Views.Base.CellValueChangedEventHandler
+
+        Public Sub New()
+            Columns = New Columns.GridColumnCollection(Me)
+        End Sub
+
+        Public ReadOnly Property DataSource As BindingSource
+            Get
+                Return bs
+            End Get
+        End Property
+
+        Friend Overrides Sub Bind(ByVal dataSource As Object)
+            If bs IsNot Nothing Then
+                RemoveHandler bs.PositionChanged, AddressOf OnPositionChanged
+                RemoveHandler bs.ListChanged, AddressOf OnListChanged
+            End If
+            If TypeOf dataSource Is BindingSource Then
+                bs = CType(dataSource, BindingSource)
+            ElseIf dataSource Is Nothing Then
+                bs = Nothing
+            Else
+                bs = New BindingSource(dataSource, "")
+            End If
+            lastPosition = -1
+            rowDirty = False
+            If bs IsNot Nothing Then
+                AddHandler bs.PositionChanged, AddressOf OnPositionChanged
+                AddHandler bs.ListChanged, AddressOf OnListChanged
+            End If
+            Dim t As DataGridView = GridControl.Table
+            RemoveHandler t.RowValidating, AddressOf OnRowValidating
+            RemoveHandler t.CellValueChanged, AddressOf OnCellValueChanged
+            RemoveHandler t.CurrentCellChanged, AddressOf OnCurrentCellChanged
+            RemoveHandler t.DefaultValuesNeeded, AddressOf OnDefaultValuesNeeded
+            RemoveHandler t.DataError, AddressOf OnDataError
+            RefreshColumns()
+            t.DataSource = bs
+            AddHandler t.RowValidating, AddressOf OnRowValidating
+            AddHandler t.CellValueChanged, AddressOf OnCellValueChanged
+            AddHandler t.CurrentCellChanged, AddressOf OnCurrentCellChanged
+            AddHandler t.DefaultValuesNeeded, AddressOf OnDefaultValuesNeeded
+            AddHandler t.DataError, AddressOf OnDataError
+            OnPositionChanged(bs, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Lays the visible columns out in the DataGridView, in their visible order.</summary>
+        Public Overridable Sub RefreshColumns()
+            If GridControl Is Nothing Then Return
+            Dim t As DataGridView = GridControl.Table
+            t.Columns.Clear()
+            t.AllowUserToAddRows = AllowAddRows()
+            t.AllowUserToDeleteRows = False
+            For Each c As Columns.GridColumn In Columns.Where(Function(x) x.Visible).OrderBy(Function(x) x.VisibleIndex)
+                t.Columns.Add(MakeColumn(c))
+            Next
+        End Sub
+
+        Protected Overridable Function AllowAddRows() As Boolean
+            Return OptionsView.NewItemRowPosition <> NewItemRowPosition.None
+        End Function
+
+        Protected Overridable Function MakeColumn(ByVal c As Columns.GridColumn) As DataGridViewColumn
+            Dim col As DataGridViewColumn
+            Dim chk As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit = TryCast(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit)
+            Dim cmb As DevExpress.XtraEditors.Repository.RepositoryItemComboBox = TryCast(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemComboBox)
+            If chk IsNot Nothing Then
+                col = New DataGridViewCheckBoxColumn With {.TrueValue = chk.ValueChecked, .FalseValue = chk.ValueUnchecked}
+            ElseIf cmb IsNot Nothing AndAlso cmb.Items.Count > 0 Then
+                Dim cc As New DataGridViewComboBoxColumn
+                cc.Items.AddRange(cmb.Items.ToArray)
+                col = cc
+            Else
+                col = New DataGridViewTextBoxColumn
+            End If
+            col.Name = c.Name
+            col.DataPropertyName = c.FieldName
+            col.HeaderText = c.Caption
+            col.Width = Math.Max(c.Width, 20)
+            col.ReadOnly = IsColumnReadOnly(c)
+            col.Tag = c
+            Return col
+        End Function
+
+        Protected Overridable Function IsColumnReadOnly(ByVal c As Columns.GridColumn) As Boolean
+            Return c.OptionsColumn.ReadOnly OrElse Not c.OptionsColumn.AllowEdit
+        End Function
+
+        ''' <summary>Puts a column's read-only state on the DataGridView after a change of it.</summary>
+        Public Sub RefreshColumnState(ByVal c As Columns.GridColumn)
+            If GridControl Is Nothing Then Return
+            For Each col As DataGridViewColumn In GridControl.Table.Columns
+                If col.Tag Is c Then col.ReadOnly = IsColumnReadOnly(c)
+            Next
+        End Sub
+
+        Private Sub OnDataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)
+            e.ThrowException = False
+            MessageBox.Show(e.Exception.Message)
+            e.Cancel = True
+        End Sub
+
+        Private Sub OnPositionChanged(ByVal sender As Object, ByVal e As EventArgs)
+            Dim p As Integer = If(bs Is Nothing, -1, bs.Position)
+            If p = lastPosition Then Return
+            Dim prev As Integer = lastPosition
+            lastPosition = p
+            rowDirty = False
+            RaiseEvent FocusedRowChanged(Me, New Views.Base.FocusedRowChangedEventArgs(prev, p))
+        End Sub
+
+        Private Sub OnListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            If e.ListChangedType = ListChangedType.ItemChanged OrElse e.ListChangedType = ListChangedType.ItemAdded Then rowDirty = True
+            If e.ListChangedType = ListChangedType.Reset Then OnPositionChanged(sender, e)
+        End Sub
+
+        Private Sub OnCurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)
+            Dim t As DataGridView = GridControl.Table
+            If t.CurrentCell IsNot Nothing Then FocusedColumn = TryCast(t.Columns(t.CurrentCell.ColumnIndex).Tag, Columns.GridColumn)
+        End Sub
+
+        Private Sub OnDefaultValuesNeeded(ByVal sender As Object, ByVal e As DataGridViewRowEventArgs)
+            RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(e.Row.Index))
+        End Sub
+
+        Private Sub OnCellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            Dim t As DataGridView = GridControl.Table
+            RaiseEvent CellValueChanged(Me, New Views.Base.CellValueChangedEventArgs(e.RowIndex, TryCast(t.Columns(e.ColumnIndex).Tag, Columns.GridColumn), t.Rows(e.RowIndex).Cells(e.ColumnIndex).Value))
+        End Sub
+
+        Private Sub OnRowValidating(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
+            Dim t As DataGridView = GridControl.Table
+            If t.IsCurrentRowDirty Then t.EndEdit()
+            If Not IsFocusedRowModified() Then Return
+            If Not UpdateCurrentRowCore() Then e.Cancel = True
+        End Sub
+
+        ''' <summary>True when the focused row has changes not yet accepted.</summary>
+        Public Function IsFocusedRowModified() As Boolean
+            Dim r As DataRowView = TryCast(GetFocusedRow(), DataRowView)
+            If r Is Nothing Then Return False
+            Return r.IsNew OrElse r.IsEdit OrElse rowDirty OrElse r.Row.RowState = DataRowState.Added OrElse r.Row.RowState = DataRowState.Modified
+        End Function
+
+        ''' <summary>Raises BeforeRowUpdate for the focused row; False when a handler refuses it.</summary>
+        Protected Function UpdateCurrentRowCore() As Boolean
+            Dim a As New Views.Base.RowAllowEventArgs(FocusedRowHandle, GetFocusedRow())
+            RaiseEvent BeforeRowUpdate(Me, a)
+            If a.Allow Then rowDirty = False
+            Return a.Allow
+        End Function
+
+        ''' <summary>Ends the editing of the focused row, asking BeforeRowUpdate first when it changed.</summary>
+        Public Function UpdateCurrentRow() As Boolean
+            PostEditor()
+            If Not IsFocusedRowModified() Then Return True
+            Return UpdateCurrentRowCore()
+        End Function
+
+        Public Sub PostEditor()
+            If GridControl IsNot Nothing AndAlso GridControl.Table.IsCurrentCellDirty Then GridControl.Table.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            If GridControl IsNot Nothing AndAlso GridControl.Table.IsCurrentRowDirty Then GridControl.Table.EndEdit()
+        End Sub
+
+        Public Sub CloseEditor()
+            PostEditor()
+        End Sub
+
+        Public Property FocusedRowHandle As Integer
+            Get
+                If bs Is Nothing Then Return InvalidRowHandle
+                Return bs.Position
+            End Get
+            Set(ByVal value As Integer)
+                If bs IsNot Nothing AndAlso value >= 0 AndAlso value < bs.Count Then bs.Position = value
+            End Set
+        End Property
+
+        Public ReadOnly Property RowCount As Integer
+            Get
+                Return If(bs Is Nothing, 0, bs.Count)
+            End Get
+        End Property
+
+        Public Function GetRow(ByVal rowHandle As Integer) As Object
+            If bs Is Nothing OrElse rowHandle < 0 OrElse rowHandle >= bs.Count Then Return Nothing
+            Return bs(rowHandle)
+        End Function
+
+        Public Function GetFocusedRow() As Object
+            If bs Is Nothing OrElse bs.Position < 0 OrElse bs.Position >= bs.Count Then Return Nothing
+            Return bs.Current
+        End Function
+
+        Public Function GetDataRow(ByVal rowHandle As Integer) As DataRow
+            Dim r As DataRowView = TryCast(GetRow(rowHandle), DataRowView)
+            Return If(r Is Nothing, Nothing, r.Row)
+        End Function
+
+        Public Function GetFocusedDataRow() As DataRow
+            Return GetDataRow(FocusedRowHandle)
+        End Function
+
+        Public Function GetRowCellValue(ByVal rowHandle As Integer, ByVal column As Object) As Object
+            Dim r As DataRowView = TryCast(GetRow(rowHandle), DataRowView)
+            If r Is Nothing Then Return Nothing
+            Return r(FieldOf(column))
+        End Function
+
+        Public Function GetFocusedRowCellValue(ByVal column As Object) As Object
+            Return GetRowCellValue(FocusedRowHandle, column)
+        End Function
+
+        Public Sub SetRowCellValue(ByVal rowHandle As Integer, ByVal column As Object, ByVal value As Object)
+            Dim r As DataRowView = TryCast(GetRow(rowHandle), DataRowView)
+            If r Is Nothing Then Return
+            r(FieldOf(column)) = If(value, DBNull.Value)
+            rowDirty = True
+            RaiseEvent CellValueChanged(Me, New Views.Base.CellValueChangedEventArgs(rowHandle, Columns(FieldOf(column)), value))
+        End Sub
+
+        Public Sub SetFocusedRowCellValue(ByVal column As Object, ByVal value As Object)
+            SetRowCellValue(FocusedRowHandle, column, value)
+        End Sub
+
+        Public Function GetFocusedRowCellDisplayText(ByVal column As Object) As String
+            Dim v As Object = GetFocusedRowCellValue(column)
+            Return If(v Is Nothing OrElse v Is DBNull.Value, "", v.ToString)
+        End Function
+
+        Protected Shared Function FieldOf(ByVal column As Object) As String
+            If TypeOf column Is Columns.GridColumn Then Return CType(column, Columns.GridColumn).FieldName
+            Return CStr(column)
+        End Function
+
+        ''' <summary>Adds a row at the end of the data and focuses it, raising InitNewRow.</summary>
+        Public Sub AddNewRow()
+            If bs Is Nothing Then Return
+            Dim nuova As Object = bs.AddNew()
+            If bs.IndexOf(nuova) >= 0 Then bs.Position = bs.IndexOf(nuova)
+            rowDirty = True
+            RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(bs.Position))
+        End Sub
+
+        Public Sub MoveNext()
+            If bs IsNot Nothing Then bs.MoveNext()
+        End Sub
+        Public Sub MovePrev()
+            If bs IsNot Nothing Then bs.MovePrevious()
+        End Sub
+        Public Sub MoveFirst()
+            If bs IsNot Nothing Then bs.MoveFirst()
+        End Sub
+        Public Sub MoveLast()
+            If bs IsNot Nothing Then bs.MoveLast()
+        End Sub
+        Public Sub RefreshData()
+            If bs IsNot Nothing Then bs.ResetBindings(False)
+        End Sub
+        Public Sub Focus()
+            If GridControl IsNot Nothing Then GridControl.Table.Focus()
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,89 @@
+' Stand-in for the host's application object CLE__APP: the current company, folders, number formats,
+' translation (Tr returns the given text) and message boxes. Its values come from settings
+' (environment variables SYTAVAN_*), with defaults for this machine.
+Imports System.IO
+
+Public Class CLE__APP
+    Public Enum DBTIPO
+        DBAZI = 0
+        DBPRC = 1
+        DBDITT = 2
+    End Enum
+
+    ''' <summary>The host's activation key. Demo "N": the parts' key checks run as on a licensed install.</summary>
+    Public Class CLE__ACTKEY
+        Public Demo As String = "N"
+        Public Utenti As Integer = 1
+    End Class
+
+    Public Ditta As String = Impostazione("SYTAVAN_DITTA", "PROVA")
+    Public Profilo As String = Impostazione("SYTAVAN_PROFILO", "SYTAVAN")
+    Public User As New CLE__USER
+    Public ServerDir As String
+    Public NetDir As String
+    Public ChildImageDir As String
+    Public RptDir As String
+    Public AscDir As String
+    Public FormatQta As String = "#,##0.000"
+    Public FormatImporti As String = "#,##0.00"
+    Public FormatSconti As String = "#,##0.00"
+    Public FormatPrzUn As String = "#,##0.00000"
+    Public FormatPrzUnVal As String = "#,##0.00000"
+    Public ValutaCorrente As Integer = 0
+    Public ScriviActlogD As Boolean = False
+    Public ScriviActlog As Boolean = False
+    Public ActKey As New CLE__ACTKEY
+    Public BUSNET_VERSION As String = "1"
+    Public BUSNET_SERVICERELEASE As String = "0"
+
+    Public Class CLE__USER
+        Public Nome As String = Environment.UserName
+        Public Gruppo As String = ""
+    End Class
+
+    Public Sub New()
+        Dim radice As String = Impostazione("SYTAVAN_DIR", Path.Combine(Path.GetTempPath, "sytavan"))
+        ServerDir = AppDomain.CurrentDomain.BaseDirectory
+        NetDir = ServerDir
+        ChildImageDir = Path.Combine(radice, "Images")
+        RptDir = Path.Combine(radice, "Rpt")
+        AscDir = Path.Combine(radice, "Asc")
+        For Each d As String In {ChildImageDir, RptDir, AscDir}
+            Directory.CreateDirectory(d)
+        Next
+    End Sub
+
+    Public Shared Function Impostazione(ByVal nome As String, ByVal predefinito As String) As String
+        Dim v As String = Environment.GetEnvironmentVariable(nome)
+        Return If(String.IsNullOrEmpty(v), predefinito, v)
+    End Function
+
+    ''' <summary>Translation: the stand-in keeps the given Italian text.</summary>
+    Public Function Tr(ByVal oForm As Object, ByVal lId As Long, ByVal strTesto As String, ParamArray args() As Object) As String
+        Return strTesto
+    End Function
+
+    Public Function MsgBoxErr(ByVal strTesto As String, Optional ByVal strTitolo As String = "") As DialogResult
+        Return NTSMessaggi.Mostra(strTesto, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+    End Function
+
+    Public Function MsgBoxInfo(ByVal strTesto As String, Optional ByVal strTitolo As String = "") As DialogResult
+        Return NTSMessaggi.Mostra(strTesto, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+    End Function
+
+    Public Function MsgBoxInfoYesNo_DefYes(ByVal strTesto As String, Optional ByVal strTitolo As String = "") As DialogResult
+        Return NTSMessaggi.Mostra(strTesto, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+    End Function
+
+    Public Function MsgBoxInfoYesNo_DefNo(ByVal strTesto As String, Optional ByVal strTitolo As String = "") As DialogResult
+        Return NTSMessaggi.Mostra(strTesto, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
+    End Function
+
+    Public Function MsgBoxInfoYesNoCancel_DefYes(ByVal strTesto As String, Optional ByVal strTitolo As String = "") As DialogResult
+        Return NTSMessaggi.Mostra(strTesto, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+    End Function
+
+    Public Function MsgBoxInfoYesNoCancel_DefNo(ByVal strTesto As String, Optional ByVal strTitolo As String = "") As DialogResult
+        Return NTSMessaggi.Mostra(strTesto, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
+    End Function
+End Class

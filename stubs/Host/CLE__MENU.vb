@@ -1,0 +1,176 @@
+' Stand-in for the host's menu object CLE__MENU: the application, settings, lookups, instance ids of
+' the work tables (TT...), opening a form by class name (RunChild) and the report engine (ReportPE*).
+Imports System.IO
+
+Public Class CLE__MENU
+    Public App As CLE__APP
+    Public oCleComm As Object = Nothing
+    Private ReadOnly oCld As New CLD__BASE
+
+    Public Sub New(ByVal oApp As CLE__APP)
+        App = oApp
+        oCld.Init(App)
+    End Sub
+
+    Public Function GetSettingBus(ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strDefault As String, ByVal strPar1 As String, ByVal strPar2 As String) As String
+        Return oCld.GetSettingBus(strProg, strSezione, strSottosez, strChiave, strDefault, strPar1, strPar2)
+    End Function
+
+    Public Function GetSettingBusDitt(ByVal strDitta As String, ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strDefault As String, ByVal strPar1 As String, ByVal strPar2 As String) As String
+        Return oCld.GetSettingBus(strProg & "|" & strDitta, strSezione, strSottosez, strChiave, strDefault, strPar1, strPar2)
+    End Function
+
+    Public Function SaveSettingBus(ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strValore As String, ByVal strPar1 As String, ByVal strPar2 As String, ByVal strPar3 As String) As Boolean
+        Return oCld.SaveSettingBus(strProg, strSezione, strSottosez, strChiave, strValore, strPar1, strPar2, strPar3)
+    End Function
+
+    Public Function ValCodiceDb(ByVal strCodice As String, ByVal strDitta As String, ByVal strTabella As String, ByVal strTipo As String, Optional ByRef strDescr As String = "", Optional ByRef dtOut As DataTable = Nothing, Optional ByVal strPar1 As String = "", Optional ByVal strPar2 As String = "", Optional ByVal strPar3 As String = "") As Boolean
+        Return oCld.ValCodiceDb(strCodice, strDitta, strTabella, strTipo, strDescr, dtOut, strPar1, strPar2, strPar3)
+    End Function
+
+    Public Function LeggiTabellaSemplice(ByVal strDitta As String, ByVal strTabella As String, ByRef ds As DataSet) As Boolean
+        Return oCld.LeggiTabellaSemplice(strDitta, strTabella, ds)
+    End Function
+
+    ''' <summary>A new instance id for a work table's rows (kept in hostinstid).</summary>
+    Public Function GetTblInstId(ByVal strTabella As String, Optional ByVal bDbAzienda As Boolean = True) As Integer
+        Using c = CLD__BASE.NuovaConnessione()
+            Using cmd As New MySqlConnector.MySqlCommand("INSERT INTO hostinstid (tabella) VALUES (@t); SELECT LAST_INSERT_ID();", c)
+                cmd.Parameters.AddWithValue("@t", strTabella)
+                Return CInt(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>Empties a work table of the rows of an instance id.</summary>
+    Public Function ResetTblInstId(ByVal strTabella As String, ByVal bDbAzienda As Boolean, ByVal lInstId As Integer) As Boolean
+        CLD__BASE.EseguiConParametri("DELETE FROM " & strTabella.ToLower & " WHERE instid = @i", "@i", lInstId)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Opens the form of the class named (or its override FRO..., where a part has one), as the host
+    ''' does: Init(menu, parameters, company), then Show. Returns the form, or Nothing.
+    ''' </summary>
+    Public Function ApriForm(ByVal strClasse As String, ByVal strDitta As String, Optional ByVal oParam As CLE__CLDP = Nothing) As Form
+        Dim t As Type = Nothing
+        If strClasse.StartsWith("FRM", StringComparison.OrdinalIgnoreCase) Then t = NTSTrovaTipo("FRO" & strClasse.Substring(3))
+        If t Is Nothing Then t = NTSTrovaTipo(strClasse)
+        If t Is Nothing Then
+            App.MsgBoxErr("Programma " & strClasse & " non trovato")
+            Return Nothing
+        End If
+        Dim f As Form = CType(Activator.CreateInstance(t), Form)
+        Dim ok As Object = CallByName(f, "Init", CallType.Method, Me, If(oParam, New CLE__CLDP), If(strDitta = "", App.Ditta, strDitta))
+        If ok IsNot Nothing AndAlso TypeOf ok Is Boolean AndAlso Not CBool(ok) Then
+            f.Dispose()
+            Return Nothing
+        End If
+        Return f
+    End Function
+
+    Public Function RunChild(ByVal strProg As String, ByVal strClasse As String, ByVal strTitolo As String, ByVal strDitta As String, ByVal strPar1 As String, ByVal strPar2 As String, ByVal oPar As Object, ByVal strParam As String, ByVal bModale As Boolean, ByVal bPar As Boolean) As Object
+        Dim p As New CLE__CLDP With {.strParam = strParam}
+        Dim f As Form = ApriForm(strClasse.Replace("CLS", "FRM"), strDitta, p)
+        If f Is Nothing Then Return Nothing
+        If bModale Then f.ShowDialog() Else f.Show()
+        Return f
+    End Function
+
+    ' ---- Report engine stand-in ----------------------------------------------------------------
+
+    Private Class Rapporto
+        Public Nome As String
+        Public Destinazione As Integer
+        Public Formula As String = ""
+        Public ReadOnly Formule As New List(Of KeyValuePair(Of String, String))
+    End Class
+    Private ReadOnly Rapporti As New Dictionary(Of Integer, Rapporto)
+    Private ultimoRapporto As Integer = 0
+
+    ''' <summary>The files the report stand-in wrote, the last one last.</summary>
+    Public ReadOnly ReportScritti As New List(Of String)
+
+    ''' <summary>
+    ''' Opens the report(s) of a program: an array (3, n) whose entries 1..n hold the report handle,
+    ''' the report file and its own selection formula; entry 0 is a placeholder the PE calls ignore.
+    ''' </summary>
+    Public Function ReportPEInit(ByVal strDitta As String, ByVal oForm As Object, ByVal strProg As String, ByVal strReports As String, ByVal strPar As String, ByVal nPar As Integer, ByVal nDestin As Integer, ByVal strRpt As String, ByVal bPar1 As Boolean, ByVal strTitolo As String, ByVal bPar2 As Boolean) As Object
+        Dim a(2, 1) As Object
+        a(0, 0) = 0 : a(1, 0) = "" : a(2, 0) = ""
+        ultimoRapporto += 1
+        Rapporti(ultimoRapporto) = New Rapporto With {.Nome = strRpt, .Destinazione = nDestin}
+        a(0, 1) = ultimoRapporto : a(1, 1) = strRpt : a(2, 1) = ""
+        Return a
+    End Function
+
+    Public Function PESetSelectionFormula(ByVal nHandle As Integer, ByVal strFormula As String) As Integer
+        If Rapporti.ContainsKey(nHandle) Then Rapporti(nHandle).Formula = strFormula
+        Return 0
+    End Function
+
+    Public Function PESetFormula(ByVal nHandle As Integer, ByVal strNome As String, ByVal strValore As String) As Boolean
+        If Rapporti.ContainsKey(nHandle) Then Rapporti(nHandle).Formule.Add(New KeyValuePair(Of String, String)(strNome, strValore))
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Runs a report: writes a text file (report folder, report name .txt) with the selection formula,
+    ''' the formulas and the rows the selection picks on its first table; preview (0) also shows it.
+    ''' </summary>
+    Public Function ReportPEVai(ByVal nHandle As Integer) As Integer
+        If Not Rapporti.ContainsKey(nHandle) Then Return 0
+        Dim r As Rapporto = Rapporti(nHandle)
+        Rapporti.Remove(nHandle)
+        Dim sb As New Text.StringBuilder
+        sb.AppendLine("Report: " & r.Nome)
+        sb.AppendLine("Selezione: " & r.Formula)
+        For Each f In r.Formule
+            sb.AppendLine("Formula " & f.Key & " = " & f.Value)
+        Next
+        Dim sql As String = ""
+        Dim dt As DataTable = Nothing
+        If ReportSql(r.Formula, sql) Then
+            dt = oCld.OpenRecordset(sql)
+            sb.AppendLine("Righe: " & dt.Rows.Count)
+            sb.AppendLine(String.Join(vbTab, dt.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
+            For Each row As DataRow In dt.Rows
+                sb.AppendLine(String.Join(vbTab, row.ItemArray.Select(Function(v) NTSCStr(v))))
+            Next
+        End If
+        Dim file As String = Path.Combine(App.RptDir, Path.GetFileNameWithoutExtension(r.Nome) & ".txt")
+        IO.File.WriteAllText(file, sb.ToString)
+        ReportScritti.Add(file)
+        If r.Destinazione = 0 AndAlso Not NTSMessaggi.Automatico Then
+            Dim f As New Form With {.Text = "Anteprima " & r.Nome, .Size = New System.Drawing.Size(800, 500)}
+            f.Controls.Add(New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .WordWrap = False, .Dock = DockStyle.Fill, .Font = New System.Drawing.Font(System.Drawing.FontFamily.GenericMonospace, 9), .Text = sb.ToString})
+            f.Show()
+        End If
+        Return 1
+    End Function
+
+    ''' <summary>
+    ''' The SQL of a selection formula: {TABLE.col} becomes TABLE.col, Date(y,m,d) a date literal; the
+    ''' rows come from the first table named. False when the formula names no table.
+    ''' </summary>
+    Public Shared Function ReportSql(ByVal strFormula As String, ByRef strSQL As String) As Boolean
+        Dim m = Text.RegularExpressions.Regex.Match(strFormula, "\{(\w+)\.\w+\}")
+        If Not m.Success Then Return False
+        Dim w As String = Text.RegularExpressions.Regex.Replace(strFormula, "\{(\w+)\.(\w+)\}", "$1.$2")
+        w = Text.RegularExpressions.Regex.Replace(w, "Date\s*\(\s*(\d+)\s*,\s*(\d+)\s*,\s*(\d+)\s*\)", Function(d) "'" & New Date(CInt(d.Groups(1).Value), CInt(d.Groups(2).Value), CInt(d.Groups(3).Value)).ToString("yyyy-MM-dd") & "'")
+        w = w.Replace("<>", "!=")
+        strSQL = "SELECT * FROM " & m.Groups(1).Value.ToLower & " WHERE " & w
+        Return True
+    End Function
+
+    ''' <summary>The printer set-up: the printer dialog.</summary>
+    Public Sub ReportImposta(ByVal oForm As Object)
+        If NTSMessaggi.Automatico Then
+            NTSMessaggi.Mostrati.Add("ReportImposta")
+            Return
+        End If
+        Using d As New PrintDialog With {.UseEXDialog = True}
+            d.ShowDialog()
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,207 @@
+' Stand-in for the host's standard helper module CLN__STD: conversions, SQL and report literals, error
+' handling, and NTSIstanziaDll, which creates a class by name from the part assemblies.
+Imports System.Globalization
+Imports System.IO
+Imports System.Reflection
+
+Public Module CLN__STD
+
+    Private ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
+
+    Public Function NTSCStr(ByVal o As Object) As String
+        If o Is Nothing OrElse o Is DBNull.Value Then Return ""
+        Return o.ToString
+    End Function
+
+    Public Function NTSCDec(ByVal o As Object) As Decimal
+        If o Is Nothing OrElse o Is DBNull.Value Then Return 0
+        If TypeOf o Is Boolean Then Return If(CBool(o), -1, 0)
+        Dim s As String = o.ToString.Trim
+        If s = "" Then Return 0
+        Dim d As Decimal
+        If TypeOf o Is String Then
+            If Decimal.TryParse(s, NumberStyles.Any, CultureInfo.CurrentCulture, d) Then Return d
+            Return 0
+        End If
+        Try
+            Return Convert.ToDecimal(o)
+        Catch
+            Return 0
+        End Try
+    End Function
+
+    Public Function NTSCDbl(ByVal o As Object) As Double
+        Return CDbl(NTSCDec(o))
+    End Function
+
+    Public Function NTSCInt(ByVal o As Object) As Integer
+        Return CInt(Math.Truncate(Math.Max(Math.Min(NTSCDec(o), Integer.MaxValue), Integer.MinValue)))
+    End Function
+
+    Public Function NTSCShort(ByVal o As Object) As Short
+        Return CShort(Math.Truncate(Math.Max(Math.Min(NTSCDec(o), Short.MaxValue), Short.MinValue)))
+    End Function
+
+    Public Function NTSCLng(ByVal o As Object) As Long
+        Return CLng(Math.Truncate(NTSCDec(o)))
+    End Function
+
+    Public Function NTSCDate(ByVal o As Object) As Date
+        If o Is Nothing OrElse o Is DBNull.Value Then Return Date.MinValue
+        If TypeOf o Is Date Then Return CDate(o)
+        Dim d As Date
+        If Date.TryParse(o.ToString, CultureInfo.CurrentCulture, DateTimeStyles.None, d) Then Return d
+        Return Date.MinValue
+    End Function
+
+    ''' <summary>A string literal for the SQL text.</summary>
+    Public Function CStrSQL(ByVal o As Object) As String
+        Return "'" & NTSCStr(o).Replace("'", "''") & "'"
+    End Function
+
+    ''' <summary>A number literal for the SQL text, with a decimal point.</summary>
+    Public Function CDblSQL(ByVal o As Object) As String
+        Return NTSCDec(o).ToString(Inv)
+    End Function
+
+    ''' <summary>A date literal for the SQL text.</summary>
+    Public Function CDataSQL(ByVal o As Object) As String
+        Return "'" & NTSCDate(o).ToString("yyyy-MM-dd", Inv) & "'"
+    End Function
+
+    Public Function CDataOraSQL(ByVal o As Object) As String
+        Return "'" & NTSCDate(o).ToString("yyyy-MM-dd HH:mm:ss", Inv) & "'"
+    End Function
+
+    ''' <summary>A string literal for a report's selection formula.</summary>
+    Public Function ConvStrRpt(ByVal o As Object) As String
+        Return "'" & NTSCStr(o).Replace("'", "''") & "'"
+    End Function
+
+    ''' <summary>A date literal for a report's selection formula: Date(yyyy, m, d).</summary>
+    Public Function ConvDataRpt(ByVal o As Object) As String
+        Dim d As Date = NTSCDate(o)
+        Return "Date(" & d.Year & "," & d.Month & "," & d.Day & ")"
+    End Function
+
+    Public Function ValoriUguali(ByVal strNew As String, ByVal strOld As String, ByVal e As DataColumnChangeEventArgs) As Boolean
+        Return strNew = strOld
+    End Function
+
+    ''' <summary>Shows the error (or keeps it, in a test's automatic mode) and writes it to the log.</summary>
+    Public Sub GestErr(ByVal ex As Object, ByVal oForm As Object, Optional ByVal strInfo As String = "", Optional ByVal bMostra As Boolean = True)
+        Dim e As Exception = TryCast(ex, Exception)
+        If TypeOf ex Is ErrObject Then e = CType(ex, ErrObject).GetException
+        While TypeOf e Is TargetInvocationException AndAlso e.InnerException IsNot Nothing
+            e = e.InnerException
+        End While
+        Dim testo As String = If(e Is Nothing, NTSCStr(ex), e.Message)
+        If strInfo <> "" Then testo &= vbCrLf & strInfo
+        Trace.WriteLine("GestErr " & If(oForm Is Nothing, "", oForm.GetType.Name) & ": " & If(e Is Nothing, testo, e.ToString))
+        If TypeOf e Is NTSException Then
+            NTSMessaggi.Mostra(testo, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+        Else
+            NTSMessaggi.Mostra(oForm.GetType.Name & ": " & testo, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End If
+    End Sub
+
+    Private partiCaricate As Boolean = False
+
+    ''' <summary>Finds a class of the program by its name (SytaVan.NAME), loading the part assemblies once.</summary>
+    Public Function NTSTrovaTipo(ByVal strNome As String) As Type
+        If Not partiCaricate Then
+            partiCaricate = True
+            For Each f As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*_SytaVan.dll")
+                Try
+                    Assembly.LoadFrom(f)
+                Catch
+                End Try
+            Next
+        End If
+        Dim full As String = If(strNome.Contains("."), strNome, "SytaVan." & strNome)
+        For Each a As Assembly In AppDomain.CurrentDomain.GetAssemblies
+            If a.IsDynamic Then Continue For
+            Dim t As Type = a.GetType(full, False, True)
+            If t IsNot Nothing Then Return t
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Creates the class named by the dll/class pair as the host does: "BE15HHCN" names CLE15HHCN,
+    ''' "BD15HHAS" CLD15HHAS, "BN__STD.NAME" the class NAME.
+    ''' </summary>
+    Public Function NTSIstanziaDll(ByVal strServerDir As String, ByVal strNetDir As String, ByVal strDll As String, ByVal strClasse As String, ByRef oOut As Object, ByRef strErr As String, Optional ByVal bRemoting As Boolean = False, Optional ByVal strRemoteServer As String = "", Optional ByVal strRemotePort As String = "") As Boolean
+        Try
+            Dim nome As String = strClasse
+            If nome.Contains(".") Then
+                nome = nome.Substring(nome.LastIndexOf("."c) + 1)
+            ElseIf nome.Length > 2 AndAlso nome.StartsWith("B", StringComparison.OrdinalIgnoreCase) Then
+                nome = "CL" & nome.Substring(1)
+            End If
+            Dim t As Type = NTSTrovaTipo(nome)
+            If t Is Nothing Then
+                strErr = "Classe " & nome & " non trovata (" & strDll & ")"
+                Return False
+            End If
+            oOut = Activator.CreateInstance(t)
+            Return True
+        Catch ex As Exception
+            strErr = ex.Message
+            Return False
+        End Try
+    End Function
+
+    Public Sub NTSProcessStart(ByVal strFile As String, Optional ByVal strArgs As String = "")
+        Process.Start(strFile, strArgs)
+    End Sub
+End Module
+
+''' <summary>Stand-in for the host's string helper module (imported by the parts).</summary>
+Public Module CLU__STR
+End Module
+
+''' <summary>Stand-in for the host's dialog helper module (imported by the parts).</summary>
+Public Module CLU__DLG
+End Module
+
+''' <summary>An error the host shows as a plain message to the user.</summary>
+Public Class NTSException
+    Inherits Exception
+    Public Sub New(ByVal message As String)
+        MyBase.New(message)
+    End Sub
+End Class
+
+''' <summary>The event an entity raises to its form: a message, or a command such as GRIAGG.</summary>
+Public Class NTSEventArgs
+    Inherits EventArgs
+    Public TipoEvento As String
+    Public Message As String
+    Public Sub New(ByVal strTipo As String, ByVal strMessage As String)
+        TipoEvento = strTipo
+        Message = strMessage
+    End Sub
+End Class
+
+''' <summary>The host's call parameters, handed by a calling form to the one it opens.</summary>
+Public Class CLE__CLDP
+    Public strParam As String = ""
+    Public strPar1 As String = ""
+    Public strPar2 As String = ""
+    Public strPar3 As String = ""
+    Public nPar1 As Integer
+    Public nPar2 As Integer
+    Public ctlPar1 As Object
+    Public ctlPar2 As Object
+    Public bPar1 As Boolean
+    Public dPar1 As Date
+End Class
+
+''' <summary>The host's shared control events, handed to the forms (not used by the stand-in).</summary>
+Public Class CLE__EVNT
+End Class
+
+''' <summary>The host's script engine: the stand-in runs no scripts.</summary>
+Public Interface INT__SCRIPT
+End Interface

@@ -1,0 +1,241 @@
+' Stand-in for the host's editor controls (NTSTextBox*, NTSLabel, NTSCheckBox, NTSComboBox, panels and
+' tabs): the DevExpress stand-ins with the host's set-up calls (NTSSetParam*), the field they bind to
+' (NTSDbField "table.column"), required fields, zooms, and ValidatedAndChanged.
+Public Class NTSTextBox
+    Inherits DevExpress.XtraEditors.ButtonEdit
+
+    Private testoValidato As String = ""
+    Public Property NTSDbField As String = ""
+    Public Property NTSRichiesto As Boolean
+    Public Property NTSZoom As String = ""
+    Public Property NTSForzaVisZoom As Boolean
+    Public Property NTSCaption As String = ""
+    Public oMenu As CLE__MENU
+
+    ''' <summary>Raised after validation when the text differs from the one last validated.</summary>
+    Public Event ValidatedAndChanged As EventHandler
+
+    Protected Overrides Sub OnValidated(ByVal e As EventArgs)
+        MyBase.OnValidated(e)
+        If Text <> testoValidato Then
+            testoValidato = Text
+            RaiseEvent ValidatedAndChanged(Me, e)
+        End If
+    End Sub
+
+    ''' <summary>Runs the validation as leaving the box would (Validating, Validated, ValidatedAndChanged).</summary>
+    Public Function NTSValida() As Boolean
+        Dim c As New System.ComponentModel.CancelEventArgs
+        OnValidating(c)
+        If c.Cancel Then Return False
+        OnValidated(EventArgs.Empty)
+        Return True
+    End Function
+
+    Public Sub NTSSetRichiesto()
+        NTSRichiesto = True
+    End Sub
+
+    Public Sub NTSSetParamZoom(ByVal strZoom As String)
+        If strZoom <> "" Then NTSZoom = strZoom
+    End Sub
+
+    Public Overloads Sub NTSSetParamTabe(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal nTipo As Integer, Optional ByVal bStr As Boolean = False)
+        oMenu = Menu
+        NTSCaption = strCaption
+        NTSZoom = SytaVan.NTSZOOM.ZoomDiTipo(nTipo)
+    End Sub
+
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        MyBase.OnKeyDown(e)
+    End Sub
+End Class
+
+Public Class NTSTextBoxStr
+    Inherits NTSTextBox
+    Public Enum MD_TYPE_TABE
+        TIPO_ARTICO = 1
+        TIPO_ANAGRA = 4
+    End Enum
+
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal nMaxLen As Integer, Optional ByVal bVuoto As Boolean = True)
+        oMenu = Menu
+        NTSCaption = strCaption
+        If nMaxLen > 0 Then MaxLength = nMaxLen
+    End Sub
+End Class
+
+Public Class NTSTextBoxNum
+    Inherits NTSTextBox
+    Public Enum MD_TYPE_TABE
+        TIPO_ARTICO = 1
+        TIPO_ANAGRA = 4
+        TIPO_TABCAGE = 20
+    End Enum
+
+    Public Property NTSFormato As String = "0"
+    Public Property NTSMin As Decimal
+    Public Property NTSMax As Decimal
+
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal strFormato As String, ByVal nLen As Integer, ByVal dMin As Decimal, ByVal dMax As Decimal)
+        oMenu = Menu
+        NTSCaption = strCaption
+        NTSFormato = strFormato
+        NTSMin = dMin
+        NTSMax = dMax
+        TextAlign = HorizontalAlignment.Right
+    End Sub
+
+    ''' <summary>The value as a whole number (0 when empty).</summary>
+    Public ReadOnly Property TextInt As Integer
+        Get
+            Return NTSCInt(Text)
+        End Get
+    End Property
+
+    Public ReadOnly Property TextDec As Decimal
+        Get
+            Return NTSCDec(Text)
+        End Get
+    End Property
+
+    ''' <summary>A number outside the range set by NTSSetParam, or no number, is refused.</summary>
+    Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
+        Dim s As String = Text.Trim
+        If s <> "" AndAlso (Not IsNumeric(s) OrElse ((NTSMin <> 0 OrElse NTSMax <> 0) AndAlso (NTSCDec(s) < NTSMin OrElse NTSCDec(s) > NTSMax))) Then
+            NTSMessaggi.Mostra("Valore non valido per |" & NTSCaption & "|: da " & NTSMin & " a " & NTSMax, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+            e.Cancel = True
+            Return
+        End If
+        If s = "" Then Text = "0"
+        MyBase.OnValidating(e)
+    End Sub
+End Class
+
+Public Class NTSTextBoxData
+    Inherits NTSTextBox
+
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String, Optional ByVal bVuoto As Boolean = False)
+        oMenu = Menu
+        NTSCaption = strCaption
+    End Sub
+
+    ''' <summary>A text that is no date is refused.</summary>
+    Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
+        If Text.Trim <> "" AndAlso Not IsDate(Text) Then
+            NTSMessaggi.Mostra("Data non valida: |" & Text & "|", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+            e.Cancel = True
+            Return
+        End If
+        If Text.Trim <> "" Then Text = CDate(Text).ToString("dd/MM/yyyy")
+        MyBase.OnValidating(e)
+    End Sub
+End Class
+
+Public Class NTSMemoBox
+    Inherits NTSTextBox
+    Public Sub New()
+        Multiline = True
+        ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+    End Sub
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String, Optional ByVal nMaxLen As Integer = 0)
+        oMenu = Menu
+        NTSCaption = strCaption
+        If nMaxLen > 0 Then MaxLength = nMaxLen
+    End Sub
+End Class
+
+Public Class NTSLabel
+    Inherits Label
+    Public Enum NTSBorderStyle
+        None
+        Etched
+        LineTop
+        LineBottom
+    End Enum
+    Public Property NTSBordeStyle As NTSBorderStyle
+    Public Property NTSDbField As String = ""
+End Class
+
+Public Class NTSCheckBox
+    Inherits DevExpress.XtraEditors.CheckEdit
+    Public Property NTSDbField As String = ""
+    Public Property NTSText As NTSCheckBox
+        Get
+            Return Me
+        End Get
+        Set(ByVal value As NTSCheckBox)
+        End Set
+    End Property
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal oChecked As Object, ByVal oUnchecked As Object)
+        Properties.ValueChecked = oChecked
+        Properties.ValueUnchecked = oUnchecked
+        If strCaption <> "" Then Text = strCaption.Replace("&", "")
+    End Sub
+End Class
+
+Public Class NTSRadioButton
+    Inherits RadioButton
+    Public ReadOnly Property Properties As New DevExpress.XtraEditors.EditProperties
+    Public Property NTSPictureChecked As System.Drawing.Image
+    Public Property NTSPictureUnchecked As System.Drawing.Image
+    Public Property NTSDbField As String = ""
+    Public Property EditValue As Object
+        Get
+            Return Checked
+        End Get
+        Set(ByVal value As Object)
+            Checked = CBool(If(value, False))
+        End Set
+    End Property
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String, Optional ByVal oValore As Object = Nothing)
+        If strCaption <> "" Then Text = strCaption.Replace("&", "")
+    End Sub
+    Protected Overrides Sub OnCreateControl()
+        MyBase.OnCreateControl()
+        If Properties.Caption <> "" Then Text = Properties.Caption
+    End Sub
+End Class
+
+Public Class NTSComboBox
+    Inherits DevExpress.XtraEditors.ComboBoxEdit
+    Public Property NTSDbField As String = ""
+    Public Sub NTSSetParam(ByVal strCaption As String)
+    End Sub
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String)
+    End Sub
+End Class
+
+Public Class NTSButton
+    Inherits DevExpress.XtraEditors.SimpleButton
+End Class
+
+Public Class NTSPanel
+    Inherits DevExpress.XtraEditors.PanelControl
+End Class
+
+Public Class NTSGroupBox
+    Inherits DevExpress.XtraEditors.GroupControl
+End Class
+
+Public Class NTSFlowLayoutPanel
+    Inherits FlowLayoutPanel
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String)
+    End Sub
+End Class
+
+Public Class NTSTabControl
+    Inherits DevExpress.XtraTab.XtraTabControl
+End Class
+
+Public Class NTSTabPage
+    Inherits DevExpress.XtraTab.XtraTabPage
+    Public Property Enable As Boolean
+        Get
+            Return Enabled
+        End Get
+        Set(ByVal value As Boolean)
+            Enabled = value
+        End Set
+    End Property
+End Class

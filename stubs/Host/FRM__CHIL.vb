@@ -1,0 +1,162 @@
+' Stand-in for the host's child form FRM__CHIL, the base of every part's form: the menu and
+' application objects, the current company, the entity events, required-field checks (Gctl*), the
+' standard zoom (F5), data binding of the NTSDbField controls and the save/delete questions.
+Public Class FRM__CHIL
+    Inherits Form
+
+    Public oMenu As CLE__MENU
+    Public oApp As CLE__APP
+    Public oScript As INT__SCRIPT
+    Public DittaCorrente As String = ""
+    Public GctlTipoDoc As String = ""
+    Public NTSLastControlFocussed As Control
+
+    Public Sub New()
+        KeyPreview = True
+    End Sub
+
+    ''' <summary>F5 runs the standard zoom where no tool bar item has F5.</summary>
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        MyBase.OnKeyDown(e)
+    End Sub
+
+    ''' <summary>An entity's event: a message for the user, or GRIAGG (a grid's data changed).</summary>
+    Public Overridable Sub GestisciEventiEntity(ByVal sender As Object, ByRef e As NTSEventArgs)
+        Select Case e.TipoEvento
+            Case "GRIAGG"
+            Case Else
+                If e.Message <> "" Then oApp.MsgBoxInfo(e.Message)
+        End Select
+    End Sub
+
+    ''' <summary>The host applies the user's roles to the controls: all are allowed here.</summary>
+    Public Overridable Sub GctlSetRoules()
+    End Sub
+
+    ''' <summary>Gives a control back the state the roles allow: enabled, as none is forbidden here.</summary>
+    Public Overridable Sub GctlSetVisEnab(ByVal oCtrl As Object, ByVal bSoloVis As Boolean)
+        If TypeOf oCtrl Is NTSGridColumn Then
+            CType(oCtrl, NTSGridColumn).Enabled = True
+        ElseIf TypeOf oCtrl Is Control Then
+            CType(oCtrl, Control).Enabled = True
+        End If
+    End Sub
+
+    Public Overridable Sub GctlApplicaDefaultValue(Optional ByVal bPar As Boolean = False)
+    End Sub
+
+    Private Iterator Function Controlli(ByVal c As Control) As IEnumerable(Of Control)
+        For Each x As Control In c.Controls
+            Yield x
+            For Each y As Control In Controlli(x)
+                Yield y
+            Next
+        Next
+    End Function
+
+    Private Shared Function Vuoto(ByVal v As Object) As Boolean
+        Return v Is Nothing OrElse v Is DBNull.Value OrElse v.ToString.Trim = "" OrElse (IsNumeric(v) AndAlso NTSCDec(v) = 0 AndAlso TypeOf v IsNot String)
+    End Function
+
+    ''' <summary>
+    ''' Checks the required fields (NTSSetRichiesto): the focused row of each grid and each required
+    ''' box must have a value. False, with a message naming the field, when one is empty.
+    ''' </summary>
+    Public Overridable Function GctlControllaOutNotEqual() As Boolean
+        For Each c As Control In Controlli(Me)
+            If TypeOf c Is NTSGrid Then
+                Dim v As NTSGridView = TryCast(CType(c, NTSGrid).MainView, NTSGridView)
+                If v Is Nothing OrElse v.GetFocusedRow Is Nothing Then Continue For
+                For Each col As DevExpress.XtraGrid.Columns.GridColumn In v.Columns
+                    Dim n As NTSGridColumn = TryCast(col, NTSGridColumn)
+                    If n IsNot Nothing AndAlso n.NTSRichiesto AndAlso Vuoto(v.GetFocusedRowCellValue(n)) Then
+                        oApp.MsgBoxErr(oApp.Tr(Me, 0, "Il campo |" & n.Caption & "| è obbligatorio"))
+                        Return False
+                    End If
+                Next
+            ElseIf TypeOf c Is NTSTextBox AndAlso CType(c, NTSTextBox).NTSRichiesto AndAlso Vuoto(c.Text) Then
+                oApp.MsgBoxErr(oApp.Tr(Me, 0, "Il campo |" & CType(c, NTSTextBox).NTSCaption & "| è obbligatorio"))
+                Return False
+            End If
+        Next
+        Return True
+    End Function
+
+    ''' <summary>Commits what is being typed: the active box is validated, the grids' edits posted.</summary>
+    Public Overridable Function ValidaLastControl() As Boolean
+        For Each c As Control In Controlli(Me)
+            If TypeOf c Is NTSGrid AndAlso TypeOf CType(c, NTSGrid).MainView Is NTSGridView Then CType(CType(c, NTSGrid).MainView, NTSGridView).PostEditor()
+        Next
+        If ActiveControl IsNot Nothing AndAlso TypeOf ActiveControl Is NTSTextBox Then Return CType(ActiveControl, NTSTextBox).NTSValida()
+        Return True
+    End Function
+
+    ''' <summary>The host runs the form's customising scripts here: the stand-in has none.</summary>
+    Public Overridable Function NTSScriptExec(ByVal strEvento As String, ByVal oForm As Object, Optional ByVal oPar As Object = Nothing) As Object
+        Return Nothing
+    End Function
+
+    ''' <summary>The report's own selection formula joined with the form's.</summary>
+    Public Overridable Function CrpeResolveFormula(ByVal oForm As Object, ByVal strFormulaReport As String, ByVal strFormula As String) As String
+        If strFormulaReport.Trim = "" Then Return strFormula
+        If strFormula.Trim = "" Then Return strFormulaReport
+        Return "(" & strFormulaReport & ") AND (" & strFormula & ")"
+    End Function
+
+    ''' <summary>
+    ''' The zoom of the focused field: a grid cell whose column has a zoom, or a box with one. The
+    ''' chosen code goes into the cell or the box.
+    ''' </summary>
+    Public Overridable Sub NTSCallStandardZoom()
+        Dim c As Control = ActiveControl
+        While TypeOf c Is ContainerControl AndAlso CType(c, ContainerControl).ActiveControl IsNot Nothing AndAlso TypeOf c IsNot NTSGrid
+            c = CType(c, ContainerControl).ActiveControl
+        End While
+        If c IsNot Nothing AndAlso TypeOf c.Parent Is NTSGrid Then c = c.Parent
+        If c IsNot Nothing AndAlso TypeOf c.Parent Is DataGridView AndAlso TypeOf c.Parent.Parent Is NTSGrid Then c = c.Parent.Parent
+        If TypeOf c Is NTSGrid Then
+            Dim v As NTSGridView = TryCast(CType(c, NTSGrid).MainView, NTSGridView)
+            Dim col As NTSGridColumn = If(v Is Nothing, Nothing, TryCast(v.FocusedColumn, NTSGridColumn))
+            If col Is Nothing OrElse col.NTSZoom = "" OrElse v.GetFocusedRow Is Nothing Then Return
+            v.PostEditor()
+            NTSZOOM.strIn = NTSCStr(v.GetFocusedRowCellValue(col))
+            If NTSZOOM.ZoomStrIn(col.NTSZoom, DittaCorrente, Nothing) AndAlso col.Enabled Then v.SetFocusedRowCellValue(col, NTSZOOM.strIn)
+        ElseIf TypeOf c Is NTSTextBox AndAlso CType(c, NTSTextBox).NTSZoom <> "" Then
+            Dim t As NTSTextBox = CType(c, NTSTextBox)
+            NTSZOOM.strIn = t.Text
+            If NTSZOOM.ZoomStrIn(t.NTSZoom, DittaCorrente, Nothing) AndAlso t.Enabled AndAlso Not t.ReadOnly Then t.Text = NTSZOOM.strIn
+        End If
+    End Sub
+
+    ''' <summary>Asks whether to save a grid's changes: Abort when nothing changed.</summary>
+    Public Overridable Function NTSChiediSalva(ByVal grv As NTSGridView, ByVal bRecordIsChanged As Boolean) As DialogResult
+        Return grv.NTSSalvaRigaCorrente(grv.DataSource, bRecordIsChanged, False)
+    End Function
+
+    Public Overridable Function NTSChiediCancella(ByVal grv As NTSGridView) As DialogResult
+        Return NTSMessaggi.Mostra("Confermi la cancellazione della riga?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
+    End Function
+
+    ''' <summary>Binds each control whose NTSDbField names a column of dc's table to that column.</summary>
+    Public Overridable Sub NTSFormAddDataBinding(ByVal dc As BindingSource, ByVal oForm As Control)
+        For Each c As Control In Controlli(oForm)
+            Dim campo As String = ""
+            Dim p = c.GetType.GetProperty("NTSDbField")
+            If p IsNot Nothing Then campo = NTSCStr(p.GetValue(c))
+            If campo = "" Then Continue For
+            campo = campo.Substring(campo.IndexOf("."c) + 1)
+            c.DataBindings.Clear()
+            If TypeOf c Is DevExpress.XtraEditors.CheckEdit OrElse TypeOf c Is DevExpress.XtraEditors.ComboBoxEdit Then
+                c.DataBindings.Add("EditValue", dc, campo, True, DataSourceUpdateMode.OnValidation)
+            Else
+                c.DataBindings.Add("Text", dc, campo, True, DataSourceUpdateMode.OnValidation, "")
+            End If
+        Next
+    End Sub
+
+    Public Overridable Sub NTSFormClearDataBinding(ByVal oForm As Control)
+        For Each c As Control In Controlli(oForm)
+            c.DataBindings.Clear()
+        Next
+    End Sub
+End Class

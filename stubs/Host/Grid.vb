@@ -1,0 +1,177 @@
+' Stand-in for the host's grid controls NTSGrid, NTSGridView and NTSGridColumn: the DevExpress grid
+' stand-in with the host's column set-up (NTSSetParam*), required columns, zooms, and the row commands
+' the forms call (new, save, delete, restore), which ask the user as the host does.
+Public Class NTSGrid
+    Inherits DevExpress.XtraGrid.GridControl
+End Class
+
+Public Class NTSGridView
+    Inherits DevExpress.XtraGrid.Views.Grid.GridView
+
+    Public Property NTSAllowInsert As Boolean = True
+    Public Property NTSAllowUpdate As Boolean = True
+    Public Property NTSAllowDelete As Boolean = True
+    Public Property NTSMenuContext As Object
+    Public Property NTSCaption As String = ""
+    Public oMenu As CLE__MENU
+
+    Public Event NTSBeforeRowUpdate As DevExpress.XtraGrid.Views.Base.RowAllowEventHandler
+    Public Event NTSFocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
+
+    Public Sub New()
+        AddHandler BeforeRowUpdate, Sub(s, e) RaiseEvent NTSBeforeRowUpdate(Me, e)
+        AddHandler FocusedRowChanged, Sub(s, e) RaiseEvent NTSFocusedRowChanged(Me, e)
+    End Sub
+
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String)
+        oMenu = Menu
+        NTSCaption = strCaption
+    End Sub
+
+    Protected Overrides Function AllowAddRows() As Boolean
+        Return NTSAllowInsert AndAlso MyBase.AllowAddRows()
+    End Function
+
+    Protected Overrides Function IsColumnReadOnly(ByVal c As DevExpress.XtraGrid.Columns.GridColumn) As Boolean
+        Dim n As NTSGridColumn = TryCast(c, NTSGridColumn)
+        Return MyBase.IsColumnReadOnly(c) OrElse Not NTSAllowUpdate OrElse (n IsNot Nothing AndAlso Not n.Enabled)
+    End Function
+
+    Public Function NTSGetCurrentDataRow() As DataRow
+        Return GetFocusedDataRow()
+    End Function
+
+    ''' <summary>A new row at the end of the grid, focused on its first editable column.</summary>
+    Public Overridable Sub NTSNuovo(ByVal strPar As String)
+        If Not NTSAllowInsert Then Return
+        If Not UpdateCurrentRow() Then Return
+        AddNewRow()
+        If GridControl IsNot Nothing AndAlso GridControl.Table.Columns.Count > 0 AndAlso GridControl.Table.Rows.Count > 0 Then
+            Dim t As DataGridView = GridControl.Table
+            Dim r As Integer = Math.Min(FocusedRowHandle, t.Rows.Count - 1)
+            For Each col As DataGridViewColumn In t.Columns
+                If Not col.ReadOnly AndAlso col.Visible AndAlso r >= 0 Then
+                    Try
+                        t.CurrentCell = t.Rows(r).Cells(col.Index)
+                    Catch
+                    End Try
+                    Exit For
+                End If
+            Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Asks whether to save the current row when it changed: Yes, No or Cancel as answered; Abort
+    ''' when there is nothing to save. The row's pending edit is ended first.
+    ''' </summary>
+    Public Overridable Function NTSSalvaRigaCorrente(ByVal dc As BindingSource, ByVal bRecordIsChanged As Boolean, ByVal bNoChiedi As Boolean) As DialogResult
+        PostEditor()
+        Dim inModifica As Boolean = IsFocusedRowModified()
+        If dc IsNot Nothing Then dc.EndEdit()
+        If Not bRecordIsChanged AndAlso Not inModifica Then Return DialogResult.Abort
+        If bNoChiedi Then Return DialogResult.Yes
+        Return NTSMessaggi.Mostra("Salvare le modifiche apportate?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+    End Function
+
+    ''' <summary>Asks to delete the current row (when bChiedi) and removes it from the data.</summary>
+    Public Overridable Function NTSDeleteRigaCorrente(ByVal dc As BindingSource, ByVal bChiedi As Boolean, Optional ByVal oPar As Object = Nothing) As Boolean
+        If Not NTSAllowDelete OrElse dc Is Nothing OrElse dc.Current Is Nothing Then Return False
+        If bChiedi AndAlso NTSMessaggi.Mostra("Confermi la cancellazione della riga?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Return False
+        dc.RemoveCurrent()
+        Return True
+    End Function
+
+    ''' <summary>Asks to restore the current row (when bChiedi) and ends its pending edit.</summary>
+    Public Overridable Function NTSRipristinaRigaCorrenteBefore(ByVal dc As BindingSource, ByVal bChiedi As Boolean) As Boolean
+        If dc Is Nothing OrElse dc.Current Is Nothing Then Return False
+        If bChiedi AndAlso NTSMessaggi.Mostra("Ripristinare i valori della riga?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Return False
+        If GridControl IsNot Nothing Then GridControl.Table.CancelEdit()
+        Return True
+    End Function
+
+    Public Overridable Sub NTSRipristinaRigaCorrenteAfter()
+        RefreshData()
+    End Sub
+End Class
+
+Public Class NTSGridColumn
+    Inherits DevExpress.XtraGrid.Columns.GridColumn
+
+    Private enabled_P As Boolean = True
+    Public Property NTSRepositoryComboBox As Object
+    Public Property NTSRepositoryItemCheck As Object
+    Public Property NTSRepositoryItemMemo As Object
+    Public Property NTSRepositoryItemText As Object
+    Public Property NTSRichiesto As Boolean
+    Public Property NTSZoom As String = ""
+    Public Property NTSFormato As String = ""
+    Public Property NTSMin As Decimal
+    Public Property NTSMax As Decimal
+    Public Property NTSMaxLen As Integer
+    Public Property NTSForzaVisZoom As Boolean
+    Public oMenu As CLE__MENU
+
+    Public Property Enabled As Boolean
+        Get
+            Return enabled_P
+        End Get
+        Set(ByVal value As Boolean)
+            enabled_P = value
+            If View IsNot Nothing Then View.RefreshColumnState(Me)
+        End Set
+    End Property
+
+    Private Sub Imposta(ByRef Menu As CLE__MENU, ByVal strCaption As String)
+        oMenu = Menu
+        If strCaption <> "" Then ToolTip = strCaption
+    End Sub
+
+    Public Sub NTSSetParamNUM(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal strFormato As String, ByVal nLen As Integer, ByVal dMin As Decimal, ByVal dMax As Decimal)
+        Imposta(Menu, strCaption)
+        NTSFormato = strFormato
+        NTSMin = dMin
+        NTSMax = dMax
+        If strFormato <> "" AndAlso strFormato <> "0" Then DisplayFormat.FormatString = strFormato
+    End Sub
+
+    Public Sub NTSSetParamSTR(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal nMaxLen As Integer, Optional ByVal bVuoto As Boolean = True)
+        Imposta(Menu, strCaption)
+        NTSMaxLen = nMaxLen
+    End Sub
+
+    Public Sub NTSSetParamSTRTabe(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal nTipo As Integer, Optional ByVal bStr As Boolean = True)
+        Imposta(Menu, strCaption)
+        NTSZoom = SytaVan.NTSZOOM.ZoomDiTipo(nTipo)
+    End Sub
+
+    Public Sub NTSSetParamNUMTabe(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal nTipo As Integer, Optional ByVal bPar As Boolean = False)
+        Imposta(Menu, strCaption)
+        NTSZoom = SytaVan.NTSZOOM.ZoomDiTipo(nTipo)
+    End Sub
+
+    ''' <summary>A check column storing strChecked when ticked and strUnchecked when not.</summary>
+    Public Sub NTSSetParamCHK(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal strChecked As Object, ByVal strUnchecked As Object)
+        Imposta(Menu, strCaption)
+        ColumnEdit = New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit With {.ValueChecked = strChecked, .ValueUnchecked = strUnchecked}
+        If View IsNot Nothing Then View.RefreshColumns()
+    End Sub
+
+    Public Sub NTSSetParamDATA(ByRef Menu As CLE__MENU, ByVal strCaption As String, Optional ByVal bVuoto As Boolean = True)
+        Imposta(Menu, strCaption)
+    End Sub
+
+    ''' <summary>A combo column over the given values.</summary>
+    Public Sub NTSSetParamCMB(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal dttValori As Object, Optional ByVal strDisplay As String = "", Optional ByVal strValue As String = "")
+        Imposta(Menu, strCaption)
+    End Sub
+
+    ''' <summary>The zoom of the column: ZOOMTABLE, or "" for the column's own table.</summary>
+    Public Sub NTSSetParamZoom(ByVal strZoom As String)
+        If strZoom <> "" Then NTSZoom = strZoom
+    End Sub
+
+    Public Sub NTSSetRichiesto()
+        NTSRichiesto = True
+    End Sub
+End Class

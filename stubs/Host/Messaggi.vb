@@ -1,0 +1,18 @@
+' Stand-in for the host's message boxes: every message and question of the host and the parts goes
+' through here. A test may set Automatico: messages are then kept in Mostrati instead of shown, and
+' questions take the answers queued in Risposte (Yes when none is queued).
+Public Class NTSMessaggi
+    Public Shared Automatico As Boolean = False
+    Public Shared ReadOnly Risposte As New Queue(Of DialogResult)
+    Public Shared ReadOnly Mostrati As New List(Of String)
+
+    Public Shared Function Mostra(ByVal testo As String, ByVal pulsanti As MessageBoxButtons, ByVal icona As MessageBoxIcon, ByVal predefinito As MessageBoxDefaultButton) As DialogResult
+        If Automatico Then
+            Mostrati.Add(testo)
+            If pulsanti = MessageBoxButtons.OK Then Return DialogResult.OK
+            If Risposte.Count > 0 Then Return Risposte.Dequeue()
+            Return DialogResult.Yes
+        End If
+        Return MessageBox.Show(testo, "SytaVan", pulsanti, icona, predefinito)
+    End Function
+End Class
