@@ -22,6 +22,15 @@ Public Module Ambiente
         End Get
     End Property
 
+    ''' <summary>
+    ''' Makes the company the current one (oApp.Ditta), with its TABANAZ row: each part's tests use a
+    ''' company of their own (T + part number), so that they leave the others' rows alone.
+    ''' </summary>
+    Public Sub UsaDitta(ByVal strDitta As String, Optional ByVal nAnno As Integer = 2024)
+        oMenu.App.Ditta = strDitta
+        Sql("REPLACE INTO tabanaz (codditt, tb_azrags, tb_escomp) VALUES (@d, @r, @a)", "@d", strDitta, "@r", "Cantina " & strDitta, "@a", nAnno)
+    End Sub
+
     ''' <summary>Clears the kept messages and queues the answers the next questions get.</summary>
     Public Sub Risposte(ParamArray risposte() As DialogResult)
         Dim m = oMenu

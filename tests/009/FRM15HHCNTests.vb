@@ -2,9 +2,10 @@ Imports Xunit
 
 <Collection("db")>
 Public Class FRM15HHCNTests
-    Private Const Ditta As String = "PROVA"
+    Private Const Ditta As String = "T009"
 
     Public Sub New()
+        UsaDitta(Ditta)
         Sql("DELETE FROM tabhhcn WHERE codditt = @d", "@d", Ditta)
         Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr) VALUES (@d, 'CASSA20', 'Cassa plastica 20 kg')", "@d", Ditta)
         Sql("INSERT INTO tabhhcn (codditt, tb_codhhcn, tb_deshhcn, tb_pezzi, tb_codart) VALUES (@d, 1, 'Bins', 1, 'CASSA20')", "@d", Ditta)
