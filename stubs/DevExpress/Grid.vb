@@ -470,7 +470,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Return bs.Position
             End Get
             Set(ByVal value As Integer)
-                If bs IsNot Nothing AndAlso value >= 0 AndAlso value < bs.Count Then bs.Position = value
+                ' Leaving a changed row first asks BeforeRowUpdate, which may keep the focus on it.
+                If bs Is Nothing OrElse value = bs.Position Then Return
+                If IsFocusedRowModified() AndAlso Not UpdateCurrentRowCore() Then Return
+                If value >= 0 AndAlso value < bs.Count Then bs.Position = value
             End Set
         End Property
 
