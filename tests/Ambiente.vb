@@ -50,6 +50,11 @@ Public Module Ambiente
         Return CType(f, T)
     End Function
 
+    ''' <summary>A control of the form by name, for those the designer keeps Friend.</summary>
+    Public Function Controllo(Of T As Control)(ByVal f As Form, ByVal strNome As String) As T
+        Return CType(f.Controls.Find(strNome, True).Single, T)
+    End Function
+
     Public Function Sql(ByVal strSQL As String, ParamArray parametri() As Object) As DataTable
         Dim m = oMenu
         Return CLD__BASE.EseguiConParametri(strSQL, parametri)

@@ -120,7 +120,7 @@ Public Class CLD15STKG
 
             ' Type 3 rows have no grade or quality columns, so they take their own insert path.
             If TipoStampa = "3" Then
-                Dim Superficie As Integer
+                Dim Superficie As Decimal
                 Dim TipoCalcolo As String
                 For Each cRiga As DataRow In dtInizio.Rows
                     cSQL = "SELECT ar_hhgruppouva FROM ARTICO " &
@@ -148,9 +148,9 @@ Public Class CLD15STKG
                         Superficie = 0
                         If dETABHHRA.Rows.Count > 0 Then
                             If TipoCalcolo = "D" Then
-                                Superficie = CLN__STD.NTSCInt(dETABHHRA.Rows(0)("SupDoc"))
+                                Superficie = CLN__STD.NTSCDec(dETABHHRA.Rows(0)("SupDoc"))
                             Else
-                                Superficie = CLN__STD.NTSCInt(dETABHHRA.Rows(0)("SupTotale"))
+                                Superficie = CLN__STD.NTSCDec(dETABHHRA.Rows(0)("SupTotale"))
                             End If
                         End If
                         nRiga += 1

@@ -68,6 +68,7 @@ Partial Public Class FRM15STKG
     Me.tlbImpostaStampante = New SytaVan.NTSBarButtonItem
     Me.tlbGuida = New SytaVan.NTSBarButtonItem
     Me.tlbEsci = New SytaVan.NTSBarButtonItem
+    Me.tlbZoom = New SytaVan.NTSBarButtonItem
     Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl
     Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl
     Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl
@@ -142,8 +143,8 @@ Partial Public Class FRM15STKG
     Me.NtsBarManager1.DockControls.Add(Me.barDockControlLeft)
     Me.NtsBarManager1.DockControls.Add(Me.barDockControlRight)
     Me.NtsBarManager1.Form = Me
-    Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbStampa, Me.tlbStampaVideo, Me.tlbGuida, Me.tlbEsci, Me.tlbStrumenti, Me.tlbImpostaStampante})
-    Me.NtsBarManager1.MaxItemId = 17
+    Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbStampa, Me.tlbStampaVideo, Me.tlbGuida, Me.tlbEsci, Me.tlbStrumenti, Me.tlbImpostaStampante, Me.tlbZoom})
+    Me.NtsBarManager1.MaxItemId = 18
     '
     'tlbMain
     '
@@ -151,7 +152,7 @@ Partial Public Class FRM15STKG
     Me.tlbMain.DockCol = 0
     Me.tlbMain.DockRow = 0
     Me.tlbMain.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
-    Me.tlbMain.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStampa, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStampaVideo), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStrumenti, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbGuida, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbEsci)})
+    Me.tlbMain.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStampa, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStampaVideo), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbZoom, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStrumenti, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbGuida, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbEsci)})
     Me.tlbMain.OptionsBar.AllowQuickCustomization = False
     Me.tlbMain.OptionsBar.DisableClose = True
     Me.tlbMain.OptionsBar.DrawDragBorder = False
@@ -173,6 +174,14 @@ Partial Public Class FRM15STKG
     Me.tlbStampaVideo.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F12)
     Me.tlbStampaVideo.Name = "tlbStampaVideo"
     Me.tlbStampaVideo.Visible = True
+    '
+    'tlbZoom
+    '
+    Me.tlbZoom.Caption = "Zoom"
+    Me.tlbZoom.Id = 17
+    Me.tlbZoom.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F5)
+    Me.tlbZoom.Name = "tlbZoom"
+    Me.tlbZoom.Visible = True
     '
     'tlbStrumenti
     '

@@ -22,63 +22,63 @@ Partial Class FRM15HHVA
     ''' Metodo richiesto per la progettazione: non modificare
     ''' il contenuto mediante l'editor del codice.
     ''' </summary>
-    Public WithEvents SolnonexBarManager1 As SytaVan.SOLNONEXBarManager
-    Public WithEvents tlbMain As SytaVan.SOLNONEXBar
-    Public WithEvents tlbNuovo As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbSalva As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbCancella As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbRipristina As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbStampa As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbStampaVideo As SytaVan.SOLNONEXBarButtonItem
+    Public WithEvents SolnonexBarManager1 As SytaVan.NTSBarManager
+    Public WithEvents tlbMain As SytaVan.NTSBar
+    Public WithEvents tlbNuovo As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbSalva As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbCancella As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbRipristina As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbStampa As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbStampaVideo As SytaVan.NTSBarButtonItem
     Public WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
-    Public WithEvents tlbGuida As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbEsci As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbStrumenti As SytaVan.SOLNONEXBarSubItem
-    Public WithEvents tlbImpostaStampante As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents grTabe As SytaVan.SOLNONEXGrid
-    Public WithEvents grvTabe As SytaVan.SOLNONEXGridView
-    Public WithEvents tb_codhhva As SytaVan.SOLNONEXGridColumn
-    Public WithEvents tb_deshhva As SytaVan.SOLNONEXGridColumn
-    Public WithEvents tb_pezzi As SytaVan.SOLNONEXGridColumn
-    Public WithEvents tb_capacita As SytaVan.SOLNONEXGridColumn
-    Public WithEvents tb_tipovaso As SytaVan.SOLNONEXGridColumn
+    Public WithEvents tlbGuida As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbEsci As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbStrumenti As SytaVan.NTSBarSubItem
+    Public WithEvents tlbImpostaStampante As SytaVan.NTSBarButtonItem
+    Public WithEvents grTabe As SytaVan.NTSGrid
+    Public WithEvents grvTabe As SytaVan.NTSGridView
+    Public WithEvents tb_codhhva As SytaVan.NTSGridColumn
+    Public WithEvents tb_deshhva As SytaVan.NTSGridColumn
+    Public WithEvents tb_pezzi As SytaVan.NTSGridColumn
+    Public WithEvents tb_capacita As SytaVan.NTSGridColumn
+    Public WithEvents tb_tipovaso As SytaVan.NTSGridColumn
     Public WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Public WithEvents RepositoryItemButtonEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
-    Public WithEvents tlbZoom As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tb_codicesian As SytaVan.SOLNONEXGridColumn
+    Public WithEvents tlbZoom As SytaVan.NTSBarButtonItem
+    Public WithEvents tb_codicesian As SytaVan.NTSGridColumn
 
     Public Overridable Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.SolnonexBarManager1 = New SytaVan.SOLNONEXBarManager()
-        Me.tlbMain = New SytaVan.SOLNONEXBar()
-        Me.tlbNuovo = New SytaVan.SOLNONEXBarButtonItem()
-        Me.tlbSalva = New SytaVan.SOLNONEXBarButtonItem()
-        Me.tlbRipristina = New SytaVan.SOLNONEXBarButtonItem()
-        Me.tlbCancella = New SytaVan.SOLNONEXBarButtonItem()
-        Me.tlbZoom = New SytaVan.SOLNONEXBarButtonItem()
-        Me.tlbStrumenti = New SytaVan.SOLNONEXBarSubItem()
-        Me.tlbImpostaStampante = New SytaVan.SOLNONEXBarButtonItem()
-        Me.tlbStampa = New SytaVan.SOLNONEXBarButtonItem()
-        Me.tlbStampaVideo = New SytaVan.SOLNONEXBarButtonItem()
-        Me.tlbGuida = New SytaVan.SOLNONEXBarButtonItem()
-        Me.tlbEsci = New SytaVan.SOLNONEXBarButtonItem()
+        Me.SolnonexBarManager1 = New SytaVan.NTSBarManager()
+        Me.tlbMain = New SytaVan.NTSBar()
+        Me.tlbNuovo = New SytaVan.NTSBarButtonItem()
+        Me.tlbSalva = New SytaVan.NTSBarButtonItem()
+        Me.tlbRipristina = New SytaVan.NTSBarButtonItem()
+        Me.tlbCancella = New SytaVan.NTSBarButtonItem()
+        Me.tlbZoom = New SytaVan.NTSBarButtonItem()
+        Me.tlbStrumenti = New SytaVan.NTSBarSubItem()
+        Me.tlbImpostaStampante = New SytaVan.NTSBarButtonItem()
+        Me.tlbStampa = New SytaVan.NTSBarButtonItem()
+        Me.tlbStampaVideo = New SytaVan.NTSBarButtonItem()
+        Me.tlbGuida = New SytaVan.NTSBarButtonItem()
+        Me.tlbEsci = New SytaVan.NTSBarButtonItem()
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
-        Me.grTabe = New SytaVan.SOLNONEXGrid()
-        Me.grvTabe = New SytaVan.SOLNONEXGridView()
-        Me.tb_codhhva = New SytaVan.SOLNONEXGridColumn()
-        Me.tb_deshhva = New SytaVan.SOLNONEXGridColumn()
-        Me.tb_capacita = New SytaVan.SOLNONEXGridColumn()
-        Me.tb_pezzi = New SytaVan.SOLNONEXGridColumn()
-        Me.tb_tipovaso = New SytaVan.SOLNONEXGridColumn()
+        Me.grTabe = New SytaVan.NTSGrid()
+        Me.grvTabe = New SytaVan.NTSGridView()
+        Me.tb_codhhva = New SytaVan.NTSGridColumn()
+        Me.tb_deshhva = New SytaVan.NTSGridColumn()
+        Me.tb_capacita = New SytaVan.NTSGridColumn()
+        Me.tb_pezzi = New SytaVan.NTSGridColumn()
+        Me.tb_tipovaso = New SytaVan.NTSGridColumn()
         Me.RepositoryItemComboBox1 = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.RepositoryItemButtonEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit()
-        Me.tb_codicesian = New SytaVan.SOLNONEXGridColumn()
+        Me.tb_codicesian = New SytaVan.NTSGridColumn()
         CType(Me.dttSmartArt, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.SolnonexBarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.grTabe, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -236,7 +236,7 @@ Partial Class FRM15HHVA
         Me.grTabe.Location = New System.Drawing.Point(0, 20)
         Me.grTabe.MainView = Me.grvTabe
         Me.grTabe.Name = "grTabe"
-        Me.grTabe.SOLNONEXNoRidimensionamentoUltimaColonna = False
+        Me.grTabe.NTSNoRidimensionamentoUltimaColonna = False
         Me.grTabe.Size = New System.Drawing.Size(490, 340)
         Me.grTabe.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grvTabe})
         '

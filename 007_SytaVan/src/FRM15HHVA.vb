@@ -99,7 +99,7 @@ Public Class FRM15HHVA
 
         ' The entity is loaded by library and class name at run time. If loading fails, the error
         ' text is shown and Init returns False.
-        If CLN__STD.SOLNONEXIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15HHVA", "BE15HHVA", oEntityObject, strError, False, "", "") Then
+        If CLN__STD.NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15HHVA", "BE15HHVA", oEntityObject, strError, False, "", "") Then
             oCleHhva = oEntityObject
             AddHandler oCleHhva.RemoteEvent, AddressOf GestisciEventiEntity
             'INIZIALIZZO LA CLASSE
@@ -131,7 +131,7 @@ Public Class FRM15HHVA
             End Try
 
             ' Assegnazione ToolTip Standard ai controlli di gestione della ToolBar
-            tlbMain.SOLNONEXSetToolTip()
+            tlbMain.NTSSetToolTip()
 
             'TIPO VASO
             Dim tbTipoVaso As New DataTable
@@ -151,22 +151,22 @@ Public Class FRM15HHVA
             End With
 
 
-            grvTabe.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128230023168975422, "Griglia Colori"))
+            grvTabe.NTSSetParam(oMenu, oApp.Tr(Me, 128230023168975422, "Griglia Colori"))
             ' The code is numeric, up to 4 digits, from 0 to 9999.
-            tb_codhhva.SOLNONEXSetParamNUM(oMenu, "Codice vasca", "0", 4, 0, 9999)
-            tb_deshhva.SOLNONEXSetParamSTR(oMenu, oApp.Tr(Me, 128230023167465768, "Descrizione"), 30, False)
-            tb_pezzi.SOLNONEXSetParamNUM(oMenu, "Unità", "0", 5, 0, 99999)
+            tb_codhhva.NTSSetParamNUM(oMenu, "Codice vasca", "0", 4, 0, 9999)
+            tb_deshhva.NTSSetParamSTR(oMenu, oApp.Tr(Me, 128230023167465768, "Descrizione"), 30, False)
+            tb_pezzi.NTSSetParamNUM(oMenu, "Unità", "0", 5, 0, 99999)
             ' Capacity is shown with three decimals and is limited to 99999 hl.
-            tb_capacita.SOLNONEXSetParamNUM(oMenu, "Capacità hl", "0.000", 12, 0, 99999)
-            tb_tipovaso.SOLNONEXSetParamCMB(oMenu, "Tipo", tbTipoVaso, "val", "cod")
-            tb_codicesian.SOLNONEXSetParamSTR(oMenu, oApp.Tr(Me, 128230023167465769, "Codice SIAN"), 30, True)
-            tb_codhhva.SOLNONEXSetParamZoom("")
+            tb_capacita.NTSSetParamNUM(oMenu, "Capacità hl", "0.000", 12, 0, 99999)
+            tb_tipovaso.NTSSetParamCMB(oMenu, "Tipo", tbTipoVaso, "val", "cod")
+            tb_codicesian.NTSSetParamSTR(oMenu, oApp.Tr(Me, 128230023167465769, "Codice SIAN"), 30, True)
+            tb_codhhva.NTSSetParamZoom("")
 
             ' Code and description must be filled before a row can be saved.
-            tb_codhhva.SOLNONEXSetRichiesto()
-            tb_deshhva.SOLNONEXSetRichiesto()
+            tb_codhhva.NTSSetRichiesto()
+            tb_deshhva.NTSSetRichiesto()
 
-            SOLNONEXScriptExec("InitControls", Me, Nothing)
+            NTSScriptExec("InitControls", Me, Nothing)
         Catch ex As Exception
             GestErr(ex, Me, "")
         End Try
@@ -201,7 +201,7 @@ Public Class FRM15HHVA
                 ' A "NUOV;" prefix opens the form on a new row. The new-item row is placed after
                 ' the last row, so moving last and then pressing DOWN lands on it.
                 If Strings.Left(oCallParams.strParam, 5) = "NUOV;" Then
-                    If grvTabe.SOLNONEXAllowInsert Then
+                    If grvTabe.NTSAllowInsert Then
                         dcTabe.MoveLast()
                         SendKeys.Send("{DOWN}")
                     End If
@@ -246,7 +246,7 @@ Public Class FRM15HHVA
     End Sub
 
 
-    Public Overridable Sub grvTabe_SOLNONEXBeforeRowUpdate(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowAllowEventArgs) Handles grvTabe.SOLNONEXBeforeRowUpdate
+    Public Overridable Sub grvTabe_NTSBeforeRowUpdate(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowAllowEventArgs) Handles grvTabe.NTSBeforeRowUpdate
         Try
             ' The grid keeps the user on the row while the save fails or is cancelled.
             If Not Salva() Then e.Allow = False
@@ -256,7 +256,7 @@ Public Class FRM15HHVA
     End Sub
 
 
-    Public Overridable Sub grvTabe_SOLNONEXFocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles grvTabe.SOLNONEXFocusedRowChanged
+    Public Overridable Sub grvTabe_NTSFocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles grvTabe.NTSFocusedRowChanged
         Try
             ' A row with a non-zero code already exists, so its key column is locked. A row whose
             ' code is zero is new, and the screen rules decide whether the code can be edited.
@@ -276,7 +276,7 @@ Public Class FRM15HHVA
 
     Public Overridable Sub tlbNuovo_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbNuovo.ItemClick
         Try
-            grvTabe.SOLNONEXNuovo("")
+            grvTabe.NTSNuovo("")
         Catch ex As Exception
             GestErr(ex, Me, "")
         End Try
@@ -295,7 +295,7 @@ Public Class FRM15HHVA
         Try
             ' If the user declines or the row cannot be deleted, nothing is written. Otherwise the
             ' deletion is saved at once.
-            If Not Me.grvTabe.SOLNONEXDeleteRigaCorrente(Me.dcTabe, True, Nothing) Then 'delete record entity
+            If Not Me.grvTabe.NTSDeleteRigaCorrente(Me.dcTabe, True, Nothing) Then 'delete record entity
                 Exit Sub
             End If
             oCleHhva.Salva(True)
@@ -306,13 +306,13 @@ Public Class FRM15HHVA
 
     Public Overridable Sub tlbRipristina_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRipristina.ItemClick
         Try
-            If Not grvTabe.SOLNONEXRipristinaRigaCorrenteBefore(dcTabe, True) Then 'restore record entity
+            If Not grvTabe.NTSRipristinaRigaCorrenteBefore(dcTabe, True) Then 'restore record entity
                 Exit Sub
             End If
             ' The entity needs the position and the filter to find the same row that the grid
             ' shows.
             oCleHhva.Ripristina(dcTabe.Position, dcTabe.Filter)
-            grvTabe.SOLNONEXRipristinaRigaCorrenteAfter()
+            grvTabe.NTSRipristinaRigaCorrenteAfter()
         Catch ex As Exception
             GestErr(ex, Me, "")
         End Try
@@ -326,7 +326,7 @@ Public Class FRM15HHVA
         Dim g_oDatasetToZoom As Object = Nothing
 
         Try
-            Call SOLNONEXCallStandardZoom()
+            Call NTSCallStandardZoom()
 
         Catch ex As Exception
             GestErr(ex, Me, "")
@@ -399,7 +399,7 @@ Public Class FRM15HHVA
             Call ValidaLastControl()
             ' Yes saves the row after the out-of-range checks. No rolls the current row back.
             ' Cancel stops the caller. Abort, and any other answer, returns True without saving.
-            Select Case grvTabe.SOLNONEXSalvaRigaCorrente(dcTabe, oCleHhva.RecordIsChanged, False)
+            Select Case grvTabe.NTSSalvaRigaCorrente(dcTabe, oCleHhva.RecordIsChanged, False)
                 Case DialogResult.Yes
                     If Not GctlControllaOutNotEqual() Then
                         Return False

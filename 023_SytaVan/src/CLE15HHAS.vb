@@ -95,6 +95,8 @@ Public Class CLE15HHAS
          ds.Tables("tabhhas").Columns("tb_qtaasse").DefaultValue = 0
          ds.Tables("tabhhas").Columns("tb_qtaord").DefaultValue = 0
          ds.Tables("tabhhas").Columns("tb_controllo").DefaultValue = "N"
+         ds.Tables("tabhhas").Columns("tb_codhhcage").DefaultValue = 0
+         ds.Tables("tabhhas").Columns("tb_codconto").DefaultValue = 0
          ds.Tables("tabhhas").Columns("codditt").DefaultValue = strDittaCorrente
 
       Catch ex As Exception

@@ -259,7 +259,7 @@ Partial Public Class FRM15HHAS
                 ' A parameter starting with "NUOV;" opens on the new-item row. The grid keeps that
                 ' row at the bottom, so the code moves to the last row and sends DOWN. Any other
                 ' parameter has its first five characters skipped, and the rest is matched against
-                ' tb_codhhas.
+                ' tb_codhhar.
                 If Strings.Left(oCallParams.strParam, 5) = "NUOV;" Then
                     If grvTabe.NTSAllowInsert Then
                         dcTabe.MoveLast()
@@ -271,7 +271,7 @@ Partial Public Class FRM15HHAS
                     If Mid(oCallParams.strParam, 6) <> "" Then
                         Dim intRow As Integer
                         For intRow = 0 To dcTabe.List.Count - 1
-                            If CType(dcTabe.Item(intRow), DataRowView)("tb_codhhas").ToString = Mid(oCallParams.strParam, 6) Then
+                            If CType(dcTabe.Item(intRow), DataRowView)("tb_codhhar").ToString = Mid(oCallParams.strParam, 6) Then
                                 dcTabe.Position = intRow
                                 Exit For
                             End If

@@ -164,7 +164,7 @@ Partial Public Class FRM15HHVI : Inherits FRM__CHIL
                 Me.Bindcontrols()
                 Me.GctlSetRoules()
                 If Not oCallParams Is Nothing Then
-                    If Left(oCallParams.strParam, 5) = "NUOV;" Then
+                    If Strings.Left(oCallParams.strParam, 5) = "NUOV;" Then
                         If dsHhvi.Tables("TABHHVI").Rows.Count = 1 And
                            dsHhvi.Tables("TABHHVI").Rows(0).RowState =
                            DataRowState.Added Then
@@ -432,7 +432,7 @@ Partial Public Class FRM15HHVI : Inherits FRM__CHIL
         End If
     End Sub
 
-    Public Overridable Sub edTb_codmaga_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles edTb_codmaga.Enter
+    Public Overridable Sub edTb_codmaga_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles edTb_codmaga.Enter, edTb_codrmaf.Enter
         tlbZoom.Enabled = True
     End Sub
 

@@ -96,7 +96,7 @@ Partial Public Class FRM15NOTE
         Me.NtsBarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.NtsBarManager1.DockControls.Add(Me.barDockControlRight)
         Me.NtsBarManager1.Form = Me
-        Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbNuovo, Me.tlbSalva, Me.tlbCancella, Me.tlbRipristina, Me.tlbZoom, Me.tlbEsci})
+        Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbNuovo, Me.tlbSalva, Me.tlbCancella, Me.tlbRipristina, Me.tlbZoom, Me.tlbStampa, Me.tlbStampaVideo, Me.tlbImpostaStampante, Me.tlbEsci})
         Me.NtsBarManager1.MaxItemId = 13
         '
         'tlbMain
@@ -105,7 +105,7 @@ Partial Public Class FRM15NOTE
         Me.tlbMain.DockCol = 0
         Me.tlbMain.DockRow = 0
         Me.tlbMain.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
-        Me.tlbMain.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.tlbNuovo), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbSalva), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbRipristina), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbCancella), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbZoom), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbEsci)})
+        Me.tlbMain.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.tlbNuovo), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbSalva), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbRipristina), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbCancella), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbZoom), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStampa, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStampaVideo), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbImpostaStampante), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbEsci, True)})
         Me.tlbMain.OptionsBar.AllowQuickCustomization = False
         Me.tlbMain.OptionsBar.DisableClose = True
         Me.tlbMain.OptionsBar.DrawDragBorder = False
@@ -274,6 +274,7 @@ Partial Public Class FRM15NOTE
         Me.tb_conto.Caption = "Conto"
         Me.tb_conto.Enabled = True
         Me.tb_conto.FilterMode = DevExpress.XtraGrid.ColumnFilterMode.DisplayText
+        Me.tb_conto.FieldName = "tb_conto"
         Me.tb_conto.Name = "tb_conto"
         Me.tb_conto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Me.tb_conto.OptionsFilter.AllowFilter = False
@@ -292,6 +293,7 @@ Partial Public Class FRM15NOTE
         Me.tb_desconto.Caption = "Descr. Conto"
         Me.tb_desconto.Enabled = False
         Me.tb_desconto.FilterMode = DevExpress.XtraGrid.ColumnFilterMode.DisplayText
+        Me.tb_desconto.FieldName = "tb_desconto"
         Me.tb_desconto.Name = "tb_desconto"
         Me.tb_desconto.OptionsColumn.AllowEdit = False
         Me.tb_desconto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
@@ -333,7 +335,6 @@ Partial Public Class FRM15NOTE
         Me.tb_testo.FieldName = "tb_testo"
         Me.tb_testo.FilterMode = DevExpress.XtraGrid.ColumnFilterMode.DisplayText
         Me.tb_testo.Name = "tb_testo"
-        Me.tb_testo.OptionsColumn.AllowEdit = False
         Me.tb_testo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Me.tb_testo.OptionsFilter.AllowFilter = False
         Me.tb_testo.Visible = True

@@ -173,8 +173,13 @@ Namespace DevExpress.XtraBars
     Public Class BarDockControl
         Inherits Control
         Public Property CausesValidation2 As Boolean
+        Public Property Manager As BarManager
         Public Sub New()
             Size = New System.Drawing.Size(0, 0)
+        End Sub
+        ''' <summary>The manager's tool strip takes the dock area's place: the area itself keeps no size.</summary>
+        Protected Overrides Sub SetBoundsCore(ByVal x As Integer, ByVal y As Integer, ByVal width As Integer, ByVal height As Integer, ByVal specified As BoundsSpecified)
+            MyBase.SetBoundsCore(x, y, 0, 0, specified)
         End Sub
     End Class
 

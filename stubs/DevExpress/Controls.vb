@@ -102,12 +102,22 @@ Namespace DevExpress.XtraEditors
 
     Public Class PanelControl
         Inherits Panel
+        Implements ISupportInitialize
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public Shadows Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
     Public Class GroupControl
         Inherits GroupBox
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public Property TileIndex As Integer
         Public Property Tile As Object

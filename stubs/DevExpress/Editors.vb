@@ -37,6 +37,7 @@ Namespace DevExpress.XtraEditors.Controls
         Style1
         UserDefined
         Radio
+        Style14
     End Enum
 
     Public Class EditorButton
@@ -110,6 +111,14 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemComboBox
         Inherits RepositoryItemButtonEdit
         Public ReadOnly Property Items As New DevExpress.XtraEditors.Controls.ComboBoxItemCollection
+    End Class
+
+    ''' <summary>A drop-down over a list: shows DisplayMember, stores ValueMember.</summary>
+    Public Class RepositoryItemLookUpEdit
+        Inherits RepositoryItemButtonEdit
+        Public Property DataSource As Object
+        Public Property DisplayMember As String = ""
+        Public Property ValueMember As String = ""
     End Class
 
     Public Class RepositoryItemCheckEdit

@@ -20,13 +20,37 @@ Namespace DevExpress.XtraGrid
         End Sub
     End Class
 
+    ''' <summary>The grid's DataGridView: leaving a row first asks the view, which may keep it (Mono raises no RowValidating).</summary>
+    Friend Class TabellaGriglia
+        Inherits DataGridView
+        Private ReadOnly griglia As GridControl
+        Private inUscita As Boolean
+
+        Public Sub New(ByVal g As GridControl)
+            griglia = g
+        End Sub
+
+        Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+            Dim v As Views.Grid.GridView = TryCast(griglia.MainView, Views.Grid.GridView)
+            If Not inUscita AndAlso v IsNot Nothing AndAlso CurrentCellAddress.Y >= 0 AndAlso rowIndex >= 0 AndAlso rowIndex <> CurrentCellAddress.Y AndAlso CurrentCellAddress.Y = v.FocusedRowHandle Then
+                inUscita = True
+                Try
+                    If Not v.LasciaRiga() Then Return False
+                Finally
+                    inUscita = False
+                End Try
+            End If
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+        End Function
+    End Class
+
     Public Class GridControl
         Inherits UserControl
         Implements ISupportInitialize
 
         Private dataSource_P As Object
         Private mainView_P As Views.Base.BaseView
-        Public ReadOnly Table As New DataGridView
+        Public ReadOnly Table As DataGridView = New TabellaGriglia(Me)
 
         Public ReadOnly Property EmbeddedNavigator As New GridEmbeddedNavigator
         Public ReadOnly Property ViewCollection As New ViewCollection
@@ -209,6 +233,31 @@ Namespace DevExpress.XtraGrid.Views.Base
 End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Grid
+    ''' <summary>
+    ''' The cell of a lookup column: shows the text of its value and stores the value of the text
+    ''' chosen (Mono's combo cell would keep the text itself).
+    ''' </summary>
+    Friend Class LookupCell
+        Inherits DataGridViewComboBoxCell
+
+        Private Function Riga(ByVal strCampo As String, ByVal v As Object) As DataRow
+            Dim dt As DataTable = TryCast(DataSource, DataTable)
+            If dt Is Nothing OrElse ValueMember = "" OrElse DisplayMember = "" Then Return Nothing
+            Return dt.Rows.Cast(Of DataRow).FirstOrDefault(Function(x) x(strCampo).ToString = If(v, "").ToString)
+        End Function
+
+        Protected Overrides Function GetFormattedValue(ByVal value As Object, ByVal rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, ByVal valueTypeConverter As TypeConverter, ByVal formattedValueTypeConverter As TypeConverter, ByVal context As DataGridViewDataErrorContexts) As Object
+            Dim r As DataRow = Riga(ValueMember, value)
+            Return If(r Is Nothing, "", r(DisplayMember))
+        End Function
+
+        Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+            Dim r As DataRow = Riga(DisplayMember, formattedValue)
+            If r IsNot Nothing Then Return r(ValueMember)
+            Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+        End Function
+    End Class
+
     Public Enum GroupFooterShowMode
         Hidden
         VisibleIfExpanded
@@ -264,6 +313,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property Editable As Boolean = True
         Public Property AllowIncrementalSearch As Boolean
     End Class
+    Public Class GridOptionsFilter
+        Public Property AllowFilterEditor As Boolean = True
+    End Class
 
     ''' <summary>
     ''' The grid's view: its columns, the focused row (the CurrencyManager's position) and the row
@@ -285,6 +337,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property OptionsNavigation As New GridOptionsNavigation
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
+        Public ReadOnly Property OptionsFilter As New GridOptionsFilter
         Public Property ActiveFilterEnabled As Boolean = True
         Public Property CustomizationFormBounds As System.Drawing.Rectangle
         Public Property Enabled As Boolean = True
@@ -363,6 +416,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim cmb As DevExpress.XtraEditors.Repository.RepositoryItemComboBox = TryCast(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemComboBox)
             If chk IsNot Nothing Then
                 col = New DataGridViewCheckBoxColumn With {.TrueValue = chk.ValueChecked, .FalseValue = chk.ValueUnchecked}
+            ElseIf TypeOf c.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit Then
+                Dim lk = CType(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+                col = New DataGridViewComboBoxColumn With {.CellTemplate = New LookupCell, .DataSource = lk.DataSource, .DisplayMember = lk.DisplayMember, .ValueMember = lk.ValueMember}
             ElseIf cmb IsNot Nothing AndAlso cmb.Items.Count > 0 Then
                 Dim cc As New DataGridViewComboBoxColumn
                 cc.Items.AddRange(cmb.Items.ToArray)
@@ -427,17 +483,29 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Sub OnRowValidating(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
+            If Not LasciaRiga() Then e.Cancel = True
+        End Sub
+
+        ''' <summary>Leaving the focused row: a changed row asks BeforeRowUpdate; False keeps it.</summary>
+        Friend Function LasciaRiga() As Boolean
             Dim t As DataGridView = GridControl.Table
             If t.IsCurrentRowDirty Then t.EndEdit()
-            If Not IsFocusedRowModified() Then Return
-            If Not UpdateCurrentRowCore() Then e.Cancel = True
-        End Sub
+            If Not IsFocusedRowModified() Then Return True
+            Return UpdateCurrentRowCore()
+        End Function
 
         ''' <summary>True when the focused row has changes not yet accepted.</summary>
         Public Function IsFocusedRowModified() As Boolean
             Dim r As DataRowView = TryCast(GetFocusedRow(), DataRowView)
             If r Is Nothing Then Return False
-            Return r.IsNew OrElse r.IsEdit OrElse rowDirty OrElse r.Row.RowState = DataRowState.Added OrElse r.Row.RowState = DataRowState.Modified
+            Return r.IsNew OrElse (r.IsEdit AndAlso ValoriProposti(r.Row)) OrElse rowDirty OrElse r.Row.RowState = DataRowState.Added OrElse r.Row.RowState = DataRowState.Modified
+        End Function
+
+        ''' <summary>A row in edit whose proposed values differ (the DataGridView begins an edit on each row it enters).</summary>
+        Private Shared Function ValoriProposti(ByVal row As DataRow) As Boolean
+            If Not row.HasVersion(DataRowVersion.Proposed) Then Return False
+            If Not row.HasVersion(DataRowVersion.Current) Then Return True
+            Return row.Table.Columns.Cast(Of DataColumn).Any(Function(c) Not Equals(row(c, DataRowVersion.Proposed), row(c, DataRowVersion.Current)))
         End Function
 
         ''' <summary>Raises BeforeRowUpdate for the focused row; False when a handler refuses it.</summary>

@@ -242,6 +242,8 @@ Public Class CLD__BASE
     Public Overridable Function ValCodiceDb(ByVal strCodice As String, ByVal strDitta As String, ByVal strTabella As String, ByVal strTipo As String, Optional ByRef strDescr As String = "", Optional ByRef dtOut As DataTable = Nothing, Optional ByVal strPar1 As String = "", Optional ByVal strPar2 As String = "", Optional ByVal strPar3 As String = "") As Boolean
         Dim campoCod As String = "", campoDes As String = ""
         strDescr = ""
+        ' ANAGRAF (the accounts of the members, as suppliers) is read in anagra.
+        If strTabella.ToUpper = "ANAGRAF" Then strTabella = "ANAGRA"
         If Not CampiCodice(strTabella, campoCod, campoDes) Then Return False
         Dim colonne As DataTable = ColonneDb(strTabella)
         Dim conDitta As Boolean = colonne.Select("nome = 'codditt'").Length > 0 AndAlso campoCod <> "codditt"

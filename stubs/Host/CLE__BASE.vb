@@ -4,8 +4,17 @@
 Imports System.IO
 Imports System.Reflection
 
+''' <summary>The host's root of the entities: the event an entity raises to its form.</summary>
+Public Class CLE__BASN
+    Public Event RemoteEvent As NTSEventHandler
+
+    Public Sub ThrowRemoteEvent(ByVal e As NTSEventArgs)
+        RaiseEvent RemoteEvent(Me, e)
+    End Sub
+End Class
+
 Public Class CLE__BASE
-    Public Event RemoteEvent(ByVal sender As Object, ByRef e As NTSEventArgs)
+    Inherits CLE__BASN
 
     Public oApp As CLE__APP
     Public oScript As INT__SCRIPT
@@ -37,12 +46,14 @@ Public Class CLE__BASE
         End If
         ocldBase = CType(o, CLD__BASE)
         ocldBase.Init(oApp)
+        If strDittaCorrente = "" Then strDittaCorrente = oApp.Ditta
         Return True
     End Function
 
-    Public Sub ThrowRemoteEvent(ByVal e As NTSEventArgs)
-        RaiseEvent RemoteEvent(Me, e)
-    End Sub
+    ''' <summary>The short form of Init the forms call: the full one (an entity's override) with no remoting.</summary>
+    Public Function Init(ByRef App As CLE__APP, ByRef oScriptEngine As INT__SCRIPT, ByRef oCleLbmenu As Object, ByVal strTabella As String) As Boolean
+        Return Init(App, oScriptEngine, oCleLbmenu, strTabella, False, "", "")
+    End Function
 
     ''' <summary>Reads the table of the company into ds, with its defaults and the column checks attached.</summary>
     Public Overridable Function Apri(ByVal strDitta As String, ByRef ds As DataSet) As Boolean
@@ -138,10 +149,14 @@ Public Class CLE__BASE
         Try
             Dim dv As New DataView(dsShared.Tables(strNomeTabella), strFilter, "", DataViewRowState.CurrentRows)
             If nRow >= 0 AndAlso nRow < dv.Count Then
+                ' The row view a form's controls are bound to (the table's own view) leaves its edit too.
+                For Each v As DataRowView In dsShared.Tables(strNomeTabella).DefaultView
+                    If v.IsEdit AndAlso v.Row Is dv(nRow).Row Then v.CancelEdit()
+                Next
                 dv(nRow).CancelEdit()
                 If nRow < dv.Count Then dv(nRow).Row.RejectChanges()
             End If
-            bHasChanges = dsShared.Tables(strNomeTabella).GetChanges IsNot Nothing
+            bHasChanges = False
             Return True
         Catch ex As Exception
             GestErr(ex, Me, "")
@@ -152,7 +167,10 @@ Public Class CLE__BASE
     Public Overridable Function RecordIsChanged() As Boolean
         If bHasChanges Then Return True
         If dsShared Is Nothing OrElse Not dsShared.Tables.Contains(strNomeTabella) Then Return False
-        Return dsShared.Tables(strNomeTabella).GetChanges IsNot Nothing
+        Dim dt As DataTable = dsShared.Tables(strNomeTabella).GetChanges
+        If dt Is Nothing Then Return False
+        ' A row whose values were only written back as they were (a bound box left unchanged) is no change.
+        Return dt.Rows.Cast(Of DataRow).Any(Function(r) r.RowState <> DataRowState.Modified OrElse dt.Columns.Cast(Of DataColumn).Any(Function(c) Not Equals(r(c, DataRowVersion.Original), r(c))))
     End Function
 
     ''' <summary>Opens a log file (under the application's Asc folder) with a title line.</summary>

@@ -150,7 +150,7 @@ Public Class CLE__MENU
     End Function
 
     ''' <summary>
-    ''' The SQL of a selection formula: {TABLE.col} becomes TABLE.col, Date(y,m,d) a date literal; the
+    ''' The SQL of a selection formula: {TABLE.col} becomes TABLE.col, Date(y,m,d) a date literal, IN a TO b a range; the
     ''' rows come from the first table named. False when the formula names no table.
     ''' </summary>
     Public Shared Function ReportSql(ByVal strFormula As String, ByRef strSQL As String) As Boolean
@@ -159,6 +159,7 @@ Public Class CLE__MENU
         Dim w As String = Text.RegularExpressions.Regex.Replace(strFormula, "\{(\w+)\.(\w+)\}", "$1.$2")
         w = Text.RegularExpressions.Regex.Replace(w, "Date\s*\(\s*(\d+)\s*,\s*(\d+)\s*,\s*(\d+)\s*\)", Function(d) "'" & New Date(CInt(d.Groups(1).Value), CInt(d.Groups(2).Value), CInt(d.Groups(3).Value)).ToString("yyyy-MM-dd") & "'")
         w = w.Replace("<>", "!=")
+        w = Text.RegularExpressions.Regex.Replace(w, "\bIN\s+(\S+)\s+TO\s+(\S+)", "BETWEEN $1 AND $2", Text.RegularExpressions.RegexOptions.IgnoreCase)
         strSQL = "SELECT * FROM " & m.Groups(1).Value.ToLower & " WHERE " & w
         Return True
     End Function

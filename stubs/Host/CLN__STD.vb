@@ -84,7 +84,7 @@ Public Module CLN__STD
         Return "Date(" & d.Year & "," & d.Month & "," & d.Day & ")"
     End Function
 
-    Public Function ValoriUguali(ByVal strNew As String, ByVal strOld As String, ByVal e As DataColumnChangeEventArgs) As Boolean
+    Public Function ValoriUguali(ByVal strNew As String, ByVal strOld As String, Optional ByVal e As DataColumnChangeEventArgs = Nothing) As Boolean
         Return strNew = strOld
     End Function
 
@@ -172,6 +172,9 @@ Public Class NTSException
         MyBase.New(message)
     End Sub
 End Class
+
+''' <summary>The handler of an entity's RemoteEvent.</summary>
+Public Delegate Sub NTSEventHandler(ByVal sender As Object, ByRef e As NTSEventArgs)
 
 ''' <summary>The event an entity raises to its form: a message, or a command such as GRIAGG.</summary>
 Public Class NTSEventArgs

@@ -7,7 +7,21 @@ Public Class NTSTextBox
     Private testoValidato As String = ""
     Public Property NTSDbField As String = ""
     Public Property NTSRichiesto As Boolean
-    Public Property NTSZoom As String = ""
+    Private strZoom_P As String = ""
+    Private lbZoom As Label
+    ''' <summary>The box's zoom: a box with one shows the zoom button, which runs the form's zoom on the box.</summary>
+    Public Property NTSZoom As String
+        Get
+            Return strZoom_P
+        End Get
+        Set(ByVal value As String)
+            strZoom_P = value
+            If value = "" OrElse lbZoom IsNot Nothing OrElse Multiline Then Return
+            lbZoom = New Label With {.Text = "...", .Dock = If(TextAlign = HorizontalAlignment.Right, DockStyle.Left, DockStyle.Right), .Width = 16, .BorderStyle = BorderStyle.FixedSingle, .Cursor = Cursors.Hand, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter}
+            AddHandler lbZoom.Click, Sub() PerformClick(Nothing)
+            Controls.Add(lbZoom)
+        End Set
+    End Property
     Public Property NTSForzaVisZoom As Boolean
     Public Property NTSCaption As String = ""
     Public oMenu As CLE__MENU
@@ -48,6 +62,13 @@ Public Class NTSTextBox
 
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
         MyBase.OnKeyDown(e)
+    End Sub
+
+    Private Sub NTSTextBox_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles Me.ButtonClick
+        Dim f As FRM__CHIL = TryCast(FindForm(), FRM__CHIL)
+        If f Is Nothing OrElse NTSZoom = "" Then Return
+        Focus()
+        f.NTSCallStandardZoom()
     End Sub
 End Class
 
@@ -149,12 +170,28 @@ Public Class NTSLabel
     Inherits Label
     Public Enum NTSBorderStyle
         None
+        NTSNone
+        NTSNotUsed
         Etched
         LineTop
         LineBottom
+        Sunken
+        ByTema
+        Rectangle
+        Graffa_Aperta
+        Full
+        SS
     End Enum
     Public Property NTSBordeStyle As NTSBorderStyle
     Public Property NTSDbField As String = ""
+
+    ''' <summary>A caption (no border) sized for the host's font gets the room its text needs in this machine's font.</summary>
+    Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+        MyBase.OnHandleCreated(e)
+        If BorderStyle <> BorderStyle.None OrElse AutoSize OrElse Text = "" Then Return
+        Dim p As System.Drawing.Size = GetPreferredSize(System.Drawing.Size.Empty)
+        Size = New System.Drawing.Size(Math.Max(Width, p.Width), Math.Max(Height, p.Height))
+    End Sub
 End Class
 
 Public Class NTSCheckBox
@@ -177,8 +214,9 @@ End Class
 Public Class NTSRadioButton
     Inherits RadioButton
     Public ReadOnly Property Properties As New DevExpress.XtraEditors.EditProperties
-    Public Property NTSPictureChecked As System.Drawing.Image
-    Public Property NTSPictureUnchecked As System.Drawing.Image
+    ''' <summary>The pictures' file names (blank: the plain radio button).</summary>
+    Public Property NTSPictureChecked As String = ""
+    Public Property NTSPictureUnchecked As String = ""
     Public Property NTSDbField As String = ""
     Public Property EditValue As Object
         Get

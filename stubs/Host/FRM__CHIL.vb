@@ -7,13 +7,36 @@ Public Class FRM__CHIL
     Public oMenu As CLE__MENU
     Public oApp As CLE__APP
     Public oScript As INT__SCRIPT
+    ''' <summary>The form's script engine under the name the entities' Init is handed it.</summary>
+    Public ReadOnly Property NTSScript As INT__SCRIPT
+        Get
+            Return oScript
+        End Get
+    End Property
     Public DittaCorrente As String = ""
     Public GctlTipoDoc As String = ""
     Public NTSLastControlFocussed As Control
+    ''' <summary>The host's article list for the smart article boxes (the designers initialise it).</summary>
+    Public dttSmartArt As New DataTable
+    ''' <summary>The length of an article code in the host's database.</summary>
+    Public ReadOnly Property CodartMaxLen As Integer = 18
 
     Public Sub New()
         KeyPreview = True
     End Sub
+
+    ''' <summary>
+    ''' Closing a form validates its active control and ends the grids' current rows, as on .NET;
+    ''' Mono's close would validate every box again (rerunning their Validated handlers) before FormClosing.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Dim ok As Boolean = Validate()
+        For Each g As NTSGrid In Controlli(Me).OfType(Of NTSGrid)()
+            Dim v As NTSGridView = TryCast(g.MainView, NTSGridView)
+            If ok AndAlso v IsNot Nothing Then ok = v.UpdateCurrentRow()
+        Next
+        Return ok
+    End Function
 
     ''' <summary>F5 runs the standard zoom where no tool bar item has F5.</summary>
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
@@ -27,6 +50,11 @@ Public Class FRM__CHIL
             Case Else
                 If e.Message <> "" Then oApp.MsgBoxInfo(e.Message)
         End Select
+    End Sub
+
+    ''' <summary>Brackets the set-up of the controls: layout is held from the first call (False) to the last (True).</summary>
+    Public Overridable Sub InitControlsBeginEndInit(ByVal oCtrl As Control, ByVal bEnd As Boolean)
+        If bEnd Then oCtrl.ResumeLayout(True) Else oCtrl.SuspendLayout()
     End Sub
 
     ''' <summary>The host applies the user's roles to the controls: all are allowed here.</summary>
@@ -133,8 +161,9 @@ Public Class FRM__CHIL
         Return grv.NTSSalvaRigaCorrente(grv.DataSource, bRecordIsChanged, False)
     End Function
 
+    ''' <summary>Asks whether to delete the grid's focused row and on Yes takes it out of the data (the entity's Salva(True) writes it).</summary>
     Public Overridable Function NTSChiediCancella(ByVal grv As NTSGridView) As DialogResult
-        Return NTSMessaggi.Mostra("Confermi la cancellazione della riga?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
+        Return If(grv.NTSDeleteRigaCorrente(grv.DataSource, True), DialogResult.Yes, DialogResult.No)
     End Function
 
     ''' <summary>Binds each control whose NTSDbField names a column of dc's table to that column.</summary>
@@ -151,8 +180,24 @@ Public Class FRM__CHIL
             Else
                 c.DataBindings.Add("Text", dc, campo, True, DataSourceUpdateMode.OnValidation, "")
             End If
+            ' The control shows at once what the entity puts in its column (an xx_ description, a refused
+            ' value put back) and a restored row, as the host's bindings do, also while the row is in edit.
+            Dim dv As DataView = TryCast(dc.List, DataView)
+            If dv IsNot Nothing AndAlso legati.Add(Tuple.Create(c, dv.Table)) Then
+                Dim l As Control = c
+                Dim rileggi As Action(Of String) = Sub(strCol)
+                                                       For Each b As Binding In l.DataBindings
+                                                           If strCol = "" OrElse b.BindingMemberInfo.BindingField.Equals(strCol, StringComparison.OrdinalIgnoreCase) Then b.ReadValue()
+                                                       Next
+                                                   End Sub
+                AddHandler dv.Table.ColumnChanged, Sub(s, e) rileggi(e.Column.ColumnName)
+                AddHandler dv.Table.RowChanged, Sub(s, e)
+                                                    If e.Action = DataRowAction.Rollback Then rileggi("")
+                                                End Sub
+            End If
         Next
     End Sub
+    Private ReadOnly legati As New HashSet(Of Tuple(Of Control, DataTable))
 
     Public Overridable Sub NTSFormClearDataBinding(ByVal oForm As Control)
         For Each c As Control In Controlli(oForm)

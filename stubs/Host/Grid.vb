@@ -3,6 +3,8 @@
 ' the forms call (new, save, delete, restore), which ask the user as the host does.
 Public Class NTSGrid
     Inherits DevExpress.XtraGrid.GridControl
+    ''' <summary>The host stretches the last column to the grid's width unless this is set.</summary>
+    Public Property NTSNoRidimensionamentoUltimaColonna As Boolean
 End Class
 
 Public Class NTSGridView
@@ -17,10 +19,13 @@ Public Class NTSGridView
 
     Public Event NTSBeforeRowUpdate As DevExpress.XtraGrid.Views.Base.RowAllowEventHandler
     Public Event NTSFocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
+    ''' <summary>Raised when a new row is added and focused.</summary>
+    Public Event NTSNewRow As EventHandler
 
     Public Sub New()
         AddHandler BeforeRowUpdate, Sub(s, e) RaiseEvent NTSBeforeRowUpdate(Me, e)
         AddHandler FocusedRowChanged, Sub(s, e) RaiseEvent NTSFocusedRowChanged(Me, e)
+        AddHandler InitNewRow, Sub(s, e) RaiseEvent NTSNewRow(Me, EventArgs.Empty)
     End Sub
 
     Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String)
@@ -79,6 +84,8 @@ Public Class NTSGridView
         If Not NTSAllowDelete OrElse dc Is Nothing OrElse dc.Current Is Nothing Then Return False
         If bChiedi AndAlso NTSMessaggi.Mostra("Confermi la cancellazione della riga?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Return False
         dc.RemoveCurrent()
+        ' When the last row goes, the grid's empty new-row line may take the focus: no row is added by that.
+        If TypeOf dc.Current Is DataRowView AndAlso CType(dc.Current, DataRowView).IsNew Then dc.CancelEdit()
         Return True
     End Function
 
@@ -161,14 +168,20 @@ Public Class NTSGridColumn
         Imposta(Menu, strCaption)
     End Sub
 
-    ''' <summary>A combo column over the given values.</summary>
+    ''' <summary>A combo column over the given values: shows strDisplay, stores strValue.</summary>
     Public Sub NTSSetParamCMB(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal dttValori As Object, Optional ByVal strDisplay As String = "", Optional ByVal strValue As String = "")
         Imposta(Menu, strCaption)
+        ColumnEdit = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit With {.DataSource = dttValori, .DisplayMember = strDisplay, .ValueMember = strValue}
+        If View IsNot Nothing Then View.RefreshColumns()
     End Sub
 
     ''' <summary>The zoom of the column: ZOOMTABLE, or "" for the column's own table.</summary>
     Public Sub NTSSetParamZoom(ByVal strZoom As String)
-        If strZoom <> "" Then NTSZoom = strZoom
+        If strZoom <> "" Then
+            NTSZoom = strZoom
+        ElseIf FieldName.StartsWith("tb_cod", StringComparison.OrdinalIgnoreCase) Then
+            NTSZoom = "ZOOMTAB" & FieldName.Substring(6).ToUpper
+        End If
     End Sub
 
     Public Sub NTSSetRichiesto()

@@ -5,6 +5,8 @@ Public Class NTSMessaggi
     Public Shared Automatico As Boolean = False
     Public Shared ReadOnly Risposte As New Queue(Of DialogResult)
     Public Shared ReadOnly Mostrati As New List(Of String)
+    ''' <summary>In automatic mode, the texts typed in the input boxes (InputBoxNew); the default when none is queued.</summary>
+    Public Shared ReadOnly Testi As New Queue(Of String)
 
     Public Shared Function Mostra(ByVal testo As String, ByVal pulsanti As MessageBoxButtons, ByVal icona As MessageBoxIcon, ByVal predefinito As MessageBoxDefaultButton) As DialogResult
         If Automatico Then

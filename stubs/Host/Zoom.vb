@@ -4,6 +4,8 @@
 ' without showing, as Enter would.
 Public Class NTSZOOM
     Public Shared strIn As String = ""
+    ''' <summary>In a test's automatic mode, the codes the user picks in the next zooms; none queued: the row of strIn.</summary>
+    Public Shared ReadOnly Scelte As New Queue(Of String)
 
     ''' <summary>The zoom of a host lookup type (NTSSetParamTabe's number).</summary>
     Public Shared Function ZoomDiTipo(ByVal nTipo As Integer) As String
@@ -35,7 +37,14 @@ Public Class NTSZOOM
             If NTSCStr(dt.Rows(i)(0)).Trim = strIn.Trim Then pos = i
         Next
         If NTSMessaggi.Automatico Then
-            If dt.Rows.Count = 0 Then Return False
+            If Scelte.Count > 0 Then
+                Dim c As String = Scelte.Dequeue()
+                pos = -1
+                For i As Integer = 0 To dt.Rows.Count - 1
+                    If NTSCStr(dt.Rows(i)(0)).Trim = c.Trim Then pos = i
+                Next
+            End If
+            If dt.Rows.Count = 0 OrElse pos < 0 Then Return False
             strIn = NTSCStr(dt.Rows(pos)(0))
             Return True
         End If
