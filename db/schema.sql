@@ -23,7 +23,7 @@ CREATE TABLE IF NOT EXISTS anagra (
   PRIMARY KEY (codditt, an_conto));
 CREATE TABLE IF NOT EXISTS artico (
   codditt VARCHAR(12) NOT NULL, ar_codart VARCHAR(50) NOT NULL, ar_descr VARCHAR(50) NOT NULL DEFAULT '',
-  ar_hhgruppouva CHAR(1) NOT NULL DEFAULT '',
+  ar_hhgruppouva CHAR(1) NOT NULL DEFAULT '', ar_hhcoddopigp VARCHAR(30) NOT NULL DEFAULT '',
   PRIMARY KEY (codditt, ar_codart));
 
 -- 009 containers.
@@ -118,6 +118,7 @@ CREATE TABLE IF NOT EXISTS hhnotec (
 -- 027 grape varieties, with their warehouse (host TABMAGA) and MAF register (TABHHRM).
 CREATE TABLE IF NOT EXISTS tabmaga (
   codditt VARCHAR(12) NOT NULL, tb_codmaga SMALLINT NOT NULL, tb_desmaga VARCHAR(30) NOT NULL DEFAULT '',
+  tb_hhcodiceicqrf VARCHAR(20) NOT NULL DEFAULT '',
   PRIMARY KEY (codditt, tb_codmaga));
 CREATE TABLE IF NOT EXISTS tabhhrm (
   codditt VARCHAR(12) NOT NULL, tb_codhhrm SMALLINT NOT NULL, tb_deshhrm VARCHAR(30) NOT NULL DEFAULT '',
@@ -151,3 +152,65 @@ CREATE TABLE IF NOT EXISTS tthhstvuor (
   tt_desart VARCHAR(50) NOT NULL DEFAULT '', tt_precedente INT NOT NULL DEFAULT 0,
   tt_consegnati INT NOT NULL DEFAULT 0, tt_resi INT NOT NULL DEFAULT 0, tt_saldo INT NOT NULL DEFAULT 0,
   tt_tipost VARCHAR(5) NOT NULL DEFAULT '', KEY (instid));
+
+-- 006 telematic ids (read by 003 too) with the product codes SIAN gives them.
+CREATE TABLE IF NOT EXISTS tabhhit (
+  codditt VARCHAR(12) NOT NULL, tb_codhhit VARCHAR(50) NOT NULL, tb_deshhit VARCHAR(200) NOT NULL DEFAULT '',
+  tb_idinterno VARCHAR(50) NOT NULL DEFAULT '', tb_codprimario VARCHAR(20) NOT NULL DEFAULT '',
+  tb_codsecondario VARCHAR(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (codditt, tb_codhhit));
+
+-- 021 DOP/IGP names.
+CREATE TABLE IF NOT EXISTS tabhhdi (
+  codditt VARCHAR(12) NOT NULL, tb_codhhdi VARCHAR(30) NOT NULL, tb_deshhdi VARCHAR(200) NOT NULL DEFAULT '',
+  tb_codalt VARCHAR(200) NOT NULL DEFAULT '',
+  PRIMARY KEY (codditt, tb_codhhdi));
+-- 010 general data (read by 003, 006, 014, 021, 026): counters and dates of the registers, excise balances,
+-- consignor, place of dispatch, guarantee, customs, SIAN credentials, the 18 document codes (TABHHTD);
+-- the activation data of the host (actkey) and of this program (actkey15), by profile.
+CREATE TABLE IF NOT EXISTS tabhhdibe (
+  codditt VARCHAR(12) NOT NULL, tb_coddibe SMALLINT NOT NULL DEFAULT 1,
+  tb_progcar BIGINT NOT NULL DEFAULT 0, tb_progacc BIGINT NOT NULL DEFAULT 0, tb_progdaa BIGINT NOT NULL DEFAULT 0,
+  tb_numdaa BIGINT NOT NULL DEFAULT 0, tb_datadaa DATETIME NULL, tb_dataacc DATETIME NULL,
+  tb_progregimb BIGINT NOT NULL DEFAULT 0, tb_progdataimb DATETIME NULL, tb_progregvuo BIGINT NOT NULL DEFAULT 0,
+  tb_progdatavuo DATETIME NULL, tb_progregvinif BIGINT NOT NULL DEFAULT 0, tb_progdatavinif DATETIME NULL,
+  tb_progregfrizzanti BIGINT NOT NULL DEFAULT 0, tb_progdatafrizzanti DATETIME NULL,
+  tb_progregmcr BIGINT NOT NULL DEFAULT 0, tb_progdatamcr DATETIME NULL,
+  tb_progregspumanti BIGINT NOT NULL DEFAULT 0, tb_progdataspumanti DATETIME NULL,
+  tb_cauzione DECIMAL(18,2) NOT NULL DEFAULT 0, tb_saldo DECIMAL(18,2) NOT NULL DEFAULT 0,
+  tb_saldoprecc DECIMAL(18,2) NOT NULL DEFAULT 0, tb_saldoprecs DECIMAL(18,2) NOT NULL DEFAULT 0,
+  tb_saldoprec DECIMAL(18,2) NOT NULL DEFAULT 0,
+  tb_codacc VARCHAR(18) NOT NULL DEFAULT '', tb_codfiscpariva VARCHAR(16) NOT NULL DEFAULT '',
+  tb_tipodeposito VARCHAR(6) NOT NULL DEFAULT '', tb_speditoredenominazione VARCHAR(100) NOT NULL DEFAULT '',
+  tb_speditoreindirizzo VARCHAR(65) NOT NULL DEFAULT '', tb_speditorenumerocivico VARCHAR(11) NOT NULL DEFAULT '',
+  tb_speditorecap VARCHAR(10) NOT NULL DEFAULT '', tb_speditorelocalita VARCHAR(50) NOT NULL DEFAULT '',
+  tb_ufficiodoganale VARCHAR(8) NOT NULL DEFAULT '', tb_sezionedoganale VARCHAR(6) NOT NULL DEFAULT '',
+  tb_luogospedaccisa VARCHAR(18) NOT NULL DEFAULT '', tb_luogospeddenominazione VARCHAR(100) NOT NULL DEFAULT '',
+  tb_luogospedindirizzo VARCHAR(65) NOT NULL DEFAULT '', tb_luogospednumerocivico VARCHAR(11) NOT NULL DEFAULT '',
+  tb_luogospedcap VARCHAR(10) NOT NULL DEFAULT '', tb_luogospedlocalita VARCHAR(50) NOT NULL DEFAULT '',
+  tb_speditorecontogaranzia VARCHAR(17) NOT NULL DEFAULT '', tb_tipologiagaranti VARCHAR(4) NOT NULL DEFAULT '',
+  tb_speditoretipologiagaranzia VARCHAR(1) NOT NULL DEFAULT '', tb_tipoimballaggio VARCHAR(2) NOT NULL DEFAULT '',
+  tb_progressivosede VARCHAR(3) NOT NULL DEFAULT '', tb_codiceua VARCHAR(4) NOT NULL DEFAULT '',
+  tb_utentetelematico VARCHAR(20) NOT NULL DEFAULT '', tb_passwordkeystore VARCHAR(20) NOT NULL DEFAULT '',
+  tb_passwordtelematico VARCHAR(20) NOT NULL DEFAULT '', tb_filecertificato VARCHAR(200) NOT NULL DEFAULT '',
+  tb_cartelladestinazione VARCHAR(200) NOT NULL DEFAULT '',
+  tb_cuaapersonafisica VARCHAR(30) NOT NULL DEFAULT '', tb_cuaapersonagiuridica VARCHAR(30) NOT NULL DEFAULT '',
+  tb_utentews VARCHAR(30) NOT NULL DEFAULT '', tb_passwordws VARCHAR(30) NOT NULL DEFAULT '',
+  tb_utentewstest VARCHAR(30) NOT NULL DEFAULT '', tb_passwordwstest VARCHAR(30) NOT NULL DEFAULT '',
+  tb_ultaggdopigp DATETIME NULL, tb_codiceicqrf VARCHAR(20) NOT NULL DEFAULT '',
+  tb_codfiem INT NOT NULL DEFAULT 0, tb_codfiri INT NOT NULL DEFAULT 0, tb_codddtem INT NOT NULL DEFAULT 0,
+  tb_codddtri INT NOT NULL DEFAULT 0, tb_codcorem INT NOT NULL DEFAULT 0, tb_codnadem INT NOT NULL DEFAULT 0,
+  tb_codnacem INT NOT NULL DEFAULT 0, tb_codnacri INT NOT NULL DEFAULT 0, tb_codcp INT NOT NULL DEFAULT 0,
+  tb_codsp INT NOT NULL DEFAULT 0, tb_codnp INT NOT NULL DEFAULT 0, tb_codbmi INT NOT NULL DEFAULT 0,
+  tb_codop INT NOT NULL DEFAULT 0, tb_codof INT NOT NULL DEFAULT 0, tb_codp INT NOT NULL DEFAULT 0,
+  tb_codic INT NOT NULL DEFAULT 0, tb_codit INT NOT NULL DEFAULT 0, tb_codip INT NOT NULL DEFAULT 0,
+  PRIMARY KEY (codditt, tb_coddibe));
+CREATE TABLE IF NOT EXISTS tabhhtd (
+  codditt VARCHAR(12) NOT NULL, tb_codhhtd INT NOT NULL, tb_deshhtd VARCHAR(50) NOT NULL DEFAULT '',
+  PRIMARY KEY (codditt, tb_codhhtd));
+CREATE TABLE IF NOT EXISTS actkey (
+  re_profilo VARCHAR(30) NOT NULL, re_nomprop VARCHAR(50) NOT NULL, re_valprop VARCHAR(1000) NOT NULL DEFAULT '',
+  PRIMARY KEY (re_profilo, re_nomprop));
+CREATE TABLE IF NOT EXISTS actkey15 (
+  re_profilo VARCHAR(30) NOT NULL, re_nomprop VARCHAR(50) NOT NULL, re_valprop VARCHAR(1000) NOT NULL DEFAULT '',
+  PRIMARY KEY (re_profilo, re_nomprop));

@@ -147,7 +147,7 @@ Public Class CLE15DIBE
                 ' Activation data is saved only after the table write has succeeded.
                 oCldDibe.SalvaActkey(oApp.Profilo, dsShared)
             End If
-            Return True
+            Return bOk
         Catch ex As Exception
             GestErr(ex, Me)
         End Try
@@ -160,7 +160,7 @@ Public Class CLE15DIBE
         Try
             ' nRow indexes the rows selected by strFilter, not the whole table. An index outside
             ' that selection ends in the empty Catch and returns False.
-            dsShared.Tables(strNomeTabella).Select(strFilter).Item(nRow).RejectChanges()
+            dsShared.Tables(strNomeTabella).Select(strFilter)(nRow).RejectChanges()
             bHasChanges = False
             Return True
         Catch ex As Exception

@@ -95,7 +95,7 @@ Partial Public Class FRM__HHDI
             ' The handler is attached before oCleHhdi.Init, so events the entity raises during its
             ' own Init already reach the form.
             AddHandler oCleHhdi.RemoteEvent, AddressOf GestisciEventiEntity
-            If Not oCleHhdi.Init(oApp, NTSScript, oMenu.oCleComm, strNomeTabella, False) Then Return False
+            If Not oCleHhdi.Init(oApp, NTSScript, oMenu.oCleComm, strNomeTabella, False, "", "") Then Return False
         End If
 
         InitializeComponent()

@@ -215,6 +215,8 @@ Namespace DevExpress.XtraBars
                     Dim f As System.Windows.Forms.Form = CType(value, System.Windows.Forms.Form)
                     f.KeyPreview = True
                     AddHandler f.KeyDown, AddressOf FormKeyDown
+                    Manager(f) = Me
+                    AddHandler f.Disposed, Sub() Manager.Remove(f)
                     AddHandler f.Load, Sub() Show()
                 End If
             End Set
@@ -265,6 +267,24 @@ Namespace DevExpress.XtraBars
             If item.ItemShortcut IsNot Nothing Then t.ToolTipText = item.Caption & " (" & item.ItemShortcut.Key.ToString & ")"
             item.Shown.Add(t)
             Return t
+        End Function
+
+        Private Shared ReadOnly Manager As New Dictionary(Of Control, BarManager)
+
+        ''' <summary>
+        ''' Runs the item of the form's bars whose shortcut is keyData (for the form's ProcessCmdKey, which
+        ''' sees the keys typed in a grid cell too); False when no item has it.
+        ''' </summary>
+        Public Shared Function EseguiScorciatoia(ByVal form As Control, ByVal keyData As Keys) As Boolean
+            Dim m As BarManager = Nothing
+            If form Is Nothing OrElse Not Manager.TryGetValue(form, m) Then Return False
+            For Each b As BarItem In m.Items
+                If b.ItemShortcut IsNot Nothing AndAlso b.ItemShortcut.Key = keyData AndAlso b.Visible Then
+                    b.PerformClick()
+                    Return True
+                End If
+            Next
+            Return False
         End Function
 
         Private Sub FormKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)

@@ -5,7 +5,6 @@ Imports System.ComponentModel
 Namespace DevExpress.XtraEditors
     Public Class EditProperties
         Inherits DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-        Public ReadOnly Property AppearanceDisabled As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property AppearanceFocused As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property AppearanceReadOnly As New DevExpress.Utils.AppearanceObject
         Public Property DropDownRows As Integer = 7
@@ -31,7 +30,16 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A text editor: a TextBox whose value is EditValue.</summary>
     Public Class BaseEdit
         Inherits TextBox
+        Implements DevExpress.Utils.Controls.ControlBase
         Public ReadOnly Property Properties As New EditProperties
+        Private Property CursorBase As Cursor Implements DevExpress.Utils.Controls.ControlBase.Cursor
+            Get
+                Return Cursor
+            End Get
+            Set(ByVal value As Cursor)
+                Cursor = value
+            End Set
+        End Property
         Public Event EditValueChanged As EventHandler
         Public Property EditValue As Object
             Get
@@ -111,14 +119,26 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ''' <summary>A panel (as in DevExpress) drawn as a group box: a frame with its caption on top.</summary>
     Public Class GroupControl
-        Inherits GroupBox
-        Implements ISupportInitialize
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        Inherits PanelControl
+        Public Sub New()
+            SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
         End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        Public Overrides ReadOnly Property DisplayRectangle As System.Drawing.Rectangle
+            Get
+                Dim r As System.Drawing.Rectangle = ClientRectangle
+                Return New System.Drawing.Rectangle(r.X + 3, r.Y + Font.Height + 3, Math.Max(0, r.Width - 6), Math.Max(0, r.Height - Font.Height - 6))
+            End Get
+        End Property
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            GroupBoxRenderer.DrawGroupBox(e.Graphics, ClientRectangle, Text, Font, VisualStyles.GroupBoxState.Normal)
         End Sub
-        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            Invalidate()
+        End Sub
         Public Property TileIndex As Integer
         Public Property Tile As Object
     End Class
@@ -147,6 +167,11 @@ Namespace DevExpress.XtraTab
 
     Public Class XtraTabControl
         Inherits TabControl
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property SelectedTabPageIndex As Integer
             Get
                 Return SelectedIndex

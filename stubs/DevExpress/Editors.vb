@@ -86,6 +86,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property [ReadOnly] As Boolean
         Public Property Enabled As Boolean = True
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceDisabled As New DevExpress.Utils.AppearanceObject
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit

@@ -42,6 +42,12 @@ Namespace DevExpress.XtraGrid
             End If
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
         End Function
+
+        ''' <summary>A function key goes first to the form (its tool bar's shortcuts: F2 new row ...), then to the grid.</summary>
+        Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+            If keyData >= Keys.F1 AndAlso keyData <= Keys.F12 Then Return False
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
     End Class
 
     Public Class GridControl
@@ -464,7 +470,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private Sub OnListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
             If e.ListChangedType = ListChangedType.ItemChanged OrElse e.ListChangedType = ListChangedType.ItemAdded Then rowDirty = True
-            If e.ListChangedType = ListChangedType.Reset Then OnPositionChanged(sender, e)
+            If e.ListChangedType = ListChangedType.Reset Then
+                ' The data was read again (a restore, a refresh): the row's own state tells whether it changed.
+                rowDirty = False
+                OnPositionChanged(sender, e)
+            End If
         End Sub
 
         Private Sub OnCurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)
@@ -524,8 +534,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
 
         Public Sub PostEditor()
+            ' Mono leaves a cell being typed in "not dirty", so a cell in edit mode is ended as well.
             If GridControl IsNot Nothing AndAlso GridControl.Table.IsCurrentCellDirty Then GridControl.Table.CommitEdit(DataGridViewDataErrorContexts.Commit)
-            If GridControl IsNot Nothing AndAlso GridControl.Table.IsCurrentRowDirty Then GridControl.Table.EndEdit()
+            If GridControl IsNot Nothing AndAlso (GridControl.Table.IsCurrentRowDirty OrElse GridControl.Table.IsCurrentCellInEditMode) Then GridControl.Table.EndEdit()
         End Sub
 
         Public Sub CloseEditor()

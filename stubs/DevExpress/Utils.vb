@@ -45,3 +45,10 @@ Namespace DevExpress.Utils
         Public Property Font As System.Drawing.Font
     End Class
 End Namespace
+
+Namespace DevExpress.Utils.Controls
+    ''' <summary>DevExpress's base class of its controls; here the member the designers set through it, which the editors (on TextBox) implement.</summary>
+    Public Interface ControlBase
+        Property Cursor As System.Windows.Forms.Cursor
+    End Interface
+End Namespace

@@ -227,6 +227,7 @@ Public Class CLD__BASE
             Case "ARTICO" : strCodice = "ar_codart" : strDescr = "ar_descr"
             Case "ANAGRA" : strCodice = "an_conto" : strDescr = "an_descr1"
             Case "TABANAZ" : strCodice = "codditt" : strDescr = "tb_azrags"
+            Case "TABHHDIBE" : strCodice = "tb_coddibe" : strDescr = "tb_coddibe"
             Case Else
                 If Not strTabella.ToUpper.StartsWith("TAB") Then Return False
                 strCodice = "tb_cod" & strTabella.Substring(3).ToLower

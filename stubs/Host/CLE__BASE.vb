@@ -82,18 +82,7 @@ Public Class CLE__BASE
 
     ''' <summary>Checks the value against the column: a text no longer than the column allows.</summary>
     Public Overridable Function CheckCellaShort(ByVal e As DataColumnChangeEventArgs, ByRef strErr As String) As Boolean
-        If e.ProposedValue Is Nothing OrElse e.ProposedValue Is DBNull.Value Then Return True
-        If e.Column.DataType Is GetType(String) AndAlso e.Column.MaxLength > 0 AndAlso e.ProposedValue.ToString.Length > e.Column.MaxLength Then
-            strErr = oApp.Tr(Me, 0, "Valore troppo lungo per il campo |" & e.Column.ColumnName & "|: massimo " & e.Column.MaxLength & " caratteri")
-            Return False
-        End If
-        If e.Column.DataType IsNot GetType(String) AndAlso e.Column.DataType IsNot GetType(Date) AndAlso e.Column.DataType IsNot GetType(Boolean) Then
-            If e.ProposedValue.ToString.Trim <> "" AndAlso Not IsNumeric(e.ProposedValue) Then
-                strErr = oApp.Tr(Me, 0, "Valore non numerico per il campo |" & e.Column.ColumnName & "|")
-                Return False
-            End If
-        End If
-        Return True
+        Return CLN__STD.CheckCellaShort(e, strErr)
     End Function
 
     Public Overridable Sub BeforeColUpdate(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
@@ -154,6 +143,8 @@ Public Class CLE__BASE
                     If v.IsEdit AndAlso v.Row Is dv(nRow).Row Then v.CancelEdit()
                 Next
                 dv(nRow).CancelEdit()
+                ' An unchanged row is marked modified so that rolling it back tells its views and bound controls.
+                If nRow < dv.Count AndAlso dv(nRow).Row.RowState = DataRowState.Unchanged Then dv(nRow).Row.SetModified()
                 If nRow < dv.Count Then dv(nRow).Row.RejectChanges()
             End If
             bHasChanges = False
@@ -193,6 +184,13 @@ Public Class CLE__BASE
         swLog.Close()
         swLog = Nothing
     End Sub
+
+    ''' <summary>True when an error line was written since LogStart.</summary>
+    Public ReadOnly Property LogError As Boolean
+        Get
+            Return bLogErrori
+        End Get
+    End Property
 
     Public ReadOnly Property LogFileName As String
         Get

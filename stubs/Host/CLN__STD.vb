@@ -88,6 +88,22 @@ Public Module CLN__STD
         Return strNew = strOld
     End Function
 
+    ''' <summary>Checks the value against the column: a text no longer than the column allows, a number where one is due.</summary>
+    Public Function CheckCellaShort(ByVal e As DataColumnChangeEventArgs, ByRef strErr As String) As Boolean
+        If e.ProposedValue Is Nothing OrElse e.ProposedValue Is DBNull.Value Then Return True
+        If e.Column.DataType Is GetType(String) AndAlso e.Column.MaxLength > 0 AndAlso e.ProposedValue.ToString.Length > e.Column.MaxLength Then
+            strErr = "Valore troppo lungo per il campo |" & e.Column.ColumnName & "|: massimo " & e.Column.MaxLength & " caratteri"
+            Return False
+        End If
+        If e.Column.DataType IsNot GetType(String) AndAlso e.Column.DataType IsNot GetType(Date) AndAlso e.Column.DataType IsNot GetType(Boolean) Then
+            If e.ProposedValue.ToString.Trim <> "" AndAlso Not IsNumeric(e.ProposedValue) Then
+                strErr = "Valore non numerico per il campo |" & e.Column.ColumnName & "|"
+                Return False
+            End If
+        End If
+        Return True
+    End Function
+
     ''' <summary>Shows the error (or keeps it, in a test's automatic mode) and writes it to the log.</summary>
     Public Sub GestErr(ByVal ex As Object, ByVal oForm As Object, Optional ByVal strInfo As String = "", Optional ByVal bMostra As Boolean = True)
         Dim e As Exception = TryCast(ex, Exception)
@@ -152,7 +168,14 @@ Public Module CLN__STD
         End Try
     End Function
 
+    ''' <summary>In a test's automatic mode (NTSMessaggi.Automatico), the programs asked for, kept instead of started.</summary>
+    Public ReadOnly ProcessiAvviati As New List(Of String)
+
     Public Sub NTSProcessStart(ByVal strFile As String, Optional ByVal strArgs As String = "")
+        If NTSMessaggi.Automatico Then
+            ProcessiAvviati.Add(strFile & " " & strArgs)
+            Return
+        End If
         Process.Start(strFile, strArgs)
     End Sub
 End Module

@@ -181,6 +181,11 @@ Public Class NTSLabel
         Graffa_Aperta
         Full
         SS
+        FlatSolid
+        LineFrame
+        LineFrameAll
+        Senza_bordo8
+        SoloSinistro
     End Enum
     Public Property NTSBordeStyle As NTSBorderStyle
     Public Property NTSDbField As String = ""

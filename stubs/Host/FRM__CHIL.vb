@@ -38,6 +38,12 @@ Public Class FRM__CHIL
         Return ok
     End Function
 
+    ''' <summary>The tool bar's shortcut keys work while a grid cell or a box is being typed in.</summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        If DevExpress.XtraBars.BarManager.EseguiScorciatoia(Me, keyData) Then Return True
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
+
     ''' <summary>F5 runs the standard zoom where no tool bar item has F5.</summary>
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
         MyBase.OnKeyDown(e)
@@ -53,7 +59,7 @@ Public Class FRM__CHIL
     End Sub
 
     ''' <summary>Brackets the set-up of the controls: layout is held from the first call (False) to the last (True).</summary>
-    Public Overridable Sub InitControlsBeginEndInit(ByVal oCtrl As Control, ByVal bEnd As Boolean)
+    Public Overridable Sub InitControlsBeginEndInit(ByVal oCtrl As Control, Optional ByVal bEnd As Boolean = False)
         If bEnd Then oCtrl.ResumeLayout(True) Else oCtrl.SuspendLayout()
     End Sub
 

@@ -47,7 +47,7 @@ Public Class NTSGridView
     End Function
 
     ''' <summary>A new row at the end of the grid, focused on its first editable column.</summary>
-    Public Overridable Sub NTSNuovo(ByVal strPar As String)
+    Public Overridable Sub NTSNuovo(Optional ByVal strPar As String = "")
         If Not NTSAllowInsert Then Return
         If Not UpdateCurrentRow() Then Return
         AddNewRow()
@@ -83,7 +83,12 @@ Public Class NTSGridView
     Public Overridable Function NTSDeleteRigaCorrente(ByVal dc As BindingSource, ByVal bChiedi As Boolean, Optional ByVal oPar As Object = Nothing) As Boolean
         If Not NTSAllowDelete OrElse dc Is Nothing OrElse dc.Current Is Nothing Then Return False
         If bChiedi AndAlso NTSMessaggi.Mostra("Confermi la cancellazione della riga?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Return False
+        ' Mono's DataGridView would keep a current cell on the removed row: the cell is let go first and set again after.
+        Dim t As DataGridView = If(GridControl Is Nothing, Nothing, GridControl.Table)
+        Dim nCol As Integer = If(t Is Nothing OrElse t.CurrentCell Is Nothing, 0, t.CurrentCell.ColumnIndex)
+        If t IsNot Nothing Then t.CurrentCell = Nothing
         dc.RemoveCurrent()
+        If t IsNot Nothing AndAlso dc.Position >= 0 AndAlso dc.Position < t.Rows.Count AndAlso nCol < t.ColumnCount Then t.CurrentCell = t.Rows(dc.Position).Cells(nCol)
         ' When the last row goes, the grid's empty new-row line may take the focus: no row is added by that.
         If TypeOf dc.Current Is DataRowView AndAlso CType(dc.Current, DataRowView).IsNew Then dc.CancelEdit()
         Return True

@@ -1,7 +1,7 @@
 ' Stand-in for the host's zoom (NTSZOOM): a list window over the table of the zoom's name (ZOOMTABLE)
 ' that returns the chosen code in strIn. It opens on the row of the code already given; Enter or a
 ' double click chooses, Esc leaves strIn as it was. In a test's automatic mode it takes that row
-' without showing, as Enter would.
+' (or the code the test queued in Scelte) without showing, as Enter would.
 Public Class NTSZOOM
     Public Shared strIn As String = ""
     ''' <summary>In a test's automatic mode, the codes the user picks in the next zooms; none queued: the row of strIn.</summary>

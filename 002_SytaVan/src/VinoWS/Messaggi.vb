@@ -1,3 +1,6 @@
+' The request and response messages of wsRegVinoInterService's operations, which the first commit does not hold:
+' each request carries the login header SOAPAutenticazione, and each message its operation's Input or Output
+' element where the repository holds that class (InsAggProdSincrSiRPV uses ProdSincrSiRPVInput/Output).
 Namespace VinoWS
 
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _

@@ -1,0 +1,219 @@
+Imports System.Xml.Linq
+Imports Xunit
+
+' The DOP/IGP names (TABHHDI) and their update from the registry stand-in (stubs/Sian), with this
+' test's rows in its store and a schema.xsd of its own in a report folder of its own.
+<Collection("db")>
+Public Class FRM__HHDITests
+    Implements IDisposable
+    Private Const Ditta As String = "T021"
+    Private ReadOnly strRptDir As String = oMenu.App.RptDir
+    Private ReadOnly strMiaRpt As String = IO.Path.Combine(IO.Path.GetTempPath, "sytavan-021-rpt")
+
+    Public Sub New()
+        UsaDitta(Ditta)
+        Sql("DELETE FROM tabhhdi WHERE codditt = @d", "@d", Ditta)
+        Sql("INSERT INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi, tb_codalt) VALUES (@d, '2', 'Old', ''), (@d, '3', 'Tre', 'P3')", "@d", Ditta)
+        Sql("REPLACE INTO tabhhdibe (codditt, tb_utentews, tb_passwordws, tb_ultaggdopigp) VALUES (@d, 'T021U', 'pw21', NULL)", "@d", Ditta)
+        Sql("DELETE FROM artico WHERE codditt = @d", "@d", Ditta)
+        Risposte()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        oMenu.App.RptDir = strRptDir
+    End Sub
+
+    Private Function Righe() As DataTable
+        Return Sql("SELECT * FROM tabhhdi WHERE codditt = @d ORDER BY tb_codhhdi", "@d", Ditta)
+    End Function
+
+    Private Function Descrizione(ByVal strCodice As String) As String
+        Dim r() As DataRow = Righe.Select("tb_codhhdi = '" & strCodice & "'")
+        Return If(r.Length = 0, Nothing, CStr(r(0)("tb_deshhdi")))
+    End Function
+
+    ''' <summary>The registry's names T0211 and T0212 and its user; the table's 2 (description "Old"), 3, T0212 (old text), T0213 (unused) and T0214 (on an article).</summary>
+    Private Sub PreparaSian()
+        RegistroSian.Avvia()
+        Dim reg As XDocument = XDocument.Load(RegistroSian.FileDati)
+        reg.Root.Elements.Where(Function(e) CStr(If(e.@username, If(e.@codice, ""))).StartsWith("T021")).Remove()
+        reg.Root.Add(<utente ambiente="reale" username="T021U" password="pw21"/>,
+                     <dopigp codice="T0211" descrizione="Città A" tipologia="DOP" pregresso="P1"/>,
+                     <dopigp codice="T0212" descrizione="B" tipologia="IGP" pregresso=""/>)
+        reg.Save(RegistroSian.FileDati)
+        Sql("INSERT INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi, tb_codalt) VALUES (@d, 'T0212', 'Vecchia', ''), (@d, 'T0213', 'Tolta', ''), (@d, 'T0214', 'In uso', '')", "@d", Ditta)
+        Sql("INSERT INTO artico (codditt, ar_codart, ar_descr, ar_hhcoddopigp) VALUES (@d, 'VINO1', 'Vino', 'T0214')", "@d", Ditta)
+        IO.Directory.CreateDirectory(strMiaRpt)
+        IO.File.WriteAllText(IO.Path.Combine(strMiaRpt, "schema.xsd"),
+            "<xs:schema xmlns:xs=""http://www.w3.org/2001/XMLSchema"">" &
+            "<xs:simpleType name=""Altro""><xs:restriction base=""xs:string""><xs:maxLength value=""5""/></xs:restriction></xs:simpleType>" &
+            "<xs:simpleType name=""TipoDopIgp""><xs:restriction base=""xs:string""><xs:enumeration value=""VECCHIO""/></xs:restriction></xs:simpleType>" &
+            "</xs:schema>")
+        oMenu.App.RptDir = strMiaRpt
+    End Sub
+
+    <Fact>
+    Public Sub Apri_ElencaINomiDellaDitta()
+        Using f = Apri(Of FRM__HHDI)()
+            Assert.Equal(2, f.grvHhdi.RowCount)
+            Assert.Equal("Old", f.grvHhdi.GetFocusedRowCellValue(f.tb_deshhdi))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Nuovo_SalvatoLasciandoLaRiga_CodiceDoppioRifiutato()
+        Using f = Apri(Of FRM__HHDI)()
+            f.tlbNuovo.PerformClick()
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_codhhdi, "12")
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_deshhdi, "Prova")
+            Risposte(DialogResult.Yes)
+            f.grvHhdi.FocusedRowHandle = 0
+            Assert.Equal(0, f.grvHhdi.FocusedRowHandle)
+            Assert.Equal("Prova", Descrizione("12"))
+            f.tlbNuovo.PerformClick()
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_codhhdi, "12")
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_deshhdi, "Doppio")
+            Risposte(DialogResult.Yes)
+            Assert.False(f.Salva())
+            Assert.Contains("'Codice' già inserito ", NTSMessaggi.Mostrati)
+            Risposte(DialogResult.No)
+        End Using
+        Assert.Equal(3, Righe.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Salva_CodiceNonNumericoODescrizioneVuota_Rifiutati()
+        Using f = Apri(Of FRM__HHDI)()
+            f.tlbNuovo.PerformClick()
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_codhhdi, "AB")
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_deshhdi, "Lettere")
+            Risposte(DialogResult.Yes)
+            Assert.False(f.Salva())
+            Assert.Contains("Il campo 'Codice' è obbligatorio.", NTSMessaggi.Mostrati)
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_codhhdi, "7")
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_deshhdi, "")
+            Risposte(DialogResult.Yes)
+            Assert.False(f.Salva())
+            Assert.Contains("Il campo 'Descrizione' è obbligatorio.", NTSMessaggi.Mostrati)
+            Risposte(DialogResult.No)
+        End Using
+        Assert.Equal(2, Righe.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Cancella_ConfermataToglieIlNome()
+        Using f = Apri(Of FRM__HHDI)()
+            f.grvHhdi.FocusedRowHandle = 1
+            Risposte(DialogResult.Yes)
+            f.tlbCancella.PerformClick()
+        End Using
+        Assert.Equal({"2"}, Righe.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("tb_codhhdi"))))
+    End Sub
+
+    <Fact>
+    Public Sub Ripristina_RiportaLaDescrizioneSalvata()
+        Using f = Apri(Of FRM__HHDI)()
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_deshhdi, "Cambiata")
+            Risposte(DialogResult.Yes)
+            f.tlbRipristina.PerformClick()
+            Assert.Equal("Old", f.grvHhdi.GetFocusedRowCellValue(f.tb_deshhdi))
+            Assert.False(f.oCleHhdi.RecordIsChanged)
+        End Using
+        Assert.Equal("Old", Descrizione("2"))
+    End Sub
+
+    <Fact>
+    Public Sub CodiceBloccatoSulleRigheConCodice_LiberoSullaRigaNuova()
+        Using f = Apri(Of FRM__HHDI)()
+            Assert.False(f.tb_codhhdi.Enabled)
+            f.tlbNuovo.PerformClick()
+            Assert.True(f.tb_codhhdi.Enabled)
+            Risposte(DialogResult.No)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ValoreUguale_NonSegnato_ValoreNuovo_SegnatoConGRIAGG()
+        Using f = Apri(Of FRM__HHDI)()
+            Dim eventi As New List(Of String)
+            AddHandler f.oCleHhdi.RemoteEvent, Sub(s As Object, ByRef e As NTSEventArgs) eventi.Add(e.TipoEvento & ":" & e.Message)
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_deshhdi, "Old")
+            Assert.False(f.oCleHhdi.bHasChanges)
+            Assert.Empty(eventi)
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_deshhdi, "Nuova")
+            Assert.True(f.oCleHhdi.bHasChanges)
+            Assert.Equal({"GRIAGG:TABHHDI§tb_deshhdi"}, eventi)
+            Risposte(DialogResult.No)
+        End Using
+        Assert.Equal("Old", Descrizione("2"))
+    End Sub
+
+    <Fact>
+    Public Sub Esci_ConModifichePendenti_ChiedeDiSalvareEChiude()
+        Dim f = Apri(Of FRM__HHDI)()
+        f.grvHhdi.SetFocusedRowCellValue(f.tb_deshhdi, "Uscita")
+        Risposte(DialogResult.Yes)
+        f.tlbEsci.PerformClick()
+        Assert.True(f.IsDisposed)
+        Assert.Equal("Salvare le modifiche apportate?", NTSMessaggi.Mostrati.First)
+        Assert.Equal("Uscita", Descrizione("2"))
+    End Sub
+
+    <Fact>
+    Public Sub AggiornaDaSian_AggiungeModificaEliminaIlNonUsato_RiscriveLoSchema()
+        PreparaSian()
+        Using f = Apri(Of FRM__HHDI)()
+            Risposte(DialogResult.Yes, DialogResult.No)
+            f.tlbAggiornaDaSIAN.PerformClick()
+            Assert.Contains("Elaborazione terminata", NTSMessaggi.Mostrati)
+            Assert.Equal(Righe.Rows.Count, f.grvHhdi.RowCount)
+        End Using
+        Assert.Equal("Citt A", Descrizione("T0211"))
+        Assert.Equal("P1", CStr(Righe.Select("tb_codhhdi = 'T0211'")(0)("tb_codalt")))
+        Assert.Equal("B", Descrizione("T0212"))
+        Assert.Null(Descrizione("T0213"))
+        Assert.Null(Descrizione("2"))
+        Assert.Equal("In uso", Descrizione("T0214"))
+        Dim xsd As XDocument = XDocument.Load(IO.Path.Combine(strMiaRpt, "schema.xsd"))
+        Dim valori = xsd.Descendants.Where(Function(e) CStr(e.@name) = "TipoDopIgp").Descendants.Where(Function(e) e.Name.LocalName = "enumeration").Select(Function(e) CStr(e.@value)).ToList
+        Assert.Contains("T0211", valori)
+        Assert.Contains("T0212", valori)
+        Assert.DoesNotContain("VECCHIO", valori)
+        Assert.Equal(Today, CDate(Sql("SELECT tb_ultaggdopigp FROM tabhhdibe WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub AggiornaDaSian_PasswordErrataOCredenzialiMancanti_NessunaModifica()
+        PreparaSian()
+        Sql("UPDATE tabhhdibe SET tb_passwordws = 'sbagliata' WHERE codditt = @d", "@d", Ditta)
+        Using f = Apri(Of FRM__HHDI)()
+            Risposte(DialogResult.Yes, DialogResult.No)
+            f.tlbAggiornaDaSIAN.PerformClick()
+            Assert.Contains("Errore durante la lettura dei dati dal SIAN. Aggiornamento interrotto.", NTSMessaggi.Mostrati)
+            Sql("DELETE FROM tabhhdibe WHERE codditt = @d", "@d", Ditta)
+            Risposte(DialogResult.Yes, DialogResult.No)
+            f.tlbAggiornaDaSIAN.PerformClick()
+            Assert.Contains("Mancano le credenziali SIAN nella tabella dati generali. Aggiornamento interrotto.", NTSMessaggi.Mostrati)
+        End Using
+        Assert.Equal(5, Righe.Rows.Count)
+        Assert.Equal("Vecchia", Descrizione("T0212"))
+        Assert.DoesNotContain("T0211", IO.File.ReadAllText(IO.Path.Combine(strMiaRpt, "schema.xsd")))
+    End Sub
+
+    <Fact>
+    Public Sub VisualizzaLog_DopoLAggiornamento_AprendoIlFile()
+        PreparaSian()
+        Using f = Apri(Of FRM__HHDI)()
+            f.tlbVislog.PerformClick()
+            Assert.Contains("File di log '||' non trovato.", NTSMessaggi.Mostrati)
+            Risposte(DialogResult.Yes, DialogResult.No)
+            f.tlbAggiornaDaSIAN.PerformClick()
+            ProcessiAvviati.Clear()
+            f.tlbVislog.PerformClick()
+            Assert.Equal("notepad " & f.oCleHhdi.LogFileName, ProcessiAvviati.Single)
+            Dim testo As String = IO.File.ReadAllText(f.oCleHhdi.LogFileName)
+            Assert.Contains("Codici aggiunti:", testo)
+            Assert.Contains("-- Articolo: VINO1", testo)
+        End Using
+    End Sub
+End Class
