@@ -18,6 +18,7 @@ Partial Class FRM15SCON
         Me.tlbMain = New SytaVan.NTSBar()
         Me.tlbStampa = New SytaVan.NTSBarButtonItem()
         Me.tlbStampaVideo = New SytaVan.NTSBarButtonItem()
+        Me.tlbZoom = New SytaVan.NTSBarButtonItem()
         Me.tlbStrumenti = New SytaVan.NTSBarSubItem()
         Me.tlbImpostaStampante = New SytaVan.NTSBarButtonItem()
         Me.tlbGuida = New SytaVan.NTSBarButtonItem()
@@ -99,8 +100,8 @@ Partial Class FRM15SCON
         Me.NtsBarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.NtsBarManager1.DockControls.Add(Me.barDockControlRight)
         Me.NtsBarManager1.Form = Me
-        Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbStampa, Me.tlbStampaVideo, Me.tlbGuida, Me.tlbEsci, Me.tlbStrumenti, Me.tlbImpostaStampante})
-        Me.NtsBarManager1.MaxItemId = 17
+        Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbStampa, Me.tlbStampaVideo, Me.tlbGuida, Me.tlbEsci, Me.tlbStrumenti, Me.tlbImpostaStampante, Me.tlbZoom})
+        Me.NtsBarManager1.MaxItemId = 18
         '
         'tlbMain
         '
@@ -108,7 +109,7 @@ Partial Class FRM15SCON
         Me.tlbMain.DockCol = 0
         Me.tlbMain.DockRow = 0
         Me.tlbMain.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
-        Me.tlbMain.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStampa, true), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStampaVideo), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStrumenti, true), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbGuida, true), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbEsci)})
+        Me.tlbMain.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStampa, true), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStampaVideo), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbZoom, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbStrumenti, true), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbGuida, true), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbEsci)})
         Me.tlbMain.OptionsBar.AllowQuickCustomization = false
         Me.tlbMain.OptionsBar.DisableClose = true
         Me.tlbMain.OptionsBar.DrawDragBorder = false
@@ -130,6 +131,14 @@ Partial Class FRM15SCON
         Me.tlbStampaVideo.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F12)
         Me.tlbStampaVideo.Name = "tlbStampaVideo"
         Me.tlbStampaVideo.Visible = true
+        '
+        'tlbZoom
+        '
+        Me.tlbZoom.Caption = "Zoom"
+        Me.tlbZoom.Id = 17
+        Me.tlbZoom.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F5)
+        Me.tlbZoom.Name = "tlbZoom"
+        Me.tlbZoom.Visible = True
         '
         'tlbStrumenti
         '

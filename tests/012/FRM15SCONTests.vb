@@ -129,7 +129,8 @@ Public Class FRM15SCONTests
     <Fact>
     Public Sub ZoomCentro_ScegleDaTabhhra()
         Using f = Apri(Of FRM15SCON)()
-            f.edCentro.PerformClick(Nothing)
+            f.ActiveControl = f.edCentro
+            f.tlbZoom.PerformClick()
             Assert.Equal("1", f.edCentro.Text)
         End Using
     End Sub
