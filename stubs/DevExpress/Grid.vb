@@ -102,7 +102,18 @@ Namespace DevExpress.XtraGrid.Columns
     Public Class OptionsColumn
         Public Property AllowEdit As Boolean = True
         Public Property AllowFocus As Boolean = True
+        Friend Colonna As GridColumn
+        Private readOnly_P As Boolean
+        ''' <summary>A change shows at once on the grid's column, as Enabled does.</summary>
         Public Property [ReadOnly] As Boolean
+            Get
+                Return readOnly_P
+            End Get
+            Set(ByVal value As Boolean)
+                readOnly_P = value
+                If Colonna IsNot Nothing AndAlso Colonna.View IsNot Nothing Then Colonna.View.RefreshColumnState(Colonna)
+            End Set
+        End Property
         Public Property AllowSort As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
         Public Property AllowMove As Boolean = True
         Public Property AllowSize As Boolean = True
@@ -118,6 +129,10 @@ Namespace DevExpress.XtraGrid.Columns
         Inherits Component
 
         Private visible_P As Boolean
+
+        Public Sub New()
+            OptionsColumn.Colonna = Me
+        End Sub
         Public Property View As Views.Grid.GridView
         Public Property Caption As String = ""
         Public Property FieldName As String = ""
