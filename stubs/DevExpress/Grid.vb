@@ -484,12 +484,23 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Sub OnListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
-            If e.ListChangedType = ListChangedType.ItemChanged OrElse e.ListChangedType = ListChangedType.ItemAdded Then rowDirty = True
+            ' A row added counts by its values (an empty new-row line the grid adds by itself is no change).
+            If e.ListChangedType = ListChangedType.ItemChanged Then rowDirty = True
+            ' Mono's DataGridView may keep a line for a row added then taken away (a new row saved or put back): it is laid out again.
+            If (e.ListChangedType = ListChangedType.ItemAdded OrElse e.ListChangedType = ListChangedType.ItemDeleted) AndAlso GridControl IsNot Nothing AndAlso GridControl.IsHandleCreated Then
+                GridControl.BeginInvoke(New MethodInvoker(AddressOf AllineaRighe))
+            End If
             If e.ListChangedType = ListChangedType.Reset Then
                 ' The data was read again (a restore, a refresh): the row's own state tells whether it changed.
                 rowDirty = False
                 OnPositionChanged(sender, e)
             End If
+        End Sub
+
+        Private Sub AllineaRighe()
+            Dim t As DataGridView = GridControl.Table
+            If bs Is Nothing OrElse t.IsCurrentCellInEditMode OrElse t.Rows.Count = bs.Count + If(t.AllowUserToAddRows, 1, 0) Then Return
+            bs.ResetBindings(False)
         End Sub
 
         Private Sub OnCurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)
@@ -523,13 +534,14 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Function IsFocusedRowModified() As Boolean
             Dim r As DataRowView = TryCast(GetFocusedRow(), DataRowView)
             If r Is Nothing Then Return False
-            Return r.IsNew OrElse (r.IsEdit AndAlso ValoriProposti(r.Row)) OrElse rowDirty OrElse r.Row.RowState = DataRowState.Added OrElse r.Row.RowState = DataRowState.Modified
+            Return (r.IsEdit AndAlso ValoriProposti(r.Row)) OrElse rowDirty OrElse r.Row.RowState = DataRowState.Added OrElse r.Row.RowState = DataRowState.Modified
         End Function
 
         ''' <summary>A row in edit whose proposed values differ (the DataGridView begins an edit on each row it enters).</summary>
         Private Shared Function ValoriProposti(ByVal row As DataRow) As Boolean
             If Not row.HasVersion(DataRowVersion.Proposed) Then Return False
-            If Not row.HasVersion(DataRowVersion.Current) Then Return True
+            ' A new row (the grid's empty new-row line) counts once a value differs from its column's default.
+            If Not row.HasVersion(DataRowVersion.Current) Then Return row.Table.Columns.Cast(Of DataColumn).Any(Function(c) Not Equals(row(c, DataRowVersion.Proposed), If(c.DefaultValue, DBNull.Value)))
             Return row.Table.Columns.Cast(Of DataColumn).Any(Function(c) Not Equals(row(c, DataRowVersion.Proposed), row(c, DataRowVersion.Current)))
         End Function
 
