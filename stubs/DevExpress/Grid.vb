@@ -43,6 +43,15 @@ Namespace DevExpress.XtraGrid
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
         End Function
 
+        Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+            Dim v As Views.Grid.GridView = TryCast(griglia.MainView, Views.Grid.GridView)
+            If e.KeyData = Keys.Down AndAlso v IsNot Nothing AndAlso CurrentCellAddress.Y = RowCount - 1 AndAlso v.NuovaRigaDaTastiera() Then
+                If CurrentCellAddress.X >= 0 AndAlso RowCount > 0 Then CurrentCell = Rows(RowCount - 1).Cells(CurrentCellAddress.X)
+                Return True
+            End If
+            Return MyBase.ProcessDataGridViewKey(e)
+        End Function
+
         ''' <summary>A function key goes first to the form (its tool bar's shortcuts: F2 new row ...), then to the grid.</summary>
         Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
             If keyData >= Keys.F1 AndAlso keyData <= Keys.F12 Then Return False
@@ -420,7 +429,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If GridControl Is Nothing Then Return
             Dim t As DataGridView = GridControl.Table
             t.Columns.Clear()
-            t.AllowUserToAddRows = AllowAddRows()
+            ' The new-item row is reached with Down on the last row (NuovaRigaDaTastiera): Mono's own
+            ' new-row line adds rows of its own (two at a click, one left blank in the table).
+            t.AllowUserToAddRows = False
             t.AllowUserToDeleteRows = False
             For Each c As Columns.GridColumn In Columns.Where(Function(x) x.Visible).OrderBy(Function(x) x.VisibleIndex)
                 t.Columns.Add(MakeColumn(c))
@@ -521,6 +532,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private Sub OnRowValidating(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
             If Not LasciaRiga() Then e.Cancel = True
         End Sub
+
+        ''' <summary>Down on the last row moves to a new row, as onto the new-item row, when rows may be added.</summary>
+        Friend Function NuovaRigaDaTastiera() As Boolean
+            If bs Is Nothing OrElse Not AllowAddRows() OrElse Not UpdateCurrentRow() Then Return False
+            AddNewRow()
+            Return True
+        End Function
 
         ''' <summary>Leaving the focused row: a changed row asks BeforeRowUpdate; False keeps it.</summary>
         Friend Function LasciaRiga() As Boolean
