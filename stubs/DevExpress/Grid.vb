@@ -46,7 +46,7 @@ Namespace DevExpress.XtraGrid
         Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
             Dim v As Views.Grid.GridView = TryCast(griglia.MainView, Views.Grid.GridView)
             If e.KeyData = Keys.Down AndAlso v IsNot Nothing AndAlso CurrentCellAddress.Y = RowCount - 1 AndAlso v.NuovaRigaDaTastiera() Then
-                If CurrentCellAddress.X >= 0 AndAlso RowCount > 0 Then CurrentCell = Rows(RowCount - 1).Cells(CurrentCellAddress.X)
+                If RowCount > 0 AndAlso ColumnCount > 0 Then CurrentCell = Rows(RowCount - 1).Cells(Math.Max(CurrentCellAddress.X, 0))
                 Return True
             End If
             Return MyBase.ProcessDataGridViewKey(e)
@@ -412,14 +412,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RemoveHandler t.RowValidating, AddressOf OnRowValidating
             RemoveHandler t.CellValueChanged, AddressOf OnCellValueChanged
             RemoveHandler t.CurrentCellChanged, AddressOf OnCurrentCellChanged
-            RemoveHandler t.DefaultValuesNeeded, AddressOf OnDefaultValuesNeeded
             RemoveHandler t.DataError, AddressOf OnDataError
             RefreshColumns()
             t.DataSource = bs
             AddHandler t.RowValidating, AddressOf OnRowValidating
             AddHandler t.CellValueChanged, AddressOf OnCellValueChanged
             AddHandler t.CurrentCellChanged, AddressOf OnCurrentCellChanged
-            AddHandler t.DefaultValuesNeeded, AddressOf OnDefaultValuesNeeded
             AddHandler t.DataError, AddressOf OnDataError
             OnPositionChanged(bs, EventArgs.Empty)
         End Sub
@@ -510,17 +508,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private Sub AllineaRighe()
             Dim t As DataGridView = GridControl.Table
-            If bs Is Nothing OrElse t.IsCurrentCellInEditMode OrElse t.Rows.Count = bs.Count + If(t.AllowUserToAddRows, 1, 0) Then Return
+            If bs Is Nothing OrElse t.IsCurrentCellInEditMode OrElse t.Rows.Count = bs.Count Then Return
             bs.ResetBindings(False)
         End Sub
 
         Private Sub OnCurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)
             Dim t As DataGridView = GridControl.Table
             If t.CurrentCell IsNot Nothing Then FocusedColumn = TryCast(t.Columns(t.CurrentCell.ColumnIndex).Tag, Columns.GridColumn)
-        End Sub
-
-        Private Sub OnDefaultValuesNeeded(ByVal sender As Object, ByVal e As DataGridViewRowEventArgs)
-            RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(e.Row.Index))
         End Sub
 
         Private Sub OnCellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
