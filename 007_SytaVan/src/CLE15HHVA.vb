@@ -43,14 +43,4 @@ Public Class CLE15HHVA
             Return ModuliPtnExt_P
         End Get
     End Property
-
-    ''' <summary>
-    ''' The form reads strDittaCorrente (the type combo's TABHHTV) before Apri: it starts as the
-    ''' application's company.
-    ''' </summary>
-    Public Overrides Function Init(ByRef App As CLE__APP, ByRef oScriptEngine As INT__SCRIPT, ByRef oCleLbmenu As Object, ByVal strTabella As String, ByVal bRemoting As Boolean, ByVal strRemoteServer As String, ByVal strRemotePort As String) As Boolean
-        If Not MyBase.Init(App, oScriptEngine, oCleLbmenu, strTabella, bRemoting, strRemoteServer, strRemotePort) Then Return False
-        strDittaCorrente = oApp.Ditta
-        Return True
-    End Function
 End Class

@@ -46,11 +46,6 @@ Public Class CLE15HHCN
         End Get
     End Property
 
-    ''' <summary>The form's four-argument form: no remoting.</summary>
-    Public Overloads Function Init(ByRef App As CLE__APP, ByRef oScriptEngine As INT__SCRIPT, ByRef oCleLbmenu As Object, ByVal strTabella As String) As Boolean
-        Return MyBase.Init(App, oScriptEngine, oCleLbmenu, strTabella, False, "", "")
-    End Function
-
     ''' <summary>
     ''' Reads the company's containers and adds the article description xx_codart. The column checks
     ''' are attached after the load, so filling the descriptions does not count as a change.
