@@ -15,8 +15,8 @@ Public Class CLD15RVUO
 	''' <summary>
 	''' The register from datini to datfin: in TTHHSTVUO one row a movement not yet printed in the
 	''' final register, in date order, with the article's running balance; in TTHHSTVUOR one row an
-	''' article with its balance before datini, what was delivered and returned, and the balance at the
-	''' end. TipoStampa "DEF" then marks the movements printed as final.
+	''' article with its balance before the movements listed (those before datini and those already
+	''' printed final), what was delivered and returned in them, and the balance at the end. TipoStampa "DEF" then marks the movements printed as final.
 	''' </summary>
 	Public Overridable Function InserDatiTTHH0(ByVal lIITT As Integer, ByVal strDitta As String, ByVal TipoStampa As String, ByVal datini As String, ByVal datfin As String) As Boolean
 		Dim dIni As Date = NTSCDate(datini).Date
@@ -28,10 +28,10 @@ Public Class CLD15RVUO
 
 		EseguiConParametri("INSERT INTO tthhstvuor (codditt, instid, tt_codart, tt_desart, tt_precedente, tt_consegnati, tt_resi, tt_saldo, tt_tipost) " &
 			"SELECT @ditta, @inst, mvv_codart, MAX(COALESCE(ar_descr, '')), " &
-			"SUM(CASE WHEN mvv_datdoc < @ini THEN " & strSegno & " ELSE 0 END), " &
+			"SUM(CASE WHEN mvv_datdoc < @ini OR mvv_flstdef <> 'N' THEN " & strSegno & " ELSE 0 END), " &
 			"SUM(CASE WHEN mvv_datdoc >= @ini AND mvv_flstdef = 'N' THEN " & strConsegnati & " ELSE 0 END), " &
 			"SUM(CASE WHEN mvv_datdoc >= @ini AND mvv_flstdef = 'N' THEN " & strResi & " ELSE 0 END), " &
-			"SUM(CASE WHEN mvv_datdoc < @ini OR mvv_flstdef = 'N' THEN " & strSegno & " ELSE 0 END), @tipo " &
+			"SUM(" & strSegno & "), @tipo " &
 			"FROM movhhvuo LEFT JOIN artico ON artico.codditt = movhhvuo.codditt AND ar_codart = mvv_codart " &
 			"WHERE movhhvuo.codditt = @ditta AND mvv_datdoc < @fin1 GROUP BY mvv_codart ORDER BY mvv_codart",
 			"@ditta", strDitta, "@inst", lIITT, "@ini", dIni, "@fin1", dFin.AddDays(1), "@tipo", TipoStampa)

@@ -96,7 +96,7 @@ Public Class CLE15DICA
 
 #Region " Init. della classe "
 
-    Public Overrides Function Init(ByRef App As CLE__APP, ByRef oScriptEngine As NTSScriptEngine.INT__SCRIPT, ByRef oCleLbmenu As Object, ByVal strTabella As String, ByVal bFiller1 As Boolean, ByVal strFiller1 As String, ByVal strFiller2 As String) As Boolean
+    Public Overrides Function Init(ByRef App As CLE__APP, ByRef oScriptEngine As INT__SCRIPT, ByRef oCleLbmenu As Object, ByVal strTabella As String, ByVal bFiller1 As Boolean, ByVal strFiller1 As String, ByVal strFiller2 As String) As Boolean
 
 		' The data-layer name must be set before MyBase.Init so that a CLD15DICA is created, and
 		' the cast to CLD15DICA relies on it.

@@ -247,7 +247,7 @@ Partial Public Class FRM15DICA
 
         ' AndAlso means ElaboraMista("M") is called only when mixed loads are ticked. Its False
         ' result skips all three mixed reports for the sender.
-        If ckMiste.Checked AndAlso oCleDica.ElaboraMista("M") Then
+        If ckMiste.Checked AndAlso oCleDica.ElaboraMista("M", 0) Then
           'Emissione report vini/confezioni miste
           oObj = oMenu.ReportPEInit(DittaCorrente, Me, "BS15DICA", "Reports6", _
                                     "", 0, nDestin, "bsvimisr.RPT", False, "Distinta di Carico Mittente: VINI/CONFEZIONI MISTE")
@@ -496,7 +496,7 @@ Partial Public Class FRM15DICA
 
         ' ElaboraMista("D") is called only when mixed loads are ticked. The three mixed .RPT files
         ' are the sender ones, with NOME naming the recipient.
-        If ckMiste.Checked AndAlso oCleDica.ElaboraMista("D") Then
+        If ckMiste.Checked AndAlso oCleDica.ElaboraMista("D", 0) Then
           'Emissione report vini/confezioni miste
           oObj = oMenu.ReportPEInit(DittaCorrente, Me, "BS15DICA", "Reports6", _
                                     "", 0, nDestin, "bsvimisr.RPT", False, "Distinta di Carico Destinatario: VINI/CONFEZIONI MISTE")

@@ -9,12 +9,12 @@ Partial Public Class FRM15DICA
     ''' <summary>
     ''' Read-only style totals for parcels, net weight and gross weight shown to the user.
     ''' </summary>
-    Public WithEvents edTotPesoLordo As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents SolnonexLabel3 As SytaVan.SOLNONEXLabel
-    Public WithEvents edTotPesonetto As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents SolnonexLabel2 As SytaVan.SOLNONEXLabel
-    Public WithEvents edTotColli As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents SolnonexLabel1 As SytaVan.SOLNONEXLabel
+    Public WithEvents edTotPesoLordo As SytaVan.NTSTextBoxNum
+    Public WithEvents NtsLabel3 As SytaVan.NTSLabel
+    Public WithEvents edTotPesonetto As SytaVan.NTSTextBoxNum
+    Public WithEvents NtsLabel2 As SytaVan.NTSLabel
+    Public WithEvents edTotColli As SytaVan.NTSTextBoxNum
+    Public WithEvents NtsLabel1 As SytaVan.NTSLabel
 
     ''' <summary>
     ''' Every Moduli value has only a getter, so outside code can read these values but cannot
@@ -57,7 +57,7 @@ Partial Public Class FRM15DICA
         End Get
     End Property
 
-    Public WithEvents cmdSelezionaTutto As SytaVan.SOLNONEXButton
+    Public WithEvents cmdSelezionaTutto As SytaVan.NTSButton
 
     ''' <summary>
     ''' These are public fields, not properties, so any caller can replace them at any time without
@@ -83,10 +83,10 @@ Partial Public Class FRM15DICA
     ''' </summary>
     Public WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
-    Public WithEvents tlbMain As SytaVan.SOLNONEXBar
-    Public WithEvents tlbNuovo As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbApri As SytaVan.SOLNONEXBarButtonItem
-    Friend WithEvents SolnonexBarManager1 As SytaVan.SOLNONEXBarManager
+    Public WithEvents tlbMain As SytaVan.NTSBar
+    Public WithEvents tlbNuovo As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbApri As SytaVan.NTSBarButtonItem
+    Friend WithEvents SolnonexBarManager1 As SytaVan.NTSBarManager
 
     ''' <summary>
     ''' The debugger steps over code marked with this attribute.

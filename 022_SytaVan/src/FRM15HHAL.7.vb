@@ -123,9 +123,6 @@ Partial Public Class FRM15HHAL
             If dsHhal.Tables("TABHHAL").Rows.Count > 0 Then
                 'imposto in visualizzazione
                 SetStato(1)
-            Else
-                ' With no rows, the form opens straight into a new record.
-                tlbNuovo_ItemClick(Nothing, Nothing)
             End If
 
             Bindcontrols()
@@ -133,6 +130,7 @@ Partial Public Class FRM15HHAL
             '*** Attivazione delle Regole
             GctlSetRoules()
 
+            ' With no rows, the form opens straight into a new record, once the controls are bound.
             If dsHhal.Tables("TABHHAL").Rows.Count = 0 Then
                 tlbNuovo_ItemClick(tlbNuovo, Nothing)
             End If
@@ -143,7 +141,7 @@ Partial Public Class FRM15HHAL
             dcHhal.MoveFirst()
 
             If Not oCallParams Is Nothing Then
-                If Left(oCallParams.strParam, 5) = "NUOV;" Then
+                If Strings.Left(oCallParams.strParam, 5) = "NUOV;" Then
                     ' The form may already hold a single unsaved new row (created at load on an
                     ' empty table). Continuing with it avoids a second blank record.
                     If dsHhal.Tables("TABHHAL").Rows.Count = 1 And dsHhal.Tables("TABHHAL").Rows(0).RowState = DataRowState.Added Then
@@ -179,9 +177,9 @@ Partial Public Class FRM15HHAL
     End Sub
 
     ''' <summary>
-    ''' Mode 1 means browsing an existing record: code, description and validity dates are locked
-    ''' and focus goes to the first rate. Any other value opens the key and the dates for a new
-    ''' record. The description stays disabled in both modes.
+    ''' Mode 1 means browsing an existing record: code and validity dates are locked, the
+    ''' description is open for the state zoom and focus goes to the first rate. Any other value
+    ''' opens the key and the dates for a new record, with the description disabled.
     ''' </summary>
     Overridable Sub SetStato(ByVal nSetStato As Integer)
         Try
@@ -189,7 +187,7 @@ Partial Public Class FRM15HHAL
 
             If nSetStato = 1 Then
                 edtb_codstat.Enabled = False
-                edTb_desstat.Enabled = False
+                edTb_desstat.Enabled = True
                 edTb_iniz.Enabled = False
                 edTb_fine.Enabled = False
                 edTb_alvt.Focus()

@@ -85,65 +85,65 @@ Partial Public Class FRM15HHAL
     ''' With WithEvents, Handles clauses attach when a control is assigned to the field. Assigning a
     ''' different control moves those handlers to the new one.
     ''' </summary>
-    Public WithEvents lbTb_codstat As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt As SytaVan.SOLNONEXLabel
-    Public WithEvents edTb_alvt As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents lbTb_iniz As SytaVan.SOLNONEXLabel
-    Public WithEvents edTb_iniz As SytaVan.SOLNONEXTextBoxData
-    Public WithEvents edTb_desstat As SytaVan.SOLNONEXTextBoxStr
-    Public WithEvents SolnonexBarManager1 As SytaVan.SOLNONEXBarManager
-    Public WithEvents tlbMain As SytaVan.SOLNONEXBar
+    Public WithEvents lbTb_codstat As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt As SytaVan.NTSLabel
+    Public WithEvents edTb_alvt As SytaVan.NTSTextBoxNum
+    Public WithEvents lbTb_iniz As SytaVan.NTSLabel
+    Public WithEvents edTb_iniz As SytaVan.NTSTextBoxData
+    Public WithEvents edTb_desstat As SytaVan.NTSTextBoxStr
+    Public WithEvents SolnonexBarManager1 As SytaVan.NTSBarManager
+    Public WithEvents tlbMain As SytaVan.NTSBar
     Public WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
-    Public WithEvents tlbNuovo As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbSalva As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbCancella As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbRipristina As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbZoom As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbPrimo As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbPrecedente As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbSuccessivo As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbStampa As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbStampaVideo As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbGuida As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbEsci As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbUltimo As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbStrumenti As SytaVan.SOLNONEXBarSubItem
-    Public WithEvents tlbDesLingua As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbCalcolaScadenze As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents tlbImpostaStampante As SytaVan.SOLNONEXBarButtonItem
-    Public WithEvents edTb_fine As SytaVan.SOLNONEXTextBoxData
-    Public WithEvents lbTb_fine As SytaVan.SOLNONEXLabel
-    Public WithEvents tsAliquote As SytaVan.SOLNONEXTabControl
+    Public WithEvents tlbNuovo As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbSalva As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbCancella As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbRipristina As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbZoom As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbPrimo As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbPrecedente As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbSuccessivo As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbStampa As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbStampaVideo As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbGuida As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbEsci As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbUltimo As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbStrumenti As SytaVan.NTSBarSubItem
+    Public WithEvents tlbDesLingua As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbCalcolaScadenze As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbImpostaStampante As SytaVan.NTSBarButtonItem
+    Public WithEvents edTb_fine As SytaVan.NTSTextBoxData
+    Public WithEvents lbTb_fine As SytaVan.NTSLabel
+    Public WithEvents tsAliquote As SytaVan.NTSTabControl
 
-    Public WithEvents SolnonexTabPage1 As SytaVan.SOLNONEXTabPage
-    Public WithEvents SolnonexTabPage2 As SytaVan.SOLNONEXTabPage
-    Public WithEvents SolnonexTabPage3 As SytaVan.SOLNONEXTabPage
-    Public WithEvents SolnonexTabPage4 As SytaVan.SOLNONEXTabPage
-    Public WithEvents pnTabPage1 As SytaVan.SOLNONEXPanel
-    Public WithEvents pnAliquote As SytaVan.SOLNONEXPanel
-    Public WithEvents pnMain As SytaVan.SOLNONEXPanel
-    Public WithEvents pnTop As SytaVan.SOLNONEXPanel
+    Public WithEvents SolnonexTabPage1 As SytaVan.NTSTabPage
+    Public WithEvents SolnonexTabPage2 As SytaVan.NTSTabPage
+    Public WithEvents SolnonexTabPage3 As SytaVan.NTSTabPage
+    Public WithEvents SolnonexTabPage4 As SytaVan.NTSTabPage
+    Public WithEvents pnTabPage1 As SytaVan.NTSPanel
+    Public WithEvents pnAliquote As SytaVan.NTSPanel
+    Public WithEvents pnMain As SytaVan.NTSPanel
+    Public WithEvents pnTop As SytaVan.NTSPanel
 
-    Public WithEvents fmTabPage1 As SytaVan.SOLNONEXGroupBox
-    Public WithEvents pnTabPage1Top As SytaVan.SOLNONEXPanel
-    Public WithEvents lbTb_alvt16 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt15 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt14 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt13 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt12 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt11 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt10 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt5 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt9 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt8 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt7 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt6 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt4 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt3 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt2 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTb_alvt1 As SytaVan.SOLNONEXLabel
+    Public WithEvents fmTabPage1 As SytaVan.NTSGroupBox
+    Public WithEvents pnTabPage1Top As SytaVan.NTSPanel
+    Public WithEvents lbTb_alvt16 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt15 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt14 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt13 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt12 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt11 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt10 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt5 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt9 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt8 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt7 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt6 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt4 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt3 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt2 As SytaVan.NTSLabel
+    Public WithEvents lbTb_alvt1 As SytaVan.NTSLabel
 
 End Class

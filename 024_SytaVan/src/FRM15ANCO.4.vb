@@ -536,7 +536,7 @@ Partial Public Class FRM15ANCO
     ''' <summary>
     ''' The result of Salva is not checked here. A failed save simply leaves the record as edited.
     ''' </summary>
-    Public Overridable Sub tlbSalva_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Public Overridable Sub tlbSalva_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbSalva.ItemClick
         Try
             'salva modifiche
             Salva()

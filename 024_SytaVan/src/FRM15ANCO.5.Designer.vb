@@ -8,27 +8,27 @@ Partial Class FRM15ANCO
         Me.edAn_rappresentante.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.edAn_rappresentante.Size = New System.Drawing.Size(128, 20)
         '
-        'SolnonexTabPage3
+        'NtsTabPage3
         '
-        Me.SolnonexTabPage3.AllowDrop = True
-        Me.SolnonexTabPage3.Appearance.Header.Font = New System.Drawing.Font("Tahoma", 10.0!)
-        Me.SolnonexTabPage3.Appearance.Header.Options.UseFont = True
-        Me.SolnonexTabPage3.Controls.Add(Me.SolnonexPanel4)
-        Me.SolnonexTabPage3.Enable = True
-        Me.SolnonexTabPage3.Name = "SolnonexTabPage3"
-        Me.SolnonexTabPage3.Size = New System.Drawing.Size(1037, 332)
-        Me.SolnonexTabPage3.Text = "&8 - Vigneti"
+        Me.NtsTabPage3.AllowDrop = True
+        Me.NtsTabPage3.Appearance.Header.Font = New System.Drawing.Font("Tahoma", 10.0!)
+        Me.NtsTabPage3.Appearance.Header.Options.UseFont = True
+        Me.NtsTabPage3.Controls.Add(Me.NtsPanel4)
+        Me.NtsTabPage3.Enable = True
+        Me.NtsTabPage3.Name = "NtsTabPage3"
+        Me.NtsTabPage3.Size = New System.Drawing.Size(1037, 332)
+        Me.NtsTabPage3.Text = "&8 - Vigneti"
         '
-        'SolnonexPanel4
+        'NtsPanel4
         '
-        Me.SolnonexPanel4.Appearance.BackColor = System.Drawing.Color.Transparent
-        Me.SolnonexPanel4.Appearance.Options.UseBackColor = True
-        Me.SolnonexPanel4.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.SolnonexPanel4.Controls.Add(Me.grVigneti)
-        Me.SolnonexPanel4.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SolnonexPanel4.Location = New System.Drawing.Point(0, 0)
-        Me.SolnonexPanel4.Name = "SolnonexPanel4"
-        Me.SolnonexPanel4.Size = New System.Drawing.Size(1037, 332)
+        Me.NtsPanel4.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.NtsPanel4.Appearance.Options.UseBackColor = True
+        Me.NtsPanel4.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.NtsPanel4.Controls.Add(Me.grVigneti)
+        Me.NtsPanel4.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.NtsPanel4.Location = New System.Drawing.Point(0, 0)
+        Me.NtsPanel4.Name = "NtsPanel4"
+        Me.NtsPanel4.Size = New System.Drawing.Size(1037, 332)
         '
         'grVigneti
         '
@@ -36,7 +36,7 @@ Partial Class FRM15ANCO
         Me.grVigneti.Location = New System.Drawing.Point(0, 0)
         Me.grVigneti.MainView = Me.grvVigneti
         Me.grVigneti.Name = "grVigneti"
-        Me.grVigneti.SOLNONEXNoRidimensionamentoUltimaColonna = False
+        Me.grVigneti.NTSNoRidimensionamentoUltimaColonna = False
         Me.grVigneti.Size = New System.Drawing.Size(1037, 332)
         Me.grVigneti.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grvVigneti})
         '

@@ -30,7 +30,11 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A text editor: a TextBox whose value is EditValue.</summary>
     Public Class BaseEdit
         Inherits TextBox
-        Implements DevExpress.Utils.Controls.ControlBase
+        Implements DevExpress.Utils.Controls.ControlBase, ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public ReadOnly Property Properties As New EditProperties
         Private Property CursorBase As Cursor Implements DevExpress.Utils.Controls.ControlBase.Cursor
             Get
@@ -165,9 +169,28 @@ Namespace DevExpress.XtraTab
         Public ReadOnly Property PageClient As New DevExpress.Utils.AppearanceObject
     End Class
 
+    Public Class TabPageChangedEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property PrevPage As TabPage
+        Public ReadOnly Property Page As TabPage
+        Public Sub New(ByVal prevPage As TabPage, ByVal page As TabPage)
+            Me.PrevPage = prevPage
+            Me.Page = page
+        End Sub
+    End Class
+    Public Delegate Sub TabPageChangedEventHandler(ByVal sender As Object, ByVal e As TabPageChangedEventArgs)
+
     Public Class XtraTabControl
         Inherits TabControl
         Implements ISupportInitialize
+        Private paginaPrec As TabPage
+        Public Event SelectedPageChanged As TabPageChangedEventHandler
+        Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            Dim prec As TabPage = paginaPrec
+            paginaPrec = SelectedTab
+            RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs(prec, SelectedTab))
+        End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit

@@ -38,6 +38,8 @@ Namespace DevExpress.XtraEditors.Controls
         UserDefined
         Radio
         Style14
+        Style16
+        Style9
     End Enum
 
     Public Class EditorButton

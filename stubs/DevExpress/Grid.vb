@@ -30,6 +30,13 @@ Namespace DevExpress.XtraGrid
             griglia = g
         End Sub
 
+        ''' <summary>The cell's editor takes the text column's MaxInputLength, as on .NET (Mono leaves it unlimited).</summary>
+        Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
+            Dim col As DataGridViewTextBoxColumn = TryCast(CurrentCell.OwningColumn, DataGridViewTextBoxColumn)
+            If col IsNot Nothing AndAlso TypeOf e.Control Is TextBox Then CType(e.Control, TextBox).MaxLength = col.MaxInputLength
+            MyBase.OnEditingControlShowing(e)
+        End Sub
+
         Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
             Dim v As Views.Grid.GridView = TryCast(griglia.MainView, Views.Grid.GridView)
             If Not inUscita AndAlso v IsNot Nothing AndAlso CurrentCellAddress.Y >= 0 AndAlso rowIndex >= 0 AndAlso rowIndex <> CurrentCellAddress.Y AndAlso CurrentCellAddress.Y = v.FocusedRowHandle Then
@@ -132,7 +139,12 @@ Namespace DevExpress.XtraGrid.Columns
     Public Class OptionsColumnFilter
         Public Property AllowFilter As Boolean = True
         Public Property AllowAutoFilter As Boolean = True
+        Public Property FilterPopupMode As FilterPopupMode
     End Class
+    Public Enum FilterPopupMode
+        [Default]
+        CheckedList
+    End Enum
 
     Public Class GridColumn
         Inherits Component
@@ -263,6 +275,19 @@ Namespace DevExpress.XtraGrid.Views.Base
 End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Grid
+    ''' <summary>The cell of a check column: ticked when it holds TrueValue, and stores TrueValue or FalseValue (Mono's takes only True/False).</summary>
+    Friend Class CheckCell
+        Inherits DataGridViewCheckBoxCell
+
+        Protected Overrides Function GetValue(ByVal rowIndex As Integer) As Object
+            Return Equals(MyBase.GetValue(rowIndex), TrueValue)
+        End Function
+
+        Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+            Return If(CBool(formattedValue), TrueValue, FalseValue)
+        End Function
+    End Class
+
     ''' <summary>
     ''' The cell of a lookup column: shows the text of its value and stores the value of the text
     ''' chosen (Mono's combo cell would keep the text itself).
@@ -379,6 +404,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event BeforeRowUpdate As Views.Base.RowAllowEventHandler
         Public Event InitNewRow As InitNewRowEventHandler
         Public Event CellValueChanged As Views.Base.CellValueChangedEventHandler
+        ''' <summary>A click on the grid, once the row clicked is focused.</summary>
+        Public Event Click As EventHandler
 
         Public Sub New()
             Columns = New Columns.GridColumnCollection(Me)
@@ -413,12 +440,14 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RemoveHandler t.CellValueChanged, AddressOf OnCellValueChanged
             RemoveHandler t.CurrentCellChanged, AddressOf OnCurrentCellChanged
             RemoveHandler t.DataError, AddressOf OnDataError
+            RemoveHandler t.Click, AddressOf OnClick
             RefreshColumns()
             t.DataSource = bs
             AddHandler t.RowValidating, AddressOf OnRowValidating
             AddHandler t.CellValueChanged, AddressOf OnCellValueChanged
             AddHandler t.CurrentCellChanged, AddressOf OnCurrentCellChanged
             AddHandler t.DataError, AddressOf OnDataError
+            AddHandler t.Click, AddressOf OnClick
             OnPositionChanged(bs, EventArgs.Empty)
         End Sub
 
@@ -445,7 +474,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim chk As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit = TryCast(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit)
             Dim cmb As DevExpress.XtraEditors.Repository.RepositoryItemComboBox = TryCast(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemComboBox)
             If chk IsNot Nothing Then
-                col = New DataGridViewCheckBoxColumn With {.TrueValue = chk.ValueChecked, .FalseValue = chk.ValueUnchecked}
+                col = New DataGridViewCheckBoxColumn With {.CellTemplate = New CheckCell, .TrueValue = chk.ValueChecked, .FalseValue = chk.ValueUnchecked}
             ElseIf TypeOf c.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit Then
                 Dim lk = CType(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
                 col = New DataGridViewComboBoxColumn With {.CellTemplate = New LookupCell, .DataSource = lk.DataSource, .DisplayMember = lk.DisplayMember, .ValueMember = lk.ValueMember}
@@ -481,6 +510,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             e.ThrowException = False
             MessageBox.Show(e.Exception.Message)
             e.Cancel = True
+        End Sub
+
+        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Click(Me, e)
         End Sub
 
         Private Sub OnPositionChanged(ByVal sender As Object, ByVal e As EventArgs)

@@ -34,6 +34,13 @@ Public Class CLD__BASE
         s = Regex.Replace(s, "\[([^\]'\s]+)\]", "`$1`")
         s = Regex.Replace(s, "^\s*DELETE\s+(?!FROM\b)(\w+)\s+WHERE\b", "DELETE FROM $1 WHERE", RegexOptions.IgnoreCase)
         s = Regex.Replace(s, "^\s*DELETE\s+(?!FROM\b)(\w+)\s*$", "DELETE FROM $1", RegexOptions.IgnoreCase)
+        ' ";WITH" (the semicolon T-SQL wants before a CTE) -> WITH
+        s = Regex.Replace(s, "^\s*;\s*(?=WITH\b)", "", RegexOptions.IgnoreCase)
+        ' ISNUMERIC(x) -> x matched as a number
+        s = Regex.Replace(s, "\bISNUMERIC\s*\(((?:[^()]|\([^()]*\))*)\)", "($1 REGEXP '^[-+]?[0-9]*[.,]?[0-9]+$')", RegexOptions.IgnoreCase)
+        ' IF EXISTS (query) UPDATE ... ELSE INSERT ... -> the same as an anonymous block
+        m = Regex.Match(s, "^\s*IF\s+EXISTS\s*(\((?:[^()]|\([^()]*\))*\))\s*(UPDATE\b.*?)\s+ELSE\s+(INSERT\b.*?)\s*$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        If m.Success Then s = "BEGIN NOT ATOMIC IF EXISTS " & m.Groups(1).Value & " THEN " & m.Groups(2).Value & "; ELSE " & m.Groups(3).Value & "; END IF; END"
         Return s
     End Function
 
@@ -55,10 +62,30 @@ Public Class CLD__BASE
         SyncLock Transazioni
             Transazioni(dbConn) = dbConn.BeginTransaction()
         End SyncLock
+        connTrans = dbConn
         Return True
     End Function
+    ''' <summary>The connection of the transaction this data class opened last.</summary>
+    Private connTrans As DbConnection
 
-    Public Overridable Function ChiudiTrans(ByRef dbConn As DbConnection, Optional ByVal bCommit As Boolean = True) As Boolean
+    Public ReadOnly Property IsInTrans As Boolean
+        Get
+            SyncLock Transazioni
+                Return connTrans IsNot Nothing AndAlso Transazioni.ContainsKey(connTrans)
+            End SyncLock
+        End Get
+    End Property
+
+    ''' <summary>Rolls back the transaction this data class opened.</summary>
+    Public Overridable Function AnnullaTrans() As Boolean
+        Return ChiudiTrans(connTrans, False)
+    End Function
+
+    ''' <summary>The host's customising class for this data class: none here.</summary>
+    Public Property CustomClass As Object
+
+    Public Overridable Function ChiudiTrans(Optional ByRef dbConn As DbConnection = Nothing, Optional ByVal bCommit As Boolean = True) As Boolean
+        If dbConn Is Nothing Then dbConn = connTrans
         SyncLock Transazioni
             Dim t As DbTransaction = Nothing
             If dbConn IsNot Nothing AndAlso Transazioni.TryGetValue(dbConn, t) Then
@@ -100,6 +127,46 @@ Public Class CLD__BASE
         End Try
     End Function
 
+    ''' <summary>The query alone, or on a connection (the forms below take the optional arguments).</summary>
+    Public Function OpenRecordset(ByVal strSQL As String) As DataTable
+        Return OpenRecordset(strSQL, CLE__APP.DBTIPO.DBAZI, CType(Nothing, DbConnection))
+    End Function
+
+    Public Function OpenRecordset(ByVal strSQL As String, ByVal tipo As CLE__APP.DBTIPO, ByVal dbConn As DbConnection) As DataTable
+        Return OpenRecordset(strSQL, tipo, dbConn, "")
+    End Function
+
+    ''' <summary>Runs a query into ds (a new DataSet when Nothing) as the table strNomeTabella, in place of one so named.</summary>
+    ''' <remarks>The name is typed Object, so that a call with Nothing (or a connection) in third place takes the DataTable form.</remarks>
+    Public Overridable Function OpenRecordset(ByVal strSQL As String, Optional ByVal tipo As CLE__APP.DBTIPO = CLE__APP.DBTIPO.DBAZI, Optional ByVal strNomeTabella As Object = "Table", Optional ByVal ds As DataSet = Nothing, Optional ByVal dbConn As DbConnection = Nothing) As DataSet
+        If ds Is Nothing Then ds = New DataSet
+        Dim dt As DataTable = OpenRecordset(strSQL, tipo, dbConn, NTSCStr(strNomeTabella))
+        If ds.Tables.Contains(strNomeTabella) Then ds.Tables.Remove(strNomeTabella)
+        ds.Tables.Add(dt)
+        Return ds
+    End Function
+
+    ''' <summary>The next number of a numbering (type, series, year) of the company, kept in tabnuma.</summary>
+    Public Overridable Function LegNuma(ByVal strDitta As String, ByVal strTipo As String, ByVal strSerie As String, ByVal nAnno As Integer, ByVal bPar As Boolean, Optional ByVal dbConn As DbConnection = Nothing) As Integer
+        Dim dt As DataTable = OpenRecordset("SELECT tb_numprog FROM tabnuma WHERE codditt = " & CStrSQL(strDitta) & " AND tb_numtipo = " & CStrSQL(strTipo) & " AND tb_numserie = " & CStrSQL(strSerie) & " AND tb_numcodl = " & nAnno, CLE__APP.DBTIPO.DBAZI, dbConn)
+        Return If(dt.Rows.Count = 0, 0, NTSCInt(dt.Rows(0)(0))) + 1
+    End Function
+
+    ''' <summary>
+    ''' Takes number nNum of a numbering: stored as the last one taken. When it was taken already, the
+    ''' next free one is taken instead, returned, and strMsg tells so.
+    ''' </summary>
+    Public Overridable Function AggNuma(ByVal strDitta As String, ByVal strTipo As String, ByVal strSerie As String, ByVal nAnno As Integer, ByVal nNum As Integer, ByVal bPar1 As Boolean, ByVal bPar2 As Boolean, ByRef strMsg As String, Optional ByVal dbConn As DbConnection = Nothing) As Integer
+        Dim nProssimo As Integer = LegNuma(strDitta, strTipo, strSerie, nAnno, bPar1, dbConn)
+        strMsg = ""
+        If nNum < nProssimo Then
+            strMsg = "Il numero " & nNum & " è già stato assegnato: assegnato il numero " & nProssimo
+            nNum = nProssimo
+        End If
+        Execute("REPLACE INTO tabnuma (codditt, tb_numtipo, tb_numserie, tb_numcodl, tb_numprog) VALUES (" & CStrSQL(strDitta) & ", " & CStrSQL(strTipo) & ", " & CStrSQL(strSerie) & ", " & nAnno & ", " & nNum & ")", CLE__APP.DBTIPO.DBAZI, dbConn)
+        Return nNum
+    End Function
+
     ''' <summary>Runs a statement and returns the rows it touched.</summary>
     Public Overridable Function Execute(ByVal strSQL As String, Optional ByVal tipo As CLE__APP.DBTIPO = CLE__APP.DBTIPO.DBAZI, Optional ByVal dbConn As DbConnection = Nothing) As Integer
         Dim c As DbConnection = If(dbConn, NuovaConnessione())
@@ -129,6 +196,15 @@ Public Class CLD__BASE
         Return EseguiConParametri("SELECT LOWER(COLUMN_NAME) AS nome, COLUMN_DEFAULT AS predef, DATA_TYPE AS tipo, IS_NULLABLE AS nullo, COLUMN_KEY AS chiave FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @t ORDER BY ORDINAL_POSITION", "@t", strTabella.ToLower)
     End Function
 
+    Public Overridable Function GetSettingBusDitt(ByVal strDitta As String, ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strDefault As String, ByVal strPar1 As String, ByVal strPar2 As String) As String
+        Return GetSettingBus(strProg & "|" & strDitta, strSezione, strSottosez, strChiave, strDefault, strPar1, strPar2)
+    End Function
+
+    ''' <summary>The form with the host's unused flag: the company's rows of the table, filtered and sorted.</summary>
+    Public Function LeggiTabellaSemplice(ByVal strDitta As String, ByVal strTabella As String, ByRef ds As DataSet, ByVal bPar As Boolean, ByVal strWhere As String, ByVal strOrderBy As String) As Boolean
+        Return LeggiTabellaSemplice(strDitta, strTabella, ds, strWhere, strOrderBy)
+    End Function
+
     ''' <summary>Reads a table of the company into ds, as a DataTable named as the table.</summary>
     Public Overridable Function LeggiTabellaSemplice(ByVal strDitta As String, ByVal strTabella As String, ByRef ds As DataSet, Optional ByVal strWhere As String = "", Optional ByVal strOrderBy As String = "") As Boolean
         If ds Is Nothing Then ds = New DataSet
@@ -147,6 +223,11 @@ Public Class CLD__BASE
         If ds.Tables.Contains(strTabella) Then ds.Tables.Remove(strTabella)
         ds.Tables.Add(dt)
         Return True
+    End Function
+
+    ''' <summary>The form with a flag before the filter: the rows of the table that strWhere selects.</summary>
+    Public Overridable Function LeggiTabellaSemplice(ByVal strDitta As String, ByVal strTabella As String, ByRef ds As DataSet, ByVal bPar As Boolean, ByVal strWhere As String) As Boolean
+        Return LeggiTabellaSemplice(strDitta, strTabella, ds, strWhere, "")
     End Function
 
     ''' <summary>Sets each column's default value from the database's, or 0 / "" for a NOT NULL column without one.</summary>
@@ -215,6 +296,28 @@ Public Class CLD__BASE
         End Using
         dt.AcceptChanges()
         Return True
+    End Function
+
+    ''' <summary>The column list of an INSERT: codditt and the columns of dt whose names start with one of the prefixes.</summary>
+    Public Overridable Function GetQueryInsertField(ByVal dt As DataTable, ParamArray prefissi() As String) As String
+        Return "(" & String.Join(", ", CampiInsert(dt, prefissi).Select(Function(c) c.ColumnName)) & ")"
+    End Function
+
+    ''' <summary>The VALUES of an INSERT of row, as SQL literals, for the columns of GetQueryInsertField.</summary>
+    Public Overridable Function GetQueryInsertValue(ByVal dt As DataTable, ByVal row As DataRow, ParamArray prefissi() As String) As String
+        Return "(" & String.Join(", ", CampiInsert(dt, prefissi).Select(Function(c) LiteraleSQL(row(c)))) & ")"
+    End Function
+
+    Private Shared Function CampiInsert(ByVal dt As DataTable, ByVal prefissi() As String) As IEnumerable(Of DataColumn)
+        Return dt.Columns.Cast(Of DataColumn).Where(Function(c) c.ColumnName.ToLower = "codditt" OrElse prefissi.Any(Function(p) p <> "" AndAlso c.ColumnName.StartsWith(p, StringComparison.OrdinalIgnoreCase)))
+    End Function
+
+    Private Shared Function LiteraleSQL(ByVal v As Object) As String
+        If v Is Nothing OrElse v Is DBNull.Value Then Return "NULL"
+        If TypeOf v Is String Then Return CStrSQL(v)
+        If TypeOf v Is Date Then Return CDataOraSQL(v)
+        If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
+        Return CDblSQL(v)
     End Function
 
     Private Shared Function ValoreDb(ByVal v As Object) As Object

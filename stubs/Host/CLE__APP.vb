@@ -29,9 +29,10 @@ Public Class CLE__APP
     Public FormatSconti As String = "#,##0.00"
     Public FormatPrzUn As String = "#,##0.00000"
     Public FormatPrzUnVal As String = "#,##0.00000"
-    Public ValutaCorrente As Integer = 0
+    Public ValutaCorrente As String = "EUR"
     Public ScriviActlogD As Boolean = False
     Public ScriviActlog As Boolean = False
+    Public ScriviActlog2 As Boolean = False
     Public ActKey As New CLE__ACTKEY
     Public BUSNET_VERSION As String = "1"
     Public BUSNET_SERVICERELEASE As String = "0"
@@ -58,8 +59,33 @@ Public Class CLE__APP
         Return If(String.IsNullOrEmpty(v), predefinito, v)
     End Function
 
+    ''' <summary>
+    ''' Checks an Italian tax code: nTipo 2 a VAT number (11 digits, last one the check digit), 3 a
+    ''' fiscal code (16 characters with the check letter last, or 11 digits as a VAT number).
+    ''' </summary>
+    Public Function CheckCfpi(ByVal nTipo As Integer, ByVal strCodice As String) As Boolean
+        Dim s As String = strCodice.Trim.ToUpper
+        If s.Length = 11 AndAlso s.All(AddressOf Char.IsDigit) Then
+            Dim somma As Integer = 0
+            For i As Integer = 0 To 9
+                Dim n As Integer = AscW(s(i)) - 48
+                If i Mod 2 = 1 Then n = If(n * 2 > 9, n * 2 - 9, n * 2)
+                somma += n
+            Next
+            Return (10 - somma Mod 10) Mod 10 = AscW(s(10)) - 48
+        End If
+        If nTipo <> 3 OrElse Not System.Text.RegularExpressions.Regex.IsMatch(s, "^[A-Z0-9]{15}[A-Z]$") Then Return False
+        Dim dispari() As Integer = {1, 0, 5, 7, 9, 13, 15, 17, 19, 21, 2, 4, 18, 20, 11, 3, 6, 8, 12, 14, 16, 10, 22, 25, 24, 23}
+        Dim tot As Integer = 0
+        For i As Integer = 0 To 14
+            Dim v As Integer = If(Char.IsDigit(s(i)), AscW(s(i)) - 48, AscW(s(i)) - 65)
+            tot += If(i Mod 2 = 0, dispari(v), v)
+        Next
+        Return ChrW(65 + tot Mod 26) = s(15)
+    End Function
+
     ''' <summary>Translation: the stand-in keeps the given Italian text.</summary>
-    Public Function Tr(ByVal oForm As Object, ByVal lId As Long, ByVal strTesto As String, ParamArray args() As Object) As String
+    Public Function Tr(ByRef oForm As Object, ByVal lId As Long, ByVal strTesto As String, ParamArray args() As Object) As String
         Return strTesto
     End Function
 

@@ -7,10 +7,18 @@ Imports System.Reflection
 ''' <summary>The host's root of the entities: the event an entity raises to its form.</summary>
 Public Class CLE__BASN
     Public Event RemoteEvent As NTSEventHandler
+    ''' <summary>The plant the user works for (the host's multi-plant option, off here).</summary>
+    Public dtoGestStab As New DTOGESTSTAB
 
     Public Sub ThrowRemoteEvent(ByVal e As NTSEventArgs)
         RaiseEvent RemoteEvent(Me, e)
     End Sub
+End Class
+
+''' <summary>The host's plant settings: whether plants are managed and the user's plant.</summary>
+Public Class DTOGESTSTAB
+    Public bGestStab As Boolean
+    Public nCodStab As Integer
 End Class
 
 Public Class CLE__BASE
@@ -155,6 +163,12 @@ Public Class CLE__BASE
         End Try
     End Function
 
+    ''' <summary>Adds a new row, with the columns' defaults, to the table.</summary>
+    Public Overridable Sub Nuovo()
+        dsShared.Tables(strNomeTabella).Rows.Add(dsShared.Tables(strNomeTabella).NewRow)
+        bHasChanges = True
+    End Sub
+
     Public Overridable Function RecordIsChanged() As Boolean
         If bHasChanges Then Return True
         If dsShared Is Nothing OrElse Not dsShared.Tables.Contains(strNomeTabella) Then Return False
@@ -165,15 +179,16 @@ Public Class CLE__BASE
     End Function
 
     ''' <summary>Opens a log file (under the application's Asc folder) with a title line.</summary>
-    Public Overridable Sub LogStart(ByVal strNome As String, ByVal strTitolo As String)
+    Public Overridable Function LogStart(ByVal strNome As String, ByVal strTitolo As String) As Boolean
         LogStop()
         strLogFile = Path.Combine(oApp.AscDir, strNome & ".log")
         swLog = New StreamWriter(strLogFile, False)
         bLogErrori = False
         swLog.WriteLine(strTitolo)
-    End Sub
+        Return True
+    End Function
 
-    Public Overridable Sub LogWrite(ByVal strTesto As String, ByVal bErrore As Boolean)
+    Public Overridable Sub LogWrite(ByVal strTesto As String, Optional ByVal bErrore As Boolean = False)
         If swLog Is Nothing Then Return
         If bErrore Then bLogErrori = True
         swLog.WriteLine(Now.ToString("dd/MM/yyyy HH:mm:ss") & " " & strTesto)

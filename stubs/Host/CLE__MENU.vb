@@ -4,7 +4,7 @@ Imports System.IO
 
 Public Class CLE__MENU
     Public App As CLE__APP
-    Public oCleComm As Object = Nothing
+    Public oCleComm As Object = New CLELBMENU
     Private ReadOnly oCld As New CLD__BASE
 
     Public Sub New(ByVal oApp As CLE__APP)
@@ -22,6 +22,10 @@ Public Class CLE__MENU
 
     Public Function SaveSettingBus(ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strValore As String, ByVal strPar1 As String, ByVal strPar2 As String, ByVal strPar3 As String) As Boolean
         Return oCld.SaveSettingBus(strProg, strSezione, strSottosez, strChiave, strValore, strPar1, strPar2, strPar3)
+    End Function
+
+    Public Function SaveSettingBus(ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strValore As String, ByVal strPar1 As String, ByVal bPar1 As Boolean, ByVal bPar2 As Boolean, ByVal bPar3 As Boolean) As Boolean
+        Return SaveSettingBus(strProg, strSezione, strSottosez, strChiave, strValore, strPar1, "", "")
     End Function
 
     Public Function ValCodiceDb(ByVal strCodice As String, ByVal strDitta As String, ByVal strTabella As String, ByVal strTipo As String, Optional ByRef strDescr As String = "", Optional ByRef dtOut As DataTable = Nothing, Optional ByVal strPar1 As String = "", Optional ByVal strPar2 As String = "", Optional ByVal strPar3 As String = "") As Boolean
@@ -83,6 +87,8 @@ Public Class CLE__MENU
         Public Nome As String
         Public Destinazione As Integer
         Public Formula As String = ""
+        Public Tabella As String = ""
+        Public Ditta As String = ""
         Public ReadOnly Formule As New List(Of KeyValuePair(Of String, String))
     End Class
     Private ReadOnly Rapporti As New Dictionary(Of Integer, Rapporto)
@@ -95,11 +101,12 @@ Public Class CLE__MENU
     ''' Opens the report(s) of a program: an array (3, n) whose entries 1..n hold the report handle,
     ''' the report file and its own selection formula; entry 0 is a placeholder the PE calls ignore.
     ''' </summary>
-    Public Function ReportPEInit(ByVal strDitta As String, ByVal oForm As Object, ByVal strProg As String, ByVal strReports As String, ByVal strPar As String, ByVal nPar As Integer, ByVal nDestin As Integer, ByVal strRpt As String, ByVal bPar1 As Boolean, ByVal strTitolo As String, ByVal bPar2 As Boolean) As Object
+    Public Function ReportPEInit(ByVal strDitta As String, ByVal oForm As Object, ByVal strProg As String, ByVal strReports As String, ByVal strPar As String, ByVal nPar As Integer, ByVal nDestin As Integer, ByVal strRpt As String, ByVal bPar1 As Boolean, ByVal strTitolo As String, Optional ByVal bPar2 As Boolean = False) As Object
         Dim a(2, 1) As Object
         a(0, 0) = 0 : a(1, 0) = "" : a(2, 0) = ""
         ultimoRapporto += 1
-        Rapporti(ultimoRapporto) = New Rapporto With {.Nome = strRpt, .Destinazione = nDestin}
+        ' A report with no selection prints its program's table (BS15HHAL: TABHHAL) for the company.
+        Rapporti(ultimoRapporto) = New Rapporto With {.Nome = strRpt, .Destinazione = nDestin, .Tabella = "tab" & Mid(strProg, 5).ToLower, .Ditta = strDitta}
         a(0, 1) = ultimoRapporto : a(1, 1) = strRpt : a(2, 1) = ""
         Return a
     End Function
@@ -132,6 +139,10 @@ Public Class CLE__MENU
         Dim dt As DataTable = Nothing
         If ReportSql(r.Formula, sql) Then
             dt = oCld.OpenRecordset(sql)
+        ElseIf r.Formula.Trim = "" AndAlso CLD__BASE.ColonneDb(r.Tabella).Select("nome = 'codditt'").Length > 0 Then
+            dt = CLD__BASE.EseguiConParametri("SELECT * FROM " & r.Tabella & " WHERE codditt = @d", "@d", r.Ditta)
+        End If
+        If dt IsNot Nothing Then
             sb.AppendLine("Righe: " & dt.Rows.Count)
             sb.AppendLine(String.Join(vbTab, dt.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
             For Each row As DataRow In dt.Rows
@@ -160,7 +171,20 @@ Public Class CLE__MENU
         w = Text.RegularExpressions.Regex.Replace(w, "Date\s*\(\s*(\d+)\s*,\s*(\d+)\s*,\s*(\d+)\s*\)", Function(d) "'" & New Date(CInt(d.Groups(1).Value), CInt(d.Groups(2).Value), CInt(d.Groups(3).Value)).ToString("yyyy-MM-dd") & "'")
         w = w.Replace("<>", "!=")
         w = Text.RegularExpressions.Regex.Replace(w, "\bIN\s+(\S+)\s+TO\s+(\S+)", "BETWEEN $1 AND $2", Text.RegularExpressions.RegexOptions.IgnoreCase)
-        strSQL = "SELECT * FROM " & m.Groups(1).Value.ToLower & " WHERE " & w
+        ' The other tables named are joined to the first on its key: the column of the same name, or of the
+        ' same name after the prefix (ANAGRA.an_conto: TABHHVISO.vs_conto).
+        Dim da As String = m.Groups(1).Value.ToLower
+        Dim chiave = CLD__BASE.ColonneDb(da).Select("chiave = 'PRI'").Select(Function(r) CStr(r("nome"))).ToList
+        For Each t As String In Text.RegularExpressions.Regex.Matches(strFormula, "\{(\w+)\.\w+\}").Cast(Of Text.RegularExpressions.Match).Select(Function(x) x.Groups(1).Value.ToLower).Distinct.Where(Function(x) x <> m.Groups(1).Value.ToLower)
+            Dim cols = CLD__BASE.ColonneDb(t).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("nome"))).ToList
+            Dim cond As New List(Of String)
+            For Each k As String In chiave
+                Dim c As String = If(cols.Contains(k), k, cols.FirstOrDefault(Function(x) k.Contains("_") AndAlso x.Contains("_") AndAlso x.Substring(x.IndexOf("_"c)) = k.Substring(k.IndexOf("_"c))))
+                If c IsNot Nothing Then cond.Add(m.Groups(1).Value.ToLower & "." & k & " = " & t & "." & c)
+            Next
+            da &= " JOIN " & t & If(cond.Count = 0, "", " ON " & String.Join(" AND ", cond))
+        Next
+        strSQL = "SELECT * FROM " & da & " WHERE " & w
         Return True
     End Function
 

@@ -104,8 +104,8 @@ Public Module CLN__STD
         Return True
     End Function
 
-    ''' <summary>Shows the error (or keeps it, in a test's automatic mode) and writes it to the log.</summary>
-    Public Sub GestErr(ByVal ex As Object, ByVal oForm As Object, Optional ByVal strInfo As String = "", Optional ByVal bMostra As Boolean = True)
+    ''' <summary>Shows the error (or keeps it, in a test's automatic mode) and writes it to the log; returns its text.</summary>
+    Public Function GestErr(ByVal ex As Object, ByRef oForm As Object, Optional ByVal strInfo As String = "", Optional ByVal bMostra As Boolean = True) As String
         Dim e As Exception = TryCast(ex, Exception)
         If TypeOf ex Is ErrObject Then e = CType(ex, ErrObject).GetException
         While TypeOf e Is TargetInvocationException AndAlso e.InnerException IsNot Nothing
@@ -119,7 +119,26 @@ Public Module CLN__STD
         Else
             NTSMessaggi.Mostra(oForm.GetType.Name & ": " & testo, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End If
-    End Sub
+        Return testo
+    End Function
+
+    ''' <summary>The length of a document series in the host's database.</summary>
+    Public ReadOnly Property SerieMaxLen As Integer = 3
+
+    ''' <summary>A series cut to SerieMaxLen.</summary>
+    Public Function TestSerieMaxLen(ByVal strSerie As String, ByVal bPar As Boolean) As String
+        Return If(strSerie.Length > SerieMaxLen, strSerie.Substring(0, SerieMaxLen), strSerie)
+    End Function
+
+    ''' <summary>A date given as dd/MM/yyyy in the form the boxes show (the current culture's short date).</summary>
+    Public Function IntSetDate(ByVal strData As String) As String
+        Return Date.ParseExact(strData, "dd/MM/yyyy", Inv).ToShortDateString
+    End Function
+
+    ''' <summary>The host runs a customer's own version of a method here: the stand-in has none (False).</summary>
+    Public Function CheckInvokeCustomFunction(ByVal oCustomClass As Object, ByVal oThis As Object, ByVal oMetodo As MethodBase, ByVal listParams As ArrayList, ByRef oRet As Object) As Boolean
+        Return False
+    End Function
 
     Private partiCaricate As Boolean = False
 
@@ -155,7 +174,11 @@ Public Module CLN__STD
             ElseIf nome.Length > 2 AndAlso nome.StartsWith("B", StringComparison.OrdinalIgnoreCase) Then
                 nome = "CL" & nome.Substring(1)
             End If
-            Dim t As Type = NTSTrovaTipo(nome)
+            ' A part's override of a host entity (CLF...) or data class (CLH...) is created in its place.
+            Dim t As Type = Nothing
+            If nome.StartsWith("CLE", StringComparison.OrdinalIgnoreCase) Then t = NTSTrovaTipo("CLF" & nome.Substring(3))
+            If nome.StartsWith("CLD", StringComparison.OrdinalIgnoreCase) Then t = NTSTrovaTipo("CLH" & nome.Substring(3))
+            If t Is Nothing Then t = NTSTrovaTipo(nome)
             If t Is Nothing Then
                 strErr = "Classe " & nome & " non trovata (" & strDll & ")"
                 Return False
@@ -204,6 +227,10 @@ Public Class NTSEventArgs
     Inherits EventArgs
     Public TipoEvento As String
     Public Message As String
+    ''' <summary>The answer to a question the entity asks (MSG_YESNO ...): "YES", "NO", "OK".</summary>
+    Public RetValue As String = ""
+    ''' <summary>Set by a NTSZoomGest handler that did the management itself.</summary>
+    Public ZoomHandled As Boolean
     Public Sub New(ByVal strTipo As String, ByVal strMessage As String)
         TipoEvento = strTipo
         Message = strMessage
@@ -212,6 +239,16 @@ End Class
 
 ''' <summary>The host's call parameters, handed by a calling form to the one it opens.</summary>
 Public Class CLE__CLDP
+    Public Ditta As String = ""
+    Public strNomProg As String = ""
+    Public strDescr As String = ""
+    Public strTipo As String = ""
+    Public nTipologia As Integer
+    Public nCodStab As Integer
+    Public nMastro As Integer
+    Public bVisGriglia As Boolean
+    ''' <summary>What a zoom hands back besides the code (the rows chosen).</summary>
+    Public oParam As Object
     Public strParam As String = ""
     Public strPar1 As String = ""
     Public strPar2 As String = ""
@@ -222,6 +259,10 @@ Public Class CLE__CLDP
     Public ctlPar2 As Object
     Public bPar1 As Boolean
     Public dPar1 As Date
+    ''' <summary>A zoom's year filter, and the year of the row chosen (FRM__EVLETIX overrides).</summary>
+    Public nAnno As Integer
+    ''' <summary>The code a zoom's chosen row hands back.</summary>
+    Public strOut As String = ""
 End Class
 
 ''' <summary>The host's shared control events, handed to the forms (not used by the stand-in).</summary>

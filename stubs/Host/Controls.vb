@@ -24,6 +24,14 @@ Public Class NTSTextBox
     End Property
     Public Property NTSForzaVisZoom As Boolean
     Public Property NTSCaption As String = ""
+    Public Property nMaxLen As Integer
+        Get
+            Return MaxLength
+        End Get
+        Set(ByVal value As Integer)
+            MaxLength = value
+        End Set
+    End Property
     Public oMenu As CLE__MENU
 
     ''' <summary>Raised after validation when the text differs from the one last validated.</summary>
@@ -32,10 +40,13 @@ Public Class NTSTextBox
     Protected Overrides Sub OnValidated(ByVal e As EventArgs)
         MyBase.OnValidated(e)
         If Text <> testoValidato Then
+            ValoreValidato = testoValidato
             testoValidato = Text
             RaiseEvent ValidatedAndChanged(Me, e)
         End If
     End Sub
+    ''' <summary>The text before the last change that was validated.</summary>
+    Protected ValoreValidato As String = ""
 
     ''' <summary>Runs the validation as leaving the box would (Validating, Validated, ValidatedAndChanged).</summary>
     Public Function NTSValida() As Boolean
@@ -58,6 +69,20 @@ Public Class NTSTextBox
         oMenu = Menu
         NTSCaption = strCaption
         NTSZoom = SytaVan.NTSZOOM.ZoomDiTipo(nTipo)
+        If NTSZoomGestEvent Is Nothing OrElse lbGest IsNot Nothing Then Return
+        lbGest = New Label With {.Text = "+", .Dock = DockStyle.Right, .Width = 16, .BorderStyle = BorderStyle.FixedSingle, .Cursor = Cursors.Hand, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter}
+        AddHandler lbGest.Click, Sub() NTSZoomGestisci()
+        Controls.Add(lbGest)
+    End Sub
+    Private lbGest As Label
+
+    ''' <summary>The host's management of the box's code (the "+" button of a box whose NTSZoomGest is handled).</summary>
+    Public Event NTSZoomGest(ByVal sender As Object, ByRef e As NTSEventArgs)
+
+    ''' <summary>Raises NTSZoomGest as the manage button does: TipoEvento OPEN with a code in the box, NUOV without.</summary>
+    Public Sub NTSZoomGestisci()
+        Dim e As New NTSEventArgs(If(Text.Trim = "" OrElse Text.Trim = "0", "NUOV", "OPEN"), "")
+        RaiseEvent NTSZoomGest(Me, e)
     End Sub
 
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
@@ -84,6 +109,15 @@ Public Class NTSTextBoxStr
         NTSCaption = strCaption
         If nMaxLen > 0 Then MaxLength = nMaxLen
     End Sub
+
+    Public Property TextStr As String
+        Get
+            Return Text
+        End Get
+        Set(ByVal value As String)
+            Text = value
+        End Set
+    End Property
 End Class
 
 Public Class NTSTextBoxNum
@@ -108,11 +142,37 @@ Public Class NTSTextBoxNum
     End Sub
 
     ''' <summary>The value as a whole number (0 when empty).</summary>
-    Public ReadOnly Property TextInt As Integer
+    Public Property TextInt As Integer
         Get
             Return NTSCInt(Text)
         End Get
+        Set(ByVal value As Integer)
+            Text = value.ToString
+        End Set
     End Property
+
+    ''' <summary>The value as the database keeps it, set as if typed (the last validated value follows).</summary>
+    Public Property NTSTextDB As String
+        Get
+            Return Text
+        End Get
+        Set(ByVal value As String)
+            Text = value
+            NTSValida()
+        End Set
+    End Property
+
+    ''' <summary>The value the box had when it was last validated.</summary>
+    Public ReadOnly Property OldEditValue As Object
+        Get
+            Return ValoreValidato
+        End Get
+    End Property
+
+    ''' <summary>The short set-up: a caption and a format, no range.</summary>
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal strFormato As String)
+        NTSSetParam(Menu, strCaption, strFormato, 0, 0, 0)
+    End Sub
 
     Public ReadOnly Property TextDec As Decimal
         Get
@@ -141,6 +201,16 @@ Public Class NTSTextBoxData
         NTSCaption = strCaption
     End Sub
 
+    ''' <summary>The date shown (Date.MinValue when empty); set as dd/MM/yyyy.</summary>
+    Public Property TextData As Date
+        Get
+            Return NTSCDate(Text)
+        End Get
+        Set(ByVal value As Date)
+            Text = If(value = Date.MinValue, "", value.ToString("dd/MM/yyyy"))
+        End Set
+    End Property
+
     ''' <summary>A text that is no date is refused.</summary>
     Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
         If Text.Trim <> "" AndAlso Not IsDate(Text) Then
@@ -168,6 +238,11 @@ End Class
 
 Public Class NTSLabel
     Inherits Label
+    Implements System.ComponentModel.ISupportInitialize
+    Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+    End Sub
+    Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+    End Sub
     Public Enum NTSBorderStyle
         None
         NTSNone
@@ -185,7 +260,26 @@ Public Class NTSLabel
         LineFrame
         LineFrameAll
         Senza_bordo8
+        Incassato
+        RiKialzatoSk
         SoloSinistro
+        Raised3D
+        FondoTrasparenteConMargini
+        ClassicBorder3D
+        NoBorder
+        HotFlat
+        Raised
+        BottomLine
+        BordeInferiore
+        BordeBasso
+        Blend
+        FixedLower
+        FixedRaised
+        NTSDefault
+        NTSLineRight
+        NTSMemo
+        NoDraw
+        Text3D
     End Enum
     Public Property NTSBordeStyle As NTSBorderStyle
     Public Property NTSDbField As String = ""
@@ -201,6 +295,12 @@ End Class
 
 Public Class NTSCheckBox
     Inherits DevExpress.XtraEditors.CheckEdit
+    Public Enum NTSBorderStyle
+        Raised3D
+        ClassicBorder3D
+        None
+    End Enum
+    Public Property NTSBordeStyle As NTSBorderStyle
     Public Property NTSDbField As String = ""
     Public Property NTSText As NTSCheckBox
         Get
@@ -208,6 +308,12 @@ Public Class NTSCheckBox
         End Get
         Set(ByVal value As NTSCheckBox)
         End Set
+    End Property
+    ''' <summary>The value of the box's state: NTSSetParam's checked or unchecked value.</summary>
+    Public ReadOnly Property NTSCheckedValue As String
+        Get
+            Return NTSCStr(If(Checked, Properties.ValueChecked, Properties.ValueUnchecked))
+        End Get
     End Property
     Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal oChecked As Object, ByVal oUnchecked As Object)
         Properties.ValueChecked = oChecked
@@ -218,6 +324,10 @@ End Class
 
 Public Class NTSRadioButton
     Inherits RadioButton
+    Public Enum NTSBorderStyle
+        ClassicBorder3D
+    End Enum
+    Public Property NTSBordeStyle As NTSBorderStyle
     Public ReadOnly Property Properties As New DevExpress.XtraEditors.EditProperties
     ''' <summary>The pictures' file names (blank: the plain radio button).</summary>
     Public Property NTSPictureChecked As String = ""
@@ -273,6 +383,11 @@ End Class
 
 Public Class NTSTabPage
     Inherits DevExpress.XtraTab.XtraTabPage
+    Implements System.ComponentModel.ISupportInitialize
+    Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+    End Sub
+    Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+    End Sub
     Public Property Enable As Boolean
         Get
             Return Enabled

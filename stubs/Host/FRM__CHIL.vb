@@ -59,7 +59,7 @@ Public Class FRM__CHIL
     End Sub
 
     ''' <summary>Brackets the set-up of the controls: layout is held from the first call (False) to the last (True).</summary>
-    Public Overridable Sub InitControlsBeginEndInit(ByVal oCtrl As Control, Optional ByVal bEnd As Boolean = False)
+    Public Overridable Sub InitControlsBeginEndInit(ByRef oCtrl As Control, Optional ByVal bEnd As Boolean = False)
         If bEnd Then oCtrl.ResumeLayout(True) Else oCtrl.SuspendLayout()
     End Sub
 
@@ -71,6 +71,8 @@ Public Class FRM__CHIL
     Public Overridable Sub GctlSetVisEnab(ByVal oCtrl As Object, ByVal bSoloVis As Boolean)
         If TypeOf oCtrl Is NTSGridColumn Then
             CType(oCtrl, NTSGridColumn).Enabled = True
+        ElseIf TypeOf oCtrl Is DevExpress.XtraBars.BarItem Then
+            CType(oCtrl, DevExpress.XtraBars.BarItem).Enabled = True
         ElseIf TypeOf oCtrl Is Control Then
             CType(oCtrl, Control).Enabled = True
         End If
@@ -130,6 +132,71 @@ Public Class FRM__CHIL
         Return Nothing
     End Function
 
+    ''' <summary>An archive form's state: looking at what is stored, or typing a new one in.</summary>
+    Public Enum StatoArchivio
+        Visualizzazione = 0
+        Inserimento = 1
+    End Enum
+
+    ''' <summary>The host keeps the user's grid layouts: the stand-in keeps none.</summary>
+    Public Overridable Sub GctlSaveConfigGrid()
+    End Sub
+
+    ''' <summary>The zoom, as the forms reach it (its members are shared).</summary>
+    Public ReadOnly Property NTSZOOM As NTSZOOM
+        Get
+            Return New NTSZOOM
+        End Get
+    End Property
+
+    ''' <summary>A zoom that opens on the text typed so far.</summary>
+    Public Overridable Sub SetFastZoom(ByVal strTesto As String, ByRef oParam As CLE__CLDP)
+        SytaVan.NTSZOOM.strIn = strTesto
+    End Sub
+
+    ''' <summary>The control inside oCtrl that has the focus, or Nothing.</summary>
+    Public Overridable Function NTSFindControlFocused(ByVal oCtrl As Control) As Control
+        Dim c As Control = TryCast(oCtrl, ContainerControl)?.ActiveControl
+        While TypeOf c Is ContainerControl AndAlso CType(c, ContainerControl).ActiveControl IsNot Nothing
+            c = CType(c, ContainerControl).ActiveControl
+        End While
+        Return c
+    End Function
+
+    ''' <summary>The focused box or grid that has a zoom, or Nothing.</summary>
+    Public Overridable Function NTSFindControlForZoom() As Control
+        Dim c As Control = ActiveControl
+        While TypeOf c Is ContainerControl AndAlso CType(c, ContainerControl).ActiveControl IsNot Nothing AndAlso TypeOf c IsNot NTSGrid
+            c = CType(c, ContainerControl).ActiveControl
+        End While
+        While c IsNot Nothing AndAlso Not (TypeOf c Is NTSGrid OrElse (TypeOf c Is NTSTextBox AndAlso CType(c, NTSTextBox).NTSZoom <> ""))
+            c = c.Parent
+        End While
+        Return c
+    End Function
+
+    ''' <summary>A control of oParent (at any depth) by name, or Nothing.</summary>
+    Public Function NTSFindControlByName(ByVal oParent As Control, ByVal strNome As String) As Control
+        Return oParent.Controls.Find(strNome, True).FirstOrDefault
+    End Function
+
+    ''' <summary>A new form of the class named (or its override), not yet initialised, to show modally.</summary>
+    Public Function NTSNewFormModal(ByVal strClasse As String) As Object
+        Dim t As Type = NTSTrovaTipo("FRO" & strClasse.Substring(3))
+        If t Is Nothing Then t = NTSTrovaTipo(strClasse)
+        Return Activator.CreateInstance(t)
+    End Function
+
+    ''' <summary>True unless another form is shown modally over this one (the entity's event is that form's).</summary>
+    Public Function IsMyThrowRemoteEvent() As Boolean
+        Return Not Application.OpenForms.OfType(Of Form).Any(Function(f) f IsNot Me AndAlso f.Modal AndAlso f.Visible)
+    End Function
+
+    ''' <summary>The host's autocompletion list for a box: the stand-in has none.</summary>
+    Public Overridable Function NTSGetDataAutocompletamento(ByVal strTabName As String, ByVal strDescr As String, ByVal IsCrmUser As Boolean, ByRef dsOut As DataSet) As Boolean
+        Return False
+    End Function
+
     ''' <summary>The report's own selection formula joined with the form's.</summary>
     Public Overridable Function CrpeResolveFormula(ByVal oForm As Object, ByVal strFormulaReport As String, ByVal strFormula As String) As String
         If strFormulaReport.Trim = "" Then Return strFormula
@@ -154,11 +221,11 @@ Public Class FRM__CHIL
             If col Is Nothing OrElse col.NTSZoom = "" OrElse v.GetFocusedRow Is Nothing Then Return
             v.PostEditor()
             NTSZOOM.strIn = NTSCStr(v.GetFocusedRowCellValue(col))
-            If NTSZOOM.ZoomStrIn(col.NTSZoom, DittaCorrente, Nothing) AndAlso col.Enabled Then v.SetFocusedRowCellValue(col, NTSZOOM.strIn)
+            If NTSZOOM.ZoomStrIn(col.NTSZoom, DittaCorrente, Nothing, oMenu) AndAlso col.Enabled Then v.SetFocusedRowCellValue(col, NTSZOOM.strIn)
         ElseIf TypeOf c Is NTSTextBox AndAlso CType(c, NTSTextBox).NTSZoom <> "" Then
             Dim t As NTSTextBox = CType(c, NTSTextBox)
             NTSZOOM.strIn = t.Text
-            If NTSZOOM.ZoomStrIn(t.NTSZoom, DittaCorrente, Nothing) AndAlso t.Enabled AndAlso Not t.ReadOnly Then t.Text = NTSZOOM.strIn
+            If NTSZOOM.ZoomStrIn(t.NTSZoom, DittaCorrente, Nothing, oMenu) AndAlso t.Enabled AndAlso Not t.ReadOnly Then t.Text = NTSZOOM.strIn
         End If
     End Sub
 
@@ -184,7 +251,10 @@ Public Class FRM__CHIL
             If TypeOf c Is DevExpress.XtraEditors.CheckEdit OrElse TypeOf c Is DevExpress.XtraEditors.ComboBoxEdit Then
                 c.DataBindings.Add("EditValue", dc, campo, True, DataSourceUpdateMode.OnValidation)
             Else
-                c.DataBindings.Add("Text", dc, campo, True, DataSourceUpdateMode.OnValidation, "")
+                ' A date box shows the date alone, as it validates it.
+                c.DataBindings.Add("Text", dc, campo, True, DataSourceUpdateMode.OnValidation, "", If(TypeOf c Is NTSTextBoxData, "dd/MM/yyyy", ""))
+                ' An empty box gives a date column NULL, as the host's binding does (Mono's would store Date.MinValue).
+                AddHandler c.DataBindings(0).Parse, Sub(s, e) If e.DesiredType Is GetType(Date) AndAlso NTSCStr(e.Value).Trim = "" Then e.Value = DBNull.Value
             End If
             ' The control shows at once what the entity puts in its column (an xx_ description, a refused
             ' value put back) and a restored row, as the host's bindings do, also while the row is in edit.

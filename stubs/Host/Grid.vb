@@ -13,6 +13,7 @@ Public Class NTSGridView
     Public Property NTSAllowInsert As Boolean = True
     Public Property NTSAllowUpdate As Boolean = True
     Public Property NTSAllowDelete As Boolean = True
+    Public Property GroupPanelText As String = ""
     Public Property NTSMenuContext As Object
     Public Property NTSCaption As String = ""
     Public oMenu As CLE__MENU
@@ -33,14 +34,51 @@ Public Class NTSGridView
         NTSCaption = strCaption
     End Sub
 
+    ''' <summary>True while the grid has the focus.</summary>
+    Public ReadOnly Property Focused As Boolean
+        Get
+            Return GridControl IsNot Nothing AndAlso GridControl.ContainsFocus
+        End Get
+    End Property
+
+    ''' <summary>The horizontal scroll position: 0 shows the first column.</summary>
+    Public Property LeftCoord As Integer
+        Get
+            Return If(GridControl Is Nothing, 0, GridControl.Table.HorizontalScrollingOffset)
+        End Get
+        Set(ByVal value As Integer)
+            If GridControl IsNot Nothing Then GridControl.Table.HorizontalScrollingOffset = value
+        End Set
+    End Property
+
     Protected Overrides Function AllowAddRows() As Boolean
         Return NTSAllowInsert AndAlso MyBase.AllowAddRows()
     End Function
 
     Protected Overrides Function IsColumnReadOnly(ByVal c As DevExpress.XtraGrid.Columns.GridColumn) As Boolean
         Dim n As NTSGridColumn = TryCast(c, NTSGridColumn)
-        Return MyBase.IsColumnReadOnly(c) OrElse Not NTSAllowUpdate OrElse (n IsNot Nothing AndAlso Not n.Enabled)
+        ' A grid that allows no updates still lets the user type in the columns the form enabled itself.
+        Return MyBase.IsColumnReadOnly(c) OrElse (Not NTSAllowUpdate AndAlso Not (n IsNot Nothing AndAlso n.AbilitataDalForm)) OrElse (n IsNot Nothing AndAlso Not n.Enabled)
     End Function
+
+    ''' <summary>A text column given a maximum length (NTSSetParamSTR; 0: none) takes no more characters than that.</summary>
+    Protected Overrides Function MakeColumn(ByVal c As DevExpress.XtraGrid.Columns.GridColumn) As DataGridViewColumn
+        Dim col As DataGridViewColumn = MyBase.MakeColumn(c)
+        Dim n As NTSGridColumn = TryCast(c, NTSGridColumn)
+        If n IsNot Nothing AndAlso n.NTSMaxLen > 0 AndAlso TypeOf col Is DataGridViewTextBoxColumn Then CType(col, DataGridViewTextBoxColumn).MaxInputLength = n.NTSMaxLen
+        Return col
+    End Function
+
+    ''' <summary>Each row takes its back colour from the column strCol of its data (an ARGB number; 0: none).</summary>
+    Public Sub AddColumnBackColor(ByVal strCol As String)
+        AddHandler GridControl.Table.DataBindingComplete, Sub(s, e)
+                                                              Dim t As DataGridView = GridControl.Table
+                                                              For i As Integer = 0 To t.Rows.Count - 1
+                                                                  Dim r As DataRow = GetDataRow(i)
+                                                                  If r IsNot Nothing AndAlso r.Table.Columns.Contains(strCol) AndAlso NTSCInt(r(strCol)) <> 0 Then t.Rows(i).DefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(NTSCInt(r(strCol)))
+                                                              Next
+                                                          End Sub
+    End Sub
 
     Public Function NTSGetCurrentDataRow() As DataRow
         Return GetFocusedDataRow()
@@ -111,6 +149,8 @@ Public Class NTSGridColumn
     Inherits DevExpress.XtraGrid.Columns.GridColumn
 
     Private enabled_P As Boolean = True
+    ''' <summary>True once the form enabled the column itself (Enabled = True).</summary>
+    Friend AbilitataDalForm As Boolean
     Public Property NTSRepositoryComboBox As Object
     Public Property NTSRepositoryItemCheck As Object
     Public Property NTSRepositoryItemMemo As Object
@@ -130,6 +170,7 @@ Public Class NTSGridColumn
         End Get
         Set(ByVal value As Boolean)
             enabled_P = value
+            AbilitataDalForm = value
             If View IsNot Nothing Then View.RefreshColumnState(Me)
         End Set
     End Property
@@ -139,7 +180,7 @@ Public Class NTSGridColumn
         If strCaption <> "" Then ToolTip = strCaption
     End Sub
 
-    Public Sub NTSSetParamNUM(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal strFormato As String, ByVal nLen As Integer, ByVal dMin As Decimal, ByVal dMax As Decimal)
+    Public Sub NTSSetParamNUM(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal strFormato As String, ByVal nLen As Integer, Optional ByVal dMin As Decimal = 0, Optional ByVal dMax As Decimal = 0)
         Imposta(Menu, strCaption)
         NTSFormato = strFormato
         NTSMin = dMin
@@ -147,7 +188,7 @@ Public Class NTSGridColumn
         If strFormato <> "" AndAlso strFormato <> "0" Then DisplayFormat.FormatString = strFormato
     End Sub
 
-    Public Sub NTSSetParamSTR(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal nMaxLen As Integer, Optional ByVal bVuoto As Boolean = True)
+    Public Sub NTSSetParamSTR(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal nMaxLen As Integer, Optional ByVal bVuoto As Boolean = True, Optional ByVal bPar As Boolean = False)
         Imposta(Menu, strCaption)
         NTSMaxLen = nMaxLen
     End Sub

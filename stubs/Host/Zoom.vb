@@ -1,6 +1,6 @@
-' Stand-in for the host's zoom (NTSZOOM): a list window over the table of the zoom's name (ZOOMTABLE)
-' that returns the chosen code in strIn. It opens on the row of the code already given; Enter or a
-' double click chooses, Esc leaves strIn as it was. In a test's automatic mode it takes that row
+' Stand-in for the host's zoom (NTSZOOM): a list window (FRM__EVLETIX) over the table of the zoom's
+' name (ZOOMTABLE) that returns the chosen code in strIn. It opens on the row of the code already given;
+' Enter or a double click chooses, Esc leaves strIn as it was. In a test's automatic mode it takes that row
 ' (or the code the test queued in Scelte) without showing, as Enter would.
 Public Class NTSZOOM
     Public Shared strIn As String = ""
@@ -15,6 +15,7 @@ Public Class NTSZOOM
             Case NTSTextBoxNum.MD_TYPE_TABE.TIPO_TABCAGE : Return "ZOOMTABCAGE"
             Case 86 : Return "ZOOMTABCAUC"
             Case 304 : Return "ZOOMTABVETT"
+            Case 264 : Return "ZOOMTABSTAT"
             Case Else : Return ""
         End Select
     End Function
@@ -30,44 +31,25 @@ Public Class NTSZOOM
         Return CLD__BASE.EseguiConParametri("SELECT " & campoCod & " AS Codice, " & des & " AS Descrizione FROM " & tabella.ToLower & If(conDitta, " WHERE codditt = @d", "") & " ORDER BY " & campoCod, "@d", strDitta)
     End Function
 
-    Public Shared Function ZoomStrIn(ByVal strZoom As String, ByVal strDitta As String, ByRef Param As CLE__CLDP) As Boolean
-        Dim dt As DataTable = Righe(strZoom, strDitta)
-        Dim pos As Integer = 0
-        For i As Integer = 0 To dt.Rows.Count - 1
-            If NTSCStr(dt.Rows(i)(0)).Trim = strIn.Trim Then pos = i
-        Next
-        If NTSMessaggi.Automatico Then
-            If Scelte.Count > 0 Then
-                Dim c As String = Scelte.Dequeue()
-                pos = -1
-                For i As Integer = 0 To dt.Rows.Count - 1
-                    If NTSCStr(dt.Rows(i)(0)).Trim = c.Trim Then pos = i
-                Next
+    Public Shared Function ZoomStrIn(ByVal strZoom As String, ByVal strDitta As String, ByRef Param As CLE__CLDP, Optional ByVal Menu As CLE__MENU = Nothing) As Boolean
+        ' The list window is the host's FRM__EVLETIX, or the override a part has of it.
+        Using f As FRM__EVLETIX = CType(Activator.CreateInstance(If(NTSTrovaTipo("FRO__EVLETIX"), GetType(FRM__EVLETIX))), FRM__EVLETIX)
+            If Not f.Init(If(Menu, New CLE__MENU(New CLE__APP)), Param, strDitta, strZoom) Then Return False
+            If NTSMessaggi.Automatico Then
+                If Scelte.Count > 0 Then
+                    Dim c As String = Scelte.Dequeue()
+                    Dim pos As Integer = -1
+                    For i As Integer = 0 To f.dttZoom.Rows.Count - 1
+                        If NTSCStr(f.dttZoom.Rows(i)(0)).Trim = c.Trim Then pos = i
+                    Next
+                    If pos < 0 Then Return False
+                    f.grvZoom.FocusedRowHandle = pos
+                End If
+                f.cmdSeleziona_Click(f.cmdSeleziona, EventArgs.Empty)
+            Else
+                f.ShowDialog()
             End If
-            If dt.Rows.Count = 0 OrElse pos < 0 Then Return False
-            strIn = NTSCStr(dt.Rows(pos)(0))
-            Return True
-        End If
-        Using f As New Form With {.Text = "Zoom " & strZoom, .Size = New System.Drawing.Size(480, 400), .StartPosition = FormStartPosition.CenterParent, .KeyPreview = True}
-            Dim g As New DataGridView With {.Dock = DockStyle.Fill, .DataSource = dt, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
-            f.Controls.Add(g)
-            Dim scelto As Boolean = False
-            Dim scegli As Action = Sub()
-                                       If g.CurrentRow Is Nothing Then Return
-                                       strIn = NTSCStr(g.CurrentRow.Cells(0).Value)
-                                       scelto = True
-                                       f.Close()
-                                   End Sub
-            AddHandler g.CellDoubleClick, Sub() scegli()
-            AddHandler f.KeyDown, Sub(s, e)
-                                      If e.KeyCode = Keys.Enter Then e.Handled = True : scegli()
-                                      If e.KeyCode = Keys.Escape Then f.Close()
-                                  End Sub
-            AddHandler f.Shown, Sub()
-                                    If pos < g.Rows.Count Then g.CurrentCell = g.Rows(pos).Cells(0)
-                                End Sub
-            f.ShowDialog()
-            Return scelto
+            Return f.bScelto
         End Using
     End Function
 End Class

@@ -11,17 +11,17 @@ Public Class CLE15SIANTests
         UsaDitta("T002")
         RegistroSian.Avvia()
         Dim reg As XDocument = XDocument.Load(RegistroSian.FileDati)
-        reg.Root.Elements.Where(Function(e) CStr(If(e.@cuaa, If(e.@username, e.@codice))).StartsWith("T002")).Remove()
+        reg.Root.Elements.Where(Function(e) CStr(If(e.@cuaa, If(e.@username, ""))).StartsWith("T002") OrElse {"2001", "2002"}.Contains(e.@codice)).Remove()
         reg.Root.Add(<utente ambiente="reale" username="T002REALE" password="pw1"/>,
                      <utente ambiente="test" username="T002TEST" password="pw2"/>,
                      <azienda cuaa=<%= Cuaa %> icqrf="T002/1">
-                         <prodotto codprimario="T1" codsecondario="01" categoria="VINO" classificazione="DOP" statofisico="SFUSO" dopigp="T002DOC"/>
-                         <prodotto codprimario="T2" codsecondario="02" categoria="VINO" classificazione="IGP" statofisico="SFUSO" dopigp="T002IGT"/>
+                         <prodotto codprimario="T1" codsecondario="01" categoria="VINO" classificazione="DOP" statofisico="SFUSO" dopigp="2001"/>
+                         <prodotto codprimario="T2" codsecondario="02" categoria="VINO" classificazione="IGP" statofisico="SFUSO" dopigp="2002"/>
                          <vaso codice="T002V1"/><vaso codice="T002V2"/>
                      </azienda>,
                      <azienda cuaa="T002ALTRA" icqrf="T002/2"><prodotto codprimario="X9" codsecondario="09" categoria="VINO"/></azienda>,
-                     <dopigp codice="T002DOC" descrizione="Collina T" tipologia="DOP" pregresso="P1"/>,
-                     <dopigp codice="T002IGT" descrizione="Pianura T" tipologia="IGP" pregresso=""/>)
+                     <dopigp codice="2001" descrizione="Collina T" tipologia="DOP" pregresso="P1"/>,
+                     <dopigp codice="2002" descrizione="Pianura T" tipologia="IGP" pregresso=""/>)
         reg.Save(RegistroSian.FileDati)
     End Sub
 
@@ -30,7 +30,7 @@ Public Class CLE15SIANTests
         Dim ris As New VisProdSiRPVOutput, strErr As String = ""
         Assert.True(New CLE15SIAN("T002REALE", "pw1", Cuaa, "T002/1", True).LeggiProdotti("", "", "", ris, strErr))
         Assert.Null(ris.Esito)
-        Assert.Equal({"T1/01/T002DOC", "T2/02/T002IGT"}, ris.ProdCatalogo.Select(Function(p) $"{p.CodiceProdotto.CodPrimario}/{p.CodiceProdotto.CodSecondario}/{p.Designazione.CodDopIgp}"))
+        Assert.Equal({"T1/01/2001", "T2/02/2002"}, ris.ProdCatalogo.Select(Function(p) $"{p.CodiceProdotto.CodPrimario}/{p.CodiceProdotto.CodSecondario}/{p.Designazione.CodDopIgp}"))
         ris = New VisProdSiRPVOutput
         Assert.True(New CLE15SIAN("T002REALE", "pw1", Cuaa, "T002/1", True).LeggiProdotti("", "IGP", "", ris, strErr))
         Assert.Equal("T2", ris.ProdCatalogo.Single.CodiceProdotto.CodPrimario)
@@ -53,9 +53,9 @@ Public Class CLE15SIANTests
         Dim ris As New VisDopIgpSiRPVOutput, strErr As String = ""
         Assert.True(New CLE15SIAN("T002REALE", "pw1", "", "", True).LeggiCodiciDopIgp(ris, strErr))
         Assert.Null(ris.Esito)
-        Dim doc As ListaDopIgp = ris.ListaDopIgp.Single(Function(d) d.CodDopIgp = "T002DOC")
+        Dim doc As ListaDopIgp = ris.ListaDopIgp.Single(Function(d) d.CodDopIgp = "2001")
         Assert.Equal({"Collina T", "DOP", "P1"}, {doc.Descrizione, doc.TipologiaVino, doc.CodPregresso})
-        Assert.Contains(ris.ListaDopIgp, Function(d) d.CodDopIgp = "T002IGT")
+        Assert.Contains(ris.ListaDopIgp, Function(d) d.CodDopIgp = "2002")
     End Sub
 
     <Fact>

@@ -14,7 +14,7 @@ Public Class CLE15HHITTests
         For Each t As String In {"tabhhit", "tabhhdibe", "tabhhdi", "tabmaga"}
             Sql("DELETE FROM " & t & " WHERE codditt = @d", "@d", Ditta)
         Next
-        Sql("INSERT INTO tabhhit (codditt, tb_codhhit, tb_deshhit, tb_idinterno) VALUES (@d, 'C1', 'Collina Sei 2020 SFUSO', 'T6A'), (@d, 'P1', 'T006IGT IMBO.', 'T6B'), (@d, 'X1', 'Altro SFUSO', 'T6C')", "@d", Ditta)
+        Sql("INSERT INTO tabhhit (codditt, tb_codhhit, tb_deshhit, tb_idinterno) VALUES (@d, 'C1', 'Collina Sei 2020 SFUSO', 'T6A'), (@d, 'P1', '6002 IMBO.', 'T6B'), (@d, 'X1', 'Altro SFUSO', 'T6C')", "@d", Ditta)
         Sql("INSERT INTO tabhhdibe (codditt, tb_coddibe, tb_codiceicqrf, tb_utentews, tb_passwordws, tb_cuaapersonagiuridica) VALUES (@d, 1, 'T006/1', 'T006U', 'pw6', 'T0060000001')", "@d", Ditta)
         Risposte()
     End Sub
@@ -74,14 +74,14 @@ Public Class CLE15HHITTests
 
     <Fact>
     Public Sub AggiornaDaSian_IProdottiDelRegistroDannoICodiciAlleRigheCheLiDescrivono()
-        Sql("INSERT INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi) VALUES (@d, 'T006DOC', 'Collina Sei')", "@d", Ditta)
+        Sql("INSERT INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi) VALUES (@d, 6001, 'Collina Sei')", "@d", Ditta)
         RegistroSian.Avvia()
         Dim reg As XDocument = XDocument.Load(RegistroSian.FileDati)
         reg.Root.Elements.Where(Function(e) If(If(e.@cuaa, e.@username), "").StartsWith("T006")).Remove()
         reg.Root.Add(<utente ambiente="reale" username="T006U" password="pw6"/>,
                      <azienda cuaa="T0060000001" icqrf="T006/1">
-                         <prodotto codprimario="T61" codsecondario="01" categoria="VINO" classificazione="DOP" statofisico="SFUSO" dopigp="T006DOC"/>
-                         <prodotto codprimario="T62" codsecondario="02" categoria="VINO" classificazione="IGP" statofisico="SFUSO" dopigp="T006IGT"/>
+                         <prodotto codprimario="T61" codsecondario="01" categoria="VINO" classificazione="DOP" statofisico="SFUSO" dopigp="6001"/>
+                         <prodotto codprimario="T62" codsecondario="02" categoria="VINO" classificazione="IGP" statofisico="SFUSO" dopigp="6002"/>
                      </azienda>)
         reg.Save(RegistroSian.FileDati)
         Entita().AggiornaDaSian()

@@ -48,6 +48,24 @@ Public Class FRM15RVUOTests
     End Sub
 
     <Fact>
+    Public Sub StampaRegistroProva_MovimentiGiaDefinitiviNeiSaldi()
+        Sql("UPDATE movhhvuo SET mvv_flstdef = 'S' WHERE codditt = @d AND mvv_datdoc < '2024-03-01'", "@d", Ditta)
+        Using f = Apri(Of FRM15RVUO)()
+            f.cbTipoStampa.SelectedIndex = 3
+            f.opStampa0.Checked = True
+            f.edDatini.Text = "01/01/2024"
+            f.edDatfin.Text = "31/12/2024"
+            f.tlbStampaVideo.PerformClick()
+            Dim n = oMenu.ReportScritti.Count
+            Dim registro = IO.File.ReadAllText(oMenu.ReportScritti(n - 2))
+            Assert.Contains("Righe: 2", registro)
+            Assert.Contains("CASSA20" & vbTab & "Cassa 20 kg" & vbTab & "R" & vbTab & "0" & vbTab & "0" & vbTab & "6" & vbTab & "9", registro)
+            Assert.Contains("CASSA20" & vbTab & "Cassa 20 kg" & vbTab & "15" & vbTab & "0" & vbTab & "6" & vbTab & "9", IO.File.ReadAllText(oMenu.ReportScritti(n - 1)))
+        End Using
+        Assert.Equal("S,S,N,N,N", Definitivi())
+    End Sub
+
+    <Fact>
     Public Sub SbloccaMovimenti_DataChiesta_TolgonoIMarchiDaQuellaData()
         Sql("UPDATE movhhvuo SET mvv_flstdef = 'S' WHERE codditt = @d", "@d", Ditta)
         Using f = Apri(Of FRM15RVUO)()

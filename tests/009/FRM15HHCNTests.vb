@@ -60,6 +60,33 @@ Public Class FRM15HHCNTests
         Assert.Equal("BOTT75", r.Rows(2)("tb_codart"))
     End Sub
 
+    ''' <summary>Space on the focused row's "Scarico magazzino" cell, as the user ticks it.</summary>
+    Private Shared Sub Spunta(ByVal f As FRM15HHCN)
+        Dim t As DataGridView = f.grTabe.Table
+        t.CurrentCell = t.Rows(f.grvTabe.FocusedRowHandle).Cells(f.tb_scamag.Name)
+        For Each m As String In {"OnKeyDown", "OnKeyUp"}
+            GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New KeyEventArgs(Keys.Space)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ScaricoMagazzino_SpuntaSalvaSTogliSalvaN()
+        Sql("UPDATE tabhhcn SET tb_scamag = 'S' WHERE codditt = @d AND tb_codhhcn = 1", "@d", Ditta)
+        Using f = Apri(Of FRM15HHCN)()
+            Dim t As DataGridView = f.grTabe.Table
+            Assert.Equal({True, False}, t.Rows.Cast(Of DataGridViewRow).Select(Function(r) CBool(r.Cells(f.tb_scamag.Name).FormattedValue)))
+            f.grvTabe.FocusedRowHandle = 1
+            Spunta(f)
+            Risposte(DialogResult.Yes)
+            f.tlbSalva.PerformClick()
+            Assert.Equal("S", Righe().Rows(1)("tb_scamag"))
+            Spunta(f)
+            Risposte(DialogResult.Yes)
+            f.tlbSalva.PerformClick()
+        End Using
+        Assert.Equal("N", Righe().Rows(1)("tb_scamag"))
+    End Sub
+
     <Fact>
     Public Sub Salva_CodiceDoppioOArticoloInesistente_Rifiutati()
         Using f = Apri(Of FRM15HHCN)()

@@ -62,12 +62,16 @@ Public Class FRM15DIBETests
     Public Sub Salva_F9_AggiornaTabhhdibe()
         Using f = Apri(Of FRM15DIBE)()
             Scrivi(f, f.edtb_progacc, "41")
+            Scrivi(f, f.edtb_dataacc, "")
+            Scrivi(f, f.edtb_datadaa, "31/12/2025")
             Risposte(DialogResult.Yes)
             f.tlbSalva.PerformClick()
             Assert.Equal("Salvo la personalizzazione?", NTSMessaggi.Mostrati.Single)
             Assert.False(f.oCleDibe.RecordIsChanged)
         End Using
         Assert.Equal(41, CInt(Riga()("tb_progacc")))
+        Assert.Equal(DBNull.Value, Riga()("tb_dataacc"))
+        Assert.Equal(New Date(2025, 12, 31), Riga()("tb_datadaa"))
     End Sub
 
     <Fact>

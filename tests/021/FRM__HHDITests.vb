@@ -13,7 +13,7 @@ Public Class FRM__HHDITests
     Public Sub New()
         UsaDitta(Ditta)
         Sql("DELETE FROM tabhhdi WHERE codditt = @d", "@d", Ditta)
-        Sql("INSERT INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi, tb_codalt) VALUES (@d, '2', 'Old', ''), (@d, '3', 'Tre', 'P3')", "@d", Ditta)
+        Sql("INSERT INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi, tb_codalt) VALUES (@d, 2, 'Old', ''), (@d, 3, 'Tre', 'P3')", "@d", Ditta)
         Sql("REPLACE INTO tabhhdibe (codditt, tb_utentews, tb_passwordws, tb_ultaggdopigp) VALUES (@d, 'T021U', 'pw21', NULL)", "@d", Ditta)
         Sql("DELETE FROM artico WHERE codditt = @d", "@d", Ditta)
         Risposte()
@@ -32,17 +32,17 @@ Public Class FRM__HHDITests
         Return If(r.Length = 0, Nothing, CStr(r(0)("tb_deshhdi")))
     End Function
 
-    ''' <summary>The registry's names T0211 and T0212 and its user; the table's 2 (description "Old"), 3, T0212 (old text), T0213 (unused) and T0214 (on an article).</summary>
+    ''' <summary>The registry's only names 211 and 212 and its user; the table's 2 (description "Old"), 3, 212 (old text), 213 (unused) and 214 (on an article).</summary>
     Private Sub PreparaSian()
         RegistroSian.Avvia()
         Dim reg As XDocument = XDocument.Load(RegistroSian.FileDati)
-        reg.Root.Elements.Where(Function(e) CStr(If(e.@username, If(e.@codice, ""))).StartsWith("T021")).Remove()
+        reg.Root.Elements.Where(Function(e) e.Name = "dopigp" OrElse e.@username = "T021U").Remove()
         reg.Root.Add(<utente ambiente="reale" username="T021U" password="pw21"/>,
-                     <dopigp codice="T0211" descrizione="Città A" tipologia="DOP" pregresso="P1"/>,
-                     <dopigp codice="T0212" descrizione="B" tipologia="IGP" pregresso=""/>)
+                     <dopigp codice="211" descrizione="Città A" tipologia="DOP" pregresso="P1"/>,
+                     <dopigp codice="212" descrizione="B" tipologia="IGP" pregresso=""/>)
         reg.Save(RegistroSian.FileDati)
-        Sql("INSERT INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi, tb_codalt) VALUES (@d, 'T0212', 'Vecchia', ''), (@d, 'T0213', 'Tolta', ''), (@d, 'T0214', 'In uso', '')", "@d", Ditta)
-        Sql("INSERT INTO artico (codditt, ar_codart, ar_descr, ar_hhcoddopigp) VALUES (@d, 'VINO1', 'Vino', 'T0214')", "@d", Ditta)
+        Sql("INSERT INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi, tb_codalt) VALUES (@d, 212, 'Vecchia', ''), (@d, 213, 'Tolta', ''), (@d, 214, 'In uso', '')", "@d", Ditta)
+        Sql("INSERT INTO artico (codditt, ar_codart, ar_descr, ar_hhcoddopigp) VALUES (@d, 'VINO1', 'Vino', '214')", "@d", Ditta)
         IO.Directory.CreateDirectory(strMiaRpt)
         IO.File.WriteAllText(IO.Path.Combine(strMiaRpt, "schema.xsd"),
             "<xs:schema xmlns:xs=""http://www.w3.org/2001/XMLSchema"">" &
@@ -82,11 +82,10 @@ Public Class FRM__HHDITests
     End Sub
 
     <Fact>
-    Public Sub Salva_CodiceNonNumericoODescrizioneVuota_Rifiutati()
+    Public Sub Salva_CodiceODescrizioneVuoti_Rifiutati()
         Using f = Apri(Of FRM__HHDI)()
             f.tlbNuovo.PerformClick()
-            f.grvHhdi.SetFocusedRowCellValue(f.tb_codhhdi, "AB")
-            f.grvHhdi.SetFocusedRowCellValue(f.tb_deshhdi, "Lettere")
+            f.grvHhdi.SetFocusedRowCellValue(f.tb_deshhdi, "Senza codice")
             Risposte(DialogResult.Yes)
             Assert.False(f.Salva())
             Assert.Contains("Il campo 'Codice' è obbligatorio.", NTSMessaggi.Mostrati)
@@ -168,16 +167,16 @@ Public Class FRM__HHDITests
             Assert.Contains("Elaborazione terminata", NTSMessaggi.Mostrati)
             Assert.Equal(Righe.Rows.Count, f.grvHhdi.RowCount)
         End Using
-        Assert.Equal("Citt A", Descrizione("T0211"))
-        Assert.Equal("P1", CStr(Righe.Select("tb_codhhdi = 'T0211'")(0)("tb_codalt")))
-        Assert.Equal("B", Descrizione("T0212"))
-        Assert.Null(Descrizione("T0213"))
+        Assert.Equal("Citt A", Descrizione("211"))
+        Assert.Equal("P1", CStr(Righe.Select("tb_codhhdi = 211")(0)("tb_codalt")))
+        Assert.Equal("B", Descrizione("212"))
+        Assert.Null(Descrizione("213"))
         Assert.Null(Descrizione("2"))
-        Assert.Equal("In uso", Descrizione("T0214"))
+        Assert.Equal("In uso", Descrizione("214"))
         Dim xsd As XDocument = XDocument.Load(IO.Path.Combine(strMiaRpt, "schema.xsd"))
         Dim valori = xsd.Descendants.Where(Function(e) CStr(e.@name) = "TipoDopIgp").Descendants.Where(Function(e) e.Name.LocalName = "enumeration").Select(Function(e) CStr(e.@value)).ToList
-        Assert.Contains("T0211", valori)
-        Assert.Contains("T0212", valori)
+        Assert.Contains("211", valori)
+        Assert.Contains("212", valori)
         Assert.DoesNotContain("VECCHIO", valori)
         Assert.Equal(Today, CDate(Sql("SELECT tb_ultaggdopigp FROM tabhhdibe WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
     End Sub
@@ -196,8 +195,8 @@ Public Class FRM__HHDITests
             Assert.Contains("Mancano le credenziali SIAN nella tabella dati generali. Aggiornamento interrotto.", NTSMessaggi.Mostrati)
         End Using
         Assert.Equal(5, Righe.Rows.Count)
-        Assert.Equal("Vecchia", Descrizione("T0212"))
-        Assert.DoesNotContain("T0211", IO.File.ReadAllText(IO.Path.Combine(strMiaRpt, "schema.xsd")))
+        Assert.Equal("Vecchia", Descrizione("212"))
+        Assert.DoesNotContain("211", IO.File.ReadAllText(IO.Path.Combine(strMiaRpt, "schema.xsd")))
     End Sub
 
     <Fact>

@@ -45,6 +45,25 @@ Public Class FRM15NOTETests
     End Sub
 
     <Fact>
+    Public Sub Filtro_DopoLUltimaRigaFocalizzata_NuovoSalvaEsci()
+        Dim f = Apri(Of FRM15NOTE)()
+        f.ActiveControl = f.grTabe
+        f.grvTabe.FocusedRowHandle = 1
+        f.edConto.Text = "1001"
+        f.edConto.NTSValida()
+        Assert.Equal(1, f.grvTabe.RowCount)
+        Assert.Equal("Telefonare", f.grvTabe.GetFocusedRowCellValue(f.tb_testo))
+        f.tlbNuovo.PerformClick()
+        f.grvTabe.SetFocusedRowCellValue(f.tb_datanota, New Date(Anno, 6, 3))
+        f.grvTabe.SetFocusedRowCellValue(f.tb_testo, "Dopo il filtro")
+        Risposte(DialogResult.Yes)
+        f.tlbSalva.PerformClick()
+        f.tlbEsci.PerformClick()
+        Assert.True(f.IsDisposed)
+        Assert.Single(Note().Select("tb_testo = 'Dopo il filtro' AND tb_conto = 1001"))
+    End Sub
+
+    <Fact>
     Public Sub Nuovo_Salva_NotaDelContoFiltratoScritta()
         Using f = Apri(Of FRM15NOTE)()
             f.edConto.Text = "1001"

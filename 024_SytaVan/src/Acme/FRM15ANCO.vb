@@ -2,8 +2,7 @@ Imports SytaVan
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraTab
-Imports Acme.CLN__STD
-Namespace Global.Acme
+Imports SytaVan.CLN__STD
 Partial Public Class FRM15ANCO
     Inherits FRM__CHIL
 
@@ -46,7 +45,7 @@ Partial Public Class FRM15ANCO
     ''' Salva calls this with sender Nothing to revert without a prompt. Any caller that passes
     ''' Nothing skips the confirmation.
     ''' </summary>
-    Public Overridable Sub tlbRipristina_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Public Overridable Sub tlbRipristina_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRipristina.ItemClick
         Dim myResult As DialogResult
         Try
             If sender Is Nothing Then 'richiamata da sub (NON da toolbar sullo specifico)
@@ -77,7 +76,7 @@ Partial Public Class FRM15ANCO
         End Try
     End Sub
 
-    Public Overridable Sub tlbStampa_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Public Overridable Sub tlbStampa_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbStampa.ItemClick
         Try
             Stampa(1)
         Catch ex As Exception
@@ -85,7 +84,7 @@ Partial Public Class FRM15ANCO
         End Try
     End Sub
 
-    Public Overridable Sub tlbStampaVideo_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Public Overridable Sub tlbStampaVideo_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbStampaVideo.ItemClick
         Try
             Stampa(0)
         Catch ex As Exception
@@ -93,7 +92,7 @@ Partial Public Class FRM15ANCO
         End Try
     End Sub
 
-    Public Overridable Sub tlbGuida_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Public Overridable Sub tlbGuida_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbGuida.ItemClick
         Try
             SendKeys.SendWait("{F1}")
         Catch ex As Exception
@@ -101,7 +100,7 @@ Partial Public Class FRM15ANCO
         End Try
     End Sub
 
-    Public Overridable Sub tlbEsci_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Public Overridable Sub tlbEsci_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbEsci.ItemClick
         Try
             Me.Close()
         Catch ex As Exception
@@ -127,7 +126,7 @@ Partial Public Class FRM15ANCO
     ''' Works only while the vineyards grid has focus. After a successful delete, the UVE total is
     ''' recomputed and the grid scrolls back to the vs_comune column.
     ''' </summary>
-    Public Overridable Sub tlbRecordCancella_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Public Overridable Sub tlbRecordCancella_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordCancella.ItemClick
         Dim drow As DataRow = Nothing
         Dim iposition As Integer = 0
 
@@ -150,7 +149,7 @@ Partial Public Class FRM15ANCO
         End Try
     End Sub
 
-    Public Overridable Sub tlbRecordRipristina_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Public Overridable Sub tlbRecordRipristina_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordRipristina.ItemClick
         Try
             If grvVigneti.Focused = False Then
                 oApp.MsgBoxErr(oApp.Tr(Me, 127791222115937500L, "Posizionarsi prima nella griglia e selezionare la riga da ripristinare"))
@@ -585,4 +584,3 @@ Partial Public Class FRM15ANCO
 #End Region
 
 End Class
-End Namespace
