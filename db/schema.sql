@@ -411,7 +411,7 @@ ALTER TABLE tabhhdi ADD COLUMN IF NOT EXISTS backcolor_row INT NOT NULL DEFAULT 
 -- vineyard plots (TABHHVISO, read by 001, 004, 013, 028 too); the grapes' DOC yield (ar_hhresa, kg per
 -- hectare); the host's VAT codes (TABCIVA) and municipalities by ISTAT code (COMUNI).
 CREATE TABLE IF NOT EXISTS tabhhsoci (
-  codditt VARCHAR(12) NOT NULL, an_conto INT NOT NULL, an_sesso CHAR(1) NOT NULL DEFAULT ' ',
+  codditt VARCHAR(12) NOT NULL, an_conto INT NOT NULL, an_sesso VARCHAR(1) NOT NULL DEFAULT ' ',
   an_sottoconto VARCHAR(20) NOT NULL DEFAULT '', an_cittanasc VARCHAR(28) NOT NULL DEFAULT '',
   an_provnasc VARCHAR(2) NOT NULL DEFAULT '', an_datnasc DATE NULL, an_datammissione DATE NULL,
   an_datvar DATE NULL, an_scadreimpianto DATE NULL, an_pivaver CHAR(1) NOT NULL DEFAULT 'S',
@@ -459,3 +459,100 @@ CREATE TABLE IF NOT EXISTS tabciva (
   tb_codciva SMALLINT NOT NULL PRIMARY KEY, tb_desciva VARCHAR(40) NOT NULL DEFAULT '');
 CREATE TABLE IF NOT EXISTS comuni (
   co_codistat VARCHAR(6) NOT NULL PRIMARY KEY, co_denom VARCHAR(50) NOT NULL DEFAULT '');
+
+-- 018 excise, EAD and carrier data of the customers (anagra) and their destinations (destdiv).
+ALTER TABLE anagra ADD COLUMN IF NOT EXISTS an_codanag INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS an_hhaccisa VARCHAR(30) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS an_hhaccisa2 VARCHAR(30) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS an_hhaccisaver CHAR(1) NOT NULL DEFAULT 'N', ADD COLUMN IF NOT EXISTS an_hhaccisaver2 CHAR(1) NOT NULL DEFAULT 'N',
+  ADD COLUMN IF NOT EXISTS an_hhaccisadata DATETIME NULL, ADD COLUMN IF NOT EXISTS an_hhaccisadata2 DATETIME NULL,
+  ADD COLUMN IF NOT EXISTS an_hhflpromo CHAR(1) NOT NULL DEFAULT 'N', ADD COLUMN IF NOT EXISTS an_hhpromoini DATETIME NULL,
+  ADD COLUMN IF NOT EXISTS an_hhpromofin DATETIME NULL, ADD COLUMN IF NOT EXISTS an_hhtipodestinazione VARCHAR(1) NOT NULL DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS an_hhtipomessaggio VARCHAR(1) NOT NULL DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS an_hhcertificatoesenzione VARCHAR(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS an_hhufficiodestinazione VARCHAR(8) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS an_hhdestinead INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS an_hhluogodestead INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS an_hhstatoaccisa VARCHAR(3) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS an_hhtipoconstass VARCHAR(2) NOT NULL DEFAULT '';
+ALTER TABLE destdiv ADD COLUMN IF NOT EXISTS dd_hhaccisa VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS dd_hhaccisaver CHAR(1) NOT NULL DEFAULT 'N', ADD COLUMN IF NOT EXISTS dd_hhaccisadata DATETIME NULL,
+  ADD COLUMN IF NOT EXISTS dd_hhtipoconstass VARCHAR(2) NOT NULL DEFAULT '';
+
+-- 030 documents built from DDTs (host program FRMVEFDIN, override CLFVEFDIN): the header fields the override
+-- carries over, the customer's container mode, the header extension TESTMAGC with 60 container slots (MyISAM:
+-- its 360 columns pass InnoDB's row size), and the
+-- host stand-in's price table for CLELBMENU.CercaCondCommerciali (a customer's own price wins over its list's).
+ALTER TABLE testmag ADD COLUMN IF NOT EXISTS tm_contodest INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS tm_codcli INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS tm_codhhtd VARCHAR(10) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS tm_hhstaracc VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS tm_hhevasione VARCHAR(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS tm_hhDAMezzo VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS tm_hhDATarga VARCHAR(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS tm_hhDACond VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS tm_hhDAIndir VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS tm_hhCMRMotrice VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS tm_hhCMRRimorchio VARCHAR(50) NOT NULL DEFAULT '';
+ALTER TABLE anagra ADD COLUMN IF NOT EXISTS an_vuoti CHAR(1) NOT NULL DEFAULT 'N';
+CREATE TABLE IF NOT EXISTS testmagc (
+  codditt VARCHAR(12) NOT NULL, tm_tipork CHAR(1) NOT NULL, tm_anno SMALLINT NOT NULL,
+  tm_serie VARCHAR(3) NOT NULL DEFAULT ' ', tm_numdoc INT NOT NULL,
+  PRIMARY KEY (codditt, tm_tipork, tm_anno, tm_serie, tm_numdoc)) ENGINE=MyISAM;
+DELIMITER //
+FOR i IN 1 .. 60 DO
+  EXECUTE IMMEDIATE CONCAT('ALTER TABLE testmagc ADD COLUMN IF NOT EXISTS tm_hhvuoto', i, ' VARCHAR(50) NOT NULL DEFAULT '''',',
+    ' ADD COLUMN IF NOT EXISTS tm_hhdesvuoto', i, ' VARCHAR(80) NOT NULL DEFAULT '''',',
+    ' ADD COLUMN IF NOT EXISTS tm_hhprzvuoto', i, ' DECIMAL(18,4) NOT NULL DEFAULT 0,',
+    ' ADD COLUMN IF NOT EXISTS tm_hhprecvuoto', i, ' DECIMAL(18,3) NOT NULL DEFAULT 0,',
+    ' ADD COLUMN IF NOT EXISTS tm_hhconsvuoto', i, ' DECIMAL(18,3) NOT NULL DEFAULT 0,',
+    ' ADD COLUMN IF NOT EXISTS tm_hhresovuoto', i, ' DECIMAL(18,3) NOT NULL DEFAULT 0');
+END FOR //
+DELIMITER ;
+CREATE TABLE IF NOT EXISTS hostprezzi (
+  codditt VARCHAR(12) NOT NULL, codart VARCHAR(50) NOT NULL, listino SMALLINT NOT NULL DEFAULT 0, conto INT NOT NULL DEFAULT 0,
+  prezzo DECIMAL(18,4) NOT NULL DEFAULT 0, sconto1 DECIMAL(9,4) NOT NULL DEFAULT 0, sconto2 DECIMAL(9,4) NOT NULL DEFAULT 0,
+  sconto3 DECIMAL(9,4) NOT NULL DEFAULT 0, PRIMARY KEY (codditt, codart, listino, conto));
+
+-- 028 deliveries (FRM15CONF, read by 013 too): weights, grade, notes (SOSPESO/SUPERO), lot and the load
+-- document made from them (cu_rif*), numbered per year and centre; the grapes' minimum grade, surplus grape,
+-- lots and accounts; the members' payment code; the delivery parameters per grape (TABHHPAMC); the host's
+-- document types (TABTPBF, with their warehouse), warehouses' account, sales accounts (TABCOVE) and lots.
+ALTER TABLE movhhconf ADD COLUMN IF NOT EXISTS cu_lordo DECIMAL(18,3) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS cu_tara DECIMAL(18,3) NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS cu_note VARCHAR(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS cu_flagcontolavoro CHAR(1) NOT NULL DEFAULT 'N', ADD COLUMN IF NOT EXISTS cu_vinificato CHAR(1) NOT NULL DEFAULT 'N',
+  ADD COLUMN IF NOT EXISTS cu_tipodoc CHAR(1) NOT NULL DEFAULT 'B', ADD COLUMN IF NOT EXISTS cu_numdoc INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS cu_datadoc DATE NULL, ADD COLUMN IF NOT EXISTS cu_unmis VARCHAR(3) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS cu_lotto INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS cu_riftipork CHAR(1) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS cu_rifanno SMALLINT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS cu_rifserie VARCHAR(3) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS cu_rifnumdoc INT NOT NULL DEFAULT 0;
+ALTER TABLE movhhconf DROP PRIMARY KEY, ADD PRIMARY KEY (codditt, cu_anno, cu_centro, cu_numreg);
+ALTER TABLE artico ADD COLUMN IF NOT EXISTS ar_hhgradomin DECIMAL(18,2) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ar_hhartsupero VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS ar_hhpercsupdoc SMALLINT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ar_geslotti CHAR(1) NOT NULL DEFAULT 'N', ADD COLUMN IF NOT EXISTS ar_codtlox SMALLINT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ar_gesubic CHAR(1) NOT NULL DEFAULT 'N', ADD COLUMN IF NOT EXISTS ar_controa INT NOT NULL DEFAULT 0;
+ALTER TABLE anagra ADD COLUMN IF NOT EXISTS an_codpag SMALLINT NOT NULL DEFAULT 0;
+ALTER TABLE tabmaga ADD COLUMN IF NOT EXISTS tb_magconto INT NOT NULL DEFAULT 0;
+CREATE TABLE IF NOT EXISTS tabhhpamc (
+  codditt VARCHAR(12) NOT NULL, pmc_codart VARCHAR(50) NOT NULL, pmc_tipobf SMALLINT NOT NULL DEFAULT 0,
+  pmc_acquisto SMALLINT NOT NULL DEFAULT 0, PRIMARY KEY (codditt, pmc_codart));
+CREATE TABLE IF NOT EXISTS tabtpbf (
+  codditt VARCHAR(12) NOT NULL, tb_codtpbf SMALLINT NOT NULL, tb_destpbf VARCHAR(30) NOT NULL DEFAULT '',
+  tb_tmagazz SMALLINT NOT NULL DEFAULT 0, PRIMARY KEY (codditt, tb_codtpbf));
+CREATE TABLE IF NOT EXISTS tabcove (
+  codditt VARCHAR(12) NOT NULL, tb_codcove INT NOT NULL, tb_descove VARCHAR(40) NOT NULL DEFAULT '',
+  PRIMARY KEY (codditt, tb_codcove));
+CREATE TABLE IF NOT EXISTS analotti (
+  codditt VARCHAR(12) NOT NULL, alo_codart VARCHAR(50) NOT NULL, alo_lotto INT NOT NULL,
+  alo_lottox VARCHAR(50) NOT NULL DEFAULT '', alo_datcrea DATETIME NULL, alo_conto INT NOT NULL DEFAULT 0,
+  PRIMARY KEY (codditt, alo_codart, alo_lotto));
+
+-- 040 the document types' telematic operation (TABHHOP; read by 003) and empties handling (N/I/D; read by
+-- 016), and their line set-up (TABHHTPBF) with its causale (host TABCAUM) and category (TABHHCT).
+ALTER TABLE tabtpbf ADD COLUMN IF NOT EXISTS tb_hhcodope VARCHAR(30) NOT NULL DEFAULT ' ',
+  ADD COLUMN IF NOT EXISTS tb_hhgestvuoti CHAR(1) NOT NULL DEFAULT 'N';
+CREATE TABLE IF NOT EXISTS tabhhtpbf (
+  codditt VARCHAR(12) NOT NULL, tbf_codtpbf SMALLINT NOT NULL, tbf_progr SMALLINT NOT NULL,
+  tbf_descr VARCHAR(50) NOT NULL DEFAULT '', tbf_codcaum SMALLINT NOT NULL DEFAULT 0,
+  tbf_elehhct VARCHAR(50) NOT NULL DEFAULT '', tbf_codhhct VARCHAR(30) NOT NULL DEFAULT '',
+  tbf_codhhsf VARCHAR(1) NOT NULL DEFAULT '', tbf_tipoop SMALLINT NOT NULL DEFAULT 0,
+  tbf_opzionale CHAR(1) NOT NULL DEFAULT 'N', tbf_vasca CHAR(1) NOT NULL DEFAULT 'N', tbf_calcolo CHAR(1) NOT NULL DEFAULT 'N',
+  PRIMARY KEY (codditt, tbf_codtpbf, tbf_progr));
+CREATE TABLE IF NOT EXISTS tabcaum (
+  codditt VARCHAR(12) NOT NULL, tb_codcaum SMALLINT NOT NULL, tb_descaum VARCHAR(30) NOT NULL DEFAULT '',
+  PRIMARY KEY (codditt, tb_codcaum));
+CREATE TABLE IF NOT EXISTS tabhhct (
+  codditt VARCHAR(12) NOT NULL, tb_codhhct VARCHAR(30) NOT NULL, tb_deshhct VARCHAR(250) NOT NULL DEFAULT '',
+  PRIMARY KEY (codditt, tb_codhhct));

@@ -63,7 +63,7 @@ Partial Public Class FRO__CLIE
   ''' </summary>
   Public Overridable Sub cmdSeed_Click(sender As Object, e As EventArgs) Handles cmdSeed1.Click, cmdSeed2.Click
 
-    Dim Source As String = "https://ec.europa.eu/taxation_customs/dds2/seed/seed_list.jsp?Lang=it&Excnr={0}&offset=1"
+    Dim Source As String = CLE__APP.Impostazione("SYTAVAN_SEED_URL", "https://ec.europa.eu/taxation_customs/dds2/seed/seed_list.jsp?Lang=it&Excnr={0}&offset=1")
     Dim oAccisa As SytaVan.NTSTextBoxStr
     Dim oCheck As SytaVan.NTSCheckBox
     Dim oData As SytaVan.NTSTextBoxData

@@ -141,7 +141,7 @@ Partial Public Class FRO__DESG
   End Sub
 
   Public Overridable Sub cmdSeed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSeed1.Click
-    Const SEEDurl As String = "http://ec.europa.eu/taxation_customs/dds2/seed/seed_list.jsp?Lang=it&Excnr={0}&offset=1"
+    Dim SEEDurl As String = CLE__APP.Impostazione("SYTAVAN_SEED_URL", "http://ec.europa.eu/taxation_customs/dds2/seed/seed_list.jsp?Lang=it&Excnr={0}&offset=1")
     Dim edDd_hhaccisaN As NTSTextBoxStr
     Dim ckDd_hhaccisavN As NTSCheckBox
     Dim edDd_hhaccisadataN As NTSTextBoxData

@@ -33,6 +33,12 @@ Public Class CLE15HHAL
         End Try
     End Function
 
+    ''' <summary>After the base's work the row's edit ends, so that Salva finds the row changed.</summary>
+    Public Overrides Sub AfterColUpdate(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
+        MyBase.AfterColUpdate(sender, e)
+        e.Row.EndEdit()
+    End Sub
+
     ''' <summary>The state typed must be in TABSTAT; its name goes to tb_desstat.</summary>
     Public Overridable Sub BeforeColUpdate_tb_codstat(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
         Dim strDescr As String = ""

@@ -53,7 +53,21 @@ Namespace DevExpress.XtraEditors
                 Text = If(value Is Nothing OrElse value Is DBNull.Value, "", value.ToString)
             End Set
         End Property
+        ''' <summary>Raised as the text changes, before EditValueChanged: a handler may change the new value or cancel it.</summary>
+        Public Event EditValueChanging As DevExpress.XtraEditors.Controls.ChangingEventHandler
+        Private testoPrima As String = ""
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            If EditValueChangingEvent IsNot Nothing AndAlso Text <> testoPrima Then
+                Dim c As New DevExpress.XtraEditors.Controls.ChangingEventArgs(testoPrima, Text)
+                RaiseEvent EditValueChanging(Me, c)
+                Dim nuovo As String = If(c.Cancel, testoPrima, Convert.ToString(c.NewValue))
+                If nuovo <> Text Then
+                    testoPrima = nuovo
+                    Text = nuovo
+                    Return
+                End If
+            End If
+            testoPrima = Text
             MyBase.OnTextChanged(e)
             RaiseEvent EditValueChanged(Me, e)
         End Sub

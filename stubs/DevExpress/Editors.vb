@@ -71,6 +71,18 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
     Public Delegate Sub ButtonPressedEventHandler(ByVal sender As Object, ByVal e As ButtonPressedEventArgs)
 
+    ''' <summary>The value an editor is about to take (NewValue may be changed) and the one it had.</summary>
+    Public Class ChangingEventArgs
+        Inherits System.ComponentModel.CancelEventArgs
+        Public ReadOnly Property OldValue As Object
+        Public Property NewValue As Object
+        Public Sub New(ByVal oldValue As Object, ByVal newValue As Object)
+            Me.OldValue = oldValue
+            Me.NewValue = newValue
+        End Sub
+    End Class
+    Public Delegate Sub ChangingEventHandler(ByVal sender As Object, ByVal e As ChangingEventArgs)
+
     Public Class ComboBoxItemCollection
         Inherits List(Of Object)
         Public Shadows Sub AddRange(ByVal items As Object())

@@ -59,6 +59,16 @@ Namespace DevExpress.XtraGrid
             Return MyBase.ProcessDataGridViewKey(e)
         End Function
 
+        ''' <summary>
+        ''' A new list (a data source given again) keeps the focus within its rows, as on .NET: Mono's list
+        ''' would lay the rows out, and end its edits, on a position past them.
+        ''' </summary>
+        Protected Overrides Sub OnRowsRemoved(ByVal e As DataGridViewRowsRemovedEventArgs)
+            MyBase.OnRowsRemoved(e)
+            Dim cm As CurrencyManager = If(TypeOf DataSource Is ICurrencyManagerProvider, CType(DataSource, ICurrencyManagerProvider).CurrencyManager, Nothing)
+            If cm IsNot Nothing AndAlso cm.Position >= cm.Count Then GetType(CurrencyManager).GetField("listposition", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(cm, cm.Count - 1)
+        End Sub
+
         ''' <summary>A function key goes first to the form (its tool bar's shortcuts: F2 new row ...), then to the grid.</summary>
         Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
             If keyData >= Keys.F1 AndAlso keyData <= Keys.F12 Then Return False

@@ -331,6 +331,7 @@ Public Class CLD__BASE
             Case "ANAGRA" : strCodice = "an_conto" : strDescr = "an_descr1"
             Case "TABANAZ" : strCodice = "codditt" : strDescr = "tb_azrags"
             Case "TABHHDIBE" : strCodice = "tb_coddibe" : strDescr = "tb_coddibe"
+            Case "ANALOTTIX" : strCodice = "alo_lottox" : strDescr = "alo_lottox"
             Case Else
                 If Not strTabella.ToUpper.StartsWith("TAB") Then Return False
                 strCodice = "tb_cod" & strTabella.Substring(3).ToLower
@@ -349,10 +350,13 @@ Public Class CLD__BASE
         ' ANAGRAF (the accounts of the members, as suppliers) is read in anagra.
         If strTabella.ToUpper = "ANAGRAF" Then strTabella = "ANAGRA"
         If Not CampiCodice(strTabella, campoCod, campoDes) Then Return False
+        ' ANALOTTIX: a lot by its code (alo_lottox) among the lots of the article strPar1.
+        Dim lotti As Boolean = strTabella.ToUpper = "ANALOTTIX"
+        If lotti Then strTabella = "ANALOTTI"
         Dim colonne As DataTable = ColonneDb(strTabella)
         Dim conDitta As Boolean = colonne.Select("nome = 'codditt'").Length > 0 AndAlso campoCod <> "codditt"
         Dim valore As Object = If(strTipo = "S", CObj(strCodice), CObj(NTSCDec(strCodice)))
-        Dim dt As DataTable = EseguiConParametri("SELECT * FROM " & strTabella.ToLower & " WHERE " & campoCod & " = @c" & If(conDitta, " AND codditt = @d", ""), "@c", valore, "@d", strDitta)
+        Dim dt As DataTable = EseguiConParametri("SELECT * FROM " & strTabella.ToLower & " WHERE " & campoCod & " = @c" & If(conDitta, " AND codditt = @d", "") & If(lotti, " AND alo_codart = @a", ""), "@c", valore, "@d", strDitta, "@a", strPar1)
         dtOut = dt
         If dt.Rows.Count = 0 Then Return False
         If dt.Columns.Contains(campoDes) Then strDescr = NTSCStr(dt.Rows(0)(campoDes))

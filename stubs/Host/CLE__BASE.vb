@@ -9,6 +9,7 @@ Public Class CLE__BASN
     Public Event RemoteEvent As NTSEventHandler
     ''' <summary>The plant the user works for (the host's multi-plant option, off here).</summary>
     Public dtoGestStab As New DTOGESTSTAB
+    Public strDittaCorrente As String = ""
 
     Public Sub ThrowRemoteEvent(ByVal e As NTSEventArgs)
         RaiseEvent RemoteEvent(Me, e)
@@ -30,7 +31,6 @@ Public Class CLE__BASE
     Public ocldBase As CLD__BASE
     Public strNomeDal As String = "BD__BASE"
     Public strNomeTabella As String = ""
-    Public strDittaCorrente As String = ""
     Public dsShared As DataSet
     Public bHasChanges As Boolean = False
     Public strPrevCelValue As String = ""
@@ -126,6 +126,16 @@ Public Class CLE__BASE
 
     Public Overridable Function TestPreSalva() As Boolean
         Return True
+    End Function
+
+    ''' <summary>The host's error handling, as the entity's own member.</summary>
+    Public Function GestErr(ByVal ex As Object, ByRef oForm As Object, Optional ByVal strInfo As String = "", Optional ByVal bMostra As Boolean = True) As String
+        Return CLN__STD.GestErr(ex, oForm, strInfo, bMostra)
+    End Function
+
+    ''' <summary>The optional modules the company is licensed for (a bit each): none here.</summary>
+    Public Function ModuliDittaDitt(ByVal strDitta As String) As Integer
+        Return 0
     End Function
 
     ''' <summary>Writes the table's changes to the database (after TestPreSalva, unless deleting).</summary>

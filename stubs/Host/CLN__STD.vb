@@ -255,6 +255,11 @@ Public Class CLE__CLDP
     Public strPar3 As String = ""
     Public nPar1 As Integer
     Public nPar2 As Integer
+    Public lContoCF As Integer
+    ''' <summary>A delivery lookup's year/centre filter and the registration number and centre of the row chosen.</summary>
+    Public lNumreg As Integer
+    Public nMagaz As Integer
+    Public bTipoProposto As Boolean
     Public ctlPar1 As Object
     Public ctlPar2 As Object
     Public bPar1 As Boolean

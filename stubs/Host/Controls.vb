@@ -6,6 +6,7 @@ Public Class NTSTextBox
 
     Private testoValidato As String = ""
     Public Property NTSDbField As String = ""
+    Public Property NTSOldValue As String = ""
     Public Property NTSRichiesto As Boolean
     Private strZoom_P As String = ""
     Private lbZoom As Label
@@ -47,6 +48,24 @@ Public Class NTSTextBox
     End Sub
     ''' <summary>The text before the last change that was validated.</summary>
     Protected ValoreValidato As String = ""
+
+    ''' <summary>
+    ''' A text the code puts in a bound box that is not being typed in goes to its field at once, as in
+    ''' the host (a new record's default date); the text the binding itself shows is left as it is.
+    ''' </summary>
+    Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+        MyBase.OnTextChanged(e)
+        Dim b As Binding = DataBindings("Text")
+        If b Is Nothing OrElse ContainsFocus OrElse FindForm() Is Nothing OrElse FindForm().ActiveControl Is Me Then Return
+        Dim drv As DataRowView = If(b.BindingManagerBase Is Nothing OrElse b.BindingManagerBase.Position < 0, Nothing, TryCast(b.BindingManagerBase.Current, DataRowView))
+        If drv Is Nothing Then Return
+        Dim v As Object = drv(b.BindingMemberInfo.BindingField)
+        If Text = If(b.FormatString <> "" AndAlso TypeOf v Is IFormattable, CType(v, IFormattable).ToString(b.FormatString, Nothing), NTSCStr(v)) Then Return
+        Try
+            b.WriteValue()
+        Catch
+        End Try
+    End Sub
 
     ''' <summary>Runs the validation as leaving the box would (Validating, Validated, ValidatedAndChanged).</summary>
     Public Function NTSValida() As Boolean
@@ -201,6 +220,10 @@ Public Class NTSTextBoxData
         NTSCaption = strCaption
     End Sub
 
+    Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal bVuoto As Boolean, ByVal strFormato As String, ByVal dMin As Date, ByVal dMax As Date)
+        NTSSetParam(Menu, strCaption, bVuoto)
+    End Sub
+
     ''' <summary>The date shown (Date.MinValue when empty); set as dd/MM/yyyy.</summary>
     Public Property TextData As Date
         Get
@@ -262,6 +285,8 @@ Public Class NTSLabel
         Senza_bordo8
         Incassato
         RiKialzatoSk
+        Flat
+        FlatNoLeft
         SoloSinistro
         Raised3D
         FondoTrasparenteConMargini
@@ -280,9 +305,11 @@ Public Class NTSLabel
         NTSMemo
         NoDraw
         Text3D
+        Embossed
     End Enum
     Public Property NTSBordeStyle As NTSBorderStyle
     Public Property NTSDbField As String = ""
+    Public Property Tooltip As String = ""
 
     ''' <summary>A caption (no border) sized for the host's font gets the room its text needs in this machine's font.</summary>
     Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
@@ -314,6 +341,22 @@ Public Class NTSCheckBox
         Get
             Return NTSCStr(If(Checked, Properties.ValueChecked, Properties.ValueUnchecked))
         End Get
+    End Property
+    Public Property NTSCheckValue As Object
+        Get
+            Return Properties.ValueChecked
+        End Get
+        Set(ByVal value As Object)
+            Properties.ValueChecked = value
+        End Set
+    End Property
+    Public Property NTSUnCheckValue As Object
+        Get
+            Return Properties.ValueUnchecked
+        End Get
+        Set(ByVal value As Object)
+            Properties.ValueUnchecked = value
+        End Set
     End Property
     Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal oChecked As Object, ByVal oUnchecked As Object)
         Properties.ValueChecked = oChecked
@@ -361,6 +404,8 @@ End Class
 
 Public Class NTSButton
     Inherits DevExpress.XtraEditors.SimpleButton
+    Public Property ImageText As String = ""
+    Public Property NTSContextMenu As Object
 End Class
 
 Public Class NTSPanel
@@ -369,6 +414,7 @@ End Class
 
 Public Class NTSGroupBox
     Inherits DevExpress.XtraEditors.GroupControl
+    Public Property ShowCaption As Boolean = True
 End Class
 
 Public Class NTSFlowLayoutPanel

@@ -74,7 +74,7 @@ Public Class FRMORSEIC
     Public Overridable Sub cmdOk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdOk.Click
         ValidaLastControl()
         Dim dt As DataTable = oCleGnnp.Elabora(oCleGnnp.DecodificaTipo(opImp0.Checked, opImp1.Checked, opImp2.Checked, opImp3.Checked), If(ckTutto.NTSCheckedValue = "S", 0, NTSCInt(edConto.Text)))
-        oApp.MsgBoxInfo("Ordini elaborati: " & dt.Rows.Count & String.Concat(dt.Rows.Cast(Of DataRow).Select(Function(r) vbCrLf & r("td_tipork").ToString & " " & NTSCStr(r("td_anno")) & "/" & NTSCStr(r("td_serie")).Trim & "/" & NTSCStr(r("td_numord")) & " cliente " & NTSCStr(r("td_conto")))))
+        oApp.MsgBoxInfo("Ordini elaborati: " & dt.Rows.Count & String.Concat(dt.Rows.Cast(Of DataRow).Select(Function(r) vbCrLf & "Ordine " & r("td_tipork").ToString & " " & NTSCStr(r("td_anno")) & " n. " & NTSCStr(r("td_numord")) & " cliente " & NTSCStr(r("td_conto")))))
     End Sub
 End Class
 

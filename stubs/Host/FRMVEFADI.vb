@@ -74,7 +74,7 @@ Public Class FRMVEFADI
     Public Overridable Sub cmdOk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdOk.Click
         ValidaLastControl()
         Dim dt As DataTable = oCleFadi.Elabora(DittaCorrente, NTSCInt(edAnnodoc.Text))
-        oApp.MsgBoxInfo("Documenti fatturati: " & dt.Rows.Count & String.Concat(dt.Rows.Cast(Of DataRow).Select(Function(r) vbCrLf & "DDT " & NTSCStr(r("tm_serie")).Trim & "/" & NTSCStr(r("tm_numdoc")) & " del " & NTSCDate(r("tm_datdoc")).ToString("dd/MM/yyyy"))))
+        oApp.MsgBoxInfo("Documenti fatturati: " & dt.Rows.Count & String.Concat(dt.Rows.Cast(Of DataRow).Select(Function(r) vbCrLf & "DDT n. " & NTSCStr(r("tm_numdoc")) & " del " & NTSCDate(r("tm_datdoc")).ToString("dd/MM/yyyy"))))
         oMenu.SaveSettingBus("Bsvefadi", "RECENT", ".", "LastTest", "edAnnodoc:" & edAnnodoc.Text, " ", "", "")
     End Sub
 

@@ -127,6 +127,10 @@ Public Class FRM__CHIL
         Return True
     End Function
 
+    ''' <summary>The host would move on to the next control after an Enter handled in KeyDown: the stand-in never moves on Enter.</summary>
+    Public Sub NTSKeyDownEnterNotEmulateTabNow()
+    End Sub
+
     ''' <summary>The host runs the form's customising scripts here: the stand-in has none.</summary>
     Public Overridable Function NTSScriptExec(ByVal strEvento As String, ByVal oForm As Object, Optional ByVal oPar As Object = Nothing) As Object
         Return Nothing
@@ -247,6 +251,8 @@ Public Class FRM__CHIL
             If p IsNot Nothing Then campo = NTSCStr(p.GetValue(c))
             If campo = "" Then Continue For
             campo = campo.Substring(campo.IndexOf("."c) + 1)
+            ' A column the table does not have (a description no code fills) binds nothing.
+            If TypeOf dc.List Is DataView AndAlso Not CType(dc.List, DataView).Table.Columns.Contains(campo) Then Continue For
             c.DataBindings.Clear()
             If TypeOf c Is DevExpress.XtraEditors.CheckEdit OrElse TypeOf c Is DevExpress.XtraEditors.ComboBoxEdit Then
                 c.DataBindings.Add("EditValue", dc, campo, True, DataSourceUpdateMode.OnValidation)

@@ -1,7 +1,7 @@
 ' Stand-in for the host's customer/supplier registry (a plain one: the host's registry is not rebuilt):
 ' its entity CLE__CLIE and its standard form FRM__CLIE, which a part's override (FRO__CLIE) derives from.
 ' The account typed in the box (or the program's parameter) opens its ANAGRA row, bound through dcClie,
-' and its destinations (DESTDIV); the pages flExport and flCondizioniFornitura take the override's
+' and its destinations (DESTDIV); the panels flExport and flCondizioniFornitura take the override's
 ' groups; Salva (F9) writes them, Zoom (F5) runs the zoom of the focused box, Esci closes.
 
 ''' <summary>The customer entity: an account's ANAGRA row and its destinations, read and written.</summary>
@@ -81,7 +81,6 @@ Public Class FRM__CLIE
     Public WithEvents tlbEsci As NTSBarButtonItem
     Public WithEvents edConto As NTSTextBoxNum
     Public lbDescr1 As NTSLabel
-    Public tbClie As TabControl
     Public flExport As NTSFlowLayoutPanel
     Public flCondizioniFornitura As NTSFlowLayoutPanel
 
@@ -109,15 +108,10 @@ Public Class FRM__CLIE
         lbDescr1 = New NTSLabel With {.Name = "lbDescr1", .Location = New System.Drawing.Point(200, 10), .AutoSize = True}
         Dim pnTesta As New Panel With {.Dock = DockStyle.Top, .Height = 36}
         pnTesta.Controls.AddRange({New Label With {.Text = "Conto", .Location = New System.Drawing.Point(8, 10), .AutoSize = True}, edConto, lbDescr1})
-        flExport = New NTSFlowLayoutPanel With {.Name = "flExport", .Dock = DockStyle.Fill, .AutoScroll = True}
+        flExport = New NTSFlowLayoutPanel With {.Name = "flExport", .Dock = DockStyle.Left, .Width = 480, .AutoScroll = True}
         flCondizioniFornitura = New NTSFlowLayoutPanel With {.Name = "flCondizioniFornitura", .Dock = DockStyle.Fill, .AutoScroll = True}
-        tbClie = New TabControl With {.Dock = DockStyle.Fill}
-        For Each p As KeyValuePair(Of String, Control) In {New KeyValuePair(Of String, Control)("Export", flExport), New KeyValuePair(Of String, Control)("Condizioni di fornitura", flCondizioniFornitura)}
-            Dim pg As New TabPage(p.Key)
-            pg.Controls.Add(p.Value)
-            tbClie.TabPages.Add(pg)
-        Next
-        Controls.Add(tbClie)
+        Controls.Add(flCondizioniFornitura)
+        Controls.Add(flExport)
         Controls.Add(pnTesta)
         NtsBarManager1.Form = Me
         Text = "Anagrafica clienti/fornitori"
@@ -171,6 +165,7 @@ Public Class FRM__CLIE
     Public Overridable Function Salva(Optional ByVal bChiedi As Boolean = True) As Boolean
         If dsClie Is Nothing Then Return True
         ValidaLastControl()
+        ScriviCaselle(Me)
         dcClie.EndEdit()
         If Not oCleClie.RecordIsChanged Then Return True
         If bChiedi Then
@@ -185,6 +180,18 @@ Public Class FRM__CLIE
         End If
         Return oCleClie.Salva(False)
     End Function
+
+    ''' <summary>The check boxes' and combos' state goes to their fields (set by the code, or with the focus still on them).</summary>
+    Friend Shared Sub ScriviCaselle(ByVal c As Control)
+        For Each x As Control In c.Controls
+            If TypeOf x Is NTSCheckBox OrElse TypeOf x Is NTSComboBox Then
+                For Each b As Binding In x.DataBindings
+                    b.WriteValue()
+                Next
+            End If
+            ScriviCaselle(x)
+        Next
+    End Sub
 
     Private Sub tlbSalva_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbSalva.ItemClick
         Salva(False)

@@ -1,6 +1,6 @@
 ' Stand-in for the host's destinations form FRM__DESG (a plain one), which a part's override (FRO__DESG)
 ' derives from: the destinations of an account that the customer form hands it (InitEntity), listed on
-' the left and bound through dcDesg (code, name); the pages flPrincipale and flAltriDati take the
+' the left and bound through dcDesg (code, name); the panels flPrincipale and flAltriDati take the
 ' override's groups. The parameter APRI;n opens on destination n, NUOV;0 adds a new one; Nuovo (F2)
 ' adds one, Cancella (F4) deletes the shown one, Esci (or closing) hands the rows back.
 Public Class FRM__DESG
@@ -19,7 +19,6 @@ Public Class FRM__DESG
     Public lsDest As ListBox
     Public edDd_coddest As NTSTextBoxNum
     Public edDd_nomdest As NTSTextBoxStr
-    Public tbDesg As TabControl
     Public flPrincipale As NTSFlowLayoutPanel
     Public flAltriDati As NTSFlowLayoutPanel
 
@@ -47,20 +46,15 @@ Public Class FRM__DESG
         edDd_nomdest = New NTSTextBoxStr With {.Name = "edDd_nomdest", .Location = New System.Drawing.Point(90, 34), .Width = 360, .NTSDbField = "DESTDIV.dd_nomdest"}
         Dim pnTesta As New Panel With {.Dock = DockStyle.Top, .Height = 62}
         pnTesta.Controls.AddRange({New Label With {.Text = "Codice", .Location = New System.Drawing.Point(8, 10), .AutoSize = True}, edDd_coddest, New Label With {.Text = "Nome", .Location = New System.Drawing.Point(8, 36), .AutoSize = True}, edDd_nomdest})
-        flPrincipale = New NTSFlowLayoutPanel With {.Name = "flPrincipale", .Dock = DockStyle.Fill, .AutoScroll = True}
+        flPrincipale = New NTSFlowLayoutPanel With {.Name = "flPrincipale", .Dock = DockStyle.Left, .Width = 480, .AutoScroll = True}
         flAltriDati = New NTSFlowLayoutPanel With {.Name = "flAltriDati", .Dock = DockStyle.Fill, .AutoScroll = True}
-        tbDesg = New TabControl With {.Dock = DockStyle.Fill}
-        For Each p As KeyValuePair(Of String, Control) In {New KeyValuePair(Of String, Control)("Principale", flPrincipale), New KeyValuePair(Of String, Control)("Altri dati", flAltriDati)}
-            Dim pg As New TabPage(p.Key)
-            pg.Controls.Add(p.Value)
-            tbDesg.TabPages.Add(pg)
-        Next
-        Controls.Add(tbDesg)
+        Controls.Add(flAltriDati)
+        Controls.Add(flPrincipale)
         Controls.Add(pnTesta)
         Controls.Add(lsDest)
         NtsBarManager1.Form = Me
         Text = "Destinazioni diverse"
-        Size = New System.Drawing.Size(900, 680)
+        Size = New System.Drawing.Size(1180, 560)
         StartPosition = FormStartPosition.CenterParent
     End Sub
 
@@ -125,6 +119,7 @@ Public Class FRM__DESG
 
     Private Sub FRM__DESG_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ValidaLastControl()
+        FRM__CLIE.ScriviCaselle(Me)
         dcDesg.EndEdit()
     End Sub
 End Class

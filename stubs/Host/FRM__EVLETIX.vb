@@ -17,6 +17,16 @@ Public Class CLE__EVLETIX
                 Return CLD__BASE.EseguiConParametri("SELECT td_numord, td_serie, td_anno, td_tipork, td_datord, td_conto, IFNULL(an_descr1, '') AS xx_conto, td_totlordo, td_acuradi, td_vettor, td_totcoll, td_peso, td_pesonetto, testord.codditt FROM testord LEFT JOIN anagra ON anagra.codditt = testord.codditt AND an_conto = td_conto WHERE testord.codditt = @d" & If(oParam.strDescr.Trim = "", "", " AND " & oParam.strDescr) & " ORDER BY td_anno, td_serie, td_numord", "@d", strDitta)
             Case "ZOOMDOPIGP"
                 Return CLD__BASE.EseguiConParametri("SELECT tb_codhhdi, tb_deshhdi, backcolor_row FROM tabhhdi WHERE codditt = @d ORDER BY tb_codhhdi", "@d", strDitta)
+            Case "ZOOMDESTDIV"
+                ' The destinations handed in oParam.oParam (table DESTDIV), else those of account lContoCF.
+                Dim dt As DataTable = If(TypeOf oParam?.oParam Is DataSet, CType(oParam.oParam, DataSet).Tables("DESTDIV"), CLD__BASE.EseguiConParametri("SELECT * FROM destdiv WHERE codditt = @d AND dd_conto = @c", "@d", strDitta, "@c", oParam?.lContoCF))
+                Dim dtZoom As New DataTable
+                dtZoom.Columns.Add("Codice", GetType(Integer))
+                dtZoom.Columns.Add("Descrizione", GetType(String))
+                For Each r As DataRow In dt.Select("", "dd_coddest")
+                    dtZoom.Rows.Add(r("dd_coddest"), r("dd_nomdest"))
+                Next
+                Return dtZoom
             Case Else
                 Return NTSZOOM.Righe(strZoom, strDitta)
         End Select

@@ -16,6 +16,7 @@ Public Class NTSGridView
     Public Property GroupPanelText As String = ""
     Public Property NTSMenuContext As Object
     Public Property NTSCaption As String = ""
+    Public Property MinRowHeight As Integer
     Public oMenu As CLE__MENU
 
     Public Event NTSBeforeRowUpdate As DevExpress.XtraGrid.Views.Base.RowAllowEventHandler

@@ -14,6 +14,7 @@ Public Class NTSZOOM
             Case 4, 5, 6 : Return "ZOOMANAGRA"
             Case NTSTextBoxNum.MD_TYPE_TABE.TIPO_TABCAGE : Return "ZOOMTABCAGE"
             Case 86 : Return "ZOOMTABCAUC"
+            Case 87 : Return "ZOOMTABCAUM"
             Case 304 : Return "ZOOMTABVETT"
             Case 264 : Return "ZOOMTABSTAT"
             Case Else : Return ""

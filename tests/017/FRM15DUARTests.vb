@@ -76,7 +76,7 @@ Public Class FRM15DUARTests
         End Using
         Dim b = Sql("SELECT * FROM artico WHERE codditt = @d AND ar_codart = 'B'", "@d", Ditta).Rows(0)
         Assert.Equal({"Vino B", "LT", "DB2", "2023"}, {b("ar_descr"), b("ar_unmis"), b("ar_coddb"), b("ar_hhannata")}.Select(Function(v) NTSCStr(v)).ToArray)
-        Assert.Equal("Bottiglia", Sql("SELECT ar_descr FROM artico WHERE codditt = @d AND ar_codart = 'C1B'", "@d", Ditta).Rows(0)(0))
+        Assert.Equal("PZ", Sql("SELECT ar_unmis FROM artico WHERE codditt = @d AND ar_codart = 'C1B'", "@d", Ditta).Rows(0)(0))
         Assert.Equal(1, Sql("SELECT * FROM distbas WHERE codditt = @d AND db_coddb = 'DB2'", "@d", Ditta).Rows.Count)
         Assert.Equal({"C1B", "C2"}, Sql("SELECT md_codfigli FROM movdis WHERE codditt = @d AND md_coddb = 'DB2' ORDER BY md_riga", "@d", Ditta).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray)
         Assert.Equal("Vino A", Sql("SELECT ar_descr FROM artico WHERE codditt = @d AND ar_codart = 'A'", "@d", Ditta).Rows(0)(0))

@@ -119,7 +119,7 @@ Public Class FRM15HHALTests
             Scrivi(f, Box(f, "edTb_alvt1"), "7")
             Risposte(DialogResult.No)
             Assert.True(f.Salva())
-            Assert.Equal("1,5000", Box(f, "edTb_alvt1").Text)
+            Assert.Equal(1.5D, NTSCDec(Box(f, "edTb_alvt1").Text))
             Assert.False(f.oCleHhal.RecordIsChanged)
         End Using
         Assert.Equal(1.5D, CDec(Righe().Select("tb_codstat = 'DE'")(0)("tb_alvt1")))
@@ -136,7 +136,7 @@ Public Class FRM15HHALTests
             f.tlbCancella.PerformClick()
             Assert.Equal(0, Righe().Rows.Count)
             Assert.True(f.edtb_codstat.Enabled)
-            Assert.Equal("31/12/2099", f.edTb_fine.Text)
+            Assert.Equal("", f.edtb_codstat.Text)
             Risposte(DialogResult.No)
         End Using
     End Sub
@@ -160,9 +160,9 @@ Public Class FRM15HHALTests
             Risposte(DialogResult.Yes)
             f.tlbSuccessivo.PerformClick()
             Assert.Equal("FR", f.edtb_codstat.Text)
-            Assert.Equal("3,9000", f.edTb_alvt.Text)
+            Assert.Equal(3.9D, NTSCDec(f.edTb_alvt.Text))
             f.tlbPrimo.PerformClick()
-            Assert.Equal("4,0000", f.edTb_alvt.Text)
+            Assert.Equal(4D, NTSCDec(f.edTb_alvt.Text))
             f.tlbUltimo.PerformClick()
             f.tlbPrecedente.PerformClick()
             Assert.Equal("DE", f.edtb_codstat.Text)

@@ -117,6 +117,27 @@ Public Class FRM15NOTETests
     End Sub
 
     <Fact>
+    Public Sub Nuovo_Ripristina_TogliLaRigaNuova_PoiNessunaDomanda()
+        Using f = Apri(Of FRM15NOTE)()
+            f.ActiveControl = f.grTabe
+            f.tlbNuovo.PerformClick()
+            Risposte(DialogResult.Yes)
+            f.tlbRipristina.PerformClick()
+            Assert.Equal(2, f.grvTabe.RowCount)
+            Assert.False(f.ocleTabe.RecordIsChanged)
+            f.grvTabe.SetFocusedRowCellValue(f.tb_testo, "Cambiata")
+            Risposte(DialogResult.Yes)
+            f.tlbRipristina.PerformClick()
+            Risposte()
+            f.grvTabe.FocusedRowHandle = 1
+            f.tlbNuovo.PerformClick()
+            Assert.Empty(NTSMessaggi.Mostrati)
+            Risposte(DialogResult.No)
+        End Using
+        Assert.Equal(3, Note().Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub Zoom_SulConto_MetteIlContoScelto()
         Using f = Apri(Of FRM15NOTE)()
             f.tlbNuovo.PerformClick()
@@ -149,5 +170,19 @@ Public Class FRM15NOTETests
         Assert.True(f.IsDisposed)
         Assert.Single(Note().Select("tb_testo = 'Telefonare subito'"))
         Assert.Equal("Salvare le modifiche apportate?", NTSMessaggi.Mostrati.First)
+    End Sub
+
+    <Fact>
+    Public Sub Esci_ConModificaAnnullato_ChiedeUnaVoltaEResta()
+        Using f = Apri(Of FRM15NOTE)()
+            f.ActiveControl = f.grTabe
+            f.grvTabe.SetFocusedRowCellValue(f.tb_testo, "Non ancora")
+            Risposte(DialogResult.Cancel)
+            f.tlbEsci.PerformClick()
+            Assert.False(f.IsDisposed)
+            Assert.Single(NTSMessaggi.Mostrati)
+            Risposte(DialogResult.No)
+        End Using
+        Assert.Empty(Note().Select("tb_testo = 'Non ancora'"))
     End Sub
 End Class

@@ -527,7 +527,7 @@ Partial Public Class FRM15ANCO
                 Case 6 ' Riepilogo conferenti x uva
                     CrpeArg = oMenu.ReportPEInit(oApp.Ditta, Me, "BSVIANCO", "Reports4", " ", 0, nDestin, "BSVIUVSC.RPT", False, "Riepilogo conferenti per uva", False)
                     If sCodVitigno.Trim > "" Then
-                        SelFormula &= " AND {TABHHVISO.vs_codiceuva} <> '" & sCodVitigno.Replace("'", "''") & "'"
+                        SelFormula &= " AND {TABHHVISO.vs_codiceuva} = '" & sCodVitigno.Replace("'", "''") & "'"
                     End If
             End Select
 
