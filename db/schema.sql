@@ -270,8 +270,6 @@ CREATE TABLE IF NOT EXISTS organig (
   codditt VARCHAR(12) NOT NULL, og_conto INT NOT NULL, og_coddest INT NOT NULL DEFAULT 0, og_tipork CHAR(1) NOT NULL DEFAULT 'I',
   og_codruaz VARCHAR(4) NOT NULL DEFAULT '', og_email VARCHAR(100) NOT NULL DEFAULT '',
   PRIMARY KEY (codditt, og_conto, og_coddest, og_tipork, og_codruaz));
-ALTER TABLE movmag ADD COLUMN IF NOT EXISTS mm_ortipo CHAR(1) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS mm_oranno SMALLINT NOT NULL DEFAULT 0,
-  ADD COLUMN IF NOT EXISTS mm_orserie VARCHAR(3) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS mm_ornum INT NOT NULL DEFAULT 0;
 CREATE TABLE IF NOT EXISTS tabvett (
   codditt VARCHAR(12) NOT NULL, tb_codvett INT NOT NULL, tb_desvett VARCHAR(50) NOT NULL DEFAULT '',
   PRIMARY KEY (codditt, tb_codvett));
@@ -281,27 +279,27 @@ CREATE TABLE IF NOT EXISTS tabnuma (
 CREATE TABLE IF NOT EXISTS ttoltomo (
   codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_olprogr INT NOT NULL, tt_motipork CHAR(1) NOT NULL DEFAULT 'R',
   tt_moanno SMALLINT NOT NULL DEFAULT 0, tt_moserie VARCHAR(3) NOT NULL DEFAULT ' ', tt_monumord INT NOT NULL DEFAULT 0,
-  PRIMARY KEY (codditt, instid, tt_olprogr));
+  PRIMARY KEY (codditt, instid, tt_olprogr), KEY (instid));
 CREATE TABLE IF NOT EXISTS tthhstdisc (
   codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_conto INT NOT NULL DEFAULT 0, tt_tipork CHAR(1) NOT NULL DEFAULT '',
   tt_anno SMALLINT NOT NULL DEFAULT 0, tt_serie VARCHAR(3) NOT NULL DEFAULT '', tt_datdoc DATETIME NULL, tt_numdoc INT NOT NULL DEFAULT 0,
-  tt_acuradi CHAR(1) NOT NULL DEFAULT '', tt_vettor INT NOT NULL DEFAULT 0, tt_sequenza INT NOT NULL DEFAULT 0);
+  tt_acuradi CHAR(1) NOT NULL DEFAULT '', tt_vettor INT NOT NULL DEFAULT 0, tt_sequenza INT NOT NULL DEFAULT 0, KEY (instid));
 CREATE TABLE IF NOT EXISTS tthhstimb (
-  codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_codhhcn INT NOT NULL, tt_colli DECIMAL(18,3) NOT NULL DEFAULT 0);
+  codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_codhhcn INT NOT NULL, tt_colli DECIMAL(18,3) NOT NULL DEFAULT 0, KEY (instid));
 CREATE TABLE IF NOT EXISTS tthhstvini (
-  codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_codhhar VARCHAR(50) NOT NULL, tt_qta DECIMAL(18,3) NOT NULL DEFAULT 0);
+  codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_codhhar VARCHAR(50) NOT NULL, tt_qta DECIMAL(18,3) NOT NULL DEFAULT 0, KEY (instid));
 CREATE TABLE IF NOT EXISTS tthhstetic (
   codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_tipork CHAR(1) NOT NULL DEFAULT '', tt_anno SMALLINT NOT NULL DEFAULT 0,
   tt_serie VARCHAR(3) NOT NULL DEFAULT '', tt_numdoc INT NOT NULL DEFAULT 0, tt_codart VARCHAR(50) NOT NULL DEFAULT '',
   tt_desart VARCHAR(80) NOT NULL DEFAULT '', tt_codhhcn INT NOT NULL DEFAULT 0, tt_coddest INT NOT NULL DEFAULT 0,
-  tt_conto INT NOT NULL DEFAULT 0, tt_etichetta INT NOT NULL DEFAULT 0);
+  tt_conto INT NOT NULL DEFAULT 0, tt_etichetta INT NOT NULL DEFAULT 0, KEY (instid));
 CREATE TABLE IF NOT EXISTS tthhstmiste (
   codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_codart VARCHAR(50) NOT NULL DEFAULT '', tt_colli DECIMAL(18,3) NOT NULL DEFAULT 0,
   tt_qta DECIMAL(18,3) NOT NULL DEFAULT 0, tt_peso DECIMAL(18,3) NOT NULL DEFAULT 0, tt_mista VARCHAR(255) NOT NULL DEFAULT '',
   tt_codcn INT NOT NULL DEFAULT 0, tt_acuradi CHAR(1) NOT NULL DEFAULT '', tt_vettor INT NOT NULL DEFAULT 0,
-  tt_numconf INT NOT NULL DEFAULT 0, tt_confronto VARCHAR(4000) NOT NULL DEFAULT '');
+  tt_numconf INT NOT NULL DEFAULT 0, tt_confronto VARCHAR(4000) NOT NULL DEFAULT '', KEY (instid));
 CREATE TABLE IF NOT EXISTS tthhstconf (
-  codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_confronto VARCHAR(4000) NOT NULL DEFAULT '');
+  codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_confronto VARCHAR(4000) NOT NULL DEFAULT '', KEY (instid));
 
 -- 017 article duplication: the articles' texts, unit, bill of materials and vintage; the bills of
 -- materials (DISTBAS) and their lines (MOVDIS: component and quantity).
@@ -556,3 +554,19 @@ CREATE TABLE IF NOT EXISTS tabcaum (
 CREATE TABLE IF NOT EXISTS tabhhct (
   codditt VARCHAR(12) NOT NULL, tb_codhhct VARCHAR(30) NOT NULL, tb_deshhct VARCHAR(250) NOT NULL DEFAULT '',
   PRIMARY KEY (codditt, tb_codhhct));
+
+-- 016 container returns on a document: the document's container balances (SALHHVUO, the balance net of the
+-- returns recorded) and the movements' document key (MOVHHVUO; a return is a row of type R).
+CREATE TABLE IF NOT EXISTS salhhvuo (
+  codditt VARCHAR(12) NOT NULL, sv_tipork CHAR(1) NOT NULL, sv_anno SMALLINT NOT NULL, sv_serie VARCHAR(3) NOT NULL DEFAULT ' ',
+  sv_numdoc INT NOT NULL, sv_codart VARCHAR(50) NOT NULL, sv_precedente INT NOT NULL DEFAULT 0, sv_reso INT NOT NULL DEFAULT 0,
+  sv_saldo INT NOT NULL DEFAULT 0, sv_prezzo DECIMAL(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (codditt, sv_tipork, sv_anno, sv_serie, sv_numdoc, sv_codart));
+ALTER TABLE movhhvuo ADD COLUMN IF NOT EXISTS mvv_tipork CHAR(1) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS mvv_anno SMALLINT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS mvv_serie VARCHAR(3) NOT NULL DEFAULT ' ',
+  ADD COLUMN IF NOT EXISTS mvv_numdoc INT NOT NULL DEFAULT 0;
+ALTER TABLE movmag ADD COLUMN IF NOT EXISTS mm_stasino CHAR(1) NOT NULL DEFAULT 'S';
+
+-- 014: the order a delivery document's row comes from (movmag is created above).
+ALTER TABLE movmag ADD COLUMN IF NOT EXISTS mm_ortipo CHAR(1) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS mm_oranno SMALLINT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS mm_orserie VARCHAR(3) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS mm_ornum INT NOT NULL DEFAULT 0;

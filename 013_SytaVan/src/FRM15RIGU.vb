@@ -152,7 +152,7 @@ Public Class FRM15RIGU
         AddHandler oCleConf.RemoteEvent, AddressOf GestisciEventiEntity
         If Not oCleConf.Init(oApp, NTSScript, _
                                     oMenu.oCleComm, _
-                                    "MOVHHCONF", False, , "") Then
+                                    "MOVHHCONF", False, "", "") Then
             Return False
         End If
 
@@ -304,15 +304,15 @@ Public Class FRM15RIGU
         Dim Cont_campi As Integer = 0
         Dim sChiave As String = ""
         Dim oEntyParam As CLE__CLDP = Nothing
-        ' Each "|"-separated part is matched on its first 10 characters, and the grade is parsed
-        ' from character 11 onward. This first pass runs before the IsMyThrowRemoteEvent check, so
+        ' Each "|"-separated part is matched on its first 9 characters, and the grade is parsed
+        ' from character 10 onward. This first pass runs before the IsMyThrowRemoteEvent check, so
         ' it is not filtered by it.
         If e.TipoEvento.Trim.Length >= 10 Then
             strvettevento = e.TipoEvento.Split("|")
             For nCont = 0 To strvettevento.Length - 1
-                Select Case strvettevento(nCont).Substring(0, 10)
+                Select Case strvettevento(nCont).Substring(0, 9)
                     Case "AGGGRADO:"
-                        edGrado.Text = NTSCDec(strvettevento(nCont).Substring(11)).ToString
+                        edGrado.Text = NTSCDec(strvettevento(nCont).Substring(9)).ToString
                 End Select
             Next
         End If
@@ -696,7 +696,7 @@ Public Class FRM15RIGU
 
     End Sub
 
-    Private Sub cbcu_centro_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbcu_centro_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbcu_centro.SelectedIndexChanged
         'MODIFICA AL CENTRO RACCOLTA 10/02/2020
         oCleConf.CentroRaccolta = NTSCShort(cbcu_centro.SelectedValue)
         ElencoConferimenti()

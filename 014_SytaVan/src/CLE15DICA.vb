@@ -829,6 +829,7 @@ Public Class CLE15DICA
             End If
 
         Catch ex As Exception
+            If oCldDica.IsInTrans Then oCldDica.AnnullaTrans()
             CLN__STD.GestErr(ex, Me)
             bRet = False
         End Try
@@ -1576,6 +1577,7 @@ Public Class CLE15DICA
             End If
 
         Catch ex As Exception
+            If oCldDica.IsInTrans Then oCldDica.AnnullaTrans()
             CLN__STD.GestErr(ex, Me)
             bRet = False
         End Try
@@ -1714,6 +1716,7 @@ Public Class CLE15DICA
 
 
         Catch ex As Exception
+            If oCldDica.IsInTrans Then oCldDica.AnnullaTrans()
 
             CLN__STD.GestErr(ex, Me)
             bRet = False
@@ -1812,12 +1815,12 @@ Public Class CLE15DICA
             Next
 
             If bRet Then
-                ' The header delete matches tb_coddist without tb_annodist.
-                strSQL = String.Format("DELETE tabhhdc WHERE codditt = {0} AND tb_coddist = {1}", _
+                ' The header of the manifest's year (the one opened) is deleted.
+                strSQL = String.Format("DELETE tabhhdc WHERE codditt = {0} AND tb_coddist = {1} AND tb_annodist = {2}", _
                                 CLN__STD.CStrSQL(strDittaCorrente), _
-                                nDistinta)
-                Call ScriviLogDistinta(strSQL, lRisultato)
+                                nDistinta, AnnoDistinta)
                 lRisultato = oCldDica.Execute(strSQL, , dbConn)
+                Call ScriviLogDistinta(strSQL, lRisultato)
                 If lRisultato = -1 Then
                     If oCldDica.IsInTrans Then oCldDica.AnnullaTrans()
                     bRet = False
@@ -1833,6 +1836,7 @@ Public Class CLE15DICA
 
 
         Catch ex As Exception
+            If oCldDica.IsInTrans Then oCldDica.AnnullaTrans()
 
             CLN__STD.GestErr(ex, Me)
             bRet = False

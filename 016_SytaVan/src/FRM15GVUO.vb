@@ -331,7 +331,7 @@ Partial Public Class FRM15GVUO
                 ' is zero-padded to 4 digits, the number to 9, and the progressive is always nine
                 ' zeros. For example, tipork B, year 2024, serie A and number 123 give
                 ' "APRI;B;2024;A;000000123;000000000".
-                sParam = "APRI;" & sTipoDoc & ";" & Right("".PadLeft(4, "0"c) & NTSCStr(nAnnoDoc), 4) & ";" & sSerieDoc & ";" & Right("".PadLeft(9, "0"c) & NTSCStr(nNumDoc), 9) & ";" & nNumProgr.ToString("".PadLeft(9, "0"c))
+                sParam = "APRI;" & sTipoDoc & ";" & Strings.Right("".PadLeft(4, "0"c) & NTSCStr(nAnnoDoc), 4) & ";" & sSerieDoc & ";" & Strings.Right("".PadLeft(9, "0"c) & NTSCStr(nNumDoc), 9) & ";" & nNumProgr.ToString("".PadLeft(9, "0"c))
 
                 Call oMenu.RunChild("BSVEBOLL", "CLSVEBOLL", "Gestione Documenti", DittaCorrente, "", "", Nothing, sParam, False, True)
 

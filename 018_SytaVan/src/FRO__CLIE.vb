@@ -102,6 +102,7 @@ Partial Public Class FRO__CLIE
           End If
         Next
         'pulisco la risposta
+        response.Close()
         strMsgBox = strMsgBox.Replace("back to the begin", "")
 
 

@@ -162,6 +162,7 @@ Partial Public Class FRO__DESG
         For Each Riga As String In StripHTML(SEED_Reader.ReadToEnd).Split((Chr(13) & Chr(10)).ToCharArray)
           If Riga.Trim > "" Then Seed &= Riga & Chr(13) & Chr(10)
         Next Riga
+        SEED_Response.Close()
         Seed = Seed.Replace("back to the begin", "")
         ' The message box is shown before the date and check box are updated.
         oApp.MsgBoxInfo(Seed)

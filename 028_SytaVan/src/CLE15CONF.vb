@@ -961,9 +961,18 @@ Public Class CLE15CONF
         End If
         dsShared.AcceptChanges()
       End If
+      'I controlli precedono i lotti: un salvataggio rifiutato o una cancellazione non creano lotti.
+      If strState = "D" Then
+        If Not TestPreCancella() Then
+          Return False
+        End If
+      ElseIf Not TestPreSalva() Then
+        'Tolto il test sulla precancella và fatto sulla datareg.
+        Return False
+      End If
       'Recupero il codice articolo associato al lotto finito(questo lo devo sempre memorizzare ),quindi non controllo il tipo 
       'conferimento.
-      If oCldConf.ValCodiceDb(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_codart").ToString, strDittaCorrente, "ARTICO", "S", strCodart, dttart) Then
+      If strState <> "D" AndAlso oCldConf.ValCodiceDb(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_codart").ToString, strDittaCorrente, "ARTICO", "S", strCodart, dttart) Then
         If (dttart.Rows(0).Item("ar_geslotti").ToString = "S") AndAlso (NTSCShort(dttart.Rows(0).Item("ar_codtlox")) > 0) Then
           dttseltotalex.Rows.Add(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_datareg"), dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_conto"))
           dttparamtotalex.Rows.Add(0, "M", dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_codart"))
@@ -986,7 +995,7 @@ Public Class CLE15CONF
       oCldConf.nLottoSupero = 0
       dttart = New DataTable
       'Devo caricare il prodotto sul lotto quando è stato superato comunque è definibile anche in fase di apertura.
-      If NTSCStr(dsShared.Tables("MOVHHCONF").Rows(0).Item("xx_articolosupero")).Trim <> "" Then
+      If strState <> "D" AndAlso NTSCStr(dsShared.Tables("MOVHHCONF").Rows(0).Item("xx_articolosupero")).Trim <> "" Then
         If oCldConf.ValCodiceDb(dsShared.Tables("MOVHHCONF").Rows(0).Item("xx_articolosupero").ToString, strDittaCorrente, "ARTICO", "S", strCodart, dttart) Then
           If (dttart.Rows(0).Item("ar_geslotti").ToString = "S") AndAlso (NTSCShort(dttart.Rows(0).Item("ar_codtlox")) > 0) Then
             dttparamtotalex.Rows(0).Item("ec_codart") = dsShared.Tables("MOVHHCONF").Rows(0).Item("xx_articolosupero")
@@ -1007,9 +1016,6 @@ Public Class CLE15CONF
       End If
       'Cancella il conferimento corrente.
       If strState = "D" Then
-        If Not TestPreCancella() Then
-          Return False
-        End If
         If (NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_rifnumdoc")) > 0) Then
           If IstanziaVeboll() Then
             Dim dsSharedBoll As New DataSet
@@ -1021,10 +1027,6 @@ Public Class CLE15CONF
           End If
         End If
       Else
-        'Tolto il test sulla precancella và fatto sulla datareg.
-        If Not TestPreSalva() Then
-          Return False
-        End If
         dsShared.AcceptChanges()
       End If
 

@@ -113,8 +113,10 @@ Namespace DevExpress.XtraEditors
     Public Class ComboBoxEdit
         Inherits ComboBox
         Public ReadOnly Property Properties As New EditProperties
+        ''' <summary>Each combo keeps its own choice, also when several are given one list (DataSource) to show.</summary>
         Public Sub New()
             DropDownStyle = ComboBoxStyle.DropDownList
+            BindingContext = New BindingContext
         End Sub
         Public Property EditValue As Object
             Get

@@ -69,10 +69,22 @@ Namespace DevExpress.XtraGrid
             If cm IsNot Nothing AndAlso cm.Position >= cm.Count Then GetType(CurrencyManager).GetField("listposition", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(cm, cm.Count - 1)
         End Sub
 
-        ''' <summary>A function key goes first to the form (its tool bar's shortcuts: F2 new row ...), then to the grid.</summary>
+        ''' <summary>A function key goes first to the form (its tool bar's shortcuts: F2 new row ...), then to the grid; Enter first to the view's KeyDown.</summary>
         Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
             If keyData >= Keys.F1 AndAlso keyData <= Keys.F12 Then Return False
+            If keyData = Keys.Enter AndAlso TastoVista(New KeyEventArgs(keyData)) Then Return True
             Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
+        ''' <summary>A key pressed in the grid goes first to the view's KeyDown.</summary>
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If Not TastoVista(e) Then MyBase.OnKeyDown(e)
+        End Sub
+
+        Private Function TastoVista(ByVal e As KeyEventArgs) As Boolean
+            Dim v As Views.Grid.GridView = TryCast(griglia.MainView, Views.Grid.GridView)
+            If v IsNot Nothing Then v.AlzaKeyDown(e)
+            Return e.Handled
         End Function
     End Class
 
@@ -416,6 +428,19 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event CellValueChanged As Views.Base.CellValueChangedEventHandler
         ''' <summary>A click on the grid, once the row clicked is focused.</summary>
         Public Event Click As EventHandler
+        ''' <summary>A key pressed in the grid.</summary>
+        Public Event KeyDown As KeyEventHandler
+
+        Friend Sub AlzaKeyDown(ByVal e As KeyEventArgs)
+            RaiseEvent KeyDown(Me, e)
+        End Sub
+
+        ''' <summary>Whether the grid has the focus.</summary>
+        Public ReadOnly Property Focused As Boolean
+            Get
+                Return GridControl IsNot Nothing AndAlso GridControl.ContainsFocus
+            End Get
+        End Property
 
         Public Sub New()
             Columns = New Columns.GridColumnCollection(Me)

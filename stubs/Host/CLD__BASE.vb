@@ -37,7 +37,7 @@ Public Class CLD__BASE
         ' ";WITH" (the semicolon T-SQL wants before a CTE) -> WITH
         s = Regex.Replace(s, "^\s*;\s*(?=WITH\b)", "", RegexOptions.IgnoreCase)
         ' ISNUMERIC(x) -> x matched as a number
-        s = Regex.Replace(s, "\bISNUMERIC\s*\(((?:[^()]|\([^()]*\))*)\)", "($1 REGEXP '^[-+]?[0-9]*[.,]?[0-9]+$')", RegexOptions.IgnoreCase)
+        s = Regex.Replace(s, "\bISNUMERIC\s*\(((?:[^()]|\([^()]*\))*)\)", "($1 REGEXP '^[-+]?[0-9]*[.,]?[0-9]+$$')", RegexOptions.IgnoreCase)
         ' IF EXISTS (query) UPDATE ... ELSE INSERT ... -> the same as an anonymous block
         m = Regex.Match(s, "^\s*IF\s+EXISTS\s*(\((?:[^()]|\([^()]*\))*\))\s*(UPDATE\b.*?)\s+ELSE\s+(INSERT\b.*?)\s*$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
         If m.Success Then s = "BEGIN NOT ATOMIC IF EXISTS " & m.Groups(1).Value & " THEN " & m.Groups(2).Value & "; ELSE " & m.Groups(3).Value & "; END IF; END"

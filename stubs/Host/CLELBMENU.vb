@@ -47,6 +47,13 @@ Public Class NTSCondCommerciali
     Public OutputPrezzo As New Prezzo
     Public OutputSconti As New Sconti
 
+    ''' <summary>Empties the request and its results, for the next article.</summary>
+    Public Sub SvuotaDati()
+        Input = New Richiesta
+        OutputPrezzo = New Prezzo
+        OutputSconti = New Sconti
+    End Sub
+
     Public Class Richiesta
         Public strDitta As String = "", strCodart As String = "", strUnmis As String = "", strTipoval As String = ""
         Public nCodlavo As Integer, lConto As Integer, nListino As Integer, nFase As Integer, nCodpromo As Integer, lLotto As Integer, nCodvalu As Integer

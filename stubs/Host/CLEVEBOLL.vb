@@ -216,6 +216,17 @@ Public Class CLEMGDOCU
                 End If
                 If strState <> "D" Then
                     Inserisci(c, t, "testmag", h)
+                    ' A new document takes its number in the numbering of its type, series and year (LegNuma reads the next one).
+                    If bNuovoDoc Then
+                        Using cmd As New MySqlCommand("INSERT INTO tabnuma (codditt, tb_numtipo, tb_numserie, tb_numcodl, tb_numprog) VALUES (@d, @t, @s, @a, @n) ON DUPLICATE KEY UPDATE tb_numprog = GREATEST(tb_numprog, @n)", c, t)
+                            cmd.Parameters.AddWithValue("@d", h("codditt"))
+                            cmd.Parameters.AddWithValue("@t", h("et_tipork"))
+                            cmd.Parameters.AddWithValue("@s", h("et_serie"))
+                            cmd.Parameters.AddWithValue("@a", h("et_anno"))
+                            cmd.Parameters.AddWithValue("@n", h("et_numdoc"))
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    End If
                     For Each r As DataRow In dttEC.Rows
                         If r.RowState = DataRowState.Deleted Then Continue For
                         r("codditt") = h("codditt")

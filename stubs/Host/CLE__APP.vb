@@ -8,6 +8,7 @@ Public Class CLE__APP
         DBAZI = 0
         DBPRC = 1
         DBDITT = 2
+        DBPRINC = 3
     End Enum
 
     ''' <summary>The host's activation key. Demo "N": the parts' key checks run as on a licensed install.</summary>

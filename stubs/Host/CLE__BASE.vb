@@ -154,6 +154,9 @@ Public Class CLE__BASE
     ''' <summary>Puts back the row at nRow of the table's view filtered by strFilter; a new row goes away.</summary>
     Public Overridable Function Ripristina(ByVal nRow As Integer, ByVal strFilter As String) As Boolean
         Try
+            ' A row only added, still pending in the view the form is bound to (the table's own view), goes away.
+            Dim dvForm As DataView = dsShared.Tables(strNomeTabella).DefaultView
+            If nRow >= 0 AndAlso nRow < dvForm.Count AndAlso dvForm(nRow).IsNew Then dvForm(nRow).CancelEdit()
             Dim dv As New DataView(dsShared.Tables(strNomeTabella), strFilter, "", DataViewRowState.CurrentRows)
             If nRow >= 0 AndAlso nRow < dv.Count Then
                 ' The row view a form's controls are bound to (the table's own view) leaves its edit too.

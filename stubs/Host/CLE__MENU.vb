@@ -81,6 +81,24 @@ Public Class CLE__MENU
         Return f
     End Function
 
+    ''' <summary>In a test's automatic mode, what the user does in the next zoom forms of RunZoomNet, once each is shown (none: it is closed).</summary>
+    Public Shared ReadOnly AzioniZoomNet As New Queue(Of Action(Of Form))
+
+    ''' <summary>
+    ''' Opens a part's zoom form (strForm) as the host's zoom does: Init(menu, zoom, parameters, company),
+    ''' then modal; the choice is left in the parameters (a CLE__CLDP). False when the form is not there.
+    ''' </summary>
+    Public Function RunZoomNet(ByVal strDll As String, ByVal strForm As String, ByVal strPar As String, ByVal strEntity As String, ByVal strZoom As String, ByVal strDitta As String, ByRef oParam As Object) As Boolean
+        Dim t As Type = NTSTrovaTipo(strForm)
+        If t Is Nothing Then Throw New NTSException("Programma " & strForm & " non trovato")
+        Using f As Form = CType(Activator.CreateInstance(t), Form)
+            If Not CBool(CallByName(f, "Init", CallType.Method, Me, strZoom, oParam, strDitta)) Then Return False
+            If NTSMessaggi.Automatico Then AddHandler f.Shown, Sub() If AzioniZoomNet.Count > 0 Then AzioniZoomNet.Dequeue()(f) Else f.Close()
+            f.ShowDialog()
+        End Using
+        Return True
+    End Function
+
     ' ---- Report engine stand-in ----------------------------------------------------------------
 
     Private Class Rapporto
@@ -98,16 +116,20 @@ Public Class CLE__MENU
     Public ReadOnly ReportScritti As New List(Of String)
 
     ''' <summary>
-    ''' Opens the report(s) of a program: an array (3, n) whose entries 1..n hold the report handle,
-    ''' the report file and its own selection formula; entry 0 is a placeholder the PE calls ignore.
+    ''' Opens the report(s) of a program: an array (23, n) whose entries 1..n hold the report handle,
+    ''' the report file, its own selection formula, then ten formula names and their ten values (none);
+    ''' entry 0 is a placeholder the PE calls ignore.
     ''' </summary>
     Public Function ReportPEInit(ByVal strDitta As String, ByVal oForm As Object, ByVal strProg As String, ByVal strReports As String, ByVal strPar As String, ByVal nPar As Integer, ByVal nDestin As Integer, ByVal strRpt As String, ByVal bPar1 As Boolean, ByVal strTitolo As String, Optional ByVal bPar2 As Boolean = False) As Object
-        Dim a(2, 1) As Object
-        a(0, 0) = 0 : a(1, 0) = "" : a(2, 0) = ""
+        Dim a(22, 1) As Object
+        For i As Integer = 1 To 22
+            a(i, 0) = "" : a(i, 1) = ""
+        Next
+        a(0, 0) = 0
         ultimoRapporto += 1
         ' A report with no selection prints its program's table (BS15HHAL: TABHHAL) for the company.
         Rapporti(ultimoRapporto) = New Rapporto With {.Nome = strRpt, .Destinazione = nDestin, .Tabella = "tab" & Mid(strProg, 5).ToLower, .Ditta = strDitta}
-        a(0, 1) = ultimoRapporto : a(1, 1) = strRpt : a(2, 1) = ""
+        a(0, 1) = ultimoRapporto : a(1, 1) = strRpt
         Return a
     End Function
 
@@ -123,7 +145,8 @@ Public Class CLE__MENU
 
     ''' <summary>
     ''' Runs a report: writes a text file (report folder, report name .txt) with the selection formula,
-    ''' the formulas and the rows the selection picks on its first table; preview (0) also shows it.
+    ''' the formulas and the rows the selection picks on its first table (with no selection, the rows of
+    ''' the program's table for the company); preview (0) also shows it.
     ''' </summary>
     Public Function ReportPEVai(ByVal nHandle As Integer) As Integer
         If Not Rapporti.ContainsKey(nHandle) Then Return 0
@@ -171,6 +194,7 @@ Public Class CLE__MENU
         w = Text.RegularExpressions.Regex.Replace(w, "Date\s*\(\s*(\d+)\s*,\s*(\d+)\s*,\s*(\d+)\s*\)", Function(d) "'" & New Date(CInt(d.Groups(1).Value), CInt(d.Groups(2).Value), CInt(d.Groups(3).Value)).ToString("yyyy-MM-dd") & "'")
         w = w.Replace("<>", "!=")
         w = Text.RegularExpressions.Regex.Replace(w, "\bIN\s+(\S+)\s+TO\s+(\S+)", "BETWEEN $1 AND $2", Text.RegularExpressions.RegexOptions.IgnoreCase)
+        w = Text.RegularExpressions.Regex.Replace(w, "\bIN\s*\[([^\]]*)\]", "IN ($1)", Text.RegularExpressions.RegexOptions.IgnoreCase)
         ' The other tables named are joined to the first on its key: the column of the same name, or of the
         ' same name after the prefix (ANAGRA.an_conto: TABHHVISO.vs_conto).
         Dim da As String = m.Groups(1).Value.ToLower

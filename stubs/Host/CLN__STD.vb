@@ -256,6 +256,9 @@ Public Class CLE__CLDP
     Public nPar1 As Integer
     Public nPar2 As Integer
     Public lContoCF As Integer
+    ''' <summary>A document zoom's series and number (of the document chosen).</summary>
+    Public strAlfpar As String = ""
+    Public lNumpar As Integer
     ''' <summary>A delivery lookup's year/centre filter and the registration number and centre of the row chosen.</summary>
     Public lNumreg As Integer
     Public nMagaz As Integer

@@ -50,17 +50,15 @@ Public Class NTSTextBox
     Protected ValoreValidato As String = ""
 
     ''' <summary>
-    ''' A text the code puts in a bound box that is not being typed in goes to its field at once, as in
-    ''' the host (a new record's default date); the text the binding itself shows is left as it is.
+    ''' A text the code puts in a bound box whose field is still empty (a new record's default date)
+    ''' goes to the field at once, as in the host; what is typed goes on leaving the box, as before.
     ''' </summary>
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)
         Dim b As Binding = DataBindings("Text")
-        If b Is Nothing OrElse ContainsFocus OrElse FindForm() Is Nothing OrElse FindForm().ActiveControl Is Me Then Return
+        If b Is Nothing OrElse Text = "" OrElse ContainsFocus OrElse FindForm() Is Nothing OrElse FindForm().ActiveControl Is Me Then Return
         Dim drv As DataRowView = If(b.BindingManagerBase Is Nothing OrElse b.BindingManagerBase.Position < 0, Nothing, TryCast(b.BindingManagerBase.Current, DataRowView))
-        If drv Is Nothing Then Return
-        Dim v As Object = drv(b.BindingMemberInfo.BindingField)
-        If Text = If(b.FormatString <> "" AndAlso TypeOf v Is IFormattable, CType(v, IFormattable).ToString(b.FormatString, Nothing), NTSCStr(v)) Then Return
+        If drv Is Nothing OrElse drv(b.BindingMemberInfo.BindingField) IsNot DBNull.Value Then Return
         Try
             b.WriteValue()
         Catch
@@ -79,6 +77,17 @@ Public Class NTSTextBox
     Public Sub NTSSetRichiesto()
         NTSRichiesto = True
     End Sub
+
+    ''' <summary>The value as the database keeps it; set (a zoom's code) as if typed: the box validates it.</summary>
+    Public Property NTSTextDB As String
+        Get
+            Return Text
+        End Get
+        Set(ByVal value As String)
+            Text = value
+            NTSValida()
+        End Set
+    End Property
 
     Public Sub NTSSetParamZoom(ByVal strZoom As String)
         If strZoom <> "" Then NTSZoom = strZoom
@@ -115,6 +124,12 @@ Public Class NTSTextBox
         f.NTSCallStandardZoom()
     End Sub
 End Class
+
+''' <summary>The host's lookup types of a box (NTSSetParamTabe): articles, customer and supplier accounts.</summary>
+Public Enum TBCodice
+    ARTICOLO = 1
+    CLI_FOR = 6
+End Enum
 
 Public Class NTSTextBoxStr
     Inherits NTSTextBox
@@ -170,16 +185,6 @@ Public Class NTSTextBoxNum
         End Set
     End Property
 
-    ''' <summary>The value as the database keeps it, set as if typed (the last validated value follows).</summary>
-    Public Property NTSTextDB As String
-        Get
-            Return Text
-        End Get
-        Set(ByVal value As String)
-            Text = value
-            NTSValida()
-        End Set
-    End Property
 
     ''' <summary>The value the box had when it was last validated.</summary>
     Public ReadOnly Property OldEditValue As Object
@@ -285,6 +290,8 @@ Public Class NTSLabel
         Senza_bordo8
         Incassato
         RiKialzatoSk
+        Solid
+        Inset
         Flat
         FlatNoLeft
         SoloSinistro

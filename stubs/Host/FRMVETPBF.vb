@@ -57,7 +57,7 @@ Public Class FRMVETPBF
         NtsBarManager1.Bars.Add(tlbMain)
         NtsBarManager1.Form = Me
         grLista = New NTSGrid With {.Dock = DockStyle.Left, .Width = 260, .Name = "grLista"}
-        grvLista = New NTSGridView With {.Name = "grvLista", .NTSAllowInsert = False, .NTSAllowUpdate = False, .NTSAllowDelete = False}
+        grvLista = New NTSGridView With {.Name = "grvLista", .NTSAllowInsert = False, .NTSAllowUpdate = False}
         grLista.MainView = grvLista
         grvLista.Columns.Add(New NTSGridColumn With {.FieldName = "tb_codtpbf", .Name = "xx_codtpbf", .Caption = "Codice", .Width = 60, .Visible = True, .VisibleIndex = 0})
         grvLista.Columns.Add(New NTSGridColumn With {.FieldName = "tb_destpbf", .Name = "xx_destpbf", .Caption = "Descrizione", .Width = 150, .Visible = True, .VisibleIndex = 1})
@@ -94,13 +94,26 @@ Public Class FRMVETPBF
         If Not oCleTpbf.Apri(DittaCorrente, dsTpbf) Then Close()
         dcTpbf.DataSource = dsTpbf.Tables("TABTPBF")
         Bindcontrols()
+        ' As in the host, the boxes show the type the list moves to before its row change is raised.
+        AddHandler dcTpbf.PositionChanged, Sub() Valori(Me, False)
         grLista.DataSource = dcTpbf
+    End Sub
+
+    ''' <summary>The boxes bound to the type read its values, or write theirs to it (bScrivi).</summary>
+    Private Sub Valori(ByVal c As Control, ByVal bScrivi As Boolean)
+        For Each x As Control In c.Controls
+            For Each b As Binding In x.DataBindings
+                If b.DataSource IsNot dcTpbf Then Continue For
+                If bScrivi Then b.WriteValue() Else b.ReadValue()
+            Next
+            Valori(x, bScrivi)
+        Next
     End Sub
 
     ''' <summary>Ends the typing of the boxes and grids and writes the type (and what an override adds).</summary>
     Public Overridable Function Salva() As Boolean
-        Validate()
         ValidaLastControl()
+        Valori(Me, True)
         dcTpbf.EndEdit()
         FineModifiche(Me)
         Return oCleTpbf.Salva(False)

@@ -20,6 +20,8 @@ Public Class FRM__CHIL
     Public dttSmartArt As New DataTable
     ''' <summary>The length of an article code in the host's database.</summary>
     Public ReadOnly Property CodartMaxLen As Integer = 18
+    ''' <summary>The length of an article's description in the host's database.</summary>
+    Public ReadOnly Property DesartMaxLen As Integer = 50
 
     Public Sub New()
         KeyPreview = True
@@ -38,6 +40,21 @@ Public Class FRM__CHIL
         Return ok
     End Function
 
+    ''' <summary>A close that the validation above refused (Cancel to a row's save question) stops there: the form's closing would ask again.</summary>
+    Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
+        If Not e.Cancel Then MyBase.OnFormClosing(e)
+    End Sub
+
+    ''' <summary>Tab passes the tool bar's dock areas by (zero-size, they take no typing), as in the host.</summary>
+    Protected Overrides Function ProcessTabKey(ByVal forward As Boolean) As Boolean
+        Dim ok As Boolean = MyBase.ProcessTabKey(forward)
+        For i As Integer = 1 To 4
+            If Not ok OrElse TypeOf ActiveControl IsNot DevExpress.XtraBars.BarDockControl Then Exit For
+            ok = MyBase.ProcessTabKey(forward)
+        Next
+        Return ok
+    End Function
+
     ''' <summary>The tool bar's shortcut keys work while a grid cell or a box is being typed in.</summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         If DevExpress.XtraBars.BarManager.EseguiScorciatoia(Me, keyData) Then Return True
@@ -49,10 +66,14 @@ Public Class FRM__CHIL
         MyBase.OnKeyDown(e)
     End Sub
 
-    ''' <summary>An entity's event: a message for the user, or GRIAGG (a grid's data changed).</summary>
+    ''' <summary>An entity's event: a message for the user, a question (MSG_YESNO: RetValue YES/NO; INPUTBOX: the text typed), or GRIAGG (a grid's data changed).</summary>
     Public Overridable Sub GestisciEventiEntity(ByVal sender As Object, ByRef e As NTSEventArgs)
         Select Case e.TipoEvento
             Case "GRIAGG"
+            Case "MSG_YESNO"
+                e.RetValue = If(oApp.MsgBoxInfoYesNo_DefYes(e.Message) = DialogResult.No, "NO", "YES")
+            Case "INPUTBOX"
+                e.RetValue = New InputBoxNew().InputBoxNew(e.Message, "", "", "S")
             Case Else
                 If e.Message <> "" Then oApp.MsgBoxInfo(e.Message)
         End Select
@@ -236,6 +257,13 @@ Public Class FRM__CHIL
     ''' <summary>Asks whether to save a grid's changes: Abort when nothing changed.</summary>
     Public Overridable Function NTSChiediSalva(ByVal grv As NTSGridView, ByVal bRecordIsChanged As Boolean) As DialogResult
         Return grv.NTSSalvaRigaCorrente(grv.DataSource, bRecordIsChanged, False)
+    End Function
+
+    ''' <summary>The same question for a form's data that no grid holds (grv Nothing): asked only when changed (else Abort).</summary>
+    Public Function NTSChiediSalva(ByVal grv As NTSGridView, ByVal bRecordIsChanged As Boolean, ByVal bPar1 As Boolean, ByVal strPar As String, ByVal bPar2 As Boolean) As DialogResult
+        If grv IsNot Nothing Then Return NTSChiediSalva(grv, bRecordIsChanged)
+        If Not bRecordIsChanged Then Return DialogResult.Abort
+        Return NTSMessaggi.Mostra("Salvare le modifiche apportate?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
     End Function
 
     ''' <summary>Asks whether to delete the grid's focused row and on Yes takes it out of the data (the entity's Salva(True) writes it).</summary>

@@ -161,6 +161,13 @@ Public Class FRM__CLIE
         Return True
     End Function
 
+    ''' <summary>Validates the box being typed in and ends the edit of the account's row, so that the row holds what is shown.</summary>
+    Public Overrides Function ValidaLastControl() As Boolean
+        Dim b As Boolean = MyBase.ValidaLastControl()
+        dcClie.EndEdit()
+        Return b
+    End Function
+
     ''' <summary>Writes the open account when it changed, after asking; False when the user cancels or the save fails.</summary>
     Public Overridable Function Salva(Optional ByVal bChiedi As Boolean = True) As Boolean
         If dsClie Is Nothing Then Return True
@@ -181,10 +188,10 @@ Public Class FRM__CLIE
         Return oCleClie.Salva(False)
     End Function
 
-    ''' <summary>The check boxes' and combos' state goes to their fields (set by the code, or with the focus still on them).</summary>
+    ''' <summary>The check boxes' and the chosen combos' state goes to their fields (set by the code, or with the focus still on them).</summary>
     Friend Shared Sub ScriviCaselle(ByVal c As Control)
         For Each x As Control In c.Controls
-            If TypeOf x Is NTSCheckBox OrElse TypeOf x Is NTSComboBox Then
+            If TypeOf x Is NTSCheckBox OrElse (TypeOf x Is NTSComboBox AndAlso CType(x, NTSComboBox).SelectedIndex >= 0) Then
                 For Each b As Binding In x.DataBindings
                     b.WriteValue()
                 Next

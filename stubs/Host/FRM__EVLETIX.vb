@@ -15,6 +15,12 @@ Public Class CLE__EVLETIX
             Case "ZOOMTESTORD"
                 ' The customer orders the caller's filter (oParam.strDescr, SQL on testord) lets through.
                 Return CLD__BASE.EseguiConParametri("SELECT td_numord, td_serie, td_anno, td_tipork, td_datord, td_conto, IFNULL(an_descr1, '') AS xx_conto, td_totlordo, td_acuradi, td_vettor, td_totcoll, td_peso, td_pesonetto, testord.codditt FROM testord LEFT JOIN anagra ON anagra.codditt = testord.codditt AND an_conto = td_conto WHERE testord.codditt = @d" & If(oParam.strDescr.Trim = "", "", " AND " & oParam.strDescr) & " ORDER BY td_anno, td_serie, td_numord", "@d", strDitta)
+            Case "ZOOMDOCUMENTI"
+                ' The documents of the type and year asked, of the series when one is given.
+                Return CLD__BASE.EseguiConParametri("SELECT tm_numdoc, tm_serie, tm_anno, tm_tipork, tm_datdoc, tm_conto, IFNULL(an_descr1, '') AS xx_conto FROM testmag LEFT JOIN anagra ON anagra.codditt = testmag.codditt AND an_conto = tm_conto WHERE testmag.codditt = @d AND tm_tipork = @t AND tm_anno = @a AND (@s = '' OR tm_serie = @s) ORDER BY tm_serie, tm_numdoc", "@d", strDitta, "@t", oParam.strTipo, "@a", oParam.nAnno, "@s", oParam.strAlfpar.Trim)
+            Case "ZOOMSERIE"
+                ' The series of the documents of a type (strDescr) and year (lContoCF).
+                Return CLD__BASE.EseguiConParametri("SELECT DISTINCT tm_serie FROM testmag WHERE codditt = @d AND tm_tipork = @t AND tm_anno = @a ORDER BY tm_serie", "@d", strDitta, "@t", oParam.strDescr, "@a", oParam.lContoCF)
             Case "ZOOMDOPIGP"
                 Return CLD__BASE.EseguiConParametri("SELECT tb_codhhdi, tb_deshhdi, backcolor_row FROM tabhhdi WHERE codditt = @d ORDER BY tb_codhhdi", "@d", strDitta)
             Case "ZOOMDESTDIV"
@@ -107,6 +113,10 @@ Public Class FRM__EVLETIX
         ' The whole row chosen goes back too (oParam.oParam), for the callers that take more than the code.
         oParam.oParam = dttZoom.Clone
         CType(oParam.oParam, DataTable).ImportRow(r)
+        If strNomeZoom = "ZOOMDOCUMENTI" Then
+            oParam.strAlfpar = NTSCStr(r("tm_serie"))
+            oParam.lNumpar = NTSCInt(r("tm_numdoc"))
+        End If
         bScelto = True
         Close()
     End Sub

@@ -5,6 +5,7 @@ Public Class NTSGrid
     Inherits DevExpress.XtraGrid.GridControl
     ''' <summary>The host stretches the last column to the grid's width unless this is set.</summary>
     Public Property NTSNoRidimensionamentoUltimaColonna As Boolean
+    Public Property MenuManager As Object
 End Class
 
 Public Class NTSGridView
@@ -119,9 +120,15 @@ Public Class NTSGridView
     End Function
 
     ''' <summary>Asks to delete the current row (when bChiedi) and removes it from the data.</summary>
-    Public Overridable Function NTSDeleteRigaCorrente(ByVal dc As BindingSource, ByVal bChiedi As Boolean, Optional ByVal oPar As Object = Nothing) As Boolean
+    Public Overridable Function NTSDeleteRigaCorrente(ByVal dc As BindingSource, ByVal bChiedi As Boolean, Optional ByRef oPar As Object = Nothing) As Boolean
         If Not NTSAllowDelete OrElse dc Is Nothing OrElse dc.Current Is Nothing Then Return False
         If bChiedi AndAlso NTSMessaggi.Mostra("Confermi la cancellazione della riga?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Return False
+        ' oPar gets a copy of the row removed (its values stay readable once the row is deleted).
+        If TypeOf dc.Current Is DataRowView Then
+            Dim copia As DataTable = CType(dc.Current, DataRowView).Row.Table.Clone
+            copia.ImportRow(CType(dc.Current, DataRowView).Row)
+            oPar = copia.Rows(0)
+        End If
         ' Mono's DataGridView would keep a current cell on the removed row: the cell is let go first and set again after.
         Dim t As DataGridView = If(GridControl Is Nothing, Nothing, GridControl.Table)
         Dim nCol As Integer = If(t Is Nothing OrElse t.CurrentCell Is Nothing, 0, t.CurrentCell.ColumnIndex)
@@ -172,6 +179,11 @@ Public Class NTSGridColumn
         Set(ByVal value As Boolean)
             enabled_P = value
             AbilitataDalForm = value
+            ' Enabling a column lifts the edit locks its designer set before.
+            If value Then
+                OptionsColumn.AllowEdit = True
+                OptionsColumn.ReadOnly = False
+            End If
             If View IsNot Nothing Then View.RefreshColumnState(Me)
         End Set
     End Property

@@ -9,7 +9,7 @@ Public Class FRM15DICATests
         For Each t In {"testord", "movord", "tabhhdc", "anagra", "tabvett", "tabhhdibe", "tabnuma", "ttoltomo"}
             Sql("DELETE FROM " & t & " WHERE codditt = @d", "@d", Ditta)
         Next
-        Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES ('BS15DICA', 'Opzioni', '.', 'FileSpedizioniere', ' ')")
+        Sql("DELETE FROM hostsettings WHERE prog = 'BS15DICA' AND chiave LIKE 'FileSpedizioniere%'")
         Sql("INSERT INTO anagra (codditt, an_conto, an_descr1) VALUES (@d, 1001, 'Enoteca Rossi'), (@d, 1002, 'Bar Bianchi')", "@d", Ditta)
         Sql("INSERT INTO tabvett (codditt, tb_codvett, tb_desvett) VALUES (@d, 3, 'Trasporti Veloci')", "@d", Ditta)
         Sql("INSERT INTO tabhhdibe (codditt, tb_coddibe, tb_progcar) VALUES (@d, 1, 7)", "@d", Ditta)
@@ -98,7 +98,7 @@ Public Class FRM15DICATests
     End Sub
 
     <Fact>
-    Public Sub RigaDellElenco_NomeClienteNonTrovatoOGiaInDistinta()
+    Public Sub RigaDellElenco_NomeClienteNonTrovatoGiaInDistintaEDatiContabili()
         Using f = Apri(Of FRM15DICA)()
             AllApertura(Of FRM15DICN)(Sub(d)
                                           d.edNum01.Text = "2"
@@ -108,6 +108,13 @@ Public Class FRM15DICATests
                                           d.edNum03.Text = "5"
                                           d.edSerie03.NTSValida()
                                           Assert.Equal("Bar Bianchi", d.lbRagsoc01.Text)
+                                          AllApertura(Of FRMCGDCST)(Sub(c)
+                                                                        Assert.StartsWith("1001 Enoteca Rossi", c.lbCliente.Text)
+                                                                        c.Close()
+                                                                    End Sub)
+                                          Controllo(Of NTSCheckBox)(d, "ckDatiContabili").Checked = True
+                                          d.edNum04.Text = "3"
+                                          d.edSerie04.NTSValida()
                                           Assert.Equal("0", d.edNum02.Text)
                                           Assert.Equal("Bar Bianchi", d.lbRagsoc03.Text)
                                           d.cmdAnnulla.PerformClick()
@@ -116,6 +123,7 @@ Public Class FRM15DICATests
             Assert.Contains("Impegno cliente non trovato.", NTSMessaggi.Mostrati)
             Assert.Contains("Impegno cliente già presente sulla distinta numero 12.", NTSMessaggi.Mostrati)
             Assert.False(f.pnDistinta.Visible)
+            Assert.Empty(Application.OpenForms.OfType(Of FRMCGDCST))
         End Using
     End Sub
 
@@ -206,10 +214,22 @@ Public Class FRM15DICATests
             f.dcDica.Position = 0
             Risposte(DialogResult.Yes, DialogResult.Yes)
             f.tlbRimuoviOrdine.PerformClick()
-            Assert.Single(Righe(f))
+            Dim r = f.dsDica.Tables("TESTORD").Select().Single
+            Assert.Equal(1, NTSCInt(r("td_numord")))
+            Assert.Equal(1, NTSCInt(r("xx_sequenza")))
         End Using
         Assert.Equal(0, NTSCInt(Ordine(5)("td_hhprogdis")))
-        Assert.Equal(1, NTSCInt(Ordine(1)("td_hhseqdis")))
+    End Sub
+
+    <Fact>
+    Public Sub ApriOrdine_ApreLaGestioneOrdiniSullOrdineDellaRiga()
+        Using f = Apri12(Apri(Of FRM15DICA)())
+            f.tlbApriOrdine.PerformClick()
+            Using o = Application.OpenForms.OfType(Of FRMORGSOR).Single
+                Assert.Equal("Gestione ordini R 2024/ 5", o.Text)
+                Assert.Equal("SOAVE75", o.dttRighe.Rows(0)("mo_codart"))
+            End Using
+        End Using
     End Sub
 
     <Fact>
@@ -224,6 +244,37 @@ Public Class FRM15DICATests
         Dim s As String = IO.File.ReadAllText(oMenu.ReportScritti.Last)
         Assert.Contains("bsvimitr", s)
         Assert.Equal(0, Sql("SELECT COUNT(*) FROM tthhstdisc WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub FileSpedizioniere_ScrittoInAscEInviatoAllFtp()
+        For Each o In {({"FileSpedizioniere", "Arco"}), ({"FileSpedizioniereTipo", "ARCO SPEDIZIONI"}), ({"FileSpedizioniereCodiceCliente", "C0001"}), ({"FileSpedizioniereAutorizzazione", "AUT1"}),
+                       ({"FileSpedizioniereFTP", "ftp://127.0.0.1:2121/"}), ({"FileSpedizioniereFTPCartella", "spedizioni"}), ({"FileSpedizioniereFTPUser", "sytavan"}), ({"FileSpedizioniereFTPPassword", "sytavan"})}
+            Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES ('BS15DICA', 'Opzioni', '.', @k, @v)", "@k", o(0), "@v", o(1))
+        Next
+        Dim prima = IO.Directory.GetFiles(oMenu.App.AscDir, "F*.DAT")
+        Using f = Apri12(Apri(Of FRM15DICA)())
+            Assert.True(f.ckFileSpedizioniere.Visible)
+            f.ckFileSpedizioniere.Checked = True
+            Risposte(DialogResult.Yes)
+            f.tlbStampaVideo.PerformClick()
+        End Using
+        Dim file = IO.Directory.GetFiles(oMenu.App.AscDir, "F*.DAT").Except(prima).Single
+        Assert.StartsWith("C0001 AUT1      Bar Bianchi", IO.File.ReadAllText(file))
+        Using w As New Net.WebClient With {.Credentials = New Net.NetworkCredential("sytavan", "sytavan")}
+            Assert.Equal(IO.File.ReadAllBytes(file), w.DownloadData("ftp://127.0.0.1:2121/spedizioni/" & IO.Path.GetFileName(file)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Zoom_SulNumeroDistintaPortaIlNumeroScelto()
+        Using f = Apri(Of FRM15DICA)()
+            f.edNumDist.Focus()
+            Application.DoEvents()
+            NTSZOOM.Scelte.Enqueue("12")
+            f.tlbZoom.PerformClick()
+            Assert.Equal("12", f.edNumDist.Text)
+        End Using
     End Sub
 
     <Fact>

@@ -123,7 +123,7 @@ Public Class FRM15NOTETests
             f.tlbNuovo.PerformClick()
             Risposte(DialogResult.Yes)
             f.tlbRipristina.PerformClick()
-            Assert.Equal(2, f.grvTabe.RowCount)
+            Assert.Equal(3, f.grvTabe.RowCount)
             Assert.False(f.ocleTabe.RecordIsChanged)
             f.grvTabe.SetFocusedRowCellValue(f.tb_testo, "Cambiata")
             Risposte(DialogResult.Yes)

@@ -1,0 +1,93 @@
+Imports Xunit
+
+<Collection("db")>
+Public Class FROVETPBFTests
+    Private Const Ditta As String = "T040"
+
+    Public Sub New()
+        UsaDitta(Ditta)
+        Sql("DELETE FROM tabtpbf WHERE codditt = @d", "@d", Ditta)
+        Sql("DELETE FROM tabhhtpbf WHERE codditt = @d", "@d", Ditta)
+        Sql("INSERT INTO tabtpbf (codditt, tb_codtpbf, tb_destpbf) VALUES (@d, 1, 'DDT vendita'), (@d, 2, 'Fattura accompagnatoria')", "@d", Ditta)
+        Sql("INSERT INTO tabhhtpbf (codditt, tbf_codtpbf, tbf_progr, tbf_descr, tbf_codcaum, tbf_codhhct) VALUES (@d, 2, 1, 'Scarico vino', 20, 'VS')", "@d", Ditta)
+        Sql("REPLACE INTO tabhhop (codditt, tb_codhhop, tb_deshhop) VALUES (@d, 'V1', 'Vendita'), (@d, 'T2', 'Trasferimento')", "@d", Ditta)
+        Sql("REPLACE INTO tabcaum (codditt, tb_codcaum, tb_descaum) VALUES (@d, 10, 'Vendita'), (@d, 20, 'Scarico')", "@d", Ditta)
+        Sql("REPLACE INTO tabhhct (codditt, tb_codhhct, tb_deshhct) VALUES (@d, 'VS', 'Vino sfuso')", "@d", Ditta)
+        Risposte()
+    End Sub
+
+    Private Function Tipo(ByVal nCodice As Integer) As DataRow
+        Return Sql("SELECT * FROM tabtpbf WHERE codditt = @d AND tb_codtpbf = @c", "@d", Ditta, "@c", nCodice).Rows(0)
+    End Function
+
+    <Fact>
+    Public Sub Apri_Gruppo15GradiConLaGrigliaImpostazioneRighe()
+        Using f = Apri(Of FROVETPBF)()
+            Assert.Same(f.flTipobf, f.fm15Gradi.Parent)
+            Dim t As DataGridView = f.grImpostazioneRighe.Table
+            Assert.Equal(12, t.ColumnCount)
+            Assert.DoesNotContain(t.Columns.Cast(Of DataGridViewColumn), Function(c) c.DataPropertyName = "tbf_codtpbf")
+            Assert.True(t.Columns("xx_descaum").ReadOnly)
+            Assert.False(t.Columns("tbf_descr").ReadOnly)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OperazioneTelematica_NonMovimentaOppureTabhhop_SalvataNelTipo()
+        Using f = Apri(Of FROVETPBF)()
+            Dim dt As DataTable = CType(f.cbTb_hhcodope.DataSource, DataTable)
+            Assert.Equal({" ", "T2", "V1"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r!cod)).ToArray)
+            f.cbTb_hhcodope.SelectedValue = "V1"
+            f.tlbSalva.PerformClick()
+        End Using
+        Assert.Equal("V1", Tipo(1)!tb_hhcodope)
+    End Sub
+
+    <Fact>
+    Public Sub GestioneVuoti_DifferitoSalvatoNelTipo()
+        Using f = Apri(Of FROVETPBF)()
+            f.cbTb_hhgestvuoti.SelectedValue = "D"
+            f.tlbSalva.PerformClick()
+        End Using
+        Assert.Equal("D", Tipo(1)!tb_hhgestvuoti)
+    End Sub
+
+    <Fact>
+    Public Sub ImpostazioneRighe_RigaNuovaDelTipoScrittaColTipo()
+        Using f = Apri(Of FROVETPBF)()
+            f.grvImpostazioneRighe.NTSNuovo()
+            f.grvImpostazioneRighe.SetFocusedRowCellValue(f.tbf_progr, 1)
+            f.grvImpostazioneRighe.SetFocusedRowCellValue(f.tbf_codcaum, 10)
+            f.tlbSalva.PerformClick()
+        End Using
+        Dim r = Sql("SELECT tbf_codtpbf, tbf_progr, tbf_codcaum FROM tabhhtpbf WHERE codditt = @d ORDER BY tbf_codtpbf", "@d", Ditta)
+        Assert.Equal(2, r.Rows.Count)
+        Assert.Equal({1, 1, 10}, r.Rows(0).ItemArray.Select(Function(v) CInt(v)).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub CambioTipo_GrigliaConLeRigheDelTipoEDescrizioni()
+        Using f = Apri(Of FROVETPBF)()
+            Assert.Equal(0, f.grvImpostazioneRighe.RowCount)
+            f.grvLista.FocusedRowHandle = 1
+            Assert.Equal(1, f.grvImpostazioneRighe.RowCount)
+            Assert.Equal("Scarico", f.grvImpostazioneRighe.GetFocusedRowCellValue(f.xx_descaum))
+            Assert.Equal("Vino sfuso", f.grvImpostazioneRighe.GetFocusedRowCellValue(f.xx_deshhct))
+            f.tlbCancella.PerformClick()
+            Assert.Equal(0, f.grvImpostazioneRighe.RowCount)
+        End Using
+        Assert.Equal(0, Sql("SELECT * FROM tabhhtpbf WHERE codditt = @d", "@d", Ditta).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub EventoCodTpbf_RispostaIlCodiceMostrato_PartiBreviSegnalate()
+        Using f = Apri(Of FROVETPBF)()
+            f.edTb_codtpbf.Text = "7"
+            Dim e As New NTSEventArgs("CODTPBF__:", "")
+            f.oCleTpbf.ThrowRemoteEvent(e)
+            Assert.Equal("7", e.RetValue)
+            f.oCleTpbf.ThrowRemoteEvent(New NTSEventArgs("CODTPBF__:|X", ""))
+            Assert.Single(NTSMessaggi.Mostrati)
+        End Using
+    End Sub
+End Class
