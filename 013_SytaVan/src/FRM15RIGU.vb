@@ -43,6 +43,11 @@ Public Class FRM15RIGU
 
     Public oCleConf As CLE15RIGU
     Public oCallParams As CLE__CLDP
+
+    ''' <summary>The controls are built by Init (InitializeComponent), not by the constructor.</summary>
+    Public Sub New()
+    End Sub
+
     Public dsSeco As DataSet
     Public dcSeco As New BindingSource
     Public nAnno As Integer = 0

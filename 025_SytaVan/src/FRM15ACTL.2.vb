@@ -72,70 +72,70 @@ Partial Public Class FRM15ACTL
   Public WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
   Public WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
 
-  Public WithEvents tlbMain As SytaVan.SOLNONEXBar
+  Public WithEvents tlbMain As SytaVan.NTSBar
 
-  Public WithEvents tlbElabora As SytaVan.SOLNONEXBarButtonItem
-  Public WithEvents tlbStrumenti As SytaVan.SOLNONEXBarSubItem
-  Public WithEvents tlbSbloccaMovimenti As SytaVan.SOLNONEXBarButtonItem
-  Public WithEvents tlbEvidenziaDoc10Righe As SytaVan.SOLNONEXBarMenuItem
-  Public WithEvents tlbControllaArticoli As SytaVan.SOLNONEXBarButtonItem
-  Public WithEvents tlbMarcaArticoli As SytaVan.SOLNONEXBarButtonItem
-  Public WithEvents tlbStampa As SytaVan.SOLNONEXBarButtonItem
-  Public WithEvents tlbStampaVideo As SytaVan.SOLNONEXBarButtonItem
-  Public WithEvents tlbGuida As SytaVan.SOLNONEXBarButtonItem
-  Public WithEvents tlbEsci As SytaVan.SOLNONEXBarButtonItem
-  Public WithEvents tlbZoom As SytaVan.SOLNONEXBarButtonItem
+  Public WithEvents tlbElabora As SytaVan.NTSBarButtonItem
+  Public WithEvents tlbStrumenti As SytaVan.NTSBarSubItem
+  Public WithEvents tlbSbloccaMovimenti As SytaVan.NTSBarButtonItem
+  Public WithEvents tlbEvidenziaDoc10Righe As SytaVan.NTSBarMenuItem
+  Public WithEvents tlbControllaArticoli As SytaVan.NTSBarButtonItem
+  Public WithEvents tlbMarcaArticoli As SytaVan.NTSBarButtonItem
+  Public WithEvents tlbStampa As SytaVan.NTSBarButtonItem
+  Public WithEvents tlbStampaVideo As SytaVan.NTSBarButtonItem
+  Public WithEvents tlbGuida As SytaVan.NTSBarButtonItem
+  Public WithEvents tlbEsci As SytaVan.NTSBarButtonItem
+  Public WithEvents tlbZoom As SytaVan.NTSBarButtonItem
   Public WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
   Public WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
-  Public WithEvents fmFiltri As SytaVan.SOLNONEXGroupBox
-  Public WithEvents lbStatus As SytaVan.SOLNONEXLabel
-  Public WithEvents edDatini As SytaVan.SOLNONEXTextBoxData
-  Public WithEvents lbDatini As SytaVan.SOLNONEXLabel
-  Public WithEvents edDatfin As SytaVan.SOLNONEXTextBoxData
-  Public WithEvents lbDatfin As SytaVan.SOLNONEXLabel
-  Public WithEvents lboxOperazioni As SytaVan.SOLNONEXListBox
-  Public WithEvents lbTb_codmaga As SytaVan.SOLNONEXLabel
-  Public WithEvents edTb_codmaga As SytaVan.SOLNONEXTextBoxNum
-  Public WithEvents edEt_tipobf As SytaVan.SOLNONEXTextBoxNum
-  Public WithEvents lbet_tipobf As SytaVan.SOLNONEXLabel
-  Public WithEvents lbXx_tipobf As SytaVan.SOLNONEXLabel
-  Public WithEvents lbXx_codmaga As SytaVan.SOLNONEXLabel
-  Public WithEvents ckOmettiNominativi As SytaVan.SOLNONEXCheckBox
-  Public WithEvents ckAggiornaProgressivi As SytaVan.SOLNONEXCheckBox
+  Public WithEvents fmFiltri As SytaVan.NTSGroupBox
+  Public WithEvents lbStatus As SytaVan.NTSLabel
+  Public WithEvents edDatini As SytaVan.NTSTextBoxData
+  Public WithEvents lbDatini As SytaVan.NTSLabel
+  Public WithEvents edDatfin As SytaVan.NTSTextBoxData
+  Public WithEvents lbDatfin As SytaVan.NTSLabel
+  Public WithEvents lboxOperazioni As SytaVan.NTSListBox
+  Public WithEvents lbTb_codmaga As SytaVan.NTSLabel
+  Public WithEvents edTb_codmaga As SytaVan.NTSTextBoxNum
+  Public WithEvents edEt_tipobf As SytaVan.NTSTextBoxNum
+  Public WithEvents lbet_tipobf As SytaVan.NTSLabel
+  Public WithEvents lbXx_tipobf As SytaVan.NTSLabel
+  Public WithEvents lbXx_codmaga As SytaVan.NTSLabel
+  Public WithEvents ckOmettiNominativi As SytaVan.NTSCheckBox
+  Public WithEvents ckAggiornaProgressivi As SytaVan.NTSCheckBox
   ''' <summary>
   ''' Within Namespace SytaVan the unqualified type names resolve to the SytaVan controls, so they
   ''' are the same types as the qualified declarations.
   ''' </summary>
-  Public WithEvents ckDefinitiva As SOLNONEXCheckBox
-  Public WithEvents SolnonexPanel1 As SOLNONEXPanel
-  Public WithEvents ckOperazioniAnonime As SytaVan.SOLNONEXCheckBox
-  Public WithEvents pnStampaRegistro As SytaVan.SOLNONEXPanel
-  Public WithEvents opTipoStampa1 As SytaVan.SOLNONEXRadioButton
-  Public WithEvents opTipoStampa0 As SytaVan.SOLNONEXRadioButton
-  Public WithEvents lbTipoStampa As SytaVan.SOLNONEXLabel
-  Public WithEvents cbTipoDeposito As SytaVan.SOLNONEXComboBox
-  Public WithEvents lbTipoDeposito As SytaVan.SOLNONEXLabel
-  Public WithEvents tcAccise As SytaVan.SOLNONEXTabControl
-  Public WithEvents tpStampaRegistro As SytaVan.SOLNONEXTabPage
-  Public WithEvents lbRegistroKerosene As SytaVan.SOLNONEXLabel
-  Public WithEvents lbRegistroGasolioAgricolo As SytaVan.SOLNONEXLabel
-  Public WithEvents lbRegistroGasolioAuto As SytaVan.SOLNONEXLabel
-  Public WithEvents tpGeneraFile As SytaVan.SOLNONEXTabPage
-  Public WithEvents pnGeneraFile As SytaVan.SOLNONEXPanel
-  Public WithEvents cmdStampaRegistro3 As SytaVan.SOLNONEXButton
-  Public WithEvents cmdStampaRegistro2 As SytaVan.SOLNONEXButton
-  Public WithEvents cmdStampaRegistro1 As SytaVan.SOLNONEXButton
-  Public WithEvents edGasolioRiscaldamentoScaricoLT As SOLNONEXTextBoxNum
-  Public WithEvents edGasolioRiscaldamentoScaricoKG As SOLNONEXTextBoxNum
-  Public WithEvents lbArticoloGasolioRiscaldamento As SOLNONEXLabel
-  Public WithEvents edGasolioAutotrazioneScaricoLT As SOLNONEXTextBoxNum
-  Public WithEvents edGasolioAutotrazioneScaricoKG As SOLNONEXTextBoxNum
-  Public WithEvents edGasolioAutotrazioneCaricoLT As SOLNONEXTextBoxNum
-  Public WithEvents edGasolioAutotrazioneCaricoKG As SOLNONEXTextBoxNum
-  Public WithEvents lbArticoloGasolioAutotrazione As SOLNONEXLabel
-  Public WithEvents edGasolioAgricoloScaricoLT As SOLNONEXTextBoxNum
-  Public WithEvents edGasolioAgricoloScaricoKG As SOLNONEXTextBoxNum
-  Public WithEvents edGasolioAgricoloCaricoLT As SOLNONEXTextBoxNum
+  Public WithEvents ckDefinitiva As NTSCheckBox
+  Public WithEvents SolnonexPanel1 As NTSPanel
+  Public WithEvents ckOperazioniAnonime As SytaVan.NTSCheckBox
+  Public WithEvents pnStampaRegistro As SytaVan.NTSPanel
+  Public WithEvents opTipoStampa1 As SytaVan.NTSRadioButton
+  Public WithEvents opTipoStampa0 As SytaVan.NTSRadioButton
+  Public WithEvents lbTipoStampa As SytaVan.NTSLabel
+  Public WithEvents cbTipoDeposito As SytaVan.NTSComboBox
+  Public WithEvents lbTipoDeposito As SytaVan.NTSLabel
+  Public WithEvents tcAccise As SytaVan.NTSTabControl
+  Public WithEvents tpStampaRegistro As SytaVan.NTSTabPage
+  Public WithEvents lbRegistroKerosene As SytaVan.NTSLabel
+  Public WithEvents lbRegistroGasolioAgricolo As SytaVan.NTSLabel
+  Public WithEvents lbRegistroGasolioAuto As SytaVan.NTSLabel
+  Public WithEvents tpGeneraFile As SytaVan.NTSTabPage
+  Public WithEvents pnGeneraFile As SytaVan.NTSPanel
+  Public WithEvents cmdStampaRegistro3 As SytaVan.NTSButton
+  Public WithEvents cmdStampaRegistro2 As SytaVan.NTSButton
+  Public WithEvents cmdStampaRegistro1 As SytaVan.NTSButton
+  Public WithEvents edGasolioRiscaldamentoScaricoLT As NTSTextBoxNum
+  Public WithEvents edGasolioRiscaldamentoScaricoKG As NTSTextBoxNum
+  Public WithEvents lbArticoloGasolioRiscaldamento As NTSLabel
+  Public WithEvents edGasolioAutotrazioneScaricoLT As NTSTextBoxNum
+  Public WithEvents edGasolioAutotrazioneScaricoKG As NTSTextBoxNum
+  Public WithEvents edGasolioAutotrazioneCaricoLT As NTSTextBoxNum
+  Public WithEvents edGasolioAutotrazioneCaricoKG As NTSTextBoxNum
+  Public WithEvents lbArticoloGasolioAutotrazione As NTSLabel
+  Public WithEvents edGasolioAgricoloScaricoLT As NTSTextBoxNum
+  Public WithEvents edGasolioAgricoloScaricoKG As NTSTextBoxNum
+  Public WithEvents edGasolioAgricoloCaricoLT As NTSTextBoxNum
 #End Region
 
 End Class

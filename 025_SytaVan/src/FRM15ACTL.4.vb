@@ -65,7 +65,7 @@ Partial Public Class FRM15ACTL
         oCleBoll = oMsg
         AddHandler oCleBoll.RemoteEvent, AddressOf GestisciEventiEntityVEBOLL
 
-        If Not oCleBoll.Init(oApp, oScript, oMenu.oCleComm) Then
+        If Not oCleBoll.Init(oApp, oScript, oMenu.oCleComm, "", False, "", "") Then
             Return False
         Else
             If Not oCleBoll.InitExt() Then

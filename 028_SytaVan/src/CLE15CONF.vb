@@ -1205,7 +1205,7 @@ Public Class CLE15CONF
                     If nNumDoc > 0 Then
                       If IstanziaVeboll() Then
                         Dim bDocCreato As Boolean = False
-                        GeneraDocMag(NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_anno")), PDB_SerieDocMagazzino, nNumDoc, _
+                        GeneraDocMag(NTSCDate(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_datareg")).Year, PDB_SerieDocMagazzino, nNumDoc, _
                                      dsparamtotaleuva, bDocCreato, NTSCDate(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_datareg")), nTipoDocCarico, _
                                      nMagazz, nTipobf, nCodpag, 0)
                         If bDocCreato Then

@@ -56,7 +56,14 @@ Namespace DevExpress.XtraBars
             Me.Item = item
             Me.BeginGroup = beginGroup
         End Sub
+        Public Sub New(ByVal userDefine As BarLinkUserDefines, ByVal beginGroup As Boolean, ByVal item As BarItem, ByVal visible As Boolean)
+            Me.New(item, beginGroup)
+        End Sub
     End Class
+
+    Public Enum BarLinkUserDefines
+        None = 0
+    End Enum
 
     Public Class LinksInfo
         Inherits List(Of LinkPersistInfo)

@@ -178,6 +178,7 @@ Namespace DevExpress.XtraGrid.Columns
         End Sub
         Public Property View As Views.Grid.GridView
         Public Property Caption As String = ""
+        Public Property CustomizationCaption As String = ""
         Public Property FieldName As String = ""
         Public Property Name As String = ""
         Public Property VisibleIndex As Integer = -1

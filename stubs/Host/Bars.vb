@@ -51,4 +51,10 @@ End Class
 
 Public Class NTSBarMenuItem
     Inherits DevExpress.XtraBars.BarButtonItem
+    ''' <summary>An item shown as a check box: a click turns Checked over.</summary>
+    Public Property NTSIsCheckBox As Boolean
+    Public Property Checked As Boolean
+    Public Sub New()
+        AddHandler ItemClick, Sub() If NTSIsCheckBox Then Checked = Not Checked
+    End Sub
 End Class

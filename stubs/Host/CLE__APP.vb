@@ -18,6 +18,8 @@ Public Class CLE__APP
     End Class
 
     Public Ditta As String = Impostazione("SYTAVAN_DITTA", "PROVA")
+    ''' <summary>The host's details of the last error (none kept here).</summary>
+    Public InfoError As String = ""
     Public Profilo As String = Impostazione("SYTAVAN_PROFILO", "SYTAVAN")
     Public User As New CLE__USER
     Public ServerDir As String
@@ -92,6 +94,11 @@ Public Class CLE__APP
 
     Public Function MsgBoxErr(ByVal strTesto As String, Optional ByVal strTitolo As String = "") As DialogResult
         Return NTSMessaggi.Mostra(strTesto, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+    End Function
+
+    ''' <summary>The host's input dialog (InputBoxNew): a prompt and its default; strTipo the kind of value ("N" a number).</summary>
+    Public Function InputBoxNew(ByVal strPrompt As String, ByVal strDefault As String, ByVal strTipo As String, ByVal bPar As Boolean) As String
+        Return New SytaVan.InputBoxNew().InputBoxNew(strPrompt, "", strDefault, strTipo)
     End Function
 
     Public Function MsgBoxInfo(ByVal strTesto As String, Optional ByVal strTitolo As String = "") As DialogResult

@@ -124,6 +124,8 @@ Public Module CLN__STD
 
     ''' <summary>The length of a document series in the host's database.</summary>
     Public ReadOnly Property SerieMaxLen As Integer = 3
+    ''' <summary>The length of an article's description in the host's database.</summary>
+    Public ReadOnly Property DesartMaxLen As Integer = 50
 
     ''' <summary>A series cut to SerieMaxLen.</summary>
     Public Function TestSerieMaxLen(ByVal strSerie As String, ByVal bPar As Boolean) As String

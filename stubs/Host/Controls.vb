@@ -25,6 +25,8 @@ Public Class NTSTextBox
     End Property
     Public Property NTSForzaVisZoom As Boolean
     Public Property NTSCaption As String = ""
+    ''' <summary>A destination box's account box: the destinations listed are that account's.</summary>
+    Public Property CliePerDestdiv As NTSTextBox
     Public Property nMaxLen As Integer
         Get
             Return MaxLength
@@ -124,6 +126,14 @@ Public Class NTSTextBox
         f.NTSCallStandardZoom()
     End Sub
 End Class
+
+''' <summary>The host's lookup types of a box by table (NTSSetParamTabe): document types, accounts, destinations, carriers.</summary>
+Public Enum NTSTab
+    tabeAnag = 4
+    tabeCodbf = 88
+    tabeAnana = 89
+    tabeVeic = 304
+End Enum
 
 ''' <summary>The host's lookup types of a box (NTSSetParamTabe): articles, customer and supplier accounts.</summary>
 Public Enum TBCodice
@@ -313,6 +323,18 @@ Public Class NTSLabel
         NoDraw
         Text3D
         Embossed
+        InsetBorder3D
+        SunkenBorder3D
+        Rect
+        Ellipsis
+        Panel3D
+        ClientEdge
+        LineLeftWithBorderInRight
+        GroupBox
+        MonetaryBox
+        Solid3D
+        flabBordoBottomRight
+        flabBordor
     End Enum
     Public Property NTSBordeStyle As NTSBorderStyle
     Public Property NTSDbField As String = ""
@@ -333,6 +355,9 @@ Public Class NTSCheckBox
         Raised3D
         ClassicBorder3D
         None
+        Etched
+        flabBordoBottomRight
+        Top
     End Enum
     Public Property NTSBordeStyle As NTSBorderStyle
     Public Property NTSDbField As String = ""
@@ -417,6 +442,18 @@ End Class
 
 Public Class NTSPanel
     Inherits DevExpress.XtraEditors.PanelControl
+End Class
+
+''' <summary>The host's list box: a list of lines in the font its Appearance gives.</summary>
+Public Class NTSListBox
+    Inherits ListBox
+    Implements System.ComponentModel.ISupportInitialize
+    Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+    Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+    End Sub
+    Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        If Appearance.Font IsNot Nothing Then Font = Appearance.Font
+    End Sub
 End Class
 
 Public Class NTSGroupBox

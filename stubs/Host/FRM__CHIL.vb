@@ -14,6 +14,9 @@ Public Class FRM__CHIL
         End Get
     End Property
     Public DittaCorrente As String = ""
+    ''' <summary>The host's find bar of the form (not shown by the stand-in).</summary>
+    Public Property ShowFind As Boolean
+    Public Property EnableFindRight As Boolean
     Public GctlTipoDoc As String = ""
     Public NTSLastControlFocussed As Control
     ''' <summary>The host's article list for the smart article boxes (the designers initialise it).</summary>
@@ -25,6 +28,16 @@ Public Class FRM__CHIL
 
     Public Sub New()
         KeyPreview = True
+    End Sub
+
+    ''' <summary>Raised the first time the form is activated (shown).</summary>
+    Public Event ActivatedFirst(ByVal sender As Object, ByVal e As EventArgs)
+    Private bAttivato As Boolean
+    Protected Overrides Sub OnActivated(ByVal e As EventArgs)
+        MyBase.OnActivated(e)
+        If bAttivato Then Return
+        bAttivato = True
+        RaiseEvent ActivatedFirst(Me, e)
     End Sub
 
     ''' <summary>
@@ -216,6 +229,16 @@ Public Class FRM__CHIL
     Public Function IsMyThrowRemoteEvent() As Boolean
         Return Not Application.OpenForms.OfType(Of Form).Any(Function(f) f IsNot Me AndAlso f.Modal AndAlso f.Visible)
     End Function
+
+    ''' <summary>True when the host runs in a browser (its files are shown on the client): never here.</summary>
+    Public Function IsBis() As Boolean
+        Return False
+    End Function
+
+    ''' <summary>Shows a file on the browser's client (only in IsBis mode): opens it here.</summary>
+    Public Sub IS_ShowFileOnSbc(ByVal strFile As String, ByVal bApri As Boolean)
+        If bApri Then Process.Start(strFile)
+    End Sub
 
     ''' <summary>The host's autocompletion list for a box: the stand-in has none.</summary>
     Public Overridable Function NTSGetDataAutocompletamento(ByVal strTabName As String, ByVal strDescr As String, ByVal IsCrmUser As Boolean, ByRef dsOut As DataSet) As Boolean

@@ -78,15 +78,7 @@ Public Class FRM__DESG
         Return True
     End Function
 
-    Private oChiamante As Form
-
-    ''' <summary>The form that opened the dialog takes the keys again when it closes (no window manager gives them back under Mono).</summary>
-    Private Sub FRM__DESG_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        If oChiamante IsNot Nothing AndAlso Not oChiamante.IsDisposed Then oChiamante.Activate()
-    End Sub
-
     Private Sub FRM__DESG_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        oChiamante = Form.ActiveForm
         InitControls()
         Bindcontrols()
         lsDest.DisplayMember = "dd_nomdest"

@@ -170,6 +170,10 @@ Public Class NTSGridColumn
     Public Property NTSMax As Decimal
     Public Property NTSMaxLen As Integer
     Public Property NTSForzaVisZoom As Boolean
+    Public Property nMaxLen As Integer
+    ''' <summary>The job column whose sub-jobs a sub-job column lists; the article column whose phases a phase column lists.</summary>
+    Public Property CommPerSotc As NTSGridColumn
+    Public Property ArtiPerFase As NTSGridColumn
     Public oMenu As CLE__MENU
 
     Public Property Enabled As Boolean

@@ -15,6 +15,8 @@ Public Class NTSZOOM
             Case NTSTextBoxNum.MD_TYPE_TABE.TIPO_TABCAGE : Return "ZOOMTABCAGE"
             Case 86 : Return "ZOOMTABCAUC"
             Case 87 : Return "ZOOMTABCAUM"
+            Case 88 : Return "ZOOMTABTPBF"
+            Case 89 : Return "ZOOMDESTDIV"
             Case 304 : Return "ZOOMTABVETT"
             Case 264 : Return "ZOOMTABSTAT"
             Case Else : Return ""
@@ -48,7 +50,10 @@ Public Class NTSZOOM
                 End If
                 f.cmdSeleziona_Click(f.cmdSeleziona, EventArgs.Empty)
             Else
+                ' The box the zoom was asked from has the focus again when it closes, as on the host's desktop.
+                Dim prima As Control = Form.ActiveForm?.ActiveControl
                 f.ShowDialog()
+                If prima IsNot Nothing AndAlso Not prima.IsDisposed Then prima.Focus()
             End If
             Return f.bScelto
         End Using

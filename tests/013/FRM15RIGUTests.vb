@@ -124,7 +124,10 @@ Public Class FRM15RIGUTests
                               Assert.Equal("20002", f.edContoA.Text)
                               f.cmdRicerca.PerformClick()
                               righe = f.grvSeconf.RowCount
-                              f.grvSeconf.FocusedRowHandle = 1
+                              f.edDaCentro.Text = "1"
+                              f.edDaCentro.NTSValida()
+                              f.cmdRicerca.PerformClick()
+                              Assert.Equal(1, f.grvSeconf.RowCount)
                               f.grSeconf.Table.Focus()
                               GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.grSeconf.Table, {New KeyEventArgs(Keys.Enter)})
                           End Sub)

@@ -186,6 +186,7 @@ Public Class FRM15CONFTests
     <Fact>
     Public Sub Salva_SospesoCompletato_SuperoEDocumentiDiCarico()
         Conferimento(1, 1300, 100, 0, 0, "SOSPESO")
+        Sql("UPDATE movhhconf SET cu_datareg = '2025-01-10' WHERE codditt = @d", "@d", Ditta)
         Using f = ApriConferimento(1)
             Scrivi(f.edcu_tara, "100")
             Scrivi(Grado(f), "18")
@@ -202,10 +203,11 @@ Public Class FRM15CONFTests
         Assert.Equal(2, r.Rows.Count)
         Assert.Equal({"UVADOC", "", "1000", "1100"}, {r.Rows(0)("cu_codart"), r.Rows(0)("cu_note"), CDec(r.Rows(0)("cu_netto")).ToString("0"), CDec(r.Rows(0)("cu_lordo")).ToString("0")})
         Assert.Equal({"UVATAV", "SUPERO", "200", "2"}, {r.Rows(1)("cu_codart"), r.Rows(1)("cu_note"), CDec(r.Rows(1)("cu_netto")).ToString("0"), r.Rows(1)("cu_numreg").ToString})
-        Dim righe = Sql("SELECT mm_numdoc, mm_codart, mm_quant, mm_lotto, tm_conto FROM movmag JOIN testmag ON testmag.codditt = movmag.codditt AND tm_tipork = mm_tipork AND tm_anno = mm_anno AND tm_serie = mm_serie AND tm_numdoc = mm_numdoc WHERE movmag.codditt = @d AND mm_tipork = 'Z' ORDER BY mm_numdoc", "@d", Ditta)
+        Dim righe = Sql("SELECT mm_anno, mm_numdoc, mm_codart, mm_quant, mm_lotto, tm_conto FROM movmag JOIN testmag ON testmag.codditt = movmag.codditt AND tm_tipork = mm_tipork AND tm_anno = mm_anno AND tm_serie = mm_serie AND tm_numdoc = mm_numdoc WHERE movmag.codditt = @d AND mm_tipork = 'Z' ORDER BY mm_numdoc", "@d", Ditta)
         Assert.Equal(2, righe.Rows.Count)
         Assert.Equal({"UVADOC", "1000", "30001"}, {righe.Rows(0)("mm_codart"), CDec(righe.Rows(0)("mm_quant")).ToString("0"), righe.Rows(0)("tm_conto").ToString})
         Assert.Equal({"UVATAV", "200"}, {righe.Rows(1)("mm_codart"), CDec(righe.Rows(1)("mm_quant")).ToString("0")})
+        Assert.Equal({2025, 2025}, righe.Rows.Cast(Of DataRow).Select(Function(x) CInt(x("mm_anno"))))
         Assert.Equal(righe.Rows(0)("mm_numdoc"), r.Rows(0)("cu_rifnumdoc"))
         Assert.Equal("Z", r.Rows(0)("cu_riftipork"))
     End Sub

@@ -29,7 +29,7 @@ namespace SytaVan
 				strSQL = strSQL + " AND mm_serie = " + CLN__STD.CStrSQL(RuntimeHelpers.GetObjectValue(dtrRigaPre["mm_serie"]));
 				strSQL = strSQL + " AND mm_numdoc = " + CLN__STD.NTSCStr(RuntimeHelpers.GetObjectValue(dtrRigaPre["mm_numdoc"]));
 				strSQL = strSQL + " AND mm_riga = " + CLN__STD.NTSCStr(RuntimeHelpers.GetObjectValue(dtrRigaPre["mm_riga"]));
-				dttTmp = OpenRecordset(strSQL, CLE__APP.DBTIPO.DBAZIEND, null);
+				dttTmp = OpenRecordset(strSQL, CLE__APP.DBTIPO.DBAZI, null);
 				getRiga = true;
 			}
 			catch (Exception exc)
