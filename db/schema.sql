@@ -670,3 +670,50 @@ ALTER TABLE tabhhpamc
   ADD COLUMN IF NOT EXISTS pmc_aggmassavolmpf VARCHAR(5) NOT NULL DEFAULT 'False',
   ADD COLUMN IF NOT EXISTS pmc_aggvasca VARCHAR(5) NOT NULL DEFAULT 'False',
   ADD COLUMN IF NOT EXISTS pmc_aggvascampf VARCHAR(5) NOT NULL DEFAULT 'False';
+
+-- 035 the document's "Bolli" amount, which holds the containers' deposit when it is charged as an expense.
+ALTER TABLE testmag ADD COLUMN IF NOT EXISTS tm_bolli DECIMAL(18,2) NOT NULL DEFAULT 0;
+
+-- 025 excise register (FRM15ACTL): the movements' keys KEYMAG (warehouse, causale) and the causale's stock
+-- sign; the excise fields of articles (deposit type, CPA, TARIC, CADD, degree: BS15ACTL/Opzioni Campo*
+-- defaults), parties, destinations, document types, states, company and carriers; the documents' DAA/ARC
+-- numbers (TESTHHDAA, joined for ALCOAV); the accounts' extensions ANAEXT; the fuel registers TTHHREGACCISE.
+CREATE TABLE IF NOT EXISTS keymag (
+  codditt VARCHAR(12) NOT NULL, km_tipork CHAR(1) NOT NULL, km_anno SMALLINT NOT NULL, km_serie VARCHAR(3) NOT NULL,
+  km_numdoc INT NOT NULL, km_riga INT NOT NULL, km_causale SMALLINT NOT NULL DEFAULT 0, km_magaz SMALLINT NOT NULL DEFAULT 0,
+  PRIMARY KEY (codditt, km_tipork, km_anno, km_serie, km_numdoc, km_riga));
+ALTER TABLE tabcaum ADD COLUMN IF NOT EXISTS tb_esist SMALLINT NOT NULL DEFAULT 0;
+ALTER TABLE artico ADD COLUMN IF NOT EXISTS ar_unmis2 VARCHAR(3) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ar_conver DECIMAL(18,6) NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS ar_qtacon2 DECIMAL(18,6) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ar_confez2 VARCHAR(3) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS ar_pesonet DECIMAL(18,6) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ar_famprod VARCHAR(10) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS ar_codnomc VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ar_xdescr1 VARCHAR(100) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS ar_xdescr2 VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ar_xdescr3 VARCHAR(100) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS ar_xdescr4 VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ar_xdescr5 VARCHAR(100) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS ar_xdescr6 VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ar_hhtipodeposito VARCHAR(6) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS ar_hhcpa VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ar_hhtaric VARCHAR(20) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS ar_hhcadd VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ar_hhgradalc DECIMAL(9,3) NOT NULL DEFAULT 0;
+ALTER TABLE anagra ADD COLUMN IF NOT EXISTS an_pariva VARCHAR(16) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS an_codfis VARCHAR(16) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS an_stato VARCHAR(3) NOT NULL DEFAULT '';
+ALTER TABLE destdiv ADD COLUMN IF NOT EXISTS dd_pariva VARCHAR(16) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS dd_codfis VARCHAR(16) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS dd_stato VARCHAR(3) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS dd_hhpartitaiva VARCHAR(16) NOT NULL DEFAULT '';
+ALTER TABLE tabtpbf ADD COLUMN IF NOT EXISTS tb_hhdocaccisa VARCHAR(10) NOT NULL DEFAULT '';
+ALTER TABLE tabstat ADD COLUMN IF NOT EXISTS tb_siglaiso VARCHAR(3) NOT NULL DEFAULT '';
+ALTER TABLE tabanaz ADD COLUMN IF NOT EXISTS tb_azcodf VARCHAR(16) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS tb_azpiva VARCHAR(16) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS tb_dtulap DATETIME NULL;
+ALTER TABLE tabvett ADD COLUMN IF NOT EXISTS tb_codforn INT NOT NULL DEFAULT 0;
+CREATE TABLE IF NOT EXISTS anaext (
+  codditt VARCHAR(12) NOT NULL, ax_conto INT NOT NULL, ax_coddest INT NOT NULL DEFAULT 0, ax_tipork CHAR(1) NOT NULL,
+  PRIMARY KEY (codditt, ax_conto, ax_coddest, ax_tipork));
+CREATE TABLE IF NOT EXISTS testhhdaa (
+  codditt VARCHAR(12) NOT NULL, tm_hhtipork CHAR(1) NOT NULL, tm_hhanno SMALLINT NOT NULL, tm_hhserie VARCHAR(3) NOT NULL,
+  tm_hhnumdoc INT NOT NULL, tm_hhnumdaa VARCHAR(30) NOT NULL DEFAULT '', tm_hhnumeroarc VARCHAR(30) NOT NULL DEFAULT '',
+  PRIMARY KEY (codditt, tm_hhtipork, tm_hhanno, tm_hhserie, tm_hhnumdoc));
+CREATE TABLE IF NOT EXISTS tthhregaccise (
+  codditt VARCHAR(12) NOT NULL, tt_registro VARCHAR(2) NOT NULL, tt_progr INT NOT NULL, tt_datmov DATETIME NULL,
+  tt_serie VARCHAR(3) NOT NULL DEFAULT '', tt_numdoc INT NOT NULL DEFAULT 0, tt_datdoc DATETIME NULL,
+  tt_nominativo VARCHAR(100) NOT NULL DEFAULT '', tt_caricolitri DECIMAL(18,3) NOT NULL DEFAULT 0,
+  tt_caricochili DECIMAL(18,3) NOT NULL DEFAULT 0, tt_scaricolitri DECIMAL(18,3) NOT NULL DEFAULT 0,
+  tt_scaricochili DECIMAL(18,3) NOT NULL DEFAULT 0, tt_scaricolitri2 DECIMAL(18,3) NOT NULL DEFAULT 0,
+  tt_scaricochili2 DECIMAL(18,3) NOT NULL DEFAULT 0, PRIMARY KEY (codditt, tt_registro, tt_progr));

@@ -1,11 +1,11 @@
 Partial Class NTSHHCVUO
-    Inherits SytaVan.SOLNONEXUserControl
+    Inherits SytaVan.NTSUserControl
 
-    Public WithEvents edTm_hhresovuoto58 As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents lbTm_hhdesvuoto58 As SytaVan.SOLNONEXLabel
-    Public WithEvents edTm_hhresovuoto57 As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents lbXx_precedentiV60 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTm_hhdesvuoto56 As SytaVan.SOLNONEXLabel
-    Public WithEvents lbTm_hhdesvuoto57 As SytaVan.SOLNONEXLabel
-    Public WithEvents edTm_hhresovuoto56 As SytaVan.SOLNONEXTextBoxNum
+    Public WithEvents edTm_hhresovuoto58 As SytaVan.NTSTextBoxNum
+    Public WithEvents lbTm_hhdesvuoto58 As SytaVan.NTSLabel
+    Public WithEvents edTm_hhresovuoto57 As SytaVan.NTSTextBoxNum
+    Public WithEvents lbXx_precedentiV60 As SytaVan.NTSLabel
+    Public WithEvents lbTm_hhdesvuoto56 As SytaVan.NTSLabel
+    Public WithEvents lbTm_hhdesvuoto57 As SytaVan.NTSLabel
+    Public WithEvents edTm_hhresovuoto56 As SytaVan.NTSTextBoxNum
 End Class

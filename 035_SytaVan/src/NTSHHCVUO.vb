@@ -97,7 +97,7 @@ Partial Public Class NTSHHCVUO
     Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal NomeCampo As String, ByVal ChildChiamante As String, ByRef Param As CLE__CLDP)
         Try
             Me.oMenu = Menu
-            Me.oApp = oMenu.oApp
+            Me.oApp = oMenu.App
             Me.strNomeCampo = NomeCampo
             Me.oCallParams = Param
             Me.oParent = Me.FindForm

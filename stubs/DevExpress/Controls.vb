@@ -36,6 +36,8 @@ Namespace DevExpress.XtraEditors
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
         Public ReadOnly Property Properties As New EditProperties
+        ''' <summary>The error the editor shows beside its value ("" none).</summary>
+        Public Property ErrorText As String = ""
         Private Property CursorBase As Cursor Implements DevExpress.Utils.Controls.ControlBase.Cursor
             Get
                 Return Cursor
@@ -171,6 +173,11 @@ Namespace DevExpress.XtraEditors
     Public Class SimpleButton
         Inherits Button
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+        ''' <summary>A button lower than 23 pixels shows its text too (Mono's button leaves it out).</summary>
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If Height < 23 AndAlso Text <> "" Then TextRenderer.DrawText(e.Graphics, Text.Replace("&", ""), Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText), TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.NoClipping)
+        End Sub
     End Class
 End Namespace
 
@@ -179,6 +186,21 @@ Namespace DevExpress.XtraTab
         Inherits TabPage
         Public ReadOnly Property Appearance As New PageAppearance
         Public Property PageEnabled As Boolean = True
+        Private tabProprietario As TabControl
+        ''' <summary>A hidden page leaves its tab control's pages and comes back when shown again.</summary>
+        Public Property PageVisible As Boolean
+            Get
+                Return Parent IsNot Nothing
+            End Get
+            Set(ByVal value As Boolean)
+                If Not value AndAlso TypeOf Parent Is TabControl Then
+                    tabProprietario = CType(Parent, TabControl)
+                    tabProprietario.TabPages.Remove(Me)
+                ElseIf value AndAlso Parent Is Nothing AndAlso tabProprietario IsNot Nothing Then
+                    tabProprietario.TabPages.Add(Me)
+                End If
+            End Set
+        End Property
     End Class
     Public Class PageAppearance
         Public ReadOnly Property Header As New DevExpress.Utils.AppearanceObject

@@ -31,6 +31,8 @@ Public Class CLD__BASE
         End If
         s = Regex.Replace(s, "\bISNULL\s*\(", "IFNULL(", RegexOptions.IgnoreCase)
         s = Regex.Replace(s, "\bGETDATE\s*\(\s*\)", "NOW()", RegexOptions.IgnoreCase)
+        ' [dbo].[t] -> t (the schema of SQL Server's names; MariaDB's is the database)
+        s = Regex.Replace(s, "\[dbo\]\.", "", RegexOptions.IgnoreCase)
         s = Regex.Replace(s, "\[([^\]'\s]+)\]", "`$1`")
         s = Regex.Replace(s, "^\s*DELETE\s+(?!FROM\b)(\w+)\s+WHERE\b", "DELETE FROM $1 WHERE", RegexOptions.IgnoreCase)
         s = Regex.Replace(s, "^\s*DELETE\s+(?!FROM\b)(\w+)\s*$", "DELETE FROM $1", RegexOptions.IgnoreCase)
@@ -366,7 +368,8 @@ Public Class CLD__BASE
     ''' <summary>The host's settings, kept in the table hostsettings; the default when none is stored.</summary>
     Public Overridable Function GetSettingBus(ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strDefault As String, ByVal strPar1 As String, ByVal strPar2 As String) As String
         Dim dt As DataTable = EseguiConParametri("SELECT valore FROM hostsettings WHERE prog = @p AND sezione = @s AND sottosez = @ss AND chiave = @k", "@p", strProg, "@s", strSezione, "@ss", strSottosez, "@k", strChiave)
-        If dt.Rows.Count = 0 Then Return strDefault
+        ' Nothing stored: the default, or the last argument's when the default is left blank (" ").
+        If dt.Rows.Count = 0 Then Return If(strDefault.Trim = "", strPar2, strDefault)
         Return NTSCStr(dt.Rows(0)(0))
     End Function
 

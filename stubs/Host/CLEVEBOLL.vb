@@ -157,7 +157,7 @@ Public Class CLEMGDOCU
         Return True
     End Function
 
-    ''' <summary>Each row's value (quantity x price, 2 decimals) and their sum as the header's goods and document total.</summary>
+    ''' <summary>Each row's value (quantity x price, 2 decimals), their sum as the header's goods, and with the "Bolli" amount its total.</summary>
     Public Overridable Function CalcolaTotali() As Boolean
         Dim tot As Decimal = 0
         For Each r As DataRow In dttEC.Rows
@@ -166,7 +166,7 @@ Public Class CLEMGDOCU
             tot += NTSCDec(r("ec_valore"))
         Next
         dttET.Rows(0)("et_totmerce") = tot
-        dttET.Rows(0)("et_totdoc") = tot
+        dttET.Rows(0)("et_totdoc") = tot + NTSCDec(dttET.Rows(0)("et_bolli"))
         Return True
     End Function
 

@@ -233,7 +233,7 @@ Public Class NTSEventArgs
     Public RetValue As String = ""
     ''' <summary>Set by a NTSZoomGest handler that did the management itself.</summary>
     Public ZoomHandled As Boolean
-    Public Sub New(ByVal strTipo As String, ByVal strMessage As String)
+    Public Sub New(ByVal strTipo As String, Optional ByVal strMessage As String = "")
         TipoEvento = strTipo
         Message = strMessage
     End Sub

@@ -469,6 +469,11 @@ End Class
 
 Public Class NTSTabControl
     Inherits DevExpress.XtraTab.XtraTabControl
+
+    ''' <summary>A page by its name, whatever the case.</summary>
+    Public Function NTSTabPages(ByVal strNome As String) As NTSTabPage
+        Return TabPages.OfType(Of NTSTabPage).FirstOrDefault(Function(p) String.Equals(p.Name, strNome, StringComparison.OrdinalIgnoreCase))
+    End Function
 End Class
 
 Public Class NTSTabPage

@@ -78,7 +78,15 @@ Public Class FRM__DESG
         Return True
     End Function
 
+    Private oPrima As Control
+
+    ''' <summary>The box of the form that opened the dialog has the focus again when it closes, as on the host's desktop.</summary>
+    Private Sub FRM__DESG_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If oPrima IsNot Nothing AndAlso Not oPrima.IsDisposed Then oPrima.BeginInvoke(Sub() oPrima.Focus())
+    End Sub
+
     Private Sub FRM__DESG_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        oPrima = Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot Me AndAlso x.ContainsFocus).Select(Function(x) x.ActiveControl).FirstOrDefault
         InitControls()
         Bindcontrols()
         lsDest.DisplayMember = "dd_nomdest"

@@ -15,6 +15,10 @@ Public Class NTSMessaggi
             If Risposte.Count > 0 Then Return Risposte.Dequeue()
             Return DialogResult.Yes
         End If
-        Return MessageBox.Show(testo, "SytaVan", pulsanti, icona, predefinito)
+        ' The box that had the focus has it again when the message closes (no window manager gives it back under Mono).
+        Dim prima As Control = Application.OpenForms.Cast(Of Form).Where(Function(x) x.ContainsFocus).Select(Function(x) x.ActiveControl).FirstOrDefault
+        Dim r As DialogResult = MessageBox.Show(testo, "SytaVan", pulsanti, icona, predefinito)
+        If prima IsNot Nothing AndAlso Not prima.IsDisposed Then prima.BeginInvoke(Sub() prima.Focus())
+        Return r
     End Function
 End Class

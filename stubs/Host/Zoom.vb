@@ -51,7 +51,7 @@ Public Class NTSZOOM
                 f.cmdSeleziona_Click(f.cmdSeleziona, EventArgs.Empty)
             Else
                 ' The box the zoom was asked from has the focus again when it closes, as on the host's desktop.
-                Dim prima As Control = Form.ActiveForm?.ActiveControl
+                Dim prima As Control = Application.OpenForms.Cast(Of Form).Where(Function(x) x.ContainsFocus).Select(Function(x) x.ActiveControl).FirstOrDefault
                 f.ShowDialog()
                 If prima IsNot Nothing AndAlso Not prima.IsDisposed Then prima.Focus()
             End If

@@ -3,7 +3,7 @@
 '   STX "n" EOT (the net weight), it answers STX, "N", a blank, the weight in kg as 7 digits padded with
 '   zeros, "kg", EOT;
 ' - the refractometer the grape's grade is read with (part 013), over HTTP at the address of the setting
-'   SYTAVAN_RIFRATTOMETRO (default http://127.0.0.1:8097/): GET SugarVal answers the grade as the
+'   SYTAVAN_RIFRATTOMETRO (default http://127.0.0.1:8098/): GET SugarVal answers the grade as the
 '   Italian machines write it (18,5).
 ' What lies on them is the last value typed at the console ("peso 1250", "grado 18,5"), or set by a test.
 ' Start: mono bin/Strumenti.exe [kg [grado]] (waits), or Strumenti.Avvia() from a test (runs in the background).
@@ -25,7 +25,7 @@ Public Class Strumenti
     Public Shared ReadOnly Property IndirizzoRifrattometro As String
         Get
             Dim v As String = Environment.GetEnvironmentVariable("SYTAVAN_RIFRATTOMETRO")
-            Return If(String.IsNullOrEmpty(v), "http://127.0.0.1:8097/", v)
+            Return If(String.IsNullOrEmpty(v), "http://127.0.0.1:8098/", v)
         End Get
     End Property
 
@@ -47,7 +47,7 @@ Public Class Strumenti
         Thread.Sleep(Timeout.Infinite)
     End Sub
 
-    ''' <summary>Starts the instruments in the background; True when they listen (or already did).</summary>
+    ''' <summary>Starts the instruments in the background (each that can); True when both listen (or already did).</summary>
     Public Shared Function Avvia() As Boolean
         Try
             If oBilancia Is Nothing Then
@@ -58,6 +58,9 @@ Public Class Strumenti
                 Dim t As New Thread(AddressOf Bilancia) With {.IsBackground = True}
                 t.Start()
             End If
+        Catch ex As Exception
+        End Try
+        Try
             If oRifrattometro Is Nothing Then
                 Dim h As New HttpListener
                 h.Prefixes.Add(IndirizzoRifrattometro)
@@ -66,10 +69,9 @@ Public Class Strumenti
                 Dim t As New Thread(AddressOf Rifrattometro) With {.IsBackground = True}
                 t.Start()
             End If
-            Return True
         Catch ex As Exception
-            Return False
         End Try
+        Return oBilancia IsNot Nothing AndAlso oRifrattometro IsNot Nothing
     End Function
 
     Private Shared Sub Bilancia()

@@ -52,12 +52,12 @@ Public Class FRM15RIGUTests
 
     <Fact>
     Public Sub CambioCentro_ElencoEIndirizzoDelRifrattometro()
-        Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES (@p, 'OPZIONI', '.', 'PDB_IndirizzoIPRifrattometro2', 'http://127.0.0.1:8097')", "@p", "BS15RIGU|" & Ditta)
+        Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES (@p, 'OPZIONI', '.', 'PDB_IndirizzoIPRifrattometro2', 'http://127.0.0.1:8098')", "@p", "BS15RIGU|" & Ditta)
         Using f = Apri(Of FRM15RIGU)()
             Assert.Equal("", f.oCleConf.PDB_IndirizzoIPRifrattometro)
             f.cbcu_centro.SelectedIndex = 1
             Assert.Equal({3}, Numeri(f.grvSeconf, f.cu_numreg))
-            Assert.Equal("http://127.0.0.1:8097", f.oCleConf.PDB_IndirizzoIPRifrattometro)
+            Assert.Equal("http://127.0.0.1:8098", f.oCleConf.PDB_IndirizzoIPRifrattometro)
         End Using
     End Sub
 
