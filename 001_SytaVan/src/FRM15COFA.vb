@@ -80,7 +80,7 @@ Partial Public Class FRM15COFA
             ' The handler is attached before oCleTabe.Init, so events raised during the entity's
             ' own initialisation already reach the form.
             AddHandler oCleTabe.RemoteEvent, AddressOf GestisciEventiEntity
-            If oCleTabe.Init(oApp, oScript, oMenu.oCleComm) <> True Then Return False
+            If oCleTabe.Init(oApp, oScript, oMenu.oCleComm, "", False, "", "") <> True Then Return False
         End If
         Return True
     End Function

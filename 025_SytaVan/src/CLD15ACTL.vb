@@ -1287,6 +1287,7 @@ Public Class CLD15ACTL
             ret &= " CASE WHEN tm_tipork = 'C' THEN 0 ELSE tm_conto END AS tm_conto, tm_datdoc, tm_numdoc, tm_tipobf, tm_numpar, tm_datpar,"
             ret &= " tm_serie, mm_lotto, CASE WHEN tm_tipork='U' THEN mm_prriga * (-1) ELSE mm_riga END AS mm_riga, mm_codart, mm_ump, mm_descr, mm_quant, mm_colli,"
             ret &= " tb_esist, km_causale As mm_causale, mm_lotto, mm_note, tm_coddest, tm_pesonetto, an_descr1, mm_misura1, mm_misura2,"
+            ret &= $" {DatiElab.CampoMovimentoDensita},"
             ret &= " artico.* "
             ret &= " FROM movmag"
             ret &= " INNER JOIN keymag ON movmag.mm_numdoc = keymag.km_numdoc And movmag.mm_anno = keymag.km_anno And movmag.mm_serie = keymag.km_serie And movmag.mm_tipork = keymag.km_tipork And movmag.mm_riga = keymag.km_riga And movmag.codditt = keymag.codditt"
@@ -1319,6 +1320,8 @@ Public Class CLD15ACTL
 
             If DatiElab.TipoDeposito Like "OLIM*" And nomeAzienda = "GALLEFEN" Then
                 ret &= $" {DatiElab.CampoMovimentoDensita}, {DatiElab.CampoMovimentoDensita15},"
+            Else
+                ret &= $" {DatiElab.CampoMovimentoDensita},"
             End If
 
             If DatiElab.CampoNumeroEDAS.Trim > "" Then

@@ -153,6 +153,18 @@ Namespace DevExpress.XtraBars
     Public Class BarSubItem
         Inherits BarItem
         Public ReadOnly Property LinksPersistInfo As New LinksInfo
+        ''' <summary>The sub-menu's items, as links: an item added shows at the end.</summary>
+        Public ReadOnly Property ItemLinks As New BarItemLinks(Me)
+    End Class
+
+    Public Class BarItemLinks
+        Private ReadOnly owner As BarSubItem
+        Public Sub New(ByVal o As BarSubItem)
+            owner = o
+        End Sub
+        Public Sub Add(ByVal item As BarItem)
+            owner.LinksPersistInfo.Add(New LinkPersistInfo(item))
+        End Sub
     End Class
 
     Public Class BarOptions
@@ -231,6 +243,12 @@ Namespace DevExpress.XtraBars
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
+
+        ''' <summary>A new item's id: the next after MaxItemId.</summary>
+        Public Function GetNewItemId() As Integer
+            MaxItemId += 1
+            Return MaxItemId
+        End Function
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             Show()

@@ -427,6 +427,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event BeforeRowUpdate As Views.Base.RowAllowEventHandler
         Public Event InitNewRow As InitNewRowEventHandler
         Public Event CellValueChanged As Views.Base.CellValueChangedEventHandler
+        ''' <summary>Raised before a cell's editing starts: Cancel keeps the cell as it is.</summary>
+        Public Event ShowingEditor As CancelEventHandler
         ''' <summary>A click on the grid, once the row clicked is focused.</summary>
         Public Event Click As EventHandler
         ''' <summary>A key pressed in the grid.</summary>
@@ -477,6 +479,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RemoveHandler t.CurrentCellChanged, AddressOf OnCurrentCellChanged
             RemoveHandler t.DataError, AddressOf OnDataError
             RemoveHandler t.Click, AddressOf OnClick
+            RemoveHandler t.CellBeginEdit, AddressOf OnCellBeginEdit
             RefreshColumns()
             t.DataSource = bs
             AddHandler t.RowValidating, AddressOf OnRowValidating
@@ -484,6 +487,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler t.CurrentCellChanged, AddressOf OnCurrentCellChanged
             AddHandler t.DataError, AddressOf OnDataError
             AddHandler t.Click, AddressOf OnClick
+            AddHandler t.CellBeginEdit, AddressOf OnCellBeginEdit
             OnPositionChanged(bs, EventArgs.Empty)
         End Sub
 
@@ -552,6 +556,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RaiseEvent Click(Me, e)
         End Sub
 
+        Private Sub OnCellBeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
+            Dim a As New CancelEventArgs
+            RaiseEvent ShowingEditor(Me, a)
+            e.Cancel = a.Cancel
+        End Sub
+
         Private Sub OnPositionChanged(ByVal sender As Object, ByVal e As EventArgs)
             Dim p As Integer = If(bs Is Nothing, -1, bs.Position)
             If p = lastPosition Then Return
@@ -562,8 +572,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Sub OnListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
-            ' A row added counts by its values (an empty new-row line the grid adds by itself is no change).
-            If e.ListChangedType = ListChangedType.ItemChanged Then rowDirty = True
+            ' A row added counts by its values (an empty new-row line the grid adds by itself is no change);
+            ' the focused row put back as it was read (restored) is no change either.
+            If e.ListChangedType = ListChangedType.ItemChanged Then rowDirty = Not (e.NewIndex = bs.Position AndAlso RigaComeLetta(GetRow(e.NewIndex)))
             ' Mono's DataGridView may keep a line for a row added then taken away (a new row saved or put back): it is laid out again.
             If (e.ListChangedType = ListChangedType.ItemAdded OrElse e.ListChangedType = ListChangedType.ItemDeleted) AndAlso GridControl IsNot Nothing AndAlso GridControl.IsHandleCreated Then
                 GridControl.BeginInvoke(New MethodInvoker(AddressOf AllineaRighe))
@@ -574,6 +585,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 OnPositionChanged(sender, e)
             End If
         End Sub
+
+        Private Shared Function RigaComeLetta(ByVal r As Object) As Boolean
+            Return TypeOf r Is DataRowView AndAlso Not CType(r, DataRowView).IsEdit AndAlso CType(r, DataRowView).Row.RowState = DataRowState.Unchanged
+        End Function
 
         Private Sub AllineaRighe()
             Dim t As DataGridView = GridControl.Table

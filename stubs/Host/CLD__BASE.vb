@@ -40,10 +40,18 @@ Public Class CLD__BASE
         s = Regex.Replace(s, "^\s*;\s*(?=WITH\b)", "", RegexOptions.IgnoreCase)
         ' ISNUMERIC(x) -> x matched as a number
         s = Regex.Replace(s, "\bISNUMERIC\s*\(((?:[^()]|\([^()]*\))*)\)", "($1 REGEXP '^[-+]?[0-9]*[.,]?[0-9]+$$')", RegexOptions.IgnoreCase)
-        ' IF EXISTS (query) UPDATE ... ELSE INSERT ... -> the same as an anonymous block
-        m = Regex.Match(s, "^\s*IF\s+EXISTS\s*(\((?:[^()]|\([^()]*\))*\))\s*(UPDATE\b.*?)\s+ELSE\s+(INSERT\b.*?)\s*$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
-        If m.Success Then s = "BEGIN NOT ATOMIC IF EXISTS " & m.Groups(1).Value & " THEN " & m.Groups(2).Value & "; ELSE " & m.Groups(3).Value & "; END IF; END"
+        ' IF EXISTS (query) statement ELSE [BEGIN] statement or IF EXISTS ... [END] -> the same as an anonymous block
+        If Regex.IsMatch(s, "^\s*IF\s+EXISTS\b", RegexOptions.IgnoreCase) Then s = "BEGIN NOT ATOMIC " & SeEsiste(s) & "; END"
         Return s
+    End Function
+
+    ''' <summary>IF EXISTS (query) statement ELSE [BEGIN ... END] as MariaDB's IF ... THEN ...; ELSE ...; END IF (nested ones too).</summary>
+    Private Shared Function SeEsiste(ByVal s As String) As String
+        Dim m As Match = Regex.Match(s, "^\s*IF\s+EXISTS\s*(\((?:[^()]|\([^()]*\))*\))\s*(.*?)\s+ELSE\s+(?:BEGIN\s+(.*?)\s*END|(.*?))\s*$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        If Not m.Success Then Return s
+        Dim altro As String = m.Groups(3).Value & m.Groups(4).Value
+        If Regex.IsMatch(altro, "^\s*IF\s+EXISTS\b", RegexOptions.IgnoreCase) Then altro = SeEsiste(altro)
+        Return "IF EXISTS " & m.Groups(1).Value & " THEN " & m.Groups(2).Value & "; ELSE " & altro & "; END IF"
     End Function
 
     Public Shared Function NuovaConnessione() As MySqlConnection
@@ -150,7 +158,7 @@ Public Class CLD__BASE
 
     ''' <summary>The next number of a numbering (type, series, year) of the company, kept in tabnuma.</summary>
     Public Overridable Function LegNuma(ByVal strDitta As String, ByVal strTipo As String, ByVal strSerie As String, ByVal nAnno As Integer, ByVal bPar As Boolean, Optional ByVal dbConn As DbConnection = Nothing) As Integer
-        Dim dt As DataTable = OpenRecordset("SELECT tb_numprog FROM tabnuma WHERE codditt = " & CStrSQL(strDitta) & " AND tb_numtipo = " & CStrSQL(strTipo) & " AND tb_numserie = " & CStrSQL(strSerie) & " AND tb_numcodl = " & nAnno, CLE__APP.DBTIPO.DBAZI, dbConn)
+        Dim dt As DataTable = OpenRecordset("SELECT tb_numval FROM tabnuma WHERE codditt = " & CStrSQL(strDitta) & " AND tb_numtipo = " & CStrSQL(strTipo) & " AND tb_numserie = " & CStrSQL(strSerie) & " AND tb_numcodl = " & nAnno, CLE__APP.DBTIPO.DBAZI, dbConn)
         Return If(dt.Rows.Count = 0, 0, NTSCInt(dt.Rows(0)(0))) + 1
     End Function
 
@@ -165,8 +173,20 @@ Public Class CLD__BASE
             strMsg = "Il numero " & nNum & " è già stato assegnato: assegnato il numero " & nProssimo
             nNum = nProssimo
         End If
-        Execute("REPLACE INTO tabnuma (codditt, tb_numtipo, tb_numserie, tb_numcodl, tb_numprog) VALUES (" & CStrSQL(strDitta) & ", " & CStrSQL(strTipo) & ", " & CStrSQL(strSerie) & ", " & nAnno & ", " & nNum & ")", CLE__APP.DBTIPO.DBAZI, dbConn)
+        Execute("REPLACE INTO tabnuma (codditt, tb_numtipo, tb_numserie, tb_numcodl, tb_numval) VALUES (" & CStrSQL(strDitta) & ", " & CStrSQL(strTipo) & ", " & CStrSQL(strSerie) & ", " & nAnno & ", " & nNum & ")", CLE__APP.DBTIPO.DBAZI, dbConn)
         Return nNum
+    End Function
+
+    ''' <summary>Takes the company's next accounting registration number (numbering "RC" of the date's year).</summary>
+    Public Overridable Function LegAggRegcDitt(ByVal strDitta As String, ByVal strData As String, Optional ByVal dbConn As DbConnection = Nothing) As Integer
+        Dim nAnno As Integer = NTSCDate(strData).Year
+        Return AggNuma(strDitta, "RC", " ", nAnno, LegNuma(strDitta, "RC", " ", nAnno, True, dbConn), True, False, "", dbConn)
+    End Function
+
+    ''' <summary>The rate of a VAT code (TABCIVA).</summary>
+    Public Overridable Function AliquotaIva(ByVal nCodIva As Integer) As Decimal
+        Dim dt As DataTable = EseguiConParametri("SELECT tb_aliq FROM tabciva WHERE tb_codciva = @c", "@c", nCodIva)
+        Return If(dt.Rows.Count = 0, 0, NTSCDec(dt.Rows(0)(0)))
     End Function
 
     ''' <summary>Runs a statement and returns the rows it touched.</summary>
@@ -333,7 +353,7 @@ Public Class CLD__BASE
             Case "ANAGRA" : strCodice = "an_conto" : strDescr = "an_descr1"
             Case "TABANAZ" : strCodice = "codditt" : strDescr = "tb_azrags"
             Case "TABHHDIBE" : strCodice = "tb_coddibe" : strDescr = "tb_coddibe"
-            Case "ANALOTTIX" : strCodice = "alo_lottox" : strDescr = "alo_lottox"
+            Case "ANALOTTIX", "ANALOTTI" : strCodice = "alo_lottox" : strDescr = "alo_lottox"
             Case Else
                 If Not strTabella.ToUpper.StartsWith("TAB") Then Return False
                 strCodice = "tb_cod" & strTabella.Substring(3).ToLower
@@ -349,8 +369,8 @@ Public Class CLD__BASE
     Public Overridable Function ValCodiceDb(ByVal strCodice As String, ByVal strDitta As String, ByVal strTabella As String, ByVal strTipo As String, Optional ByRef strDescr As String = "", Optional ByRef dtOut As DataTable = Nothing, Optional ByVal strPar1 As String = "", Optional ByVal strPar2 As String = "", Optional ByVal strPar3 As String = "") As Boolean
         Dim campoCod As String = "", campoDes As String = ""
         strDescr = ""
-        ' ANAGRAF (the accounts of the members, as suppliers) is read in anagra.
-        If strTabella.ToUpper = "ANAGRAF" Then strTabella = "ANAGRA"
+        ' ANAGRAF (the accounts of the members, as suppliers) and ANAGRAS (the ledger's accounts) are read in anagra.
+        If strTabella.ToUpper = "ANAGRAF" OrElse strTabella.ToUpper = "ANAGRAS" Then strTabella = "ANAGRA"
         If Not CampiCodice(strTabella, campoCod, campoDes) Then Return False
         ' ANALOTTIX: a lot by its code (alo_lottox) among the lots of the article strPar1.
         Dim lotti As Boolean = strTabella.ToUpper = "ANALOTTIX"

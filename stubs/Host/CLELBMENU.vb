@@ -1,6 +1,50 @@
 ' Stand-in for the host's shared business object CLELBMENU (the menu's oCleComm, handed to the
-' entities): the document-model and plant checks the parts call.
+' entities): the document-model and plant checks the parts call, and the explosion of an article's bill
+' of materials through its data class CLDLBMENU (a part's CLHLBMENU in its place, by the override lookup).
 Public Class CLELBMENU
+    Private oCldLbmenu As CLDLBMENU
+
+    ''' <summary>The bill-of-materials data class, made the first time.</summary>
+    Public ReadOnly Property oCldDiba As CLDLBMENU
+        Get
+            If oCldLbmenu Is Nothing Then
+                Dim o As Object = Nothing, strErr As String = ""
+                If Not NTSIstanziaDll("", "", "BNLBMENU", "BDLBMENU", o, strErr) Then Throw New NTSException(strErr)
+                oCldLbmenu = CType(o, CLDLBMENU)
+            End If
+            Return oCldLbmenu
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The children of the article's bill for a quantity of it in a document (dQuant): the bill's rows
+    ''' (TrattaDb_TrovaFigli, valid at dtDatVal) with md_quant times dQuant. False, with strErrore, when
+    ''' the lookup fails.
+    ''' </summary>
+    Public Overridable Function TrattaDbDoc_TrovaFiglieLav(ByRef dttFigli As DataTable, ByRef dttPadri As DataTable, ByVal strTipoArtConf As String, ByVal bUsaFiltroCommessa As Boolean,
+                                                           ByVal bRiportaFasiFantasmi As Boolean, ByVal bUsaFiltroPadre As Boolean, ByVal strDitta As String, ByRef strErrore As String,
+                                                           ByVal strCodart As String, ByVal nFase As Integer, ByVal nLivello As Integer, ByVal dtDatVal As Date, ByVal lCodclie As Integer,
+                                                           ByVal strPar1 As String, ByVal lCommeca As Integer, ByVal dtDatCons As Date, ByVal dQuant As Decimal, ByVal dQuantUmp As Decimal,
+                                                           ByVal lLotto As Integer, ByVal strPar2 As String, ByVal nPar3 As Integer, ByRef nLavorazioni As Integer, ByRef dQtaLotto As Decimal,
+                                                           ByVal strPar4 As String, ByVal strPar5 As String, ByVal strPar6 As String, ByVal nPar7 As Integer, ByVal nPar8 As Integer,
+                                                           ByVal nPar9 As Integer, ByVal nPar10 As Integer, ByVal nPar11 As Integer, ByVal bPar12 As Boolean, ByVal strPar13 As String,
+                                                           ByVal strPar14 As String, ByVal nPar15 As Integer, ByVal nPar16 As Integer, ByVal strPar17 As String, ByVal strPar18 As String,
+                                                           ByVal strPar19 As String, ByVal strPar20 As String, ByVal strPar21 As String, ByVal strPar22 As String, ByVal strPar23 As String,
+                                                           ByVal nCodStab As Integer) As Boolean
+        strErrore = ""
+        Dim dtt As New DataTable
+        If Not oCldDiba.TrattaDb_TrovaFigli(strDitta, dtt, strTipoArtConf, strCodart, strCodart, "", False, bUsaFiltroPadre, "", dtDatVal, 0, False, lCodclie, lLotto,
+                                            bUsaFiltroCommessa, lCommeca, "", 0, False, nFase, False, "", "", "", "", False, nCodStab) Then
+            strErrore = "Distinta base dell'articolo " & strCodart & " non esplosa"
+            Return False
+        End If
+        For Each r As DataRow In dtt.Rows
+            r("md_quant") = NTSCDec(r("md_quant")) * dQuant
+        Next
+        dttFigli = dtt
+        Return True
+    End Function
+
     ''' <summary>The document models whose documents another model evades: the host's models are not in this database (none).</summary>
     Public Overridable Function ListaModelliCheSonoEvasiDaModello(ByVal strDitta As String, ByVal strModello As String) As DataTable
         Return New DataTable("MODELLI")
@@ -68,4 +112,34 @@ Public Class NTSCondCommerciali
     Public Class Sconti
         Public dSconto1 As Decimal, dSconto2 As Decimal, dSconto3 As Decimal
     End Class
+End Class
+
+''' <summary>The host's bill-of-materials data class: the children of a parent article's bill (MOVDIS).</summary>
+Public Class CLDLBMENU
+    Inherits CLD__BASE
+
+    ''' <summary>The host's customising code of the class: none.</summary>
+    Public CustomClass As Object
+
+    ''' <summary>
+    ''' The rows of the parent's bill (its ar_coddb, else its own code) in dttMovdis, with the child's
+    ''' description and VAT code; unless bNoFiltroValidita, those valid at dtDatValConv; sorted by row,
+    ''' child type then row (nSortTipoFiglio 1) or child (2).
+    ''' </summary>
+    Public Overridable Function TrattaDb_TrovaFigli(ByVal strDitta As String, ByRef dttMovdis As DataTable, ByVal strTipoArtConf As String, ByVal strCodart As String, ByVal strCodRoot As String,
+                                                    ByVal strGesvarPadr As String, ByVal bNoFiltroValidita As Boolean, ByVal bUsaFiltroPadre As Boolean, ByVal strTipoRoot As String,
+                                                    ByVal dtDatValConv As Date, ByVal nSortTipoFiglio As Integer, ByVal bEscludiFornitoDaTerz As Boolean, ByVal lCodclie As Integer,
+                                                    ByVal lLotto As Integer, ByVal bUsaFiltroCommessa As Boolean, ByVal lCommeca As Integer, ByVal strDescrTagliaPadr As String,
+                                                    ByVal nIndiceTagliaPadr As Integer, ByVal bGestFase As Boolean, ByVal nFase As Integer, ByVal bDbDoc As Boolean, ByVal strCoddb As String,
+                                                    ByVal strVersDb As String, ByVal strCiclo As String, ByVal strVersCiclo As String, ByVal bEscludiNoMRPDIBA As Boolean,
+                                                    ByVal nCodStabilimento As Integer) As Boolean
+        dttMovdis = EseguiConParametri("SELECT movdis.*, articoFiglio.ar_descr, articoFiglio.ar_codiva FROM artico AS articoPadre" &
+                                       " INNER JOIN movdis ON movdis.codditt = articoPadre.codditt AND movdis.md_coddb = (CASE WHEN articoPadre.ar_coddb <> '' THEN articoPadre.ar_coddb ELSE articoPadre.ar_codart END)" &
+                                       " LEFT JOIN artico AS articoFiglio ON articoFiglio.codditt = movdis.codditt AND articoFiglio.ar_codart = movdis.md_codfigli" &
+                                       " WHERE articoPadre.codditt = @d AND articoPadre.ar_codart = @a" &
+                                       " AND (@tutte OR ((md_dtinval IS NULL OR md_dtinval <= @v) AND (md_dtfival IS NULL OR md_dtfival >= @v)))" &
+                                       " ORDER BY " & If(nSortTipoFiglio = 1, "md_tipofigl, md_riga", If(nSortTipoFiglio = 2, "md_codfigli", "md_riga")),
+                                       "@d", strDitta, "@a", strCodart, "@tutte", bNoFiltroValidita, "@v", dtDatValConv.Date)
+        Return True
+    End Function
 End Class

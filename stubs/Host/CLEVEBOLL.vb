@@ -34,6 +34,8 @@ Public Class CLEMGDOCU
     Public SetHasChangesET As Boolean
     ''' <summary>True while the document in dttET is not yet in TESTMAG.</summary>
     Protected bNuovoDoc As Boolean
+    ''' <summary>The tables of the header and the rows, their column prefixes (et_/ec_ in TESTA/CORPO) and the number's name (an order's: testord/movord, numord).</summary>
+    Protected strTabT As String = "testmag", strTabC As String = "movmag", strPreT As String = "tm_", strPreC As String = "mm_", strNum As String = "numdoc"
 
     Public Overridable Function InitExt() As Boolean
         Return True
@@ -56,8 +58,8 @@ Public Class CLEMGDOCU
         ocldBase.SetTableDefaultValueFromDB(strTabella, dsTmp)
         dsTmp.Tables.Remove(dt)
         For Each c As DataColumn In dt.Columns
-            If c.ColumnName.StartsWith("tm_") Then c.ColumnName = "et_" & c.ColumnName.Substring(3)
-            If c.ColumnName.StartsWith("mm_") Then c.ColumnName = "ec_" & c.ColumnName.Substring(3)
+            If c.ColumnName.StartsWith(strPreT) Then c.ColumnName = "et_" & c.ColumnName.Substring(3)
+            If c.ColumnName.StartsWith(strPreC) Then c.ColumnName = "ec_" & c.ColumnName.Substring(3)
         Next
         dt.TableName = strNome
         If ds.Tables.Contains(strNome) Then ds.Tables.Remove(strNome)
@@ -67,7 +69,7 @@ Public Class CLEMGDOCU
 
     ''' <summary>
     ''' Opens a document into ds: TESTA (its header, with the account's name in xx_conto), TESTAC (the
-    ''' same header row), CORPO (its rows), CORPOIMP (empty). With bNew, or for a document that is not
+    ''' same header row), CORPO (its rows), CORPOIMP (empty); the carrier's name in xx_vettor. With bNew, or for a document that is not
     ''' there, the tables are empty. True unless the reading fails.
     ''' </summary>
     Public Overridable Function ApriDoc(ByVal strDitta As String, ByVal bNew As Boolean, ByVal strTipork As String, ByVal nAnno As Integer, ByVal strSerie As String, ByVal lNumdoc As Integer, ByRef ds As DataSet) As Boolean
@@ -75,9 +77,12 @@ Public Class CLEMGDOCU
             strDittaCorrente = strDitta
             If ds Is Nothing Then ds = New DataSet
             Dim par() As Object = {"@d", strDitta, "@t", strTipork, "@a", nAnno, "@s", strSerie, "@n", If(bNew, -1, lNumdoc)}
-            dttET = Leggi(ds, "TESTA", "testmag", "SELECT testmag.*, an_descr1 AS xx_conto FROM testmag LEFT JOIN anagra ON anagra.codditt = testmag.codditt AND an_conto = tm_conto" &
-                          " WHERE testmag.codditt = @d AND tm_tipork = @t AND tm_anno = @a AND tm_serie = @s AND tm_numdoc = @n", par)
-            dttEC = Leggi(ds, "CORPO", "movmag", "SELECT * FROM movmag WHERE codditt = @d AND mm_tipork = @t AND mm_anno = @a AND mm_serie = @s AND mm_numdoc = @n ORDER BY mm_riga", par)
+            Dim t As String = strTabT, p As String = strPreT
+            dttET = Leggi(ds, "TESTA", t, "SELECT " & t & ".*, an_descr1 AS xx_conto, tb_desvett AS xx_vettor FROM " & t & " LEFT JOIN anagra ON anagra.codditt = " & t & ".codditt AND an_conto = " & p & "conto" &
+                          " LEFT JOIN tabvett ON tabvett.codditt = " & t & ".codditt AND tb_codvett = " & p & "vettor" &
+                          " WHERE " & t & ".codditt = @d AND " & p & "tipork = @t AND " & p & "anno = @a AND " & p & "serie = @s AND " & p & strNum & " = @n", par)
+            p = strPreC
+            dttEC = Leggi(ds, "CORPO", strTabC, "SELECT * FROM " & strTabC & " WHERE codditt = @d AND " & p & "tipork = @t AND " & p & "anno = @a AND " & p & "serie = @s AND " & p & strNum & " = @n ORDER BY " & p & "riga", par)
             If ds.Tables.Contains("TESTAC") Then ds.Tables.Remove("TESTAC")
             Dim dtc As DataTable = dttET.Copy
             dtc.TableName = "TESTAC"
@@ -103,11 +108,11 @@ Public Class CLEMGDOCU
         Try
             If Not ApriDoc(strDitta, True, strTipork, nAnno, strSerie, 0, dsShared) Then Return False
             If lNumdoc = 0 Then
-                lNumdoc = NTSCInt(CLD__BASE.EseguiConParametri("SELECT COALESCE(MAX(tm_numdoc), 0) + 1 FROM testmag WHERE codditt = @d AND tm_tipork = @t AND tm_anno = @a AND tm_serie = @s",
+                lNumdoc = NTSCInt(CLD__BASE.EseguiConParametri("SELECT COALESCE(MAX(" & strPreT & strNum & "), 0) + 1 FROM " & strTabT & " WHERE codditt = @d AND " & strPreT & "tipork = @t AND " & strPreT & "anno = @a AND " & strPreT & "serie = @s",
                                                                "@d", strDitta, "@t", strTipork, "@a", nAnno, "@s", strSerie).Rows(0)(0))
             End If
             Dim r As DataRow = dttET.NewRow
-            r("codditt") = strDitta : r("et_tipork") = strTipork : r("et_anno") = nAnno : r("et_serie") = strSerie : r("et_numdoc") = lNumdoc
+            r("codditt") = strDitta : r("et_tipork") = strTipork : r("et_anno") = nAnno : r("et_serie") = strSerie : r("et_" & strNum) = lNumdoc
             dttET.Rows.Add(r)
             Return True
         Catch ex As Exception
@@ -176,11 +181,11 @@ Public Class CLEMGDOCU
     End Function
 
     ''' <summary>Inserts a row of dttET or dttEC into its table: the columns the table has, DB defaults for the empty ones.</summary>
-    Private Shared Sub Inserisci(ByVal c As MySqlConnection, ByVal t As MySqlTransaction, ByVal strTabella As String, ByVal r As DataRow)
+    Private Sub Inserisci(ByVal c As MySqlConnection, ByVal t As MySqlTransaction, ByVal strTabella As String, ByVal r As DataRow)
         Dim colonne As New List(Of String)
         Dim valori As New List(Of Object)
         For Each nome As String In CLD__BASE.ColonneDb(strTabella).Rows.Cast(Of DataRow).Select(Function(x) CStr(x("nome")))
-            Dim campo As String = If(nome.StartsWith("tm_") OrElse nome.StartsWith("mm_"), If(nome.StartsWith("tm_"), "et_", "ec_") & nome.Substring(3), nome)
+            Dim campo As String = If(nome.StartsWith(strPreT) OrElse nome.StartsWith(strPreC), If(nome.StartsWith(strPreT), "et_", "ec_") & nome.Substring(3), nome)
             If Not r.Table.Columns.Contains(campo) OrElse r(campo) Is DBNull.Value Then Continue For
             colonne.Add(nome)
             valori.Add(r(campo))
@@ -200,11 +205,11 @@ Public Class CLEMGDOCU
     Public Overridable Function SalvaDocumento(ByVal strState As String) As Boolean
         Try
             Dim h As DataRow = dttET.Rows(0)
-            Dim chiave() As String = {"tipork", "anno", "serie", "numdoc"}
+            Dim chiave() As String = {"tipork", "anno", "serie", strNum}
             Using c As MySqlConnection = CLD__BASE.NuovaConnessione(), t As MySqlTransaction = c.BeginTransaction
                 If strState = "D" OrElse Not bNuovoDoc Then
-                    For Each tab As String In {"movmag", "testmag"}
-                        Dim p As String = If(tab = "movmag", "mm_", "tm_")
+                    For Each tab As String In {strTabC, strTabT}
+                        Dim p As String = If(tab = strTabC, strPreC, strPreT)
                         Using cmd As New MySqlCommand("DELETE FROM " & tab & " WHERE codditt = @d" & String.Concat(chiave.Select(Function(k) " AND " & p & k & " = @" & k)), c, t)
                             cmd.Parameters.AddWithValue("@d", h("codditt"))
                             For Each k As String In chiave
@@ -215,15 +220,15 @@ Public Class CLEMGDOCU
                     Next
                 End If
                 If strState <> "D" Then
-                    Inserisci(c, t, "testmag", h)
+                    Inserisci(c, t, strTabT, h)
                     ' A new document takes its number in the numbering of its type, series and year (LegNuma reads the next one).
                     If bNuovoDoc Then
-                        Using cmd As New MySqlCommand("INSERT INTO tabnuma (codditt, tb_numtipo, tb_numserie, tb_numcodl, tb_numprog) VALUES (@d, @t, @s, @a, @n) ON DUPLICATE KEY UPDATE tb_numprog = GREATEST(tb_numprog, @n)", c, t)
+                        Using cmd As New MySqlCommand("INSERT INTO tabnuma (codditt, tb_numtipo, tb_numserie, tb_numcodl, tb_numval) VALUES (@d, @t, @s, @a, @n) ON DUPLICATE KEY UPDATE tb_numval = GREATEST(tb_numval, @n)", c, t)
                             cmd.Parameters.AddWithValue("@d", h("codditt"))
                             cmd.Parameters.AddWithValue("@t", h("et_tipork"))
                             cmd.Parameters.AddWithValue("@s", h("et_serie"))
                             cmd.Parameters.AddWithValue("@a", h("et_anno"))
-                            cmd.Parameters.AddWithValue("@n", h("et_numdoc"))
+                            cmd.Parameters.AddWithValue("@n", h("et_" & strNum))
                             cmd.ExecuteNonQuery()
                         End Using
                     End If
@@ -233,7 +238,7 @@ Public Class CLEMGDOCU
                         For Each k As String In chiave
                             r("ec_" & k) = h("et_" & k)
                         Next
-                        Inserisci(c, t, "movmag", r)
+                        Inserisci(c, t, strTabC, r)
                     Next
                 End If
                 t.Commit()

@@ -74,7 +74,9 @@ Public Class CLE__MENU
     End Function
 
     Public Function RunChild(ByVal strProg As String, ByVal strClasse As String, ByVal strTitolo As String, ByVal strDitta As String, ByVal strPar1 As String, ByVal strPar2 As String, ByVal oPar As Object, ByVal strParam As String, ByVal bModale As Boolean, ByVal bPar As Boolean) As Object
-        Dim p As New CLE__CLDP With {.strParam = strParam}
+        ' The caller's parameters (oPar) go to the program, with strParam in them.
+        Dim p As CLE__CLDP = If(TryCast(oPar, CLE__CLDP), New CLE__CLDP)
+        If strParam <> "" OrElse oPar Is Nothing Then p.strParam = strParam
         Dim f As Form = ApriForm(strClasse.Replace("CLS", "FRM"), strDitta, p)
         If f Is Nothing Then Return Nothing
         If bModale Then f.ShowDialog() Else f.Show()
@@ -127,7 +129,7 @@ Public Class CLE__MENU
         Next
         a(0, 0) = 0
         ultimoRapporto += 1
-        ' A report with no selection prints its program's table (BS15HHAL: TABHHAL) for the company.
+        ' A report with no selection prints its program's table (BS15HHAL: TABHHAL, BS15PAMC: TABHHPAMC) for the company.
         Rapporti(ultimoRapporto) = New Rapporto With {.Nome = strRpt, .Destinazione = nDestin, .Tabella = "tab" & Mid(strProg, 5).ToLower, .Ditta = strDitta}
         a(0, 1) = ultimoRapporto : a(1, 1) = strRpt
         Return a
@@ -162,8 +164,12 @@ Public Class CLE__MENU
         Dim dt As DataTable = Nothing
         If ReportSql(r.Formula, sql) Then
             dt = oCld.OpenRecordset(sql)
-        ElseIf r.Formula.Trim = "" AndAlso CLD__BASE.ColonneDb(r.Tabella).Select("nome = 'codditt'").Length > 0 Then
-            dt = CLD__BASE.EseguiConParametri("SELECT * FROM " & r.Tabella & " WHERE codditt = @d", "@d", r.Ditta)
+        ElseIf r.Formula.Trim = "" Then
+            For Each t As String In {r.Tabella, "tabhh" & r.Tabella.Substring(3)}
+                If CLD__BASE.ColonneDb(t).Select("nome = 'codditt'").Length = 0 Then Continue For
+                dt = CLD__BASE.EseguiConParametri("SELECT * FROM " & t & " WHERE codditt = @d", "@d", r.Ditta)
+                Exit For
+            Next
         End If
         If dt IsNot Nothing Then
             sb.AppendLine("Righe: " & dt.Rows.Count)

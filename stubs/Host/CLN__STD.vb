@@ -59,6 +59,11 @@ Public Module CLN__STD
         Return "'" & NTSCStr(o).Replace("'", "''") & "'"
     End Function
 
+    ''' <summary>A value rounded to nDec decimals (halves away from zero).</summary>
+    Public Function ArrDbl(ByVal d As Decimal, ByVal nDec As Integer) As Decimal
+        Return Math.Round(d, nDec, MidpointRounding.AwayFromZero)
+    End Function
+
     ''' <summary>A number literal for the SQL text, with a decimal point.</summary>
     Public Function CDblSQL(ByVal o As Object) As String
         Return NTSCDec(o).ToString(Inv)

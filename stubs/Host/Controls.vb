@@ -173,6 +173,15 @@ Public Class NTSTextBoxNum
     End Enum
 
     Public Property NTSFormato As String = "0"
+    ''' <summary>The designer's name of the number's format (NTSFormato).</summary>
+    Public Property NTSFormat As String
+        Get
+            Return NTSFormato
+        End Get
+        Set(ByVal value As String)
+            NTSFormato = value
+        End Set
+    End Property
     Public Property NTSMin As Decimal
     Public Property NTSMax As Decimal
 
@@ -285,6 +294,8 @@ Public Class NTSLabel
         None
         NTSNone
         NTSNotUsed
+        Norm
+        Campo
         Etched
         LineTop
         LineBottom
@@ -335,6 +346,7 @@ Public Class NTSLabel
         Solid3D
         flabBordoBottomRight
         flabBordor
+        ALL
     End Enum
     Public Property NTSBordeStyle As NTSBorderStyle
     Public Property NTSDbField As String = ""

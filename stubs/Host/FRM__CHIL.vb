@@ -30,11 +30,18 @@ Public Class FRM__CHIL
         KeyPreview = True
     End Sub
 
-    ''' <summary>Raised the first time the form is activated (shown).</summary>
+    ''' <summary>Raised the first time the form is activated or shown (an X server with no window manager activates none).</summary>
     Public Event ActivatedFirst(ByVal sender As Object, ByVal e As EventArgs)
     Private bAttivato As Boolean
     Protected Overrides Sub OnActivated(ByVal e As EventArgs)
         MyBase.OnActivated(e)
+        PrimaAttivazione(e)
+    End Sub
+    Protected Overrides Sub OnShown(ByVal e As EventArgs)
+        MyBase.OnShown(e)
+        PrimaAttivazione(e)
+    End Sub
+    Private Sub PrimaAttivazione(ByVal e As EventArgs)
         If bAttivato Then Return
         bAttivato = True
         RaiseEvent ActivatedFirst(Me, e)

@@ -86,6 +86,20 @@ Public Class NTSGridView
         Return GetFocusedDataRow()
     End Function
 
+    ''' <summary>The focused cell's value, as being typed.</summary>
+    Public ReadOnly Property EditingValue As Object
+        Get
+            Dim c As DataGridViewCell = If(GridControl Is Nothing, Nothing, GridControl.Table.CurrentCell)
+            Return If(c Is Nothing, Nothing, If(c.IsInEditMode, c.EditedFormattedValue, c.Value))
+        End Get
+    End Property
+
+    ''' <summary>Puts the value in the focused cell (what was being typed in it ends first).</summary>
+    Public Sub SetFocusedValue(ByVal value As Object)
+        If GridControl IsNot Nothing Then GridControl.Table.EndEdit()
+        If FocusedColumn IsNot Nothing Then SetFocusedRowCellValue(FocusedColumn, value)
+    End Sub
+
     ''' <summary>A new row at the end of the grid, focused on its first editable column.</summary>
     Public Overridable Sub NTSNuovo(Optional ByVal strPar As String = "")
         If Not NTSAllowInsert Then Return

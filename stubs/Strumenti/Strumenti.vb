@@ -52,7 +52,6 @@ Public Class Strumenti
         Try
             If oBilancia Is Nothing Then
                 Dim l As New TcpListener(IPAddress.Loopback, 1800)
-                l.Server.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
                 l.Start()
                 oBilancia = l
                 Dim t As New Thread(AddressOf Bilancia) With {.IsBackground = True}
@@ -89,6 +88,8 @@ Public Class Strumenti
                     If n = 3 AndAlso comando(0) = 2 AndAlso comando(1) = AscW("n"c) AndAlso comando(2) = 4 Then
                         Dim risposta() As Byte = Encoding.ASCII.GetBytes(Chr(2) & "N " & Math.Max(Peso, 0).ToString("0000000") & "kg" & Chr(4))
                         s.Write(risposta, 0, risposta.Length)
+                        ' The caller closes first (so the port is free again at once for the next start).
+                        s.Read(comando, 0, 1)
                     End If
                 Catch ex As Exception
                 End Try

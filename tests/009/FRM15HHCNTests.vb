@@ -153,6 +153,21 @@ Public Class FRM15HHCNTests
     End Sub
 
     <Fact>
+    Public Sub SalvaNo_RiportaLaRiga_PoiCambioRigaSenzaDomanda()
+        Using f = Apri(Of FRM15HHCN)()
+            f.grvTabe.SetFocusedRowCellValue(f.tb_deshhcn, "Cambiata")
+            Risposte(DialogResult.No)
+            f.tlbSalva.PerformClick()
+            Assert.Equal("Bins", f.grvTabe.GetFocusedRowCellValue(f.tb_deshhcn))
+            Risposte(DialogResult.Cancel)
+            f.grvTabe.FocusedRowHandle = 1
+            Assert.Equal(1, f.grvTabe.FocusedRowHandle)
+            Assert.Empty(NTSMessaggi.Mostrati)
+        End Using
+        Assert.Equal("Bins", Righe().Rows(0)("tb_deshhcn"))
+    End Sub
+
+    <Fact>
     Public Sub Zoom_SullArticolo_MetteCodiceEDescrizione()
         Using f = Apri(Of FRM15HHCN)()
             f.grvTabe.FocusedRowHandle = 1

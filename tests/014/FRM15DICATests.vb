@@ -2,6 +2,7 @@ Imports Xunit
 
 <Collection("db")>
 Public Class FRM15DICATests
+    Implements IDisposable
     Private Const Ditta As String = "T014"
 
     Public Sub New()
@@ -34,9 +35,20 @@ Public Class FRM15DICATests
                                 If f Is Nothing Then Return
                                 tm.Stop()
                                 tm.Dispose()
-                                azione(f)
+                                Try
+                                    azione(f)
+                                Catch ex As Exception
+                                    errore = If(errore, ex)
+                                    f.Close()
+                                End Try
                             End Sub
         tm.Start()
+    End Sub
+    ''' <summary>A failure inside a modal form, thrown when the test ends.</summary>
+    Private errore As Exception
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If errore IsNot Nothing Then Throw errore
     End Sub
 
     ''' <summary>F2 and Procedi in the new-manifest dialog, definitive when asked.</summary>

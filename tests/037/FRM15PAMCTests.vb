@@ -151,7 +151,9 @@ Public Class FRM15PAMCTests
     Public Sub StampaVideo_ReportDeiParametri_ImpostaStampante()
         Using f = Apri(Of FRM15PAMC)()
             f.tlbStampavideo.PerformClick()
-            Assert.Contains("Report: BSVIPAMC.RPT", IO.File.ReadAllText(oMenu.ReportScritti.Last))
+            Dim testo As String = IO.File.ReadAllText(oMenu.ReportScritti.Last)
+            Assert.Contains("Report: BSVIPAMC.RPT", testo)
+            Assert.Contains("Righe: 1", testo)
             f.tlbImpostaStampante.PerformClick()
             Assert.Contains("ReportImposta", NTSMessaggi.Mostrati)
         End Using

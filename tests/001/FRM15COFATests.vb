@@ -1,0 +1,98 @@
+Imports Xunit
+
+' Posting the grape invoices of 2024, first instalment, of company T001: invoice A/1 (F) of member 10011,
+' 100 + 22% VAT, through the ledger cause 10 of the purchase register.
+<Collection("db")>
+Public Class FRM15COFATests
+    Private Const Ditta As String = "T001"
+
+    Public Sub New()
+        UsaDitta(Ditta)
+        For Each t As String In {"hhtestatafatture", "prinot", "moviva", "scaden", "tabnuma", "testmag", "movmag"}
+            Sql("DELETE FROM " & t & " WHERE codditt = @d", "@d", Ditta)
+        Next
+        Sql("UPDATE tabanaz SET tb_azpiva = '01234567890', tb_azcodf = '01234567890', tb_azrags1 = 'Cantina', tb_azrags2 = 'T001' WHERE codditt = @d", "@d", Ditta)
+        Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_tipo, an_scaden, an_pariva) VALUES (@d, 10011, 'Rossi Mario', 'F', 'S', '09876543210'), (@d, 60011, 'Acquisti uve', 'S', 'N', '')", "@d", Ditta)
+        Sql("REPLACE INTO tabcauc (tb_codcauc, tb_descauc, tb_contiva, tb_tipreg, tb_numregi2) VALUES (10, 'Fattura uve', 25011, 'A', 1), (11, 'Vendita', 25011, 'V', 1)")
+        Sql("REPLACE INTO tabciva (tb_codciva, tb_desciva, tb_aliq) VALUES (22, 'Iva 22%', 22)")
+        Sql("INSERT INTO hhtestatafatture (codditt, ft_anno, ft_acconto, ft_tipo, ft_numdoc, ft_serie, ft_datdoc, ft_datreg, ft_codana, ft_totale, ft_imponibile, ft_imponibile_totale, ft_iva, ft_codiva, ft_aliquota)" &
+            " VALUES (@d, 2024, '1', 'F', 1, 'A', '2024-10-15', '2099-12-31', 10011, 122, 100, 100, 22, 22, 22)", "@d", Ditta)
+        Risposte()
+    End Sub
+
+    ''' <summary>Year 2024, first instalment, registration date 31/10/2024, invoices ticked.</summary>
+    Private Function Prepara() As FRM15COFA
+        Dim f = Apri(Of FRM15COFA)()
+        f.edAnno.Text = "2024"
+        f.edDatareg.Text = "31/10/2024"
+        f.ckFatture.Checked = True
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Elabora_FatturaRegistrataInPrimaNotaIvaEScadenze()
+        Using f = Prepara()
+            f.edCauFat.NTSTextDB = "10"
+            f.edSottoconto.NTSTextDB = "60011"
+            f.tlbElabora.PerformClick()
+            Assert.Contains("Elaborazione completata", NTSMessaggi.Mostrati)
+        End Using
+        Assert.Equal(3, Sql("SELECT COUNT(*) FROM prinot WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+        Assert.Equal(1, Sql("SELECT COUNT(*) FROM moviva WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+        Assert.Equal(1, Sql("SELECT COUNT(*) FROM scaden WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+        Assert.Equal(New Date(2024, 10, 31), Sql("SELECT ft_datreg FROM hhtestatafatture WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub ElaboraXML_UnFilePerFatturaDatatoAllaRegistrazione()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "T001xml")
+        If IO.Directory.Exists(dir) Then IO.Directory.Delete(dir, True)
+        IO.Directory.CreateDirectory(dir)
+        Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES (@p, 'OPZIONI', '.', 'PDB_CartellaXML', @v)", "@p", "BS15COFA|" & Ditta, "@v", dir)
+        Using f = Prepara()
+            f.edDatareg.Text = "15/10/2024"
+            f.ckGeneraXML.Checked = True
+            f.tlbElabora.PerformClick()
+            Assert.Contains("Elaborazione XML completata", NTSMessaggi.Mostrati)
+        End Using
+        Dim x = XDocument.Load(IO.Path.Combine(dir, "IT01234567890_F0001.xml"))
+        Assert.Contains("Rossi Mario", x.ToString)
+        Assert.Contains("2024-10-15", x.ToString)
+        Assert.Equal(New Date(2024, 10, 15), Sql("SELECT ft_datreg FROM hhtestatafatture WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub ElaboraDocumento_UnDocumentoDiMagazzinoPerFattura()
+        Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr) VALUES (@d, 'M', 'Uva')", "@d", Ditta)
+        Sql("REPLACE INTO tabtpbf (codditt, tb_codtpbf, tb_destpbf, tb_tmagazz, tb_tcaumag) VALUES (@d, 12, 'Carico uve', 1, 5)", "@d", Ditta)
+        Sql("REPLACE INTO tabmaga (codditt, tb_codmaga, tb_desmaga) VALUES (@d, 1, 'Cantina')", "@d", Ditta)
+        Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES (@p, 'OPZIONI', '.', 'PDB_TipobfDoc', '12')", "@p", "BS15COFA|" & Ditta)
+        Using f = Prepara()
+            f.edDatareg.Text = "15/10/2024"
+            f.ckGeneraDoc.Checked = True
+            f.tlbElabora.PerformClick()
+            Assert.Contains("Elaborazione documento completata", NTSMessaggi.Mostrati)
+        End Using
+        Dim t = Sql("SELECT tm_tipork, tm_conto, tm_tipobf FROM testmag WHERE codditt = @d", "@d", Ditta)
+        Assert.Equal("L", t.Rows(0)("tm_tipork"))
+        Assert.Equal(10011, NTSCInt(t.Rows(0)("tm_conto")))
+        Dim r = Sql("SELECT mm_codart, mm_quant, mm_prezzo FROM movmag WHERE codditt = @d", "@d", Ditta)
+        Assert.Equal("M", r.Rows(0)("mm_codart"))
+        Assert.Equal(1D, NTSCDec(r.Rows(0)("mm_quant")))
+    End Sub
+
+    <Fact>
+    Public Sub Causale_ESottoconto_Inesistenti_RifiutatiConZero()
+        Using f = Prepara()
+            f.edCauFat.NTSTextDB = "99"
+            Assert.Equal("0", f.edCauFat.Text)
+            f.edCauFat.NTSTextDB = "10"
+            Assert.Equal("Fattura uve", Controllo(Of NTSLabel)(f, "xxCauFat").Text)
+            f.edSottoconto.NTSTextDB = "99999"
+            Assert.Equal("0", f.edSottoconto.Text)
+            f.tlbElabora.PerformClick()
+            Assert.Contains("Inserire un sottoconto valido", NTSMessaggi.Mostrati)
+        End Using
+        Assert.Equal(0, NTSCInt(Sql("SELECT COUNT(*) FROM prinot WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
+    End Sub
+End Class
