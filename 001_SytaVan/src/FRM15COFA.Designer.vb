@@ -18,6 +18,7 @@ Partial Class FRM15COFA
         Me.NtsBarManager1 = New SytaVan.NTSBarManager()
         Me.tlbMain = New SytaVan.NTSBar()
         Me.tlbElabora = New SytaVan.NTSBarButtonItem()
+        Me.tlbZoom = New SytaVan.NTSBarButtonItem()
         Me.tlbGuida = New SytaVan.NTSBarButtonItem()
         Me.tlbEsci = New SytaVan.NTSBarButtonItem()
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
@@ -90,7 +91,7 @@ Partial Class FRM15COFA
         Me.NtsBarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.NtsBarManager1.DockControls.Add(Me.barDockControlRight)
         Me.NtsBarManager1.Form = Me
-        Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbElabora, Me.tlbGuida, Me.tlbEsci})
+        Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbElabora, Me.tlbZoom, Me.tlbGuida, Me.tlbEsci})
         Me.NtsBarManager1.MaxItemId = 17
         '
         'tlbMain
@@ -99,7 +100,7 @@ Partial Class FRM15COFA
         Me.tlbMain.DockCol = 0
         Me.tlbMain.DockRow = 0
         Me.tlbMain.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
-        Me.tlbMain.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.tlbElabora, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbGuida, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbEsci)})
+        Me.tlbMain.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.tlbElabora, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbZoom, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbGuida, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tlbEsci)})
         Me.tlbMain.OptionsBar.AllowQuickCustomization = False
         Me.tlbMain.OptionsBar.DisableClose = True
         Me.tlbMain.OptionsBar.DrawDragBorder = False
@@ -113,6 +114,13 @@ Partial Class FRM15COFA
         Me.tlbElabora.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F7)
         Me.tlbElabora.Name = "tlbElabora"
         Me.tlbElabora.Visible = True
+        '
+        'tlbZoom
+        '
+        Me.tlbZoom.Caption = "Zoom"
+        Me.tlbZoom.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F5)
+        Me.tlbZoom.Name = "tlbZoom"
+        Me.tlbZoom.Visible = True
         '
         'tlbGuida
         '

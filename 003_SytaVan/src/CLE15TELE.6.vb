@@ -116,7 +116,7 @@ Partial Public Class CLE15TELE
                     ' Looks up the article's registry entry; with duplicate codes only the first
                     ' is used. If there is no entry, the practice check is skipped without a
                     ' warning.
-                    Dim oAnagrafica As cAnagraficaProdotto = AnagraficaProdotti.FirstOrDefault(Function(m) m.Codice = codArticolo)
+                    Dim oAnagrafica As cAnagraficaProdotto = AnagraficaProdotti.FirstOrDefault(Function(m) m.id = codArticolo)
                     If Not oAnagrafica Is Nothing Then
                         If Not oAnagrafica.PraticheEnologiche.Contains("04") Then InserisciSegnalazione(String.Format("Nel documento {0} {1} {2} {3} alla riga {4} l'articolo deve avere la pratica enologica Dolcificato (04). ", TraduciTipoDocumento(NTSCStr(rwO("tm_tipork")).Trim()), NTSCStr(rwO("tm_anno")).Trim(), NTSCStr(rwO("tm_serie")).Trim(), NTSCInt(rwO("tm_numdoc")), NTSCInt(rwO("mm_riga"))))
                     End If
@@ -175,7 +175,7 @@ Partial Public Class CLE15TELE
                 prodOp.OrdineArticolo = OrdineArticolo
                 If prodOp.PosizioneReale = 1 Then
                     Dim codArticolo As String = prodOp.Articolo
-                    Dim oAnagrafica As cAnagraficaProdotto = AnagraficaProdotti.FirstOrDefault(Function(m) m.Codice = codArticolo)
+                    Dim oAnagrafica As cAnagraficaProdotto = AnagraficaProdotti.FirstOrDefault(Function(m) m.id = codArticolo)
                     If Not oAnagrafica Is Nothing Then
                         ' One warning is added for each variety with a positive percentage, so one
                         ' row can produce several identical warnings.

@@ -124,10 +124,10 @@ Partial Public Class CLE15TELE
 
         ' The article must exist in AnagraficaProdotti. Only the first matching entry is read.
         If Not String.IsNullOrWhiteSpace(ArticoloScarico) Then
-            annataScarico = AnagraficaProdotti.Where(Function(f) f.ArticoloCod = ArticoloScarico).FirstOrDefault.AnnataCodice
+            annataScarico = AnagraficaProdotti.Where(Function(f) f.id = ArticoloScarico).FirstOrDefault.AnnataCodice
         End If
         If Not String.IsNullOrWhiteSpace(ArticoloCarico) Then
-            annataCarico = AnagraficaProdotti.Where(Function(f) f.ArticoloCod = ArticoloCarico).FirstOrDefault.AnnataCodice
+            annataCarico = AnagraficaProdotti.Where(Function(f) f.id = ArticoloCarico).FirstOrDefault.AnnataCodice
         End If
 
         If annataScarico <> annataCarico Then
@@ -152,10 +152,10 @@ Partial Public Class CLE15TELE
         End If
 
         If Not String.IsNullOrWhiteSpace(ArticoloScarico) Then
-            codiceScarico = AnagraficaProdotti.Where(Function(f) f.ArticoloCod = ArticoloScarico).FirstOrDefault.CodDopIgp
+            codiceScarico = AnagraficaProdotti.Where(Function(f) f.id = ArticoloScarico).FirstOrDefault.CodDopIgp
         End If
         If Not String.IsNullOrWhiteSpace(ArticoloCarico) Then
-            codiceCarico = AnagraficaProdotti.Where(Function(f) f.ArticoloCod = ArticoloCarico).FirstOrDefault.CodDopIgp
+            codiceCarico = AnagraficaProdotti.Where(Function(f) f.id = ArticoloCarico).FirstOrDefault.CodDopIgp
         End If
 
         ' In VB, the string operator <> treats Nothing and "" as equal, so a product with no code

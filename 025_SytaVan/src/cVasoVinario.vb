@@ -31,6 +31,9 @@ Public Class cVasoVinario
         End Set
     End Property
 
+    ''' <summary>The vessel's code in the national wine registry (part 003 writes it in place of CodVaso when set).</summary>
+    Public Property CodiceSIAN As String
+
     Private mVolume As Decimal
     Property Volume() As Decimal
         Get

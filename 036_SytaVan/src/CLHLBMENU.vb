@@ -47,6 +47,9 @@ Public Class CLHLBMENU
                                                   ByVal bEscludiNoMRPDIBA As Boolean, _
                                                   ByVal nCodStabilimento As Integer) As Boolean
 
+        ' The flag is the company's option PDB_DibaVuotiForn (program BSLBMENU).
+        strPDBDibaVuotiForn = GetSettingBusDitt(strDitta, "BSLBMENU", "OPZIONI", ".", "PDB_DibaVuotiForn", "", " ", "")
+
         ' This check comes before the custom-function hook, so an empty flag bypasses any custom
         ' override of this method as well.
         If strPDBDibaVuotiForn = "" Then
@@ -671,7 +674,7 @@ Public Class CLHLBMENU
 
             ' This replaces the caller's table. The next call can stop the method with False
             ' before the warehouse correction runs.
-            dttMovdis = Me.OpenRecordset(strSQL, CLE__APP.DBTIPO.DBAZIEN, Nothing)
+            dttMovdis = Me.OpenRecordset(strSQL, CLE__APP.DBTIPO.DBAZI, Nothing)
             'per sistemare il controllo dei figli di fase senza mag ultmag 
 
 

@@ -128,6 +128,17 @@ Namespace DevExpress.XtraEditors
                 If ValueMember <> "" Then SelectedValue = value Else SelectedItem = value
             End Set
         End Property
+        ''' <summary>A value given as text finds the item of that number too, as .NET's list does (Mono's matches the type).</summary>
+        Public Shadows Property SelectedValue As Object
+            Get
+                Return MyBase.SelectedValue
+            End Get
+            Set(ByVal value As Object)
+                Dim t As Type = If(Items.Count = 0 OrElse ValueMember = "", Nothing, FilterItemOnProperty(Items(0), ValueMember)?.GetType)
+                If TypeOf value Is String AndAlso t IsNot Nothing AndAlso t IsNot GetType(String) AndAlso IsNumeric(value) Then value = Convert.ChangeType(value, t)
+                MyBase.SelectedValue = value
+            End Set
+        End Property
     End Class
 
     Public Class PanelControl

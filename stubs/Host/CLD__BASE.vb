@@ -36,10 +36,18 @@ Public Class CLD__BASE
         s = Regex.Replace(s, "\[([^\]'\s]+)\]", "`$1`")
         s = Regex.Replace(s, "^\s*DELETE\s+(?!FROM\b)(\w+)\s+WHERE\b", "DELETE FROM $1 WHERE", RegexOptions.IgnoreCase)
         s = Regex.Replace(s, "^\s*DELETE\s+(?!FROM\b)(\w+)\s*$", "DELETE FROM $1", RegexOptions.IgnoreCase)
+        ' DELETE t FROM t alias ... -> DELETE alias FROM t alias ...; UPDATE t SET ... FROM t alias JOIN ... WHERE -> UPDATE t alias JOIN ... SET ... WHERE
+        s = Regex.Replace(s, "^\s*DELETE\s+(\w+)\s+FROM\s+\1\s+(?!WHERE\b)(\w+)\b", "DELETE $2 FROM $1 $2", RegexOptions.IgnoreCase)
+        s = Regex.Replace(s, "^\s*UPDATE\s+(\w+)\s+SET\s+(.+?)\s+FROM\s+\1\s+(.+?)(\s+WHERE\s+(?:(?!\bWHERE\b).)*)?$", "UPDATE $1 $3 SET $2$4", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
         ' ";WITH" (the semicolon T-SQL wants before a CTE) -> WITH
         s = Regex.Replace(s, "^\s*;\s*(?=WITH\b)", "", RegexOptions.IgnoreCase)
         ' ISNUMERIC(x) -> x matched as a number
         s = Regex.Replace(s, "\bISNUMERIC\s*\(((?:[^()]|\([^()]*\))*)\)", "($1 REGEXP '^[-+]?[0-9]*[.,]?[0-9]+$$')", RegexOptions.IgnoreCase)
+        ' Len(x) -> CHAR_LENGTH(x); texts joined with + (a text literal, Left or Right among them) -> CONCAT(a, b, ...)
+        s = Regex.Replace(s, "\bLEN\s*\(", "CHAR_LENGTH(", RegexOptions.IgnoreCase)
+        Const termine As String = "(?:'(?:[^']|'')*'|\b(?:LEFT|RIGHT)\s*\((?:[^()]|\((?:[^()]|\([^()]*\))*\))*\)|\b[A-Za-z_][\w.]*)"
+        s = Regex.Replace(s, termine & "(?:\s*\+\s*" & termine & ")+", Function(x) If(Regex.IsMatch(x.Value, "^'|\+\s*'|\b(?:LEFT|RIGHT)\s*\(", RegexOptions.IgnoreCase),
+                                                                              "CONCAT(" & String.Join(", ", Regex.Matches(x.Value, termine).Cast(Of Match).Select(Function(t) t.Value)) & ")", x.Value))
         ' IF EXISTS (query) statement ELSE [BEGIN] statement or IF EXISTS ... [END] -> the same as an anonymous block
         If Regex.IsMatch(s, "^\s*IF\s+EXISTS\b", RegexOptions.IgnoreCase) Then s = "BEGIN NOT ATOMIC " & SeEsiste(s) & "; END"
         Return s
@@ -353,7 +361,7 @@ Public Class CLD__BASE
             Case "ANAGRA" : strCodice = "an_conto" : strDescr = "an_descr1"
             Case "TABANAZ" : strCodice = "codditt" : strDescr = "tb_azrags"
             Case "TABHHDIBE" : strCodice = "tb_coddibe" : strDescr = "tb_coddibe"
-            Case "ANALOTTIX", "ANALOTTI" : strCodice = "alo_lottox" : strDescr = "alo_lottox"
+            Case "ANALOTTIX" : strCodice = "alo_lottox" : strDescr = "alo_lottox"
             Case Else
                 If Not strTabella.ToUpper.StartsWith("TAB") Then Return False
                 strCodice = "tb_cod" & strTabella.Substring(3).ToLower

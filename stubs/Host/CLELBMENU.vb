@@ -2,6 +2,7 @@
 ' entities): the document-model and plant checks the parts call, and the explosion of an article's bill
 ' of materials through its data class CLDLBMENU (a part's CLHLBMENU in its place, by the override lookup).
 Public Class CLELBMENU
+    Public oApp As CLE__APP
     Private oCldLbmenu As CLDLBMENU
 
     ''' <summary>The bill-of-materials data class, made the first time.</summary>
@@ -11,6 +12,7 @@ Public Class CLELBMENU
                 Dim o As Object = Nothing, strErr As String = ""
                 If Not NTSIstanziaDll("", "", "BNLBMENU", "BDLBMENU", o, strErr) Then Throw New NTSException(strErr)
                 oCldLbmenu = CType(o, CLDLBMENU)
+                oCldLbmenu.Init(If(oApp, New CLE__APP))
             End If
             Return oCldLbmenu
         End Get
@@ -18,7 +20,7 @@ Public Class CLELBMENU
 
     ''' <summary>
     ''' The children of the article's bill for a quantity of it in a document (dQuant): the bill's rows
-    ''' (TrattaDb_TrovaFigli, valid at dtDatVal) with md_quant times dQuant. False, with strErrore, when
+    ''' (TrattaDb_TrovaFigli for the article's variant kind ar_gesvar, valid at dtDatVal) with md_quant times dQuant. False, with strErrore, when
     ''' the lookup fails.
     ''' </summary>
     Public Overridable Function TrattaDbDoc_TrovaFiglieLav(ByRef dttFigli As DataTable, ByRef dttPadri As DataTable, ByVal strTipoArtConf As String, ByVal bUsaFiltroCommessa As Boolean,
@@ -33,8 +35,9 @@ Public Class CLELBMENU
                                                            ByVal nCodStab As Integer) As Boolean
         strErrore = ""
         Dim dtt As New DataTable
-        If Not oCldDiba.TrattaDb_TrovaFigli(strDitta, dtt, strTipoArtConf, strCodart, strCodart, "", False, bUsaFiltroPadre, "", dtDatVal, 0, False, lCodclie, lLotto,
-                                            bUsaFiltroCommessa, lCommeca, "", 0, False, nFase, False, "", "", "", "", False, nCodStab) Then
+        Dim art As DataTable = CLD__BASE.EseguiConParametri("SELECT ar_gesvar FROM artico WHERE codditt = @d AND ar_codart = @a", "@d", strDitta, "@a", strCodart)
+        If Not oCldDiba.TrattaDb_TrovaFigli(strDitta, dtt, strTipoArtConf, strCodart, strCodart, If(art.Rows.Count = 0, "", NTSCStr(art.Rows(0)(0))), False, bUsaFiltroPadre, "", dtDatVal, 0, False, lCodclie, lLotto,
+                                            bUsaFiltroCommessa, lCommeca, "", 0, False, nFase, True, "", "", "", "", False, nCodStab) Then
             strErrore = "Distinta base dell'articolo " & strCodart & " non esplosa"
             Return False
         End If
@@ -140,6 +143,36 @@ Public Class CLDLBMENU
                                        " AND (@tutte OR ((md_dtinval IS NULL OR md_dtinval <= @v) AND (md_dtfival IS NULL OR md_dtfival >= @v)))" &
                                        " ORDER BY " & If(nSortTipoFiglio = 1, "md_tipofigl, md_riga", If(nSortTipoFiglio = 2, "md_codfigli", "md_riga")),
                                        "@d", strDitta, "@a", strCodart, "@tutte", bNoFiltroValidita, "@v", dtDatValConv.Date)
+        Return True
+    End Function
+
+    ''' <summary>The rows valid at the date (movdis's, or the cycle's cicli when bCiclo), as a condition to add.</summary>
+    Public Overridable Function TrattaDb_GeneraFiltroValidita(ByVal strVers As String, ByVal dtDatVal As Date, ByVal bCiclo As Boolean, ByVal strDitta As String) As String
+        Dim p As String = If(bCiclo, "cicli.dd_", "movdis.md_")
+        Return " AND (" & p & "dtinval IS NULL OR " & p & "dtinval <= " & CDataSQL(dtDatVal) & ") AND (" & p & "dtfival IS NULL OR " & p & "dtfival >= " & CDataSQL(dtDatVal) & ")"
+    End Function
+
+    ''' <summary>The rows meant for the parent (or its root), or for any (an empty filter), as a condition to add.</summary>
+    Public Overridable Function TrattaDb_GeneraFiltroPadre(ByVal strCodart As String, ByVal strCodRoot As String, ByVal strTipoRoot As String, ByVal bCiclo As Boolean) As String
+        Dim c As String = If(bCiclo, "cicli.dd_filtart", "movdis.md_filtart")
+        Return " AND (" & c & " = '' OR " & c & " IN (" & CStrSQL(strCodart) & ", " & CStrSQL(strCodRoot) & "))"
+    End Function
+
+    ''' <summary>The phase before nFase in the cycle strCiclo (-1: none).</summary>
+    Public Overridable Function TrattaDb_TrovaFasePrec(ByVal strDitta As String, ByVal strCiclo As String, ByVal strVersCiclo As String, ByVal dtDatVal As Date, ByVal strCodart As String,
+                                                       ByVal strCodRoot As String, ByVal strTipoRoot As String, ByVal nFase As Integer, ByVal lCommeca As Integer, ByVal lCodclie As Integer,
+                                                       ByVal bNoFiltroValidita As Boolean, ByVal bUsaFiltroPadre As Boolean, ByVal bUsaFiltroCommessa As Boolean) As Integer
+        Dim v As Object = EseguiConParametri("SELECT MAX(dd_fase) FROM cicli WHERE codditt = @d AND dd_coddb = @c AND dd_fase < @f", "@d", strDitta, "@c", strCiclo, "@f", nFase).Rows(0)(0)
+        Return If(v Is DBNull.Value, -1, NTSCInt(v))
+    End Function
+
+    ''' <summary>The host's correction of the warehouses of the phase children: none is needed here.</summary>
+    Public Overridable Function TrattaDb_TrovaFigli_CorreggiMagUltmag(ByVal strDitta As String, ByRef dttMovdis As DataTable, ByVal strTipoArtConf As String, ByVal strCodart As String, ByVal strCodRoot As String,
+                                                                     ByVal strGesvarPadr As String, ByVal bNoFiltroValidita As Boolean, ByVal bUsaFiltroPadre As Boolean, ByVal strTipoRoot As String,
+                                                                     ByVal dtDatValConv As Date, ByVal nSortTipoFiglio As Integer, ByVal bEscludiFornitoDaTerz As Boolean, ByVal lCodclie As Integer,
+                                                                     ByVal lLotto As Integer, ByVal bUsaFiltroCommessa As Boolean, ByVal lCommeca As Integer, ByVal strDescrTagliaPadr As String,
+                                                                     ByVal nIndiceTagliaPadr As Integer, ByVal bGestFase As Boolean, ByVal nFase As Integer, ByVal bDbDoc As Boolean, ByVal strCoddb As String,
+                                                                     ByVal strVersDb As String, ByVal strCiclo As String, ByVal strVersCiclo As String) As Boolean
         Return True
     End Function
 End Class

@@ -45,6 +45,15 @@ Public Class CLE__APP
         Public Gruppo As String = ""
     End Class
 
+    ''' <summary>The host's general options of a company.</summary>
+    Public oGvar As New CLE__GVAR
+    Public Class CLE__GVAR
+        ''' <summary>Whether the company's work cycles are kept apart from its bills (external cycles): not here.</summary>
+        Public Function CicliEsterni(ByVal strDitta As String) As Boolean
+            Return False
+        End Function
+    End Class
+
     Public Sub New()
         Dim radice As String = Impostazione("SYTAVAN_DIR", Path.Combine(Path.GetTempPath, "sytavan"))
         ServerDir = AppDomain.CurrentDomain.BaseDirectory

@@ -10,6 +10,7 @@ Public Class CLE__MENU
     Public Sub New(ByVal oApp As CLE__APP)
         App = oApp
         oCld.Init(App)
+        CType(oCleComm, CLELBMENU).oApp = App
     End Sub
 
     Public Function GetSettingBus(ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strDefault As String, ByVal strPar1 As String, ByVal strPar2 As String) As String

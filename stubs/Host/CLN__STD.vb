@@ -127,6 +127,12 @@ Public Module CLN__STD
         Return testo
     End Function
 
+    ''' <summary>An entity's error as text (with the caller's info), written to the log, for the NTSException it throws to its form, which shows it.</summary>
+    Public Function GestError(ByVal ex As Exception, ByRef oCaller As Object, ByVal strInfo As String, ByVal strPar1 As String, ByVal strPar2 As String, ByVal bPar As Boolean) As String
+        Trace.WriteLine("GestError " & If(oCaller Is Nothing, "", oCaller.GetType.Name) & ": " & ex.ToString)
+        Return ex.Message & If(strInfo = "", "", vbCrLf & strInfo)
+    End Function
+
     ''' <summary>The length of a document series in the host's database.</summary>
     Public ReadOnly Property SerieMaxLen As Integer = 3
     ''' <summary>The length of an article's description in the host's database.</summary>
@@ -216,6 +222,24 @@ End Module
 
 ''' <summary>Stand-in for the host's dialog helper module (imported by the parts).</summary>
 Public Module CLU__DLG
+End Module
+
+''' <summary>Stand-in for the host's entity helper module (imported by the parts): a zoom's code written in its box.</summary>
+Public Module CLE__STD
+    ''' <summary>The box's text goes in as if typed: a host box validates it (NTSTextDB).</summary>
+    Public Sub WriteTextDB(ByVal edCtrl As DevExpress.XtraEditors.ButtonEdit)
+        If TypeOf edCtrl Is NTSTextBox Then CType(edCtrl, NTSTextBox).NTSTextDB = edCtrl.Text
+    End Sub
+End Module
+
+''' <summary>Stand-ins for the host's zoom, global and log helper modules (imported by the parts).</summary>
+Public Module CLE__ZOOX
+End Module
+
+Public Module CLE__GLOB
+End Module
+
+Public Module CLE__LOG
 End Module
 
 ''' <summary>An error the host shows as a plain message to the user.</summary>

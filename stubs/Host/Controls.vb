@@ -370,6 +370,7 @@ Public Class NTSCheckBox
         Etched
         flabBordoBottomRight
         Top
+        Flat
     End Enum
     Public Property NTSBordeStyle As NTSBorderStyle
     Public Property NTSDbField As String = ""

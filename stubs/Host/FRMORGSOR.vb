@@ -112,6 +112,7 @@ Public Class FRMORGSOR
         grRighe = New NTSGrid With {.Dock = DockStyle.Fill, .Name = "grRighe"}
         grvRighe = New NTSGridView With {.Name = "grvRighe"}
         grRighe.MainView = grvRighe
+        grvRighe.AddColumnBackColor("backcolor_row")
         grvRighe.OptionsView.NewItemRowPosition = DevExpress.XtraGrid.Views.Grid.NewItemRowPosition.Bottom
         Dim n As Integer = 0
         Dim Colonna = Function(strCampo As String, strCaption As String) As NTSGridColumn
@@ -203,7 +204,8 @@ Public Class FRMORGSOR
     ''' <summary>A changed row is accepted by the entity (RecordSalva) before the grid leaves it.</summary>
     Private Sub grvRighe_NTSBeforeRowUpdate(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowAllowEventArgs) Handles grvRighe.NTSBeforeRowUpdate
         Dim r As DataRowView = TryCast(grvRighe.GetFocusedRow, DataRowView)
-        If r Is Nothing Then Return
+        ' A new row left empty is no row.
+        If r Is Nothing OrElse (r.IsNew AndAlso NTSCStr(r("ec_codart")) = "") Then Return
         r.EndEdit()
         e.Allow = oCleGsor.RecordSalva(oCleGsor.dttEC.Rows.IndexOf(r.Row), False, Nothing)
     End Sub

@@ -21,6 +21,9 @@ Public Class CLE__EVLETIX
             Case "ZOOMSERIE"
                 ' The series of the documents of a type (strDescr) and year (lContoCF).
                 Return CLD__BASE.EseguiConParametri("SELECT DISTINCT tm_serie FROM testmag WHERE codditt = @d AND tm_tipork = @t AND tm_anno = @a ORDER BY tm_serie", "@d", strDitta, "@t", oParam.strDescr, "@a", oParam.lContoCF)
+            Case "ZOOMANALOTTI"
+                ' The lots of the article oParam.strTipo.
+                Return CLD__BASE.EseguiConParametri("SELECT alo_lottox, alo_lotto, alo_datcrea FROM analotti WHERE codditt = @d AND alo_codart = @a ORDER BY alo_lotto", "@d", strDitta, "@a", oParam.strTipo)
             Case "ZOOMDOPIGP"
                 Return CLD__BASE.EseguiConParametri("SELECT tb_codhhdi, tb_deshhdi, backcolor_row FROM tabhhdi WHERE codditt = @d ORDER BY tb_codhhdi", "@d", strDitta)
             Case "ZOOMDESTDIV"

@@ -1,4 +1,4 @@
-' Stand-in for the host's zoom (NTSZOOM): a list window (FRM__EVLETIX) over the table of the zoom's
+' Stand-in for the host's zoom (NTSZOOM) and its zoom entity (CLE__CZOO): a list window (FRM__EVLETIX) over the table of the zoom's
 ' name (ZOOMTABLE) that returns the chosen code in strIn. It opens on the row of the code already given;
 ' Enter or a double click chooses, Esc leaves strIn as it was. In a test's automatic mode it takes that row
 ' (or the code the test queued in Scelte) without showing, as Enter would.
@@ -34,18 +34,40 @@ Public Class NTSZOOM
         Return CLD__BASE.EseguiConParametri("SELECT " & campoCod & " AS Codice, " & des & " AS Descrizione FROM " & tabella.ToLower & If(conDitta, " WHERE codditt = @d", "") & " ORDER BY " & campoCod, "@d", strDitta)
     End Function
 
+    ''' <summary>Runs a zoom on a box holding strIn through the zoom entity (the host's CLE__CZOO, or a part's CLF__CZOO in its place); the box's text comes back in strIn.</summary>
     Public Shared Function ZoomStrIn(ByVal strZoom As String, ByVal strDitta As String, ByRef Param As CLE__CLDP, Optional ByVal Menu As CLE__MENU = Nothing) As Boolean
+        Dim o As Object = Nothing, strErr As String = ""
+        If Not NTSIstanziaDll("", "", "BE__CZOO", "BE__CZOO", o, strErr) Then Return False
+        Dim z As CLE__CZOO = CType(o, CLE__CZOO)
+        z.oMenu = If(Menu, New CLE__MENU(New CLE__APP))
+        Dim prima As String = strIn
+        Dim ed As New DevExpress.XtraEditors.ButtonEdit With {.Text = strIn}
+        z.Zoom(strZoom, ed, strDitta, "", Param)
+        strIn = ed.Text
+        Return z.bScelto OrElse strIn <> prima
+    End Function
+End Class
+
+''' <summary>The host's zoom entity: runs a zoom by name on a box (the host creates a part's CLF__CZOO in its place).</summary>
+Public Class CLE__CZOO
+    Public oMenu As CLE__MENU
+    ''' <summary>True once a row was chosen.</summary>
+    Public bScelto As Boolean
+
+    ''' <summary>The standard zoom: the list window on the row of the box's code; the code chosen goes in the box.</summary>
+    Public Overridable Sub Zoom(ByVal strPrgZoom As String, ByRef edCtrl As DevExpress.XtraEditors.ButtonEdit, ByVal strDitta As String, ByVal strFiltriVb6 As String, ByVal oFiltriTb As CLE__CLDP)
+        If edCtrl IsNot Nothing Then NTSZOOM.strIn = edCtrl.Text
         ' The list window is the host's FRM__EVLETIX, or the override a part has of it.
         Using f As FRM__EVLETIX = CType(Activator.CreateInstance(If(NTSTrovaTipo("FRO__EVLETIX"), GetType(FRM__EVLETIX))), FRM__EVLETIX)
-            If Not f.Init(If(Menu, New CLE__MENU(New CLE__APP)), Param, strDitta, strZoom) Then Return False
+            If Not f.Init(oMenu, oFiltriTb, strDitta, strPrgZoom) Then Return
             If NTSMessaggi.Automatico Then
-                If Scelte.Count > 0 Then
-                    Dim c As String = Scelte.Dequeue()
+                If NTSZOOM.Scelte.Count > 0 Then
+                    Dim c As String = NTSZOOM.Scelte.Dequeue()
                     Dim pos As Integer = -1
                     For i As Integer = 0 To f.dttZoom.Rows.Count - 1
                         If NTSCStr(f.dttZoom.Rows(i)(0)).Trim = c.Trim Then pos = i
                     Next
-                    If pos < 0 Then Return False
+                    If pos < 0 Then Return
                     f.grvZoom.FocusedRowHandle = pos
                 End If
                 f.cmdSeleziona_Click(f.cmdSeleziona, EventArgs.Empty)
@@ -55,7 +77,11 @@ Public Class NTSZOOM
                 f.ShowDialog()
                 If prima IsNot Nothing AndAlso Not prima.IsDisposed Then prima.Focus()
             End If
-            Return f.bScelto
+            bScelto = f.bScelto
         End Using
-    End Function
+        If bScelto AndAlso edCtrl IsNot Nothing Then
+            edCtrl.Text = NTSZOOM.strIn
+            WriteTextDB(edCtrl)
+        End If
+    End Sub
 End Class

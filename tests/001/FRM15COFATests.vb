@@ -95,4 +95,16 @@ Public Class FRM15COFATests
         End Using
         Assert.Equal(0, NTSCInt(Sql("SELECT COUNT(*) FROM prinot WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
     End Sub
+
+    <Fact>
+    Public Sub Zoom_SullaCausale_ScriveLaCausaleScelta()
+        Using f = Prepara()
+            f.edCauFat.Focus()
+            NTSZOOM.Scelte.Enqueue("10")
+            f.tlbZoom.PerformClick()
+            Assert.Equal("10", f.edCauFat.Text)
+            f.edCauFat.NTSValida()
+            Assert.Equal("Fattura uve", Controllo(Of NTSLabel)(f, "xxCauFat").Text)
+        End Using
+    End Sub
 End Class

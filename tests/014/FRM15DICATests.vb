@@ -172,6 +172,19 @@ Public Class FRM15DICATests
     End Sub
 
     <Fact>
+    Public Sub Salva_DiProvaNonNumeraNeTestataNeOrdini()
+        Using f = Apri(Of FRM15DICA)()
+            Nuova(f)
+            f.cmdSelezionaTutto.PerformClick()
+            Risposte(DialogResult.Yes)
+            f.tlbSalva.PerformClick()
+        End Using
+        Assert.Equal(0, NTSCInt(Ordine(1)("td_hhprogdis")))
+        Assert.Equal(0, Sql("SELECT * FROM tabhhdc WHERE codditt = @d AND tb_coddist = 8", "@d", Ditta).Rows.Count)
+        Assert.Equal(7, NTSCInt(Sql("SELECT tb_progcar FROM tabhhdibe WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub Ripristina_TornaAllaMascheraVuota()
         Using f = Apri12(Apri(Of FRM15DICA)())
             Risposte(DialogResult.Yes)
@@ -231,6 +244,19 @@ Public Class FRM15DICATests
             Assert.Equal(1, NTSCInt(r("xx_sequenza")))
         End Using
         Assert.Equal(0, NTSCInt(Ordine(5)("td_hhprogdis")))
+    End Sub
+
+    <Fact>
+    Public Sub RimuoviOrdine_Evaso_Rifiutato()
+        Sql("UPDATE movord SET mo_quaeva = 2 WHERE codditt = @d AND mo_numord = 5", "@d", Ditta)
+        Using f = Apri12(Apri(Of FRM15DICA)())
+            f.grOrdini.Focus()
+            Application.DoEvents()
+            f.tlbRimuoviOrdine.PerformClick()
+            Assert.Contains("L'ordine è evaso, non è possibile eliminarlo dalla distinta.", NTSMessaggi.Mostrati)
+            Assert.Single(f.dsDica.Tables("TESTORD").Select())
+        End Using
+        Assert.Equal(12, NTSCInt(Ordine(5)("td_hhprogdis")))
     End Sub
 
     <Fact>

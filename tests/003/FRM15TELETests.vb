@@ -1,0 +1,160 @@
+Imports Xunit
+
+<Collection("db")>
+Public Class FRM15TELETests
+    Private Const Ditta As String = "T003"
+    Private Const Chiave As String = "Modulo 15gradi non attivato. Richiedere la chiave di attivazione ed inserirla con il programma 'Dati generali' (menu T-1-1)"
+
+    Public Sub New()
+        UsaDitta(Ditta)
+        For Each t As String In {"testmag", "movmag", "tthhregistri", "tabmaga"}
+            Sql("DELETE FROM " & t & " WHERE codditt = @d", "@d", Ditta)
+        Next
+        Sql("DELETE FROM hostsettings WHERE prog = 'BS15TELE'")
+        Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr, ar_unmis, ar_hhcodcategoria, ar_hhidtelematico, ar_hhesclusotele) VALUES (@d, 'ROSSO', 'Rosso sfuso', 'L', 'VS', 'ID1', 'N'), (@d, 'TAPPI', 'Tappi', 'N', '', 'ID2', 'N')", "@d", Ditta)
+        Sql("REPLACE INTO tabmaga (codditt, tb_codmaga, tb_desmaga, tb_hhcodiceicqrf) VALUES (@d, 1, 'Cantina', 'IC77')", "@d", Ditta)
+        Sql("INSERT INTO testmag (codditt, tm_tipork, tm_anno, tm_serie, tm_numdoc, tm_conto, tm_tipobf, tm_datdoc) VALUES (@d, 'B', 2024, '', 1, 1001, 1, '2024-03-05')", "@d", Ditta)
+        Sql("INSERT INTO movmag (codditt, mm_tipork, mm_anno, mm_serie, mm_numdoc, mm_riga, mm_magaz, mm_codart, mm_quant, mm_hhinviato) VALUES (@d, 'B', 2024, '', 1, 1, 1, 'ROSSO', 100, 'S'), (@d, 'B', 2024, '', 1, 2, 1, 'TAPPI', 50, 'N')", "@d", Ditta)
+        Risposte()
+    End Sub
+
+    ''' <summary>The form as the menu opens it, behind the licence check: its message is given and the form closes, the rest of its set-up has run.</summary>
+    Private Function Dietro() As FRM15TELE
+        Dim f = Apri(Of FRM15TELE)()
+        Assert.Contains(Chiave, NTSMessaggi.Mostrati)
+        f.edDatini.Text = "01/03/2024"
+        f.edDatfin.Text = "31/03/2024"
+        Risposte(DialogResult.Yes)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Apri_SenzaChiaveDiAttivazione_AvvisaEChiude()
+        Dim f = Apri(Of FRM15TELE)()
+        Assert.Contains(Chiave, NTSMessaggi.Mostrati)
+        Assert.False(f.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Magazzino_MostraIlCodiceICQRF_InesistenteAZero()
+        Using f = Dietro()
+            f.edTb_codmaga.Text = "1"
+            f.edTb_codmaga.NTSValida()
+            Assert.Equal("Cantina (ICQRF: IC77)", f.lbXx_codmaga.Text)
+            f.edTb_codmaga.Text = "99"
+            f.edTb_codmaga.NTSValida()
+            Assert.Equal("0", f.edTb_codmaga.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PulisceChiave_TuttiGliArticoliSenzaIdTelematico()
+        Using f = Dietro()
+            f.tlbToglieChiaveTelematica.PerformClick()
+        End Using
+        Assert.Equal(0, Sql("SELECT * FROM artico WHERE codditt = @d AND ar_hhidtelematico <> ''", "@d", Ditta).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ControllaArticoli_ElencaQuelliSenzaCategoria_MarcatiNonPiu()
+        Using f = Dietro()
+            f.tlbControllaArticoli.PerformClick()
+            Assert.Contains("CODICE TAPPI Tappi", IO.File.ReadAllText(f.oCleTele.LogFileName))
+            Risposte(DialogResult.Yes)
+            f.tlbMarcaArticoli.PerformClick()
+            Assert.Equal("S", Sql("SELECT ar_hhesclusotele FROM artico WHERE codditt = @d AND ar_codart = 'TAPPI'", "@d", Ditta).Rows(0)(0))
+            Risposte(DialogResult.Yes)
+            f.tlbControllaArticoli.PerformClick()
+            Assert.Contains("Controllo terminato tutti gli articoli sono corretti.", NTSMessaggi.Mostrati)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SbloccaMovimenti_RendeDisponibiliQuelliInviati()
+        Using f = Dietro()
+            f.tlbSbloccaMovimenti.PerformClick()
+            Assert.Contains("Elaborazione terminata", NTSMessaggi.Mostrati)
+        End Using
+        Assert.Equal(0, Sql("SELECT * FROM movmag WHERE codditt = @d AND mm_hhinviato = 'S'", "@d", Ditta).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub EvidenziaDoc10Righe_PassaAllEntityESalvataInChiusura()
+        Using f = Dietro()
+            f.tlbEvidenziaDoc10Righe.PerformClick()
+            Assert.True(f.oCleTele.EvidenziaDoc10Righe)
+            f.FRM15TELE_FormClosing(f, New FormClosingEventArgs(CloseReason.UserClosing, False))
+        End Using
+        Assert.Equal("-1", oMenu.GetSettingBus("BS15TELE", "RECENT", ".", "EvidenziaDoc10Righe", "0", " ", "0"))
+    End Sub
+
+    Private Function Elabora(ByVal f As FRM15TELE) As String()
+        Sql("UPDATE movmag SET mm_hhinviato = 'N' WHERE codditt = @d", "@d", Ditta)
+        Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_tipo, an_indir, an_citta, an_cap, an_pariva) VALUES (@d, 1001, 'Enoteca Rossi', 'C', 'Via Roma 1', 'Verona', '37100', '09876543210')", "@d", Ditta)
+        Sql("REPLACE INTO tabtpbf (codditt, tb_codtpbf, tb_destpbf, tb_hhcodope) VALUES (@d, 1, 'DDT vendita', 'SCAR')", "@d", Ditta)
+        f.tlbElabora.PerformClick()
+        Return f.lboxOperazioni.Items.Cast(Of String).ToArray
+    End Function
+
+    Private Function Report(ByVal strNome As String) As String
+        Return IO.File.ReadAllText(IO.Path.Combine(oMenu.App.RptDir, strNome & ".txt"))
+    End Function
+
+    <Fact>
+    Public Sub Elabora_ScriveIlFileTelematicoEStampaLeOperazioni()
+        Dim strFile As String = IO.Path.Combine(oMenu.App.AscDir, "Telematico", Ditta & "_31032024.xml")
+        If IO.File.Exists(strFile) Then IO.File.Delete(strFile)
+        Using f = Dietro()
+            Assert.Equal({"SCAR: DDT vendita - 1 del 05/03/2024"}, Elabora(f))
+        End Using
+        Dim x = XDocument.Load(strFile)
+        Assert.Equal("ID1", x.Descendants("operazione").Single.Descendants("articolo").Single.Value)
+        Assert.Contains("Righe: 1", Report("bs15tele"))
+        Assert.Equal(1001, CInt(Sql("SELECT tb_conto FROM tthhregistri WHERE codditt = @d AND tb_codart = 'ROSSO'", "@d", Ditta).Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub Stampa_StampaLeOperazioni()
+        IO.File.Delete(IO.Path.Combine(oMenu.App.RptDir, "bs15tele.txt"))
+        Using f = Dietro()
+            Elabora(f)
+            f.tlbStampa.PerformClick()
+            Assert.Equal(1, f.lboxOperazioni.Items.Count)
+        End Using
+        Assert.Contains("Righe: 1", Report("bs15tele"))
+    End Sub
+
+    <Fact>
+    Public Sub Definitiva_IMovimentiInviatiNonSonoPiuElaborati()
+        Using f = Dietro()
+            f.ckDefinitiva.Checked = True
+            Assert.Single(Elabora(f))
+            Assert.Equal("S", Sql("SELECT mm_hhinviato FROM movmag WHERE codditt = @d AND mm_codart = 'ROSSO'", "@d", Ditta).Rows(0)(0))
+            f.tlbElabora.PerformClick()
+            Assert.Empty(f.lboxOperazioni.Items)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RiepilogoGiacenzeCampagna_StampaLaGiacenzaDeiProdotti()
+        Using f = Dietro()
+            f.ckRiepilogoGiacenze.Checked = True
+            Assert.True(f.opTipoStampa2.Enabled)
+            f.opTipoStampa2.Checked = True
+            Elabora(f)
+        End Using
+        Dim r = Sql("SELECT tb_saldo FROM tthhregistri WHERE codditt = @d AND tb_codart = 'ROSSO' AND tb_numoperazione = 0", "@d", Ditta)
+        Assert.Equal(2, r.Rows.Count)
+        Assert.Equal(100D, CDec(r.Rows(0)(0)))
+        Assert.Contains("Righe: 1", Report("BS15TCAM"))
+    End Sub
+
+    <Fact>
+    Public Sub OmettiNominativi_NessunNomeNellaStampa()
+        Using f = Dietro()
+            f.ckOmettiNominativi.Checked = True
+            Elabora(f)
+        End Using
+        Assert.Equal(0, CInt(Sql("SELECT tb_conto FROM tthhregistri WHERE codditt = @d AND tb_codart = 'ROSSO'", "@d", Ditta).Rows(0)(0)))
+    End Sub
+End Class
