@@ -935,3 +935,16 @@ CREATE TABLE IF NOT EXISTS movdichi (
 CREATE TABLE IF NOT EXISTS compchi (
   codditt VARCHAR(12) NOT NULL, cch_codchia VARCHAR(20) NOT NULL, cch_valchia VARCHAR(20) NOT NULL, cch_codart VARCHAR(50) NOT NULL,
   PRIMARY KEY (codditt, cch_codchia, cch_valchia, cch_codart));
+-- 003 stock at the last closing (TABANAZ tb_dtulap) for the stock summary: articles' stock per warehouse ARTDEF,
+-- over all warehouses ARTDEFX, lots' stock LOTCDEF; the movement keys' article, lot, date and stock sign.
+CREATE TABLE IF NOT EXISTS artdef (
+  codditt VARCHAR(12) NOT NULL, ad_codart VARCHAR(50) NOT NULL, ad_magaz SMALLINT NOT NULL, ad_esist DECIMAL(18,3) NOT NULL DEFAULT 0,
+  PRIMARY KEY (codditt, ad_codart, ad_magaz));
+CREATE TABLE IF NOT EXISTS artdefx (
+  codditt VARCHAR(12) NOT NULL, adx_codart VARCHAR(50) NOT NULL, adx_esist DECIMAL(18,3) NOT NULL DEFAULT 0,
+  PRIMARY KEY (codditt, adx_codart));
+CREATE TABLE IF NOT EXISTS lotcdef (
+  codditt VARCHAR(12) NOT NULL, ld_codart VARCHAR(50) NOT NULL, ld_magaz SMALLINT NOT NULL, ld_lotto INT NOT NULL,
+  ld_quant DECIMAL(18,3) NOT NULL DEFAULT 0, PRIMARY KEY (codditt, ld_codart, ld_magaz, ld_lotto));
+ALTER TABLE keymag ADD COLUMN IF NOT EXISTS km_codart VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS km_lotto INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS km_aammgg DATETIME NULL, ADD COLUMN IF NOT EXISTS km_carscar SMALLINT NOT NULL DEFAULT 0;

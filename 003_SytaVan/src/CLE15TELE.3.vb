@@ -234,7 +234,7 @@ Partial Public Class CLE15TELE
                         If bConfezionatoSenzaCertificato AndAlso NTSCStr(rwO("ar_hhcodstatofisico")) = "2" Then
                             VinoCertificato = False
                         Else
-                            strLottoX = strLottoX & NTSCStr(rwO("ar_hhnumcertdop")).Trim
+                            strLottoX = strLottoX & NTSCStr(rwO("ar_hhnumcertdop")).Trim.ToUpper
                             strNumCertDop = NTSCStr(rwO("ar_hhnumcertdop")).Trim.ToUpper
                             VinoCertificato = True
                         End If

@@ -135,7 +135,7 @@ Public Class cEDAS
                     Dim result As FtpWebResponse = FtpState.InviaFile(PortaleFTP, MyFileEDAS, UtenteFTP, PasswordFTP, "")
                     ' Only ClosingData counts as a successful upload. Any other status throws,
                     ' GestErr handles it, and the local file stays where it is.
-                    If result.StatusCode = FtpStatusCode.ClosingData Then
+                    If result IsNot Nothing AndAlso result.StatusCode = FtpStatusCode.ClosingData Then
                         oMenu.App.MsgBoxInfo($"File telematico EDAS generato e trasmesso al portale: {MyFileEDAS}")
                     Else
                         Throw New Exception("Errore invio file FTP")

@@ -166,6 +166,60 @@ End Class
 
 Public Class NTSTextBoxNum
     Inherits NTSTextBox
+
+    Private lstAutocompletamento As ListaAutocompletamento
+
+    ''' <summary>The autocompletion's list: it never takes the focus, which stays in the box being typed in.</summary>
+    Private Class ListaAutocompletamento
+        Inherits ListBox
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' The host's autocompletion: letters typed in a code box with a zoom ask the form for the rows whose
+    ''' description starts so (NTSGetDataAutocompletamento on the zoom's table), listed under the box while the
+    ''' typing goes on; Down and Up move in the list, Enter or a click puts the code of the row chosen in the box.
+    ''' </summary>
+    Protected Overrides Sub OnKeyUp(ByVal e As KeyEventArgs)
+        MyBase.OnKeyUp(e)
+        Dim f As FRM__CHIL = TryCast(FindForm(), FRM__CHIL)
+        Dim ds As DataSet = Nothing
+        If e.KeyCode = Keys.Down OrElse e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Enter Then Return
+        If f Is Nothing OrElse Not NTSZoom.StartsWith("ZOOM") OrElse Text.Trim = "" OrElse IsNumeric(Text) Then Return
+        If Not f.NTSGetDataAutocompletamento(NTSZoom.Substring(4), Text.Trim, False, ds) OrElse ds Is Nothing Then Return
+        If lstAutocompletamento Is Nothing Then
+            lstAutocompletamento = New ListaAutocompletamento With {.DisplayMember = "descrizione", .ValueMember = "codice", .Width = 300, .Height = 120}
+            AddHandler lstAutocompletamento.Click, Sub() ScegliAutocompletamento()
+        End If
+        f.Controls.Add(lstAutocompletamento)
+        lstAutocompletamento.Location = f.PointToClient(PointToScreen(New System.Drawing.Point(0, Height)))
+        lstAutocompletamento.DataSource = ds.Tables(0)
+        lstAutocompletamento.Visible = ds.Tables(0).Rows.Count > 0
+        lstAutocompletamento.BringToFront()
+    End Sub
+
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        If lstAutocompletamento IsNot Nothing AndAlso lstAutocompletamento.Visible Then
+            Select Case e.KeyCode
+                Case Keys.Down : lstAutocompletamento.SelectedIndex = Math.Min(lstAutocompletamento.SelectedIndex + 1, lstAutocompletamento.Items.Count - 1) : e.Handled = True : Return
+                Case Keys.Up : lstAutocompletamento.SelectedIndex = Math.Max(lstAutocompletamento.SelectedIndex - 1, 0) : e.Handled = True : Return
+                Case Keys.Enter : ScegliAutocompletamento() : e.Handled = True : Return
+            End Select
+        End If
+        MyBase.OnKeyDown(e)
+    End Sub
+
+    Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+        If lstAutocompletamento IsNot Nothing Then lstAutocompletamento.Visible = False
+        MyBase.OnLeave(e)
+    End Sub
+
+    Private Sub ScegliAutocompletamento()
+        lstAutocompletamento.Visible = False
+        If lstAutocompletamento.SelectedValue IsNot Nothing Then NTSTextDB = NTSCStr(lstAutocompletamento.SelectedValue)
+    End Sub
     Public Enum MD_TYPE_TABE
         TIPO_ARTICO = 1
         TIPO_ANAGRA = 4

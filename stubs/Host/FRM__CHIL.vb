@@ -247,9 +247,18 @@ Public Class FRM__CHIL
         If bApri Then Process.Start(strFile)
     End Sub
 
-    ''' <summary>The host's autocompletion list for a box: the stand-in has none.</summary>
+    ''' <summary>
+    ''' The host's autocompletion list for a box: code and description of the company's rows of the table
+    ''' whose description starts with the text typed (ANAGRA_FOR: the suppliers' accounts, ANAGRA_CLI the customers').
+    ''' </summary>
     Public Overridable Function NTSGetDataAutocompletamento(ByVal strTabName As String, ByVal strDescr As String, ByVal IsCrmUser As Boolean, ByRef dsOut As DataSet) As Boolean
-        Return False
+        Dim p() As String = (strTabName.ToUpper & "_").Split("_"c)
+        Dim campoCod As String = "", campoDes As String = ""
+        If Not CLD__BASE.CampiCodice(p(0), campoCod, campoDes) Then Return False
+        Dim strTipo As String = If(p(1) = "FOR", "F", If(p(1) = "CLI", "C", ""))
+        dsOut = New DataSet
+        dsOut.Tables.Add(CLD__BASE.EseguiConParametri("SELECT " & campoCod & " AS codice, " & campoDes & " AS descrizione FROM " & p(0).ToLower & " WHERE codditt = @d AND " & campoDes & " LIKE @t" & If(strTipo = "", "", " AND an_tipo = @tipo") & " ORDER BY " & campoDes, "@d", DittaCorrente, "@t", strDescr & "%", "@tipo", strTipo))
+        Return True
     End Function
 
     ''' <summary>The report's own selection formula joined with the form's.</summary>

@@ -17,6 +17,7 @@ Public Class CLE__CLIE
     Public nCurRow As Integer
     ''' <summary>True when DESTDIV is to be written whole, as it stands, in place of the account's destinations.</summary>
     Public bRiscriviDestdiv As Boolean
+    ''' <summary>The account open.</summary>
     Public lConto As Integer
 
     ''' <summary>Reads the account's ANAGRA row and its DESTDIV rows into ds; False when the account does not exist.</summary>
@@ -188,10 +189,10 @@ Public Class FRM__CLIE
         Return oCleClie.Salva(False)
     End Function
 
-    ''' <summary>The check boxes' and the chosen combos' state goes to their fields (set by the code, or with the focus still on them).</summary>
+    ''' <summary>The check boxes', date boxes' and chosen combos' values go to their fields (set by the code, or with the focus still on them).</summary>
     Friend Shared Sub ScriviCaselle(ByVal c As Control)
         For Each x As Control In c.Controls
-            If TypeOf x Is NTSCheckBox OrElse (TypeOf x Is NTSComboBox AndAlso CType(x, NTSComboBox).SelectedIndex >= 0) Then
+            If TypeOf x Is NTSCheckBox OrElse TypeOf x Is NTSTextBoxData OrElse (TypeOf x Is NTSComboBox AndAlso CType(x, NTSComboBox).SelectedIndex >= 0) Then
                 For Each b As Binding In x.DataBindings
                     b.WriteValue()
                 Next

@@ -79,19 +79,25 @@ Public Class FRM15TELETests
     End Sub
 
     <Fact>
-    Public Sub EvidenziaDoc10Righe_PassaAllEntityESalvataInChiusura()
+    Public Sub EvidenziaDoc10Righe_UnDocumentoConOltre10ProdottiHaLAvviso()
+        For i As Integer = 1 To 11
+            Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr, ar_unmis, ar_hhcodcategoria, ar_hhidtelematico) VALUES (@d, @a, @a, 'L', 'VS', @a)", "@d", Ditta, "@a", "V" & i)
+            Sql("INSERT INTO movmag (codditt, mm_tipork, mm_anno, mm_serie, mm_numdoc, mm_riga, mm_magaz, mm_codart, mm_quant) VALUES (@d, 'B', 2024, '', 1, @r, 1, @a, 10)", "@d", Ditta, "@r", 10 + i, "@a", "V" & i)
+        Next
         Using f = Dietro()
             f.tlbEvidenziaDoc10Righe.PerformClick()
             Assert.True(f.oCleTele.EvidenziaDoc10Righe)
+            Elabora(f, "SVIN")
+            Assert.Contains("Il documento DDT Emesso 2024  1 contiene più di 10 righe, verrà trasmesso in operazioni distinte.", IO.File.ReadAllText(f.oCleTele.LogFileName))
             f.FRM15TELE_FormClosing(f, New FormClosingEventArgs(CloseReason.UserClosing, False))
         End Using
         Assert.Equal("-1", oMenu.GetSettingBus("BS15TELE", "RECENT", ".", "EvidenziaDoc10Righe", "0", " ", "0"))
     End Sub
 
-    Private Function Elabora(ByVal f As FRM15TELE) As String()
+    Private Function Elabora(ByVal f As FRM15TELE, Optional ByVal strOperazione As String = "SCAR") As String()
         Sql("UPDATE movmag SET mm_hhinviato = 'N' WHERE codditt = @d", "@d", Ditta)
         Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_tipo, an_indir, an_citta, an_cap, an_pariva) VALUES (@d, 1001, 'Enoteca Rossi', 'C', 'Via Roma 1', 'Verona', '37100', '09876543210')", "@d", Ditta)
-        Sql("REPLACE INTO tabtpbf (codditt, tb_codtpbf, tb_destpbf, tb_hhcodope) VALUES (@d, 1, 'DDT vendita', 'SCAR')", "@d", Ditta)
+        Sql("REPLACE INTO tabtpbf (codditt, tb_codtpbf, tb_destpbf, tb_hhcodope) VALUES (@d, 1, 'DDT vendita', @o)", "@d", Ditta, "@o", strOperazione)
         f.tlbElabora.PerformClick()
         Return f.lboxOperazioni.Items.Cast(Of String).ToArray
     End Function
@@ -150,11 +156,55 @@ Public Class FRM15TELETests
     End Sub
 
     <Fact>
+    Public Sub RiepilogoGiacenze_PrecedenteDallUltimaChiusuraPiuIMovimentiSuccessivi()
+        Sql("UPDATE tabanaz SET tb_dtulap = '2023-12-31' WHERE codditt = @d", "@d", Ditta)
+        Sql("UPDATE artico SET ar_geslotti = 'N' WHERE codditt = @d", "@d", Ditta)
+        Sql("REPLACE INTO artdefx (codditt, adx_codart, adx_esist) VALUES (@d, 'ROSSO', 500)", "@d", Ditta)
+        Sql("DELETE FROM keymag WHERE codditt = @d", "@d", Ditta)
+        Sql("INSERT INTO testmag (codditt, tm_tipork, tm_anno, tm_serie, tm_numdoc, tm_conto, tm_tipobf, tm_datdoc) VALUES (@d, 'B', 2024, '', 2, 1001, 1, '2024-02-10')", "@d", Ditta)
+        Sql("INSERT INTO movmag (codditt, mm_tipork, mm_anno, mm_serie, mm_numdoc, mm_riga, mm_magaz, mm_codart, mm_quant) VALUES (@d, 'B', 2024, '', 2, 1, 1, 'ROSSO', 50)", "@d", Ditta)
+        Sql("INSERT INTO keymag (codditt, km_tipork, km_anno, km_serie, km_numdoc, km_riga, km_magaz, km_codart, km_aammgg, km_carscar) VALUES (@d, 'B', 2024, '', 2, 1, 1, 'ROSSO', '2024-02-10', 1)", "@d", Ditta)
+        Using f = Dietro()
+            f.ckRiepilogoGiacenze.Checked = True
+            Elabora(f)
+        End Using
+        Dim r = Sql("SELECT tb_precedente, tb_saldo FROM tthhregistri WHERE codditt = @d AND tb_codart = 'ROSSO' AND tb_numoperazione = 0", "@d", Ditta)
+        Assert.Equal({550D, 650D}, {CDec(r.Rows(0)(0)), CDec(r.Rows(0)(1))})
+        Assert.Contains("Righe: 1", Report("BS15TELT"))
+    End Sub
+
+    <Fact>
     Public Sub OmettiNominativi_NessunNomeNellaStampa()
         Using f = Dietro()
             f.ckOmettiNominativi.Checked = True
             Elabora(f)
         End Using
         Assert.Equal(0, CInt(Sql("SELECT tb_conto FROM tthhregistri WHERE codditt = @d AND tb_codart = 'ROSSO'", "@d", Ditta).Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub OperazioniAnonime_ScaricoDiConfezionatoSenzaFornitore()
+        Dim strFile As String = IO.Path.Combine(oMenu.App.AscDir, "Telematico", Ditta & "_31032024.xml")
+        Sql("UPDATE artico SET ar_hhcodstatofisico = '2' WHERE codditt = @d AND ar_codart = 'ROSSO'", "@d", Ditta)
+        Using f = Dietro()
+            f.ckOperazioniAnonime.Checked = True
+            Elabora(f, "CASD")
+        End Using
+        Dim x = XDocument.Load(strFile)
+        Assert.Equal("", x.Descendants("operazione").Single.Elements("codFornitore").Select(Function(e) e.Value).SingleOrDefault & "")
+        Assert.Empty(x.Descendants("soggetto"))
+    End Sub
+
+    <Fact>
+    Public Sub ConfezionatoSenzaCertificato_IdSenzaIlCertificato()
+        Sql("UPDATE artico SET ar_hhcodstatofisico = '2', ar_hhnumcertdop = 'cert9' WHERE codditt = @d AND ar_codart = 'ROSSO'", "@d", Ditta)
+        Using f = Dietro()
+            Elabora(f)
+            Assert.Equal("ID1CERT9", Sql("SELECT tb_idtelematicocert FROM tthhregistri WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+            f.ckConfezionatoSenzaCertificato.Checked = True
+            Elabora(f)
+        End Using
+        Dim r = Sql("SELECT tb_idtelematicocert, tb_numcertificato FROM tthhregistri WHERE codditt = @d", "@d", Ditta).Rows(0)
+        Assert.Equal({"ID1", ""}, {r(0), r(1)}.Select(Function(v) NTSCStr(v)).ToArray)
     End Sub
 End Class

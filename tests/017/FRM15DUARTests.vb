@@ -107,7 +107,8 @@ Public Class FRM15DUARTests
             Assert.Equal("OK", risposta("MSG_YES", "Non esiste distinta base per questo articolo"))
             Assert.Equal("OK", risposta("MSG_YESNO", "L'articolo possiede un Codice Distinta Base."))
             Assert.Equal("YES", risposta("MSG_YESNO", "Salvare l'articolo appena creato?"))
-            Assert.Equal("", risposta("MSG_YESNO", "Altra domanda?"))
+            Risposte(DialogResult.No)
+            Assert.Equal("NO", risposta("MSG_YESNO", "Altra domanda?"))
             Assert.Contains("Altra domanda?", NTSMessaggi.Mostrati)
         End Using
     End Sub

@@ -30,6 +30,12 @@ Public Class FRO__CLIETests
         tm.Start()
     End Sub
 
+    ''' <summary>Types strTesto in the box and leaves it.</summary>
+    Private Shared Sub Scrivi(ByVal ed As NTSTextBox, ByVal strTesto As String)
+        ed.Text = strTesto
+        ed.NTSValida()
+    End Sub
+
     Private Shared Function Cliente() As DataRow
         Return Sql("SELECT * FROM anagra WHERE codditt = @d AND an_conto = 1001", "@d", Ditta).Rows(0)
     End Function
@@ -41,9 +47,9 @@ Public Class FRO__CLIETests
     <Fact>
     Public Sub CampiCliente_SalvatiInAnagraERiletti()
         Using f = Apri(Of FRO__CLIE)("1001")
-            f.edAn_hhaccisa.Text = "IT00ABC"
+            Scrivi(f.edAn_hhaccisa, "IT00ABC")
             f.cbAn_hhtipodestinazione.EditValue = "2"
-            f.edAn_hhoramattino1.Text = "0830"
+            Scrivi(f.edAn_hhoramattino1, "0830")
             f.cbAn_hhchiusolun.EditValue = "M"
             f.ckAn_hhconsegnacantina.Checked = True
             f.tlbSalva.PerformClick()
@@ -59,14 +65,14 @@ Public Class FRO__CLIETests
 
     <Fact>
     Public Sub Seed_CodiceNotoVerificatoOggi_IgnotoTolto()
+        Sql("UPDATE anagra SET an_hhaccisaver2 = 'S', an_hhaccisadata2 = '2024-05-02' WHERE codditt = @d", "@d", Ditta)
         Using f = Apri(Of FRO__CLIE)("1001")
-            f.edAn_hhaccisa.Text = Noto
+            Scrivi(f.edAn_hhaccisa, Noto)
             f.cmdSeed1.PerformClick()
             Assert.Contains(NTSMessaggi.Mostrati, Function(m) m.Contains("Cantina Sociale Esempio"))
             Assert.True(f.ckAn_hhaccisaver.Checked)
             Assert.Equal(Today, f.edAn_hhaccisadata.TextData)
-            f.edAn_hhaccisa2.Text = "XX0000"
-            f.ckAn_hhaccisaver2.Checked = True
+            Scrivi(f.edAn_hhaccisa2, "XX0000")
             f.cmdSeed2.PerformClick()
             Assert.False(f.ckAn_hhaccisaver2.Checked)
             Assert.Equal("", f.edAn_hhaccisadata2.Text)
@@ -76,6 +82,7 @@ Public Class FRO__CLIETests
         Assert.Equal("S", r("an_hhaccisaver"))
         Assert.Equal(Today, CDate(r("an_hhaccisadata")))
         Assert.Equal("N", r("an_hhaccisaver2"))
+        Assert.Equal(DBNull.Value, r("an_hhaccisadata2"))
     End Sub
 
     <Fact>
@@ -85,7 +92,7 @@ Public Class FRO__CLIETests
             AllApertura(Of FRO__DESG)(Sub(d)
                                           codici = d.dsDesg.Tables("DESTDIV").Rows.Cast(Of DataRow).Select(Function(r) NTSCStr(r("dd_coddest"))).ToArray
                                           strMostrato = d.edDd_coddest.Text
-                                          d.edDd_nomdest.Text = "Deposito nord"
+                                          Scrivi(d.edDd_nomdest, "Deposito nord")
                                       End Sub)
             f.edAn_hhdestinead.NTSZoomGestisci()
             Assert.Equal({"1", "3"}, codici)
@@ -100,7 +107,7 @@ Public Class FRO__CLIETests
     <Fact>
     Public Sub LuogoDestEad_SenzaCodice_NuovoIndirizzo()
         Using f = Apri(Of FRO__CLIE)("1001")
-            AllApertura(Of FRO__DESG)(Sub(d) d.edDd_nomdest.Text = "Cantina di arrivo")
+            AllApertura(Of FRO__DESG)(Sub(d) Scrivi(d.edDd_nomdest, "Cantina di arrivo"))
             f.edAn_hhluogodestead.NTSZoomGestisci()
             f.tlbSalva.PerformClick()
         End Using
@@ -124,7 +131,7 @@ Public Class FRO__CLIETests
         Using f = Apri(Of FRO__CLIE)("1001")
             AllApertura(Of FRO__DESG)(Sub(d)
                                           d.cbDd_hhchiusolun.EditValue = "M"
-                                          d.edDd_hhoramattino1.Text = "0800"
+                                          Scrivi(d.edDd_hhoramattino1, "0800")
                                           d.ckDd_hhconsegnacantina.Checked = True
                                       End Sub)
             f.edAn_hhdestinead.NTSZoomGestisci()
@@ -139,7 +146,7 @@ Public Class FRO__CLIETests
         Using f = Apri(Of FRO__CLIE)("1001")
             Dim bSpuntata As Boolean
             AllApertura(Of FRO__DESG)(Sub(d)
-                                          d.edDd_hhaccisa.Text = Noto
+                                          Scrivi(d.edDd_hhaccisa, Noto)
                                           d.cmdSeed1.PerformClick()
                                           bSpuntata = d.ckDd_hhaccisaver.Checked
                                       End Sub)

@@ -268,4 +268,17 @@ Public Class FRM15ANCOTests
         Assert.True(f.IsDisposed)
         Assert.Equal("Uscita", Sql("SELECT an_note1 FROM tabhhsoci WHERE codditt = @d AND an_conto = 24001", "@d", Ditta).Rows(0)(0))
     End Sub
+
+    <Fact>
+    Public Sub Autocompletamento_SulContoSoloIFornitori()
+        Using f = Apri(Of FRM15ANCO)()
+            f.edAn_conto.Focus()
+            Dim ds As DataSet = Nothing
+            Assert.True(f.NTSGetDataAutocompletamento("ANAGRA", "", False, ds))
+            Dim nomi = ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) NTSCStr(r("descrizione"))).ToList
+            Assert.Contains("Rossi Mario", nomi)
+            Assert.DoesNotContain("Neri Carlo", nomi)
+            Assert.DoesNotContain("Verdi Agente", nomi)
+        End Using
+    End Sub
 End Class

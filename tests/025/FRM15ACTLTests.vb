@@ -136,6 +136,13 @@ Public Class FRM15ACTLTests
     End Sub
 
     <Fact>
+    Public Sub Edas_PortaleFTPNonRaggiungibile_ErroreDInvio()
+        Dim strFile As String = Edas("ftp://127.0.0.1:1")
+        Assert.Contains(NTSMessaggi.Mostrati, Function(m) m.Contains("Errore invio file FTP"))
+        Assert.True(IO.File.Exists(strFile))
+    End Sub
+
+    <Fact>
     Public Sub Edas_DataInizioPassata_NessunFile()
         Sql("UPDATE testmag SET tm_dtiniz = '2024-01-01' WHERE codditt = @d", "@d", Ditta)
         Dim strFile As String = Edas("")

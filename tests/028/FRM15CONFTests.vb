@@ -11,7 +11,7 @@ Public Class FRM15CONFTests
         Next
         Sql("DELETE FROM hostsettings WHERE prog LIKE @p", "@p", "%|" & Ditta)
         Sql("REPLACE INTO tabhhra (codditt, tb_codhhra, tb_deshhra) VALUES (@d, 1, 'Centro Nord'), (@d, 2, 'Centro Sud')", "@d", Ditta)
-        Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_codpag) VALUES (@d, 20001, 'Rossi Mario', 1), (@d, 30001, 'Magazzino uve', 1)", "@d", Ditta)
+        Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_codpag, an_tipo) VALUES (@d, 20001, 'Rossi Mario', 1, 'F'), (@d, 30001, 'Magazzino uve', 1, 'F'), (@d, 1001, 'Rossi Vini', 0, 'C')", "@d", Ditta)
         Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr, ar_hhgruppouva, ar_hhgradomin, ar_hhartsupero, ar_hhpercsupdoc, ar_geslotti, ar_codtlox) VALUES " &
             "(@d, 'UVADOC', 'Uva Barbera DOC', 'C', 15, 'UVATAV', 20, 'S', 1), (@d, 'UVATAV', 'Uva da tavola', 'E', 0, '', 0, 'S', 1), (@d, 'UVANO', 'Uva senza vigneto', 'C', 0, '', 0, 'N', 0)", "@d", Ditta)
         Sql("INSERT INTO tabhhviso (codditt, vs_conto, vs_progr, vs_codiceuva, vs_qlidoc, vs_produttivo) VALUES (@d, 20001, 1, 'UVADOC', 1000, 'S')", "@d", Ditta)
@@ -261,6 +261,18 @@ Public Class FRM15CONFTests
             Tasto(f, Keys.F5)
             Assert.Equal("20001", f.edcu_conto.Text)
             Assert.Equal("Rossi Mario", Controllo(Of NTSLabel)(f, "lbxx_conto").Text)
+            Risposte(DialogResult.No)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Autocompletamento_SulSocio_SoloIFornitori()
+        Using f = Apri(Of FRM15CONF)()
+            Tasto(f, Keys.F2)
+            f.edcu_conto.Focus()
+            Dim ds As DataSet = Nothing
+            Assert.True(f.NTSGetDataAutocompletamento("ANAGRA", "Rossi", False, ds))
+            Assert.Equal({20001}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) NTSCInt(r(0))))
             Risposte(DialogResult.No)
         End Using
     End Sub
