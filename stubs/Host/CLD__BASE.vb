@@ -37,13 +37,13 @@ Public Class CLD__BASE
         s = Regex.Replace(s, "^\s*DELETE\s+(?!FROM\b)(\w+)\s+WHERE\b", "DELETE FROM $1 WHERE", RegexOptions.IgnoreCase)
         s = Regex.Replace(s, "^\s*DELETE\s+(?!FROM\b)(\w+)\s*$", "DELETE FROM $1", RegexOptions.IgnoreCase)
         ' DELETE t FROM t alias ... -> DELETE alias FROM t alias ...; UPDATE t SET ... FROM t alias JOIN ... WHERE -> UPDATE t alias JOIN ... SET ... WHERE
-        'TMP s = Regex.Replace(s, "^\s*DELETE\s+(\w+)\s+FROM\s+\1\s+(?!WHERE\b)(\w+)\b", "DELETE $2 FROM $1 $2", RegexOptions.IgnoreCase)
-        'TMP s = Regex.Replace(s, "^\s*UPDATE\s+(\w+)\s+SET\s+(.+?)\s+FROM\s+\1\s+(.+?)(\s+WHERE\s+(?:(?!\bWHERE\b).)*)?$", "UPDATE $1 $3 SET $2$4", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        s = Regex.Replace(s, "^\s*DELETE\s+(\w+)\s+FROM\s+\1\s+(?!WHERE\b)(\w+)\b", "DELETE $2 FROM $1 $2", RegexOptions.IgnoreCase)
+        s = Regex.Replace(s, "^\s*UPDATE\s+(\w+)\s+SET\s+(.+?)\s+FROM\s+\1\s+(.+?)(\s+WHERE\s+(?:(?!\bWHERE\b).)*)?$", "UPDATE $1 $3 SET $2$4", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
         ' ";WITH" (the semicolon T-SQL wants before a CTE) -> WITH
         s = Regex.Replace(s, "^\s*;\s*(?=WITH\b)", "", RegexOptions.IgnoreCase)
         ' WITH c AS (query) UPDATE ... JOIN c ... -> the UPDATE joined to c's query in c's place
-        'TMP m = Regex.Match(s, "^\s*WITH\s+(\w+)\s+AS\s+\((.*?)\)\s*(UPDATE\b.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
-        'TMP If m.Success Then s = Regex.Replace(Converti(m.Groups(3).Value), "\bJOIN\s+" & m.Groups(1).Value & "\b", "JOIN (" & m.Groups(2).Value & ") " & m.Groups(1).Value, RegexOptions.IgnoreCase)
+        m = Regex.Match(s, "^\s*WITH\s+(\w+)\s+AS\s+\((.*?)\)\s*(UPDATE\b.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        If m.Success Then s = Regex.Replace(Converti(m.Groups(3).Value), "\bJOIN\s+" & m.Groups(1).Value & "\b", "JOIN (" & m.Groups(2).Value & ") " & m.Groups(1).Value, RegexOptions.IgnoreCase)
         ' ISNUMERIC(x) -> x matched as a number
         s = Regex.Replace(s, "\bISNUMERIC\s*\(((?:[^()]|\([^()]*\))*)\)", "($1 REGEXP '^[-+]?[0-9]*[.,]?[0-9]+$$')", RegexOptions.IgnoreCase)
         ' Len(x) -> CHAR_LENGTH(x); texts joined with + (a text literal, Left or Right among them) -> CONCAT(a, b, ...)

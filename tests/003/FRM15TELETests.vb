@@ -7,7 +7,7 @@ Public Class FRM15TELETests
 
     Public Sub New()
         UsaDitta(Ditta)
-        For Each t As String In {"testmag", "movmag", "tthhregistri", "tabmaga"}
+        For Each t As String In {"testmag", "movmag", "keymag", "tthhregistri", "tabmaga"}
             Sql("DELETE FROM " & t & " WHERE codditt = @d", "@d", Ditta)
         Next
         Sql("DELETE FROM hostsettings WHERE prog = 'BS15TELE'")
@@ -160,7 +160,6 @@ Public Class FRM15TELETests
         Sql("UPDATE tabanaz SET tb_dtulap = '2023-12-31' WHERE codditt = @d", "@d", Ditta)
         Sql("UPDATE artico SET ar_geslotti = 'N' WHERE codditt = @d", "@d", Ditta)
         Sql("REPLACE INTO artdefx (codditt, adx_codart, adx_esist) VALUES (@d, 'ROSSO', 500)", "@d", Ditta)
-        Sql("DELETE FROM keymag WHERE codditt = @d", "@d", Ditta)
         Sql("INSERT INTO testmag (codditt, tm_tipork, tm_anno, tm_serie, tm_numdoc, tm_conto, tm_tipobf, tm_datdoc) VALUES (@d, 'B', 2024, '', 2, 1001, 1, '2024-02-10')", "@d", Ditta)
         Sql("INSERT INTO movmag (codditt, mm_tipork, mm_anno, mm_serie, mm_numdoc, mm_riga, mm_magaz, mm_codart, mm_quant) VALUES (@d, 'B', 2024, '', 2, 1, 1, 'ROSSO', 50)", "@d", Ditta)
         Sql("INSERT INTO keymag (codditt, km_tipork, km_anno, km_serie, km_numdoc, km_riga, km_magaz, km_codart, km_aammgg, km_carscar) VALUES (@d, 'B', 2024, '', 2, 1, 1, 'ROSSO', '2024-02-10', 1)", "@d", Ditta)
