@@ -462,9 +462,9 @@ Public Class CLFORGSOR
                             'Blocco il salvataggio
                             If nDisponibile < 0 Then
                                 If TipoAssegnato = "A" Then
-                                    ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 127791222647831250, "Attenzione: superato l'assegnato per l'agente articolo |'" & strCodart & "|. Impossibile continuare")))
+                                    ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 127791222647831250, "Attenzione: superato l'assegnato per l'agente articolo |" & strCodart & "|. Impossibile continuare")))
                                 Else
-                                    ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 127791222647831250, "Attenzione: superato l'assegnato per il cliente articolo |'" & strCodart & "|. Impossibile continuare")))
+                                    ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 127791222647831250, "Attenzione: superato l'assegnato per il cliente articolo |" & strCodart & "|. Impossibile continuare")))
                                 End If
                                 TestAssegnato = False
                             End If
@@ -472,11 +472,11 @@ Public Class CLFORGSOR
                             'Chiedo sosituzione
                             If nDisponibile < 0 Then
                                 If TipoAssegnato = "A" Then
-                                    Dim evntAgente As New NTSEventArgs("MSG_YESNO", oApp.Tr(Me, 127794731647831250, "Attenzione: superato l'assegnato per l'agente articolo |'" & strCodart & "|: Confermare ugualmente?"))
+                                    Dim evntAgente As New NTSEventArgs("MSG_YESNO", oApp.Tr(Me, 127794731647831250, "Attenzione: superato l'assegnato per l'agente articolo |" & strCodart & "|: Confermare ugualmente?"))
                                     ThrowRemoteEvent(evntAgente)
                                     TestAssegnato = (evntAgente.RetValue = "YES")
                                 Else
-                                    Dim evntCliente As New NTSEventArgs("MSG_YESNO", oApp.Tr(Me, 127794731647831250, "Attenzione: superato l'assegnato per il cliente articolo |'" & strCodart & "|: Confermare ugualmente?"))
+                                    Dim evntCliente As New NTSEventArgs("MSG_YESNO", oApp.Tr(Me, 127794731647831250, "Attenzione: superato l'assegnato per il cliente articolo |" & strCodart & "|: Confermare ugualmente?"))
                                     ThrowRemoteEvent(evntCliente)
                                     TestAssegnato = (evntCliente.RetValue = "YES")
                                 End If

@@ -50,7 +50,7 @@ Public Class CLD__BASE
         s = Regex.Replace(s, "\bLEN\s*\(", "CHAR_LENGTH(", RegexOptions.IgnoreCase)
         Const termine As String = "(?:'(?:[^']|'')*'|\b(?:LEFT|RIGHT)\s*\((?:[^()]|\((?:[^()]|\([^()]*\))*\))*\)|\b[A-Za-z_][\w.]*)"
         s = Regex.Replace(s, termine & "(?:\s*\+\s*" & termine & ")+", Function(x) If(Regex.IsMatch(x.Value, "^'|\+\s*'|\b(?:LEFT|RIGHT)\s*\(", RegexOptions.IgnoreCase),
-                                                                              "CONCAT(" & String.Join(", ", Regex.Matches(x.Value, termine).Cast(Of Match).Select(Function(t) t.Value)) & ")", x.Value))
+                                                                              "CONCAT(" & String.Join(", ", Regex.Matches(x.Value, termine, RegexOptions.IgnoreCase).Cast(Of Match).Select(Function(t) t.Value)) & ")", x.Value), RegexOptions.IgnoreCase)
         ' IF EXISTS (query) statement ELSE [BEGIN] statement or IF EXISTS ... [END] -> the same as an anonymous block
         If Regex.IsMatch(s, "^\s*IF\s+EXISTS\b", RegexOptions.IgnoreCase) Then s = "BEGIN NOT ATOMIC " & SeEsiste(s) & "; END"
         Return s

@@ -8,7 +8,6 @@ Public Class CLHLBMENUTests
     Private Const Ditta As String = "T036"
 
     Public Sub New()
-        IO.File.AppendAllText("/tmp/m036.txt", "N" & vbLf)
         UsaDitta(Ditta)
         For Each t As String In {"artico", "distbas", "movdis", "tabmaga", "movdichi", "compchi"}
             Sql("DELETE FROM " & t & " WHERE codditt = @d", "@d", Ditta)
@@ -21,19 +20,16 @@ Public Class CLHLBMENUTests
     End Sub
 
     Private Sub Opzione()
-        Opzione()
+        Sql("INSERT INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES (@p, 'OPZIONI', '.', 'PDB_DibaVuotiForn', 'S')", "@p", "BSLBMENU|" & Ditta)
     End Sub
 
     ''' <summary>The children of 2 of the article in a document dated today.</summary>
     Private Function Figli(Optional ByVal strCodart As String = "P") As DataTable
-        IO.File.AppendAllText("/tmp/m036.txt", "A" & vbLf)
         Dim bm As CLELBMENU = CType(oMenu.oCleComm, CLELBMENU)
-        IO.File.AppendAllText("/tmp/m036.txt", "B" & vbLf)
         Assert.Equal("CLHLBMENU", bm.oCldDiba.GetType.Name)
         Dim dtt As New DataTable, strErr As String = ""
         Assert.True(bm.TrattaDbDoc_TrovaFiglieLav(dtt, New DataTable, "", False, False, False, Ditta, strErr, strCodart, 0, 1, Date.Today, 0, " ", 0, Date.Today, 2, 2, 0, "", 0, 0, 0, "N",
                                                   "", "", 0, 0, 0, 0, 0, False, "", "", 0, 0, "", "", "", "", "", "", "", 0))
-        IO.File.AppendAllText("/tmp/m036.txt", "C" & dtt.Rows.Count & vbLf)
         Return dtt
     End Function
 
