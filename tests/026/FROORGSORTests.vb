@@ -12,7 +12,7 @@ Public Class FROORGSORTests
         For Each t As String In {"testord", "movord", "testmag", "movmag", "anagra", "anaext", "destdiv", "artico", "tabhhas", "tabhhcn", "tabhhvp", "tabhhdibe", "tabhhtd", "movdis", "hostprezzi", "analotti"}
             Sql("DELETE FROM " & t & " WHERE codditt = @d", "@d", Ditta)
         Next
-        Sql("DELETE FROM hostsettings WHERE prog IN (@o, @b)", "@o", "BSORGSOR|" & Ditta, "@b", "BSVEBOLL|" & Ditta)
+        Sql("DELETE FROM hostsettings WHERE prog IN (@o, @b, @l)", "@o", "BSORGSOR|" & Ditta, "@b", "BSVEBOLL|" & Ditta, "@l", "BSLBMENU|" & Ditta)
         Sql("INSERT INTO anagra (codditt, an_conto, an_descr1, an_tipo, an_hhtipoconstass) VALUES (@d, 1001, 'Bar Rossi', 'C', '1'), (@d, 2001, 'Vetreria Bio', 'F', ' ')", "@d", Ditta)
         Sql("INSERT INTO destdiv (codditt, dd_conto, dd_coddest, dd_nomdest, dd_hhtipoconstass) VALUES (@d, 1001, 1, 'Magazzino', '3')", "@d", Ditta)
         Sql("INSERT INTO artico (codditt, ar_codart, ar_descr, ar_minord, ar_famprod, ar_codiva) VALUES (@d, 'SOAVE', 'Soave', 12, 'VIN', 1022), (@d, 'CONF1', 'Confezione', 0, 'CONF', 1022)," &
