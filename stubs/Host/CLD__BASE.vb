@@ -399,8 +399,9 @@ Public Class CLD__BASE
     ''' <summary>The host's settings, kept in the table hostsettings; the default when none is stored.</summary>
     Public Overridable Function GetSettingBus(ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strDefault As String, ByVal strPar1 As String, ByVal strPar2 As String) As String
         Dim dt As DataTable = EseguiConParametri("SELECT valore FROM hostsettings WHERE prog = @p AND sezione = @s AND sottosez = @ss AND chiave = @k", "@p", strProg, "@s", strSezione, "@ss", strSottosez, "@k", strChiave)
-        ' Nothing stored: the default, or the last argument's when the default is left blank (" ").
-        If dt.Rows.Count = 0 Then Return If(strDefault.Trim = "", strPar2, strDefault)
+        ' Nothing stored: the last argument, the default the parts give (026: "-1" turns the check on; the
+        ' ScriviActlog options read " " as "not configured").
+        If dt.Rows.Count = 0 Then Return strPar2
         Return NTSCStr(dt.Rows(0)(0))
     End Function
 

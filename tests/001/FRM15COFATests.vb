@@ -66,7 +66,6 @@ Public Class FRM15COFATests
         Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr) VALUES (@d, 'M', 'Uva')", "@d", Ditta)
         Sql("REPLACE INTO tabtpbf (codditt, tb_codtpbf, tb_destpbf, tb_tmagazz, tb_tcaumag) VALUES (@d, 12, 'Carico uve', 1, 5)", "@d", Ditta)
         Sql("REPLACE INTO tabmaga (codditt, tb_codmaga, tb_desmaga) VALUES (@d, 1, 'Cantina')", "@d", Ditta)
-        Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES (@p, 'OPZIONI', '.', 'PDB_TipobfDoc', '12')", "@p", "BS15COFA|" & Ditta)
         Using f = Prepara()
             f.edDatareg.Text = "15/10/2024"
             f.ckGeneraDoc.Checked = True
