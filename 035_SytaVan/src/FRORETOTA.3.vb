@@ -11,9 +11,8 @@ Partial Public Class FRORETOTA
             q(3) = q(0) + q(1) - q(2)
             Dim testi() As String = {NTSCStr(r("tm_hhvuoto" & i)), NTSCStr(r("tm_hhdesvuoto" & i)), q(0).ToString("0"), q(1).ToString("0"), q(2).ToString("0"), q(3).ToString("0"),
                                      (q(0) * dPrz).ToString(oApp.FormatImporti), (q(1) * dPrz).ToString(oApp.FormatImporti), (q(2) * dPrz).ToString(oApp.FormatImporti), (q(3) * dPrz).ToString(oApp.FormatImporti)}
-            Dim nomi() As String = {"lbTm_hhvuoto", "lbTm_hhdesvuoto", "lbTm_hhprecvuoto", "lbTm_hhconsvuoto", "edTm_hhresovuoto", "lbXx_saldoQ", "lbXx_precedentiV", "lbXx_consegnatiV", "lbXx_resiV", "lbXx_saldoV"}
-            For k As Integer = 0 To nomi.Length - 1
-                cePageVuoti.Controls.Find(nomi(k) & i, True)(0).Text = testi(k)
+            For k As Integer = 0 To NTSHHCVUO.ColonneSlot.Length - 1
+                cePageVuoti.Controllo(NTSHHCVUO.ColonneSlot(k) & i).Text = testi(k)
             Next
         Next
     End Sub

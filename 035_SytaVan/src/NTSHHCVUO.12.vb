@@ -1,4 +1,7 @@
 Partial Public Class NTSHHCVUO
+    ''' <summary>The controls of a slot's row, by name without the slot's number, in their order on the row.</summary>
+    Public Shared ReadOnly ColonneSlot() As String = {"lbTm_hhvuoto", "lbTm_hhdesvuoto", "lbTm_hhprecvuoto", "lbTm_hhconsvuoto", "edTm_hhresovuoto", "lbXx_saldoQ", "lbXx_precedentiV", "lbXx_consegnatiV", "lbXx_resiV", "lbXx_saldoV"}
+
     ''' <summary>
     ''' Creates the panel's controls, which the designer files declare: each is made and named after its
     ''' WithEvents property (so its handlers join), then laid out: the customer's container mode on top, then a
@@ -17,7 +20,6 @@ Partial Public Class NTSHHCVUO
         FL15GVUO.AutoScroll = True
         lbXx_vuotideposito.Dock = DockStyle.Top
         PN15GVUO.Controls.AddRange({FL15GVUO, lbXx_vuotideposito})
-        Dim colonne() As String = {"lbTm_hhvuoto", "lbTm_hhdesvuoto", "lbTm_hhprecvuoto", "lbTm_hhconsvuoto", "edTm_hhresovuoto", "lbXx_saldoQ", "lbXx_precedentiV", "lbXx_consegnatiV", "lbXx_resiV", "lbXx_saldoV"}
         Dim x() As Integer = {5, 70, 225, 285, 345, 405, 465, 535, 605, 675}
         Dim intestazioni() As String = {"lbXx_articoli", "", "lbXx_precedente", "lbXx_consegnati", "lbXx_resi", "lbXx_saldo"}
         For g As Integer = 1 To 8
@@ -33,8 +35,8 @@ Partial Public Class NTSHHCVUO
                 fm.Controls.Add(lb)
             Next
             For i As Integer = (g - 1) * 8 + 1 To Math.Min(g * 8, 60)
-                For k As Integer = 0 To colonne.Length - 1
-                    Dim c As Control = Controllo(colonne(k) & i)
+                For k As Integer = 0 To ColonneSlot.Length - 1
+                    Dim c As Control = Controllo(ColonneSlot(k) & i)
                     c.SetBounds(x(k), 40 + ((i - 1) Mod 8) * 20, If(k = 1, 150, If(k >= 6, 65, 55)), 18)
                     fm.Controls.Add(c)
                 Next
@@ -44,7 +46,7 @@ Partial Public Class NTSHHCVUO
     End Sub
 
     ''' <summary>A control of the panel by its name (Nothing when the designers declare none).</summary>
-    Private Function Controllo(ByVal strNome As String) As Control
+    Friend Function Controllo(ByVal strNome As String) As Control
         Dim p As Reflection.PropertyInfo = GetType(NTSHHCVUO).GetProperty(strNome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.IgnoreCase)
         Return If(p Is Nothing, Nothing, CType(p.GetValue(Me, Nothing), Control))
     End Function

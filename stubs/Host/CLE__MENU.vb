@@ -18,7 +18,7 @@ Public Class CLE__MENU
     End Function
 
     Public Function GetSettingBusDitt(ByVal strDitta As String, ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strDefault As String, ByVal strPar1 As String, ByVal strPar2 As String) As String
-        Return oCld.GetSettingBus(strProg & "|" & strDitta, strSezione, strSottosez, strChiave, strDefault, strPar1, strPar2)
+        Return oCld.GetSettingBusDitt(strDitta, strProg, strSezione, strSottosez, strChiave, strDefault, strPar1, strPar2)
     End Function
 
     Public Function SaveSettingBus(ByVal strProg As String, ByVal strSezione As String, ByVal strSottosez As String, ByVal strChiave As String, ByVal strValore As String, ByVal strPar1 As String, ByVal strPar2 As String, ByVal strPar3 As String) As Boolean
