@@ -110,7 +110,7 @@ Public Class CLD15TELE
         Next
     End Sub
 
-    ''' <summary>The campaign's stock rows (instid2): those of the period grouped by article and lot, as CalcolaSaldiPeriodo does.</summary>
+    ''' <summary>The campaign's stock rows (instid2): those of the period grouped by article and lot, as CalcolaSaldiPeriodo does; CalcolaSaldiPrecedentiCampagna adds the campaign's movements before the period.</summary>
     Public Overridable Function CalcolaSaldiPeriodoCampagna(ByVal strDitta As String, ByVal instid As Integer, ByVal instid2 As Integer) As Boolean
         Return CalcolaSaldiPeriodo(strDitta, instid, instid2)
     End Function
@@ -135,8 +135,27 @@ Public Class CLD15TELE
         Return AggiungeProdotti(strDitta, instid)
     End Function
 
+    ''' <summary>
+    ''' The campaign runs from its own start, 1 August: its opening balance is the period's less the movements from the
+    ''' campaign's start to the day before the period, which count in the campaign's loads and unloads instead (converted
+    ''' by ar_conver as CalcolaSaldiLitri does the opening). With no last closing (tb_dtulap) the opening stays 0, as the period's.
+    ''' </summary>
     Public Overridable Function CalcolaSaldiPrecedentiCampagna(ByVal strDitta As String, ByVal instid As Integer, ByVal Magazzino As Integer, ByVal DataInizio As String) As Boolean
-        Return CalcolaSaldiPrecedenti(strDitta, instid, Magazzino, DataInizio)
+        If Not CalcolaSaldiPrecedenti(strDitta, instid, Magazzino, DataInizio) Then Return False
+        Dim dInizio As Date = NTSCDate(DataInizio)
+        Dim strSQL As String = "UPDATE tthhregistri TT INNER JOIN tabanaz ON tabanaz.codditt = TT.codditt INNER JOIN artico ON artico.codditt = TT.codditt AND ar_codart = tb_codart" &
+            " INNER JOIN (SELECT km_codart, km_lotto, SUM(km_carscar * mm_quant) AS netto, SUM(IF(km_carscar * mm_quant > 0, km_carscar * mm_quant, 0)) AS carichi FROM keymag" &
+            " INNER JOIN movmag ON movmag.codditt = keymag.codditt AND mm_tipork = km_tipork AND mm_anno = km_anno AND mm_serie = km_serie AND mm_numdoc = km_numdoc AND mm_riga = km_riga" &
+            " WHERE keymag.codditt = @d AND km_aammgg >= @c AND km_aammgg < @p AND (@m = 0 OR km_magaz = @m) GROUP BY km_codart, km_lotto) saldi ON km_codart = tb_codart AND km_lotto = tb_lotto" &
+            " SET tb_precedente = tb_precedente - IF(YEAR(tb_dtulap) > 1900, netto, 0), tb_carico = tb_carico + ROUND(carichi * IF(ar_conver > 0, ar_conver, 1), 3)," &
+            " tb_scarico = tb_scarico + ROUND((carichi - netto) * IF(ar_conver > 0, ar_conver, 1), 3) WHERE TT.codditt = @d AND TT.instid = @i"
+        Try
+            EseguiConParametri(strSQL, "@d", strDitta, "@i", instid, "@m", Magazzino, "@c", New Date(If(dInizio.Month >= 8, dInizio.Year, dInizio.Year - 1), 8, 1), "@p", dInizio)
+            Return True
+        Catch ex As Exception
+            GestErr(ex, Me, strSQL)
+            Return False
+        End Try
     End Function
 
     Public Overridable Function ToglieRigheZeroCampagna(ByVal strDitta As String, ByVal instid As Integer) As Boolean

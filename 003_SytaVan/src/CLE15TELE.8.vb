@@ -408,6 +408,7 @@ Partial Public Class CLE15TELE
                 End If
 
             Next
+            If Segnalazione Then ListaOperazioni(ListaOperazioni.Count - 1) += " *"
         End If
 
         ' With no operations, neither the file nor the print rows are produced.

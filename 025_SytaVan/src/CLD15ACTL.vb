@@ -394,18 +394,8 @@ Public Class CLD15ACTL
                         apSoggetto = ControllaSoggetto(DatiElab.strDitta, CLN__STD.NTSCInt(rwO("tm_conto")), CLN__STD.NTSCInt(rwO("tm_coddest")), AziendaPiva, aziendaCodFisc, contoAzienda)
                     End If
 
-                    ' BELVEZO keeps the movement quantity as it is. Other companies multiply it
-                    ' by ar_conver when the article has a second unit. Example: 10 with ar_conver
-                    ' 0.75 gives 7.5.
-                    If DatiElab.NomeAzienda = "BELVEZO" Then
-                        qtaProd = CLN__STD.NTSCDec(rwO("mm_quant"))
-                    Else
-                        If CLN__STD.NTSCStr(rwO("ar_unmis2")) <> "" Then
-                            qtaProd = CLN__STD.NTSCDec(rwO("mm_quant")) * CLN__STD.NTSCDec(rwO("ar_conver"))
-                        Else
-                            qtaProd = CLN__STD.NTSCDec(rwO("mm_quant"))
-                        End If
-                    End If
+                    ' The movement quantity as it is: ControlloUMCategoria converts a second-unit article's.
+                    qtaProd = CLN__STD.NTSCDec(rwO("mm_quant"))
 
                     ' The pack count is carried only for OLIMDC; other deposits send 0.
                     If DatiElab.TipoDeposito = "OLIMDC" Then

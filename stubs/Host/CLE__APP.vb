@@ -64,6 +64,12 @@ Public Class CLE__APP
         For Each d As String In {ChildImageDir, RptDir, AscDir}
             Directory.CreateDirectory(d)
         Next
+        ' The registry's schema of the telematic files (Rpt/schema.xsd, built into this library) when the report folder has none.
+        If Not File.Exists(Path.Combine(RptDir, "schema.xsd")) Then
+            Using r As Stream = GetType(CLE__APP).Assembly.GetManifestResourceStream("schema.xsd"), w As Stream = File.Create(Path.Combine(RptDir, "schema.xsd"))
+                r.CopyTo(w)
+            End Using
+        End If
     End Sub
 
     Public Shared Function Impostazione(ByVal nome As String, ByVal predefinito As String) As String

@@ -120,6 +120,20 @@ Public Class FRM15TELETests
     End Sub
 
     <Fact>
+    Public Sub Elabora_FileControllatoSulloSchemaSpedito_CodiceDopIgpFuoriElencoSegnalato()
+        Sql("REPLACE INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi, tb_codalt) VALUES (@d, 160, 'Prosecco', ''), (@d, 999, 'Fuori elenco', '')", "@d", Ditta)
+        Sql("UPDATE artico SET ar_hhcoddopigp = '160' WHERE codditt = @d AND ar_codart = 'ROSSO'", "@d", Ditta)
+        Using f = Dietro()
+            Elabora(f)
+            Assert.Empty(f.oCleTele.esiti)
+            Sql("UPDATE artico SET ar_hhcoddopigp = '999' WHERE codditt = @d AND ar_codart = 'ROSSO'", "@d", Ditta)
+            Elabora(f)
+            Assert.Contains(f.oCleTele.esiti, Function(s) s.Contains("CodDopIgp"))
+            Assert.Contains("Il file telematico non è valido", f.oCleTele.esiti)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Stampa_StampaLeOperazioni()
         IO.File.Delete(IO.Path.Combine(oMenu.App.RptDir, "bs15tele.txt"))
         Using f = Dietro()
@@ -170,6 +184,33 @@ Public Class FRM15TELETests
         Dim r = Sql("SELECT tb_precedente, tb_saldo FROM tthhregistri WHERE codditt = @d AND tb_codart = 'ROSSO' AND tb_numoperazione = 0", "@d", Ditta)
         Assert.Equal({550D, 650D}, {CDec(r.Rows(0)(0)), CDec(r.Rows(0)(1))})
         Assert.Contains("Righe: 1", Report("BS15TELT"))
+    End Sub
+
+    <Fact>
+    Public Sub RiepilogoGiacenzeCampagna_DallInizioDellaCampagna_IMovimentiPrimaDelPeriodoSonoDellaCampagna()
+        Sql("UPDATE tabanaz SET tb_dtulap = '2023-12-31' WHERE codditt = @d", "@d", Ditta)
+        Sql("UPDATE artico SET ar_geslotti = 'N' WHERE codditt = @d", "@d", Ditta)
+        Sql("REPLACE INTO artdefx (codditt, adx_codart, adx_esist) VALUES (@d, 'ROSSO', 500)", "@d", Ditta)
+        Sql("INSERT INTO testmag (codditt, tm_tipork, tm_anno, tm_serie, tm_numdoc, tm_conto, tm_tipobf, tm_datdoc) VALUES (@d, 'B', 2023, '', 2, 1001, 1, '2023-09-10'), (@d, 'B', 2024, '', 3, 1001, 1, '2024-02-10')", "@d", Ditta)
+        Sql("INSERT INTO movmag (codditt, mm_tipork, mm_anno, mm_serie, mm_numdoc, mm_riga, mm_magaz, mm_codart, mm_quant) VALUES (@d, 'B', 2023, '', 2, 1, 1, 'ROSSO', 30), (@d, 'B', 2024, '', 3, 1, 1, 'ROSSO', 50)", "@d", Ditta)
+        Sql("INSERT INTO keymag (codditt, km_tipork, km_anno, km_serie, km_numdoc, km_riga, km_magaz, km_codart, km_aammgg, km_carscar) VALUES (@d, 'B', 2023, '', 2, 1, 1, 'ROSSO', '2023-09-10', -1), (@d, 'B', 2024, '', 3, 1, 1, 'ROSSO', '2024-02-10', 1)", "@d", Ditta)
+        Dim instid As Integer
+        Using f = Dietro()
+            f.ckRiepilogoGiacenze.Checked = True
+            f.opTipoStampa2.Checked = True
+            Elabora(f)
+            instid = f.oCleTele.instidTTHHREGISTRI3
+        End Using
+        Dim r = Sql("SELECT tb_precedente, tb_carico, tb_scarico, tb_saldo FROM tthhregistri WHERE codditt = @d AND instid = @i AND tb_codart = 'ROSSO'", "@d", Ditta, "@i", instid).Rows(0)
+        Assert.Equal({530D, 150D, 30D, 650D}, r.ItemArray.Select(Function(v) CDec(v)).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub Elabora_UltimoDocumentoConAvvisi_HaLAsterisco()
+        Sql("UPDATE movmag SET mm_quant = -100 WHERE codditt = @d AND mm_codart = 'ROSSO'", "@d", Ditta)
+        Using f = Dietro()
+            Assert.Equal({"SCAR: DDT vendita - 1 del 05/03/2024 *"}, Elabora(f))
+        End Using
     End Sub
 
     <Fact>

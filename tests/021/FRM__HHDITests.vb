@@ -2,7 +2,7 @@ Imports System.Xml.Linq
 Imports Xunit
 
 ' The DOP/IGP names (TABHHDI) and their update from the registry stand-in (stubs/Sian), with this
-' test's rows in its store and a schema.xsd of its own in a report folder of its own.
+' test's rows in its store and a copy of the shipped schema.xsd in a report folder of its own.
 <Collection("db")>
 Public Class FRM__HHDITests
     Implements IDisposable
@@ -44,11 +44,7 @@ Public Class FRM__HHDITests
         Sql("INSERT INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi, tb_codalt) VALUES (@d, 212, 'Vecchia', ''), (@d, 213, 'Tolta', ''), (@d, 214, 'In uso', '')", "@d", Ditta)
         Sql("INSERT INTO artico (codditt, ar_codart, ar_descr, ar_hhcoddopigp) VALUES (@d, 'VINO1', 'Vino', '214')", "@d", Ditta)
         IO.Directory.CreateDirectory(strMiaRpt)
-        IO.File.WriteAllText(IO.Path.Combine(strMiaRpt, "schema.xsd"),
-            "<xs:schema xmlns:xs=""http://www.w3.org/2001/XMLSchema"">" &
-            "<xs:simpleType name=""Altro""><xs:restriction base=""xs:string""><xs:maxLength value=""5""/></xs:restriction></xs:simpleType>" &
-            "<xs:simpleType name=""TipoDopIgp""><xs:restriction base=""xs:string""><xs:enumeration value=""VECCHIO""/></xs:restriction></xs:simpleType>" &
-            "</xs:schema>")
+        IO.File.Copy(IO.Path.Combine(strRptDir, "schema.xsd"), IO.Path.Combine(strMiaRpt, "schema.xsd"), True)
         oMenu.App.RptDir = strMiaRpt
     End Sub
 
@@ -166,6 +162,7 @@ Public Class FRM__HHDITests
             f.tlbAggiornaDaSIAN.PerformClick()
             Assert.Contains("Elaborazione terminata", NTSMessaggi.Mostrati)
             Assert.Equal(Righe.Rows.Count, f.grvHhdi.RowCount)
+            Assert.Contains("Aggiornato elenco codici DOP/IGP nel file schema.xsd", IO.File.ReadAllText(f.oCleHhdi.LogFileName))
         End Using
         Assert.Equal("Citt A", Descrizione("211"))
         Assert.Equal("P1", CStr(Righe.Select("tb_codhhdi = 211")(0)("tb_codalt")))
@@ -175,9 +172,7 @@ Public Class FRM__HHDITests
         Assert.Equal("In uso", Descrizione("214"))
         Dim xsd As XDocument = XDocument.Load(IO.Path.Combine(strMiaRpt, "schema.xsd"))
         Dim valori = xsd.Descendants.Where(Function(e) CStr(e.@name) = "TipoDopIgp").Descendants.Where(Function(e) e.Name.LocalName = "enumeration").Select(Function(e) CStr(e.@value)).ToList
-        Assert.Contains("211", valori)
-        Assert.Contains("212", valori)
-        Assert.DoesNotContain("VECCHIO", valori)
+        Assert.Equal({"211", "212"}, valori)
         Assert.Equal(Today, CDate(Sql("SELECT tb_ultaggdopigp FROM tabhhdibe WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
     End Sub
 

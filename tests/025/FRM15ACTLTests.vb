@@ -47,6 +47,22 @@ Public Class FRM15ACTLTests
         Dim x = XDocument.Load(FileTel)
         Assert.Equal(2, x.Descendants("MOVIMENTO").Count)
         Assert.Equal(3, x.Descendants("RIGA").Count)
+        Dim schema As New Xml.Schema.XmlSchemaSet
+        schema.Add(Nothing, IO.Path.Combine(oMenu.App.RptDir, "schema.xsd"))
+        Xml.Schema.Extensions.Validate(x, schema, Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub Elabora_ArticoloConSecondaUnita_QuantitaConvertitaUnaVolta()
+        Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr, ar_unmis, ar_unmis2, ar_conver, ar_codnomc, ar_hhtipodeposito, ar_hhcpa) VALUES (@d, 'VINO2', 'Vino in bottiglia', 'LT', 'BT', 0.75, '22042138', 'ALCOAV', 'CPA1')", "@d", Ditta)
+        Sql("UPDATE movmag SET mm_codart = 'VINO2', mm_ump = 'BT', mm_quant = 120 WHERE codditt = @d AND mm_numdoc = 2", "@d", Ditta)
+        Using f = Apri(Of FRM15ACTL)()
+            Periodo(f, "ALCOAV")
+            f.tlbElabora.PerformClick()
+        End Using
+        Dim riga = XDocument.Load(FileTel).Descendants("RIGA").Last
+        Assert.Equal("VINO2", riga.Attribute("CODICEART").Value)
+        Assert.Equal(90D, Decimal.Parse(riga.Attribute("QUANTITACHILI").Value, Globalization.CultureInfo.InvariantCulture))
     End Sub
 
     <Fact>
