@@ -35,6 +35,7 @@ Public Class CLD15GVUO
             EseguiConParametri("DELETE FROM movhhvuo WHERE codditt = @d AND mvv_tipork = @t AND mvv_anno = @a AND mvv_serie = @s AND mvv_numdoc = @n AND mvv_codart = @art AND mvv_tipo = 'R'", p)
             If NTSCInt(r("sv_reso")) <> 0 Then EseguiConParametri("INSERT INTO movhhvuo (codditt, mvv_tipork, mvv_anno, mvv_serie, mvv_numdoc, mvv_datdoc, mvv_conto, mvv_codart, mvv_tipo, mvv_quant) VALUES (@d, @t, @a, @s, @n, @data, @conto, @art, 'R', @reso)", p)
         Next
+        ds.Tables("SALHHVUO").AcceptChanges()
         Return True
     End Function
 End Class

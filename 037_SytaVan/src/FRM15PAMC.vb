@@ -254,6 +254,17 @@ Partial Public Class FRM15PAMC
             ckPmc_aggmassavolmpf.NTSText.NTSDbField = "TABHHPAMC.pmc_aggmassavolmpf"
             ckPmc_aggvasca.NTSText.NTSDbField = "TABHHPAMC.pmc_aggvasca"
             ckPmc_aggvascampf.NTSText.NTSDbField = "TABHHPAMC.pmc_aggvascampf"
+            ' The code boxes get the zoom (F5) of the table the entity checks them in.
+            For Each ed As NTSTextBox In {edPmc_codart, edPmc_pigiatocod, edPmc_mostokgcod, edPmc_graspicod, edPmc_vinacciacod, edPmc_feccia1cod, edPmc_feccia2cod, edPmc_mostocod, edPmc_vinocod, edPmc_vinofercod}
+                ed.NTSSetParamZoom("ZOOMARTICO")
+            Next
+            For Each ed As NTSTextBox In {edPmc_acquisto, edPmc_pigiatura, edPmc_pigiatocausale, edPmc_pigiatocausalecar, edPmc_mostokgcausale, edPmc_mostokgcausalecar, edPmc_graspicausale, edPmc_vinacciacausale,
+                                          edPmc_feccia1causale, edPmc_feccia2causale, edPmc_mostocausale, edPmc_mostocausalecar, edPmc_vinocausale, edPmc_vinofercausale, edPmc_vinofercausalecar}
+                ed.NTSSetParamZoom("ZOOMTABCAUM")
+            Next
+            For Each ed As NTSTextBox In {edPmc_tipobf, edPmc_tipobfpigiatura, edPmc_tipobfsfecciatura, edPmc_tipobfsvinatura}
+                ed.NTSSetParamZoom("ZOOMTABTPBF")
+            Next
             ' This must come after all NTSDbField assignments, because only fields set by then get
             ' bound.
             NTSFormAddDataBinding(dcPAMC, Me)

@@ -63,6 +63,7 @@ Public Class FRM15GVUOTests
             Risposte(DialogResult.Yes)
             f.tlbSalva.PerformClick()
             Assert.Equal("0", f.edNumDoc.Text)
+            Assert.DoesNotContain("Ripristinare le modifiche apportate?", NTSMessaggi.Mostrati)
         End Using
         Dim m = Sql("SELECT mvv_quant FROM movhhvuo WHERE codditt = @d AND mvv_numdoc = 123 AND mvv_tipo = 'R'", "@d", Ditta)
         Assert.Equal(4, NTSCInt(m.Rows.Cast(Of DataRow).Single()(0)))

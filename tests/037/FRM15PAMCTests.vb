@@ -76,6 +76,27 @@ Public Class FRM15PAMCTests
     End Sub
 
     <Fact>
+    Public Sub Zoom_SuiCodici_ArticoloCausaleTipoDocumento_ScriveIlCodiceScelto()
+        Sql("REPLACE INTO tabtpbf (codditt, tb_codtpbf, tb_destpbf) VALUES (@d, 12, 'Carico uve')", "@d", Ditta)
+        Using f = Apri(Of FRM15PAMC)()
+            Dim zoom = Sub(ed As NTSTextBox, strCodice As String)
+                           f.ActiveControl = ed
+                           NTSZOOM.Scelte.Enqueue(strCodice)
+                           f.tlbZoom.PerformClick()
+                           ed.NTSValida()
+                       End Sub
+            zoom(f.edPmc_graspicod, "VINAC")
+            Assert.Equal("VINAC", f.edPmc_graspicod.Text)
+            Assert.Equal("Vinacce", f.lbXx_graspicod.Text)
+            zoom(f.edPmc_acquisto, "20")
+            Assert.Equal("Scarico", f.lbXx_acquisto.Text)
+            zoom(f.edPmc_tipobf, "12")
+            Assert.Equal("Carico uve", f.lbXx_tipobf.Text)
+            Risposte(DialogResult.No)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Salva_PercentualeModificata_CodiceVuotoRifiutato()
         Using f = Apri(Of FRM15PAMC)()
             Scrivi(f, f.edPmc_vinacciaperc, "18")
@@ -167,5 +188,23 @@ Public Class FRM15PAMCTests
         f.tlbEsci.PerformClick()
         Assert.True(f.IsDisposed)
         Assert.Equal(2.5D, CDec(Righe().Rows(0)("pmc_feccia1perc")))
+    End Sub
+
+    <Fact>
+    Public Sub BoxLasciatoInvariato_NavigaStampaEsciSenzaDomanda_NuovoSenzaCodiceGiaUsato()
+        Sql("INSERT INTO tabhhpamc (codditt, pmc_codart) VALUES (@d, 'UVA2')", "@d", Ditta)
+        Dim f = Apri(Of FRM15PAMC)()
+        f.ActiveControl = f.edPmc_graspiperc
+        f.tlbSuccessivo.PerformClick()
+        f.tlbUltimo.PerformClick()
+        f.tlbStampavideo.PerformClick()
+        f.tlbEsci.PerformClick()
+        Assert.True(f.IsDisposed)
+        Using g = Apri(Of FRM15PAMC)()
+            g.tlbNuovo.PerformClick()
+            g.edPmc_codart.NTSValida()
+            Assert.Empty(NTSMessaggi.Mostrati)
+            Risposte(DialogResult.No)
+        End Using
     End Sub
 End Class
