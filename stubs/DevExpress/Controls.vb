@@ -73,6 +73,24 @@ Namespace DevExpress.XtraEditors
             MyBase.OnTextChanged(e)
             RaiseEvent EditValueChanged(Me, e)
         End Sub
+        ''' <summary>The text as its binding last showed or wrote it: an editor left with it unchanged writes nothing back, as the host's do.</summary>
+        Private testoLegato As String = ""
+        Public Sub New()
+            AddHandler DataBindings.CollectionChanged, Sub(s, e)
+                                                           testoLegato = Text
+                                                           If e.Action = CollectionChangeAction.Add Then AddHandler CType(e.Element, Binding).BindingComplete, Sub(sb, eb) If eb.BindingCompleteState = BindingCompleteState.Success Then testoLegato = Text
+                                                       End Sub
+        End Sub
+        Protected Overrides Sub OnValidating(ByVal e As CancelEventArgs)
+            Dim b As Binding = DataBindings("Text")
+            Dim bInvariato As Boolean = b IsNot Nothing AndAlso b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation AndAlso Text = testoLegato
+            If bInvariato Then b.DataSourceUpdateMode = DataSourceUpdateMode.Never
+            Try
+                MyBase.OnValidating(e)
+            Finally
+                If bInvariato Then b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation
+            End Try
+        End Sub
     End Class
 
     Public Class TextEdit
@@ -239,6 +257,11 @@ Namespace DevExpress.XtraTab
             Dim prec As TabPage = paginaPrec
             paginaPrec = SelectedTab
             RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs(prec, SelectedTab))
+        End Sub
+        ''' <summary>The page left is the previous one, also at the first switch (a page chosen before the control was shown raises nothing).</summary>
+        Protected Overrides Sub OnDeselecting(ByVal e As TabControlCancelEventArgs)
+            paginaPrec = e.TabPage
+            MyBase.OnDeselecting(e)
         End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

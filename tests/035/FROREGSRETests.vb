@@ -62,6 +62,7 @@ Public Class FROREGSRETests
     Public Sub PaginaVuoti_ModalitaClienteESaldoDelloSlot()
         Using f = ApriDocumento()
             Dim t = Pagina(f)
+            Assert.Empty(NTSMessaggi.Mostrati)
             Assert.Equal("Vuoti addebitati", Testo(t, "lbXx_vuotideposito"))
             Assert.Equal("CASSA", Testo(t, "lbTm_hhvuoto1"))
             Assert.Equal("8", Testo(t, "lbXx_saldoQ1"))
