@@ -73,10 +73,16 @@ Public Class CLEMGARTI
         Return MyBase.Salva(bDelete)
     End Function
 
-    ''' <summary>Restores the open article's row; with none open there is nothing to restore.</summary>
+    ''' <summary>Restores the open article's row; with none open, the row at nRow of the table the entity holds (a derived entity's own).</summary>
     Public Overrides Function Ripristina(ByVal nRow As Integer, ByVal strFilter As String) As Boolean
-        If dsShared Is Nothing OrElse Not dsShared.Tables.Contains("ARTICO") Then Return True
-        strNomeTabella = "ARTICO"
-        Return MyBase.Ripristina(nRow, strFilter)
+        If dsShared Is Nothing OrElse dsShared.Tables.Count = 0 Then Return True
+        If dsShared.Tables.Contains("ARTICO") Then
+            strNomeTabella = "ARTICO"
+            Return MyBase.Ripristina(nRow, strFilter)
+        End If
+        Dim strNome As String = strNomeTabella
+        strNomeTabella = dsShared.Tables(0).TableName
+        Ripristina = MyBase.Ripristina(nRow, strFilter)
+        strNomeTabella = strNome
     End Function
 End Class

@@ -41,7 +41,7 @@ Public Class FRM__DESG
         NtsBarManager1.Bars.Add(tlbMain)
         NtsBarManager1.Items.AddRange({tlbNuovo, tlbCancella, tlbEsci})
         tlbMain.LinksPersistInfo.AddRange({New DevExpress.XtraBars.LinkPersistInfo(tlbNuovo), New DevExpress.XtraBars.LinkPersistInfo(tlbCancella), New DevExpress.XtraBars.LinkPersistInfo(tlbEsci, True)})
-        lsDest = New ListBox With {.Name = "lsDest", .Dock = DockStyle.Left, .Width = 200, .IntegralHeight = False}
+        lsDest = New ListaDestinazioni With {.Name = "lsDest", .Dock = DockStyle.Left, .Width = 200, .IntegralHeight = False}
         edDd_coddest = New NTSTextBoxNum With {.Name = "edDd_coddest", .Location = New System.Drawing.Point(90, 8), .Width = 80, .ReadOnly = True, .NTSDbField = "DESTDIV.dd_coddest"}
         edDd_nomdest = New NTSTextBoxStr With {.Name = "edDd_nomdest", .Location = New System.Drawing.Point(90, 34), .Width = 360, .NTSDbField = "DESTDIV.dd_nomdest"}
         Dim pnTesta As New Panel With {.Dock = DockStyle.Top, .Height = 62}
@@ -104,6 +104,7 @@ Public Class FRM__DESG
     ''' <summary>A new destination: the special one's code, else the account's next free code.</summary>
     Public Overridable Sub Nuovo()
         ValidaLastControl()
+        FRM__CLIE.ScriviCaselle(Me)
         dcDesg.EndEdit()
         Dim r As DataRowView = CType(dcDesg.AddNew, DataRowView)
         r("dd_coddest") = If(nContoInt <> 0, nContoInt, oCleClie.NuovoCodiceDest)
@@ -124,6 +125,16 @@ Public Class FRM__DESG
     Private Sub tlbEsci_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbEsci.ItemClick
         Close()
     End Sub
+
+    ''' <summary>The list of destinations: before it shows another, the boxes the code set (they bind on validation) are written to the one left.</summary>
+    Private Class ListaDestinazioni
+        Inherits ListBox
+
+        Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
+            If DataManager IsNot Nothing AndAlso DataManager.Position <> SelectedIndex Then FRM__CLIE.ScriviCaselle(FindForm())
+            MyBase.OnSelectedIndexChanged(e)
+        End Sub
+    End Class
 
     Private Sub FRM__DESG_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ValidaLastControl()

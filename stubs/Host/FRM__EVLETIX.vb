@@ -24,6 +24,9 @@ Public Class CLE__EVLETIX
             Case "ZOOMANALOTTI"
                 ' The lots of the article oParam.strTipo.
                 Return CLD__BASE.EseguiConParametri("SELECT alo_lottox, alo_lotto, alo_datcrea FROM analotti WHERE codditt = @d AND alo_codart = @a ORDER BY alo_lotto", "@d", strDitta, "@a", oParam.strTipo)
+            Case "ZOOMANAGRA"
+                ' The accounts of the type asked (oParam.strTipo: "C" customers, "F" suppliers), all when none is asked.
+                Return CLD__BASE.EseguiConParametri("SELECT an_conto AS Codice, an_descr1 AS Descrizione FROM anagra WHERE codditt = @d AND (@t = '' OR an_tipo = @t) ORDER BY an_conto", "@d", strDitta, "@t", oParam.strTipo)
             Case "ZOOMDOPIGP"
                 Return CLD__BASE.EseguiConParametri("SELECT tb_codhhdi, tb_deshhdi, backcolor_row FROM tabhhdi WHERE codditt = @d ORDER BY tb_codhhdi", "@d", strDitta)
             Case "ZOOMDESTDIV"

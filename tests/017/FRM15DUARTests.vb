@@ -114,15 +114,22 @@ Public Class FRM15DUARTests
     End Sub
 
     <Fact>
-    Public Sub CambioRiga_ChiedeDiSalvareELasciaLaRiga()
+    Public Sub CambioRiga_ChiedeDiSalvare_SiLasciaLaRiga_NoLaRipristina()
         Using f = ApriCon("A")
+            Dim strC1 As String = NTSCStr(f.grvTabe.GetRowCellValue(1, f.new_codart))
             f.grvTabe.SetFocusedRowCellValue(f.new_codart, "B")
             Risposte(DialogResult.Yes)
             f.grvTabe.FocusedRowHandle = 1
             Assert.Contains("Salvare le modifiche apportate?", NTSMessaggi.Mostrati)
             Assert.Equal(1, f.grvTabe.FocusedRowHandle)
             Assert.Equal("B", NTSCStr(f.grvTabe.GetRowCellValue(0, f.new_codart)))
+            f.grvTabe.SetFocusedRowCellValue(f.new_codart, "C1X")
+            Risposte(DialogResult.No)
+            f.grvTabe.FocusedRowHandle = 2
+            Assert.Equal({"B", strC1}, {NTSCStr(f.grvTabe.GetRowCellValue(0, f.new_codart)), NTSCStr(f.grvTabe.GetRowCellValue(1, f.new_codart))})
+            f.tlbElabora.PerformClick()
         End Using
+        Assert.Equal(0, Sql("SELECT * FROM artico WHERE codditt = @d AND ar_codart = 'C1X'", "@d", Ditta).Rows.Count)
     End Sub
 
     <Fact>

@@ -142,13 +142,14 @@ Public Class FRO__CLIETests
     End Sub
 
     <Fact>
-    Public Sub SeedDestinazione_VerificataOggi()
+    Public Sub SeedDestinazione_VerificataOggi_ResistePassandoAdAltraDestinazione()
         Using f = Apri(Of FRO__CLIE)("1001")
             Dim bSpuntata As Boolean
             AllApertura(Of FRO__DESG)(Sub(d)
                                           Scrivi(d.edDd_hhaccisa, Noto)
                                           d.cmdSeed1.PerformClick()
                                           bSpuntata = d.ckDd_hhaccisaver.Checked
+                                          d.lsDest.SelectedIndex = 0
                                       End Sub)
             f.edAn_hhdestinead.NTSZoomGestisci()
             Assert.True(bSpuntata)
@@ -157,5 +158,6 @@ Public Class FRO__CLIETests
         Dim r = Dest(3)
         Assert.Equal("S", r("dd_hhaccisaver"))
         Assert.Equal(Today, CDate(r("dd_hhaccisadata")))
+        Assert.NotEqual("S", NTSCStr(Dest(1)("dd_hhaccisaver")))
     End Sub
 End Class

@@ -253,10 +253,13 @@ Public Class FRM15CONFTests
     End Sub
 
     <Fact>
-    Public Sub Zoom_SulSocio_ScegliDallAnagrafica()
+    Public Sub Zoom_SulSocio_ScegliTraIFornitori()
         Using f = Apri(Of FRM15CONF)()
             Tasto(f, Keys.F2)
             f.edcu_conto.Focus()
+            NTSZOOM.Scelte.Enqueue("1001")
+            Tasto(f, Keys.F5)
+            Assert.Empty(NTSMessaggi.Mostrati)
             NTSZOOM.Scelte.Enqueue("20001")
             Tasto(f, Keys.F5)
             Assert.Equal("20001", f.edcu_conto.Text)

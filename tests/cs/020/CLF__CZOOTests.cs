@@ -20,7 +20,7 @@ namespace SytaVan.CsTests
             Impostazione(null);
             Sql("DELETE FROM movhhconf WHERE codditt = @d", "@d", Ditta);
             Sql("REPLACE INTO tabhhra (codditt, tb_codhhra, tb_deshhra) VALUES (@d, 1, 'Centro Nord'), (@d, 2, 'Centro Sud')", "@d", Ditta);
-            Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_codpag) VALUES (@d, 20001, 'Rossi Mario', 1), (@d, 20002, 'Bianchi Anna', 1)", "@d", Ditta);
+            Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_codpag, an_tipo) VALUES (@d, 20001, 'Rossi Mario', 1, 'F'), (@d, 20002, 'Bianchi Anna', 1, 'F')", "@d", Ditta);
             Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr) VALUES (@d, 'UVADOC', 'Uva Barbera DOC')", "@d", Ditta);
             Sql("INSERT INTO movhhconf (codditt, cu_anno, cu_centro, cu_numreg, cu_datareg, cu_conto, cu_codart, cu_lordo, cu_tara, cu_netto, cu_gradouva, cu_note) VALUES " +
                 "(@d, 2024, 1, 1, '2024-09-20', 20001, 'UVADOC', 500, 100, 400, 16, ''), (@d, 2024, 2, 7, '2024-09-21', 20002, 'UVADOC', 900, 100, 800, 0, 'SOSPESO')", "@d", Ditta);
