@@ -106,8 +106,10 @@ Public Class FRM__DESG
         ValidaLastControl()
         FRM__CLIE.ScriviCaselle(Me)
         dcDesg.EndEdit()
+        ' The window's own rows count too: the caller may have moved them out of the entity's data while it is open.
+        Dim nMaxFinestra As Integer = dcDesg.List.Cast(Of DataRowView).Select(Function(v) NTSCInt(v("dd_coddest"))).DefaultIfEmpty(0).Max
         Dim r As DataRowView = CType(dcDesg.AddNew, DataRowView)
-        r("dd_coddest") = If(nContoInt <> 0, nContoInt, oCleClie.NuovoCodiceDest)
+        r("dd_coddest") = If(nContoInt <> 0, nContoInt, Math.Max(oCleClie.NuovoCodiceDest, nMaxFinestra + 1))
         dcDesg.EndEdit()
         dcDesg.Position = dcDesg.Count - 1
     End Sub

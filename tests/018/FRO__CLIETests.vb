@@ -107,12 +107,17 @@ Public Class FRO__CLIETests
     <Fact>
     Public Sub LuogoDestEad_SenzaCodice_NuovoIndirizzo()
         Using f = Apri(Of FRO__CLIE)("1001")
-            AllApertura(Of FRO__DESG)(Sub(d) Scrivi(d.edDd_nomdest, "Cantina di arrivo"))
+            AllApertura(Of FRO__DESG)(Sub(d)
+                                          Scrivi(d.edDd_nomdest, "Cantina di arrivo")
+                                          d.tlbNuovo.PerformClick()
+                                          Scrivi(d.edDd_nomdest, "Secondo arrivo")
+                                      End Sub)
             f.edAn_hhluogodestead.NTSZoomGestisci()
             f.tlbSalva.PerformClick()
         End Using
         Assert.Equal("Cantina di arrivo", Dest(4)("dd_nomdest"))
-        Assert.Equal(4, Sql("SELECT * FROM destdiv WHERE codditt = @d", "@d", Ditta).Rows.Count)
+        Assert.Equal("Secondo arrivo", Dest(5)("dd_nomdest"))
+        Assert.Equal(5, Sql("SELECT * FROM destdiv WHERE codditt = @d", "@d", Ditta).Rows.Count)
     End Sub
 
     <Fact>
