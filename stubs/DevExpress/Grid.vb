@@ -336,6 +336,16 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
     End Class
 
+    ''' <summary>The cell of a text column: emptied, it posts no value (DBNull), as on .NET (Mono parses "" as the column's type and fails).</summary>
+    Public Class TestoCell
+        Inherits DataGridViewTextBoxCell
+
+        Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+            If Equals(formattedValue, "") AndAlso ValueType IsNot GetType(String) Then Return cellStyle.DataSourceNullValue
+            Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+        End Function
+    End Class
+
     Public Enum GroupFooterShowMode
         Hidden
         VisibleIfExpanded
@@ -523,7 +533,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 cc.Items.AddRange(cmb.Items.ToArray)
                 col = cc
             Else
-                col = New DataGridViewTextBoxColumn
+                col = New DataGridViewTextBoxColumn With {.CellTemplate = New TestoCell}
             End If
             col.Name = c.Name
             col.DataPropertyName = c.FieldName
@@ -534,8 +544,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return col
         End Function
 
+        ''' <summary>A column is read-only when the view is not editable (OptionsBehavior.Editable) or the column is locked.</summary>
         Protected Overridable Function IsColumnReadOnly(ByVal c As Columns.GridColumn) As Boolean
-            Return c.OptionsColumn.ReadOnly OrElse Not c.OptionsColumn.AllowEdit
+            Return Not OptionsBehavior.Editable OrElse c.OptionsColumn.ReadOnly OrElse Not c.OptionsColumn.AllowEdit
         End Function
 
         ''' <summary>Puts a column's read-only state on the DataGridView after a change of it.</summary>
@@ -573,8 +584,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private Sub OnListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
             ' A row added counts by its values (an empty new-row line the grid adds by itself is no change);
-            ' the focused row put back as it was read (restored) is no change either.
-            If e.ListChangedType = ListChangedType.ItemChanged Then rowDirty = Not (e.NewIndex = bs.Position AndAlso RigaComeLetta(GetRow(e.NewIndex)))
+            ' the focused row put back as it was read (restored, or a cell left as it was) is no change either, nor
+            ' is a row left that the grid writes back as it was.
+            If e.ListChangedType = ListChangedType.ItemChanged Then rowDirty = Not RigaComeLetta(GetRow(e.NewIndex)) OrElse (e.NewIndex <> bs.Position AndAlso rowDirty)
             ' Mono's DataGridView may keep a line for a row added then taken away (a new row saved or put back): it is laid out again.
             If (e.ListChangedType = ListChangedType.ItemAdded OrElse e.ListChangedType = ListChangedType.ItemDeleted) AndAlso GridControl IsNot Nothing AndAlso GridControl.IsHandleCreated Then
                 GridControl.BeginInvoke(New MethodInvoker(AddressOf AllineaRighe))
@@ -587,7 +599,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Shared Function RigaComeLetta(ByVal r As Object) As Boolean
-            Return TypeOf r Is DataRowView AndAlso Not CType(r, DataRowView).IsEdit AndAlso CType(r, DataRowView).Row.RowState = DataRowState.Unchanged
+            Return TypeOf r Is DataRowView AndAlso (CType(r, DataRowView).Row.RowState = DataRowState.Unchanged OrElse CType(r, DataRowView).Row.RowState = DataRowState.Modified) AndAlso Not ValoriCambiati(CType(r, DataRowView).Row)
         End Function
 
         Private Sub AllineaRighe()
@@ -630,15 +642,18 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Function IsFocusedRowModified() As Boolean
             Dim r As DataRowView = TryCast(GetFocusedRow(), DataRowView)
             If r Is Nothing Then Return False
-            Return (r.IsEdit AndAlso ValoriProposti(r.Row)) OrElse rowDirty OrElse r.Row.RowState = DataRowState.Added OrElse r.Row.RowState = DataRowState.Modified
+            Return ValoriCambiati(r.Row) OrElse rowDirty OrElse r.Row.RowState = DataRowState.Added
         End Function
 
-        ''' <summary>A row in edit whose proposed values differ (the DataGridView begins an edit on each row it enters).</summary>
-        Private Shared Function ValoriProposti(ByVal row As DataRow) As Boolean
-            If Not row.HasVersion(DataRowVersion.Proposed) Then Return False
+        ''' <summary>
+        ''' A row whose values (proposed, when in edit) differ from those read: the DataGridView begins an edit on
+        ''' each row it enters, and a cell left without typing writes its value back as it was.
+        ''' </summary>
+        Private Shared Function ValoriCambiati(ByVal row As DataRow) As Boolean
             ' A new row (the grid's empty new-row line) counts once a value differs from its column's default.
-            If Not row.HasVersion(DataRowVersion.Current) Then Return row.Table.Columns.Cast(Of DataColumn).Any(Function(c) Not Equals(row(c, DataRowVersion.Proposed), If(c.DefaultValue, DBNull.Value)))
-            Return row.Table.Columns.Cast(Of DataColumn).Any(Function(c) Not Equals(row(c, DataRowVersion.Proposed), row(c, DataRowVersion.Current)))
+            If Not row.HasVersion(DataRowVersion.Current) Then Return row.HasVersion(DataRowVersion.Proposed) AndAlso row.Table.Columns.Cast(Of DataColumn).Any(Function(c) Not Equals(row(c, DataRowVersion.Proposed), If(c.DefaultValue, DBNull.Value)))
+            Dim letta As DataRowVersion = If(row.HasVersion(DataRowVersion.Original), DataRowVersion.Original, DataRowVersion.Current)
+            Return row.Table.Columns.Cast(Of DataColumn).Any(Function(c) Not Equals(row(c), row(c, letta)))
         End Function
 
         ''' <summary>Raises BeforeRowUpdate for the focused row; False when a handler refuses it.</summary>

@@ -1,7 +1,8 @@
 ' Stand-in for the host's document-type table program (tabtpbf): its standard form FRMVETPBF and entity
 ' CLEVETPBF, which a part's override (FROVETPBF, CLFVETPBF) derives from. The list of the company's types
 ' on the left, the current type's boxes on the right in the flow panel flTipobf (where an override adds
-' its groups); F2 new, F9 saves, F8 restores, F4 deletes, F5 zooms the type code, Duplica copies the type.
+' its groups); F2 new, F9 saves, F8 restores, F4 deletes, F5 zooms the type code (in an added grid, the column's
+' own zoom), Duplica copies the type.
 Public Class FRMVETPBF
     Inherits FRM__CHIL
 
@@ -147,6 +148,12 @@ Public Class FRMVETPBF
     End Sub
 
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
+        ' In a grid an override adds, the zoom of the focused column.
+        Dim c As Control = NTSFindControlForZoom()
+        If TypeOf c Is NTSGrid AndAlso c IsNot grLista Then
+            NTSCallStandardZoom()
+            Return
+        End If
         NTSZOOM.strIn = edTb_codtpbf.Text
         If Not NTSZOOM.ZoomStrIn("ZOOMTABTPBF", DittaCorrente, Nothing) Then Return
         Dim i As Integer = dcTpbf.Find("tb_codtpbf", NTSCInt(NTSZOOM.strIn))

@@ -6,6 +6,24 @@ Public Class NTSGrid
     ''' <summary>The host stretches the last column to the grid's width unless this is set.</summary>
     Public Property NTSNoRidimensionamentoUltimaColonna As Boolean
     Public Property MenuManager As Object
+
+    ''' <summary>
+    ''' In a cell, even while it is typed in, before the form's shortcuts: F5 opens the zoom of a column that
+    ''' has one; Ctrl+Del deletes the focused row (after asking) of an editable view that allows it.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        Dim v As NTSGridView = TryCast(MainView, NTSGridView)
+        Dim col As NTSGridColumn = If(v Is Nothing, Nothing, TryCast(v.FocusedColumn, NTSGridColumn))
+        If keyData = Keys.F5 AndAlso col IsNot Nothing AndAlso col.NTSZoom <> "" AndAlso TypeOf FindForm() Is FRM__CHIL Then
+            CType(FindForm(), FRM__CHIL).NTSCallStandardZoom()
+            Return True
+        End If
+        If keyData = (Keys.Control Or Keys.Delete) AndAlso v IsNot Nothing AndAlso v.NTSAllowDelete AndAlso v.OptionsBehavior.Editable Then
+            v.NTSDeleteRigaCorrente(v.DataSource, True)
+            Return True
+        End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
 End Class
 
 Public Class NTSGridView
@@ -29,6 +47,7 @@ Public Class NTSGridView
         AddHandler BeforeRowUpdate, Sub(s, e) RaiseEvent NTSBeforeRowUpdate(Me, e)
         AddHandler FocusedRowChanged, Sub(s, e) RaiseEvent NTSFocusedRowChanged(Me, e)
         AddHandler InitNewRow, Sub(s, e) RaiseEvent NTSNewRow(Me, EventArgs.Empty)
+        AddHandler CellValueChanged, AddressOf DescrizioneCodice
     End Sub
 
     Public Sub NTSSetParam(ByRef Menu As CLE__MENU, ByVal strCaption As String)
@@ -68,18 +87,36 @@ Public Class NTSGridView
         Dim col As DataGridViewColumn = MyBase.MakeColumn(c)
         Dim n As NTSGridColumn = TryCast(c, NTSGridColumn)
         If n IsNot Nothing AndAlso n.NTSMaxLen > 0 AndAlso TypeOf col Is DataGridViewTextBoxColumn Then CType(col, DataGridViewTextBoxColumn).MaxInputLength = n.NTSMaxLen
+        If n IsNot Nothing AndAlso n.strTabella <> "" AndAlso TypeOf col Is DataGridViewTextBoxColumn Then col.CellTemplate = New CellaCodiceTabella
         Return col
     End Function
 
-    ''' <summary>Each row takes its back colour from the column strCol of its data (an ARGB number; 0: none).</summary>
+    ''' <summary>A code put in a column on a table shows the description of a good one in the row's xx_ column of it (TABCAUM: xx_descaum).</summary>
+    Private Sub DescrizioneCodice(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
+        Dim c As NTSGridColumn = TryCast(e.Column, NTSGridColumn)
+        Dim r As DataRow = GetDataRow(e.RowHandle)
+        Dim strCod As String = "", strDes As String = "", strDescr As String = ""
+        If c Is Nothing OrElse r Is Nothing OrElse c.strTabella = "" OrElse Not CLD__BASE.CampiCodice(c.strTabella, strCod, strDes) Then Return
+        strDes = "xx_" & strDes.Substring(strDes.IndexOf("_"c) + 1)
+        If r.Table.Columns.Contains(strDes) AndAlso c.CodiceInTabella(e.Value, strDescr) Then r(strDes) = strDescr
+    End Sub
+
+    ''' <summary>
+    ''' Each row takes its back colour from the column strCol of its data (an ARGB number; 0: none), once bound and
+    ''' each time it is painted: a colour the entity sets afterwards (ColoraCelle on a row it adds) shows at once.
+    ''' </summary>
     Public Sub AddColumnBackColor(ByVal strCol As String)
-        AddHandler GridControl.Table.DataBindingComplete, Sub(s, e)
-                                                              Dim t As DataGridView = GridControl.Table
-                                                              For i As Integer = 0 To t.Rows.Count - 1
-                                                                  Dim r As DataRow = GetDataRow(i)
-                                                                  If r IsNot Nothing AndAlso r.Table.Columns.Contains(strCol) AndAlso NTSCInt(r(strCol)) <> 0 Then t.Rows(i).DefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(NTSCInt(r(strCol)))
-                                                              Next
-                                                          End Sub
+        Dim t As DataGridView = GridControl.Table
+        Dim Colora = Sub(i As Integer)
+                         Dim r As DataRow = GetDataRow(i)
+                         If r IsNot Nothing AndAlso i < t.Rows.Count AndAlso r.Table.Columns.Contains(strCol) AndAlso NTSCInt(r(strCol)) <> 0 Then t.Rows(i).DefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(NTSCInt(r(strCol)))
+                     End Sub
+        AddHandler t.DataBindingComplete, Sub(s, e)
+                                              For i As Integer = 0 To t.Rows.Count - 1
+                                                  Colora(i)
+                                              Next
+                                          End Sub
+        AddHandler t.RowPrePaint, Sub(s, e) Colora(e.RowIndex)
     End Sub
 
     Public Function NTSGetCurrentDataRow() As DataRow
@@ -232,7 +269,18 @@ Public Class NTSGridColumn
     Public Sub NTSSetParamNUMTabe(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal nTipo As Integer, Optional ByVal bPar As Boolean = False)
         Imposta(Menu, strCaption)
         NTSZoom = SytaVan.NTSZOOM.ZoomDiTipo(nTipo)
+        strTabella = If(NTSZoom = "", "", NTSZoom.Substring(4))
     End Sub
+
+    ''' <summary>The table of a code column (NTSSetParamNUMTabe): TABCAUM ...; "" for none.</summary>
+    Friend strTabella As String = ""
+
+    ''' <summary>True when the code is in the column's table for the form's company, or is none (0); strDescr its description.</summary>
+    Friend Function CodiceInTabella(ByVal v As Object, ByRef strDescr As String) As Boolean
+        Dim f As FRM__CHIL = If(View Is Nothing OrElse View.GridControl Is Nothing, Nothing, TryCast(View.GridControl.FindForm(), FRM__CHIL))
+        strDescr = ""
+        Return NTSCDec(v) = 0 OrElse oMenu.ValCodiceDb(NTSCStr(v), If(f Is Nothing, oMenu.App.Ditta, f.DittaCorrente), strTabella, "N", strDescr)
+    End Function
 
     ''' <summary>A check column storing strChecked when ticked and strUnchecked when not.</summary>
     Public Sub NTSSetParamCHK(ByRef Menu As CLE__MENU, ByVal strCaption As String, ByVal strChecked As Object, ByVal strUnchecked As Object)
@@ -264,4 +312,20 @@ Public Class NTSGridColumn
     Public Sub NTSSetRichiesto()
         NTSRichiesto = True
     End Sub
+End Class
+
+''' <summary>
+''' The cell of a code column on a table (NTSSetParamNUMTabe): as in the host's column, a code typed that is not
+''' in the table is refused with a message, and the cell keeps the value it had.
+''' </summary>
+Friend Class CellaCodiceTabella
+    Inherits DevExpress.XtraGrid.Views.Grid.TestoCell
+
+    Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+        Dim v As Object = MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+        Dim c As NTSGridColumn = TryCast(OwningColumn.Tag, NTSGridColumn)
+        If c Is Nothing OrElse Equals(v, Value) OrElse c.CodiceInTabella(v, "") Then Return v
+        NTSMessaggi.Mostra(c.ToolTip & " |" & NTSCStr(v) & "| inesistente", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Return Value
+    End Function
 End Class

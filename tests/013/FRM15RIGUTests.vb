@@ -99,6 +99,24 @@ Public Class FRM15RIGUTests
         Assert.Equal(19D, Grado(5))
     End Sub
 
+    ''' <summary>The list is read-only: a double click on a cell of the only delivery starts no edit, that the reload would end on no row.</summary>
+    <Fact>
+    Public Sub LetturaGrado_DopoDoppioClicSuUnaCella_SalvaSenzaErrori()
+        Sql("DELETE FROM movhhconf WHERE codditt = @d AND cu_numreg = 5", "@d", Ditta)
+        Using f = Apri(Of FRM15RIGU)()
+            Dim t As DataGridView = f.grSeconf.Table
+            t.CurrentCell = t.Rows(0).Cells(7)
+            Assert.False(t.BeginEdit(True))
+            Lettura(f, "18,50")
+            Risposte(DialogResult.Yes)
+            DevExpress.XtraBars.BarManager.EseguiScorciatoia(f, Keys.F7)
+            Application.DoEvents()
+            Assert.Equal(1, NTSMessaggi.Mostrati.Count)
+            Assert.Equal(18.5D, Grado(1))
+            Assert.Equal(0, f.grvSeconf.RowCount)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Esci_ChiudeSenzaDomande()
         Dim f = Apri(Of FRM15RIGU)()

@@ -77,6 +77,23 @@ Public Class FRM__HHDITests
         Assert.Equal(3, Righe.Rows.Count)
     End Sub
 
+    ''' <summary>A code typed and deleted leaves the cell empty, so that leaving the row the part's own check answers.</summary>
+    <Fact>
+    Public Sub Nuovo_CodiceScrittoECancellato_CampoObbligatorio()
+        Using f = Apri(Of FRM__HHDI)()
+            Dim t As DataGridView = f.grHhdi.Table
+            f.tlbNuovo.PerformClick()
+            Assert.True(t.BeginEdit(True))
+            t.EditingControl.Text = "12"
+            t.EditingControl.Text = ""
+            Risposte(DialogResult.Yes)
+            f.grvHhdi.FocusedRowHandle = 0
+            Assert.Equal(2, f.grvHhdi.FocusedRowHandle)
+            Assert.Contains("Il campo 'Codice' è obbligatorio.", NTSMessaggi.Mostrati)
+            Risposte(DialogResult.No)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Salva_CodiceODescrizioneVuoti_Rifiutati()
         Using f = Apri(Of FRM__HHDI)()

@@ -90,4 +90,68 @@ Public Class FROVETPBFTests
             Assert.Single(NTSMessaggi.Mostrati)
         End Using
     End Sub
+
+    ''' <summary>A key pressed in the line grid's focused cell, as the keyboard gives it (Ctrl held for Keys.Control).</summary>
+    Private Shared Sub Tasto(ByVal f As FROVETPBF, ByVal k As Keys)
+        Dim t As DataGridView = f.grImpostazioneRighe.Table
+        GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {Message.Create(t.Handle, &H100, New IntPtr(k And Keys.KeyCode), IntPtr.Zero), k})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The line grid's cell of the column on row nRiga, focused.</summary>
+    Private Shared Function Cella(ByVal f As FROVETPBF, ByVal nRiga As Integer, ByVal col As NTSGridColumn) As DataGridViewCell
+        Dim t As DataGridView = f.grImpostazioneRighe.Table
+        t.Focus()
+        Application.DoEvents()
+        t.CurrentCell = t.Rows(nRiga).Cells(col.Name)
+        Return t.CurrentCell
+    End Function
+
+    <Fact>
+    Public Sub F5SullaCausale_ZoomDelleCausali_LeRigheScritteRestano()
+        Using f = Apri(Of FROVETPBF)()
+            For Each n As Integer In {1, 2}
+                f.grvImpostazioneRighe.NTSNuovo()
+                f.grvImpostazioneRighe.SetFocusedRowCellValue(f.tbf_progr, n)
+            Next
+            Cella(f, 1, f.tbf_codcaum)
+            NTSZOOM.Scelte.Enqueue("20")
+            Tasto(f, Keys.F5)
+            Assert.Equal(2, f.grvImpostazioneRighe.RowCount)
+            Assert.Equal(20, NTSCInt(f.grvImpostazioneRighe.GetRowCellValue(1, f.tbf_codcaum)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CtrlCanc_CancellaLaRigaFocalizzata_IlSalvaLaToglie()
+        Using f = Apri(Of FROVETPBF)()
+            f.grvLista.FocusedRowHandle = 1
+            Cella(f, 0, f.tbf_descr)
+            Risposte(DialogResult.Yes)
+            Tasto(f, Keys.Control Or Keys.Delete)
+            Assert.Equal(0, f.grvImpostazioneRighe.RowCount)
+            f.tlbSalva.PerformClick()
+        End Using
+        Assert.Equal(0, Sql("SELECT * FROM tabhhtpbf WHERE codditt = @d", "@d", Ditta).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub CausaleScritta_CodiceNonInTabcaumRifiutato_BuonoConLaDescrizione()
+        Using f = Apri(Of FROVETPBF)()
+            f.grvImpostazioneRighe.NTSNuovo()
+            Dim t As DataGridView = f.grImpostazioneRighe.Table
+            For Each c As String In {"99", "10"}
+                Cella(f, 0, f.tbf_codcaum)
+                t.BeginEdit(True)
+                t.EditingControl.Text = c
+                t.EndEdit()
+                If c = "99" Then
+                    Assert.Equal({"Codice causale |99| inesistente"}, NTSMessaggi.Mostrati)
+                    Assert.Equal(0, NTSCInt(f.grvImpostazioneRighe.GetFocusedRowCellValue(f.tbf_codcaum)))
+                End If
+            Next
+            Assert.Equal(10, NTSCInt(f.grvImpostazioneRighe.GetFocusedRowCellValue(f.tbf_codcaum)))
+            Assert.Equal("Vendita", f.grvImpostazioneRighe.GetFocusedRowCellValue(f.xx_descaum))
+        End Using
+    End Sub
 End Class
