@@ -274,7 +274,7 @@ CREATE TABLE IF NOT EXISTS tabvett (
   codditt VARCHAR(12) NOT NULL, tb_codvett INT NOT NULL, tb_desvett VARCHAR(50) NOT NULL DEFAULT '',
   PRIMARY KEY (codditt, tb_codvett));
 CREATE TABLE IF NOT EXISTS tabnuma (
-  codditt VARCHAR(12) NOT NULL, tb_numtipo VARCHAR(3) NOT NULL, tb_numserie VARCHAR(3) NOT NULL, tb_numcodl INT NOT NULL,
+  codditt VARCHAR(12) NOT NULL, tb_numtipo VARCHAR(3) NOT NULL, tb_numserie VARCHAR(10) NOT NULL, tb_numcodl INT NOT NULL,
   tb_numval INT NOT NULL DEFAULT 0, PRIMARY KEY (codditt, tb_numtipo, tb_numserie, tb_numcodl));
 CREATE TABLE IF NOT EXISTS ttoltomo (
   codditt VARCHAR(12) NOT NULL, instid INT NOT NULL, tt_olprogr INT NOT NULL, tt_motipork CHAR(1) NOT NULL DEFAULT 'R',
@@ -793,7 +793,7 @@ CREATE TABLE IF NOT EXISTS scaden (
   sc_anneff INT NOT NULL DEFAULT 0, sc_numeff INT NOT NULL DEFAULT 0, sc_anndist INT NOT NULL DEFAULT 0,
   sc_numdist INT NOT NULL DEFAULT 0, sc_datreg DATETIME NULL, sc_numreg INT NOT NULL DEFAULT 0,
   sc_integr VARCHAR(80) NOT NULL DEFAULT '', sc_numprot INT NOT NULL DEFAULT 0, sc_ultagg DATETIME NULL,
-  sc_opnome VARCHAR(80) NOT NULL DEFAULT '', KEY (codditt));
+  sc_opnome VARCHAR(80) NOT NULL DEFAULT '', sc_rgsaldato INT NOT NULL DEFAULT 0, KEY (codditt));
 CREATE TABLE IF NOT EXISTS tabcauc (
   tb_codcauc SMALLINT NOT NULL PRIMARY KEY, tb_descauc VARCHAR(40) NOT NULL DEFAULT '', tb_contiva INT NOT NULL DEFAULT 0,
   tb_contiva2 INT NOT NULL DEFAULT 0, tb_numregi2 SMALLINT NOT NULL DEFAULT 0, tb_tipreg VARCHAR(1) NOT NULL DEFAULT '',

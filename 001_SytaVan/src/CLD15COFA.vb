@@ -604,10 +604,10 @@ Public Class CLD15COFA
                 ' Same sign rule as PRINOT: for a credit line the amount is written negated.
                 If strDarave = "D" Then
                     strSQL = strSQL & CStrSQL(strDarave) & "," & CDblSQL(dImporto) & "," & nCodIva & "," & CDblSQL(AliquotaIva(nCodIva)) & ","
-                    strSQL = strSQL & "0," & CDblSQL(dImporto) & ",'P','',"
+                    strSQL = strSQL & "0," & CDblSQL(dImponib) & ",'P','',"
                 Else
                     strSQL = strSQL & CStrSQL(strDarave) & "," & CDblSQL(dImporto * -1) & "," & nCodIva & "," & CDblSQL(AliquotaIva(nCodIva)) & ","
-                    strSQL = strSQL & "0," & CDblSQL(dImporto * -1) & ",'P','',"
+                    strSQL = strSQL & "0," & CDblSQL(dImponib * -1) & ",'P','',"
                 End If
 
                 strSQL = strSQL & "0," & CStrSQL(strTipacq) & ",0,0,"

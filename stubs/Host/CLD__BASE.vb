@@ -157,13 +157,12 @@ Public Class CLD__BASE
         Return OpenRecordset(strSQL, tipo, dbConn, "")
     End Function
 
-    ''' <summary>Runs a query into ds (a new DataSet when Nothing) as the table strNomeTabella, in place of one so named.</summary>
+    ''' <summary>Runs a query into ds (a new DataSet when Nothing) as the table strNomeTabella; a table so named already there gets the rows added (as DataAdapter.Fill).</summary>
     ''' <remarks>The name is typed Object, so that a call with Nothing (or a connection) in third place takes the DataTable form.</remarks>
     Public Overridable Function OpenRecordset(ByVal strSQL As String, Optional ByVal tipo As CLE__APP.DBTIPO = CLE__APP.DBTIPO.DBAZI, Optional ByVal strNomeTabella As Object = "Table", Optional ByVal ds As DataSet = Nothing, Optional ByVal dbConn As DbConnection = Nothing) As DataSet
         If ds Is Nothing Then ds = New DataSet
         Dim dt As DataTable = OpenRecordset(strSQL, tipo, dbConn, NTSCStr(strNomeTabella))
-        If ds.Tables.Contains(strNomeTabella) Then ds.Tables.Remove(strNomeTabella)
-        ds.Tables.Add(dt)
+        If ds.Tables.Contains(strNomeTabella) Then ds.Tables(strNomeTabella).Merge(dt) Else ds.Tables.Add(dt)
         Return ds
     End Function
 
@@ -174,17 +173,13 @@ Public Class CLD__BASE
     End Function
 
     ''' <summary>
-    ''' Takes number nNum of a numbering: stored as the last one taken. When it was taken already, the
-    ''' next free one is taken instead, returned, and strMsg tells so.
+    ''' Takes number nNum of a numbering and returns it: the last one taken is raised to it, never
+    ''' lowered (a number below it is the record's own, saved again).
     ''' </summary>
     Public Overridable Function AggNuma(ByVal strDitta As String, ByVal strTipo As String, ByVal strSerie As String, ByVal nAnno As Integer, ByVal nNum As Integer, ByVal bPar1 As Boolean, ByVal bPar2 As Boolean, ByRef strMsg As String, Optional ByVal dbConn As DbConnection = Nothing) As Integer
-        Dim nProssimo As Integer = LegNuma(strDitta, strTipo, strSerie, nAnno, bPar1, dbConn)
         strMsg = ""
-        If nNum < nProssimo Then
-            strMsg = "Il numero " & nNum & " è già stato assegnato: assegnato il numero " & nProssimo
-            nNum = nProssimo
-        End If
-        Execute("REPLACE INTO tabnuma (codditt, tb_numtipo, tb_numserie, tb_numcodl, tb_numval) VALUES (" & CStrSQL(strDitta) & ", " & CStrSQL(strTipo) & ", " & CStrSQL(strSerie) & ", " & nAnno & ", " & nNum & ")", CLE__APP.DBTIPO.DBAZI, dbConn)
+        EseguiSu(dbConn, "INSERT INTO tabnuma (codditt, tb_numtipo, tb_numserie, tb_numcodl, tb_numval) VALUES (@d, @t, @s, @a, @n) ON DUPLICATE KEY UPDATE tb_numval = GREATEST(tb_numval, @n)",
+                 "@d", strDitta, "@t", strTipo, "@s", strSerie, "@a", nAnno, "@n", nNum)
         Return nNum
     End Function
 
@@ -202,9 +197,17 @@ Public Class CLD__BASE
 
     ''' <summary>Runs a statement and returns the rows it touched.</summary>
     Public Overridable Function Execute(ByVal strSQL As String, Optional ByVal tipo As CLE__APP.DBTIPO = CLE__APP.DBTIPO.DBAZI, Optional ByVal dbConn As DbConnection = Nothing) As Integer
+        Return EseguiSu(dbConn, strSQL)
+    End Function
+
+    ''' <summary>Runs a statement with parameters (@name, value pairs) on the given connection (in its transaction), else on one of its own.</summary>
+    Private Shared Function EseguiSu(ByVal dbConn As DbConnection, ByVal strSQL As String, ParamArray parametri() As Object) As Integer
         Dim c As DbConnection = If(dbConn, NuovaConnessione())
         Try
             Using cmd As MySqlCommand = Comando(strSQL, c)
+                For i As Integer = 0 To parametri.Length - 2 Step 2
+                    cmd.Parameters.AddWithValue(CStr(parametri(i)), parametri(i + 1))
+                Next
                 Return cmd.ExecuteNonQuery()
             End Using
         Finally

@@ -199,13 +199,16 @@ Public Class CLEMGDOCU
     End Sub
 
     ''' <summary>
-    ''' Writes the document in one transaction: the header to TESTMAG and the rows (with the header's
-    ''' key) to MOVMAG; an opened document is written over; "D" deletes it. True when done.
+    ''' Writes the document in one transaction: the header to TESTMAG and the rows with an article (with
+    ''' the header's key) to MOVMAG; an opened document is written over; "D" deletes it. True when done;
+    ''' False, writing nothing, for a document with no row of an article.
     ''' </summary>
     Public Overridable Function SalvaDocumento(ByVal strState As String) As Boolean
         Try
             Dim h As DataRow = dttET.Rows(0)
             Dim chiave() As String = {"tipork", "anno", "serie", strNum}
+            Dim righe As List(Of DataRow) = dttEC.Rows.Cast(Of DataRow).Where(Function(x) x.RowState <> DataRowState.Deleted AndAlso NTSCStr(x("ec_codart")).Trim <> "").ToList
+            If strState <> "D" AndAlso righe.Count = 0 Then Return False
             Using c As MySqlConnection = CLD__BASE.NuovaConnessione(), t As MySqlTransaction = c.BeginTransaction
                 If strState = "D" OrElse Not bNuovoDoc Then
                     For Each tab As String In {strTabC, strTabT}
@@ -232,8 +235,7 @@ Public Class CLEMGDOCU
                             cmd.ExecuteNonQuery()
                         End Using
                     End If
-                    For Each r As DataRow In dttEC.Rows
-                        If r.RowState = DataRowState.Deleted Then Continue For
+                    For Each r As DataRow In righe
                         r("codditt") = h("codditt")
                         For Each k As String In chiave
                             r("ec_" & k) = h("et_" & k)

@@ -218,18 +218,15 @@ Public Class FRMORGSOR
         Apri(False)
     End Sub
 
-    ''' <summary>Writes the order after the header's checks; when the writing fails the entity puts the stored order back (RipristinaDocumento).</summary>
+    ''' <summary>Writes the order after the header's checks; then the entity reads the stored order again (RipristinaDocumento), also when the writing fails.</summary>
     Public Overridable Sub tlbSalva_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbSalva.ItemClick
         Validate()
         dcGsor.EndEdit()
         If Not grvRighe.UpdateCurrentRow() Then Return
         dcGsorRighe.EndEdit()
         If Not oCleGsor.TestPreSalvaTestord() Then Return
-        If oCleGsor.SalvaOrdine("U") Then
-            oApp.MsgBoxInfo("Ordine " & NTSCStr(oCleGsor.dttET.Rows(0)("et_numord")) & " salvato.")
-        Else
-            oCleGsor.RipristinaDocumento()
-        End If
+        If oCleGsor.SalvaOrdine("U") Then oApp.MsgBoxInfo("Ordine " & NTSCStr(oCleGsor.dttET.Rows(0)("et_numord")) & " salvato.")
+        oCleGsor.RipristinaDocumento()
         Lega()
     End Sub
 

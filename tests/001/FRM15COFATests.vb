@@ -15,9 +15,14 @@ Public Class FRM15COFATests
         Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_tipo, an_scaden, an_pariva) VALUES (@d, 10011, 'Rossi Mario', 'F', 'S', '09876543210'), (@d, 60011, 'Acquisti uve', 'S', 'N', '')", "@d", Ditta)
         Sql("REPLACE INTO tabcauc (tb_codcauc, tb_descauc, tb_contiva, tb_tipreg, tb_numregi2) VALUES (10, 'Fattura uve', 25011, 'A', 1), (11, 'Vendita', 25011, 'V', 1)")
         Sql("REPLACE INTO tabciva (tb_codciva, tb_desciva, tb_aliq) VALUES (22, 'Iva 22%', 22)")
-        Sql("INSERT INTO hhtestatafatture (codditt, ft_anno, ft_acconto, ft_tipo, ft_numdoc, ft_serie, ft_datdoc, ft_datreg, ft_codana, ft_totale, ft_imponibile, ft_imponibile_totale, ft_iva, ft_codiva, ft_aliquota)" &
-            " VALUES (@d, 2024, '1', 'F', 1, 'A', '2024-10-15', '2099-12-31', 10011, 122, 100, 100, 22, 22, 22)", "@d", Ditta)
+        Fattura(1)
         Risposte()
+    End Sub
+
+    ''' <summary>An invoice (F) or self-invoice (A) of member 10011 of 15/10/2024, 100 + 22% VAT, not yet posted.</summary>
+    Private Sub Fattura(ByVal nNumdoc As Integer, Optional ByVal strTipo As String = "F")
+        Sql("INSERT INTO hhtestatafatture (codditt, ft_anno, ft_acconto, ft_tipo, ft_numdoc, ft_serie, ft_datdoc, ft_datreg, ft_codana, ft_totale, ft_imponibile, ft_imponibile_totale, ft_iva, ft_codiva, ft_aliquota)" &
+            " VALUES (@d, 2024, '1', @t, @n, 'A', '2024-10-15', '2099-12-31', 10011, 122, 100, 100, 22, 22, 22)", "@d", Ditta, "@t", strTipo, "@n", nNumdoc)
     End Sub
 
     ''' <summary>Year 2024, first instalment, registration date 31/10/2024, invoices ticked.</summary>
@@ -30,16 +35,20 @@ Public Class FRM15COFATests
     End Function
 
     <Fact>
-    Public Sub Elabora_FatturaRegistrataInPrimaNotaIvaEScadenze()
+    Public Sub Elabora_FattureRegistrateInPrimaNotaIvaEScadenzeConProtocolliSuccessivi()
+        Fattura(2)
+        Fattura(3)
         Using f = Prepara()
             f.edCauFat.NTSTextDB = "10"
             f.edSottoconto.NTSTextDB = "60011"
             f.tlbElabora.PerformClick()
-            Assert.Contains("Elaborazione completata", NTSMessaggi.Mostrati)
+            Assert.Equal({"Elaborazione completata"}, NTSMessaggi.Mostrati)
         End Using
-        Assert.Equal(3, Sql("SELECT COUNT(*) FROM prinot WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
-        Assert.Equal(1, Sql("SELECT COUNT(*) FROM moviva WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
-        Assert.Equal(1, Sql("SELECT COUNT(*) FROM scaden WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+        Assert.Equal(9, Sql("SELECT COUNT(*) FROM prinot WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+        Dim iva = Sql("SELECT mi_imponib, mi_importo, mi_numpro FROM moviva WHERE codditt = @d ORDER BY mi_numpro", "@d", Ditta).Rows.Cast(Of DataRow)
+        Assert.All(iva, Sub(r) Assert.Equal({100D, 22D}, {NTSCDec(r(0)), NTSCDec(r(1))}))
+        Assert.Equal({1, 2, 3}, iva.Select(Function(r) NTSCInt(r(2))))
+        Assert.Equal(3, Sql("SELECT COUNT(*) FROM scaden WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
         Assert.Equal(New Date(2024, 10, 31), Sql("SELECT ft_datreg FROM hhtestatafatture WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
     End Sub
 
@@ -62,16 +71,28 @@ Public Class FRM15COFATests
     End Sub
 
     <Fact>
-    Public Sub ElaboraDocumento_UnDocumentoDiMagazzinoPerFattura()
-        Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr) VALUES (@d, 'M', 'Uva')", "@d", Ditta)
+    Public Sub ElaboraDocumento_UnDocumentoDiMagazzinoPerFatturaEAutofattura_NessunoSenzaArticolo()
+        Sql("DELETE FROM artico WHERE codditt = @d AND ar_codart = 'M'", "@d", Ditta)
         Sql("REPLACE INTO tabtpbf (codditt, tb_codtpbf, tb_destpbf, tb_tmagazz, tb_tcaumag) VALUES (@d, 12, 'Carico uve', 1, 5)", "@d", Ditta)
         Sql("REPLACE INTO tabmaga (codditt, tb_codmaga, tb_desmaga) VALUES (@d, 1, 'Cantina')", "@d", Ditta)
-        Using f = Prepara()
-            f.edDatareg.Text = "15/10/2024"
-            f.ckGeneraDoc.Checked = True
-            f.tlbElabora.PerformClick()
-            Assert.Contains("Elaborazione documento completata", NTSMessaggi.Mostrati)
-        End Using
+        Fattura(1, "A")
+        Dim Elabora = Sub()
+                          Using f = Prepara()
+                              f.edDatareg.Text = "15/10/2024"
+                              f.ckAutofatture.Checked = True
+                              f.ckGeneraDoc.Checked = True
+                              f.tlbElabora.PerformClick()
+                          End Using
+                      End Sub
+        Elabora()
+        Assert.Contains("Articolo |M| inesistente", NTSMessaggi.Mostrati)
+        Assert.Equal(0, NTSCInt(Sql("SELECT COUNT(*) FROM testmag WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
+        Assert.Equal(0, NTSCInt(Sql("SELECT COUNT(*) FROM hhtestatafatture WHERE codditt = @d AND ft_flcontab = 'S'", "@d", Ditta).Rows(0)(0)))
+        Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr) VALUES (@d, 'M', 'Uva')", "@d", Ditta)
+        Risposte()
+        Elabora()
+        Assert.Contains("Elaborazione documento completata", NTSMessaggi.Mostrati)
+        Assert.Equal({"A", "F"}, Sql("SELECT tm_serie FROM testmag WHERE codditt = @d ORDER BY tm_serie", "@d", Ditta).Rows.Cast(Of DataRow).Select(Function(x) NTSCStr(x(0))))
         Dim t = Sql("SELECT tm_tipork, tm_conto, tm_tipobf FROM testmag WHERE codditt = @d", "@d", Ditta)
         Assert.Equal("L", t.Rows(0)("tm_tipork"))
         Assert.Equal(10011, NTSCInt(t.Rows(0)("tm_conto")))

@@ -10,7 +10,7 @@ Public Class FRM15DICATests
         For Each t In {"testord", "movord", "tabhhdc", "anagra", "tabvett", "tabhhdibe", "tabnuma", "ttoltomo"}
             Sql("DELETE FROM " & t & " WHERE codditt = @d", "@d", Ditta)
         Next
-        Sql("DELETE FROM hostsettings WHERE prog = 'BS15DICA' AND chiave LIKE 'FileSpedizioniere%'")
+        Sql("DELETE FROM hostsettings WHERE prog = 'BS15DICA' AND (chiave LIKE 'FileSpedizioniere%' OR chiave = 'AnnoDistinta')")
         Sql("INSERT INTO anagra (codditt, an_conto, an_descr1) VALUES (@d, 1001, 'Enoteca Rossi'), (@d, 1002, 'Bar Bianchi')", "@d", Ditta)
         Sql("INSERT INTO tabvett (codditt, tb_codvett, tb_desvett) VALUES (@d, 3, 'Trasporti Veloci')", "@d", Ditta)
         Sql("INSERT INTO tabhhdibe (codditt, tb_coddibe, tb_progcar) VALUES (@d, 1, 7)", "@d", Ditta)
@@ -169,6 +169,19 @@ Public Class FRM15DICATests
         Assert.Equal(0, NTSCInt(Ordine(2)("td_hhprogdis")))
         Assert.Equal(1, Sql("SELECT * FROM tabhhdc WHERE codditt = @d AND tb_coddist = 8 AND tb_annodist = 2024", "@d", Ditta).Rows.Count)
         Assert.Equal(8, NTSCInt(Sql("SELECT tb_progcar FROM tabhhdibe WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub Salva_DistintaRiapertaConLAnnoTieneIlSuoNumero()
+        Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES ('BS15DICA', 'Opzioni', '.', 'AnnoDistinta', '1')")
+        Sql("INSERT INTO tabnuma (codditt, tb_numtipo, tb_numserie, tb_numcodl, tb_numval) VALUES (@d, 'H?', 'H?', 2024, 12)", "@d", Ditta)
+        Using f = Apri12(Apri(Of FRM15DICA)())
+            Risposte(DialogResult.Yes)
+            f.tlbSalva.PerformClick()
+        End Using
+        Sql("DELETE FROM hostsettings WHERE prog = 'BS15DICA' AND chiave = 'AnnoDistinta'")
+        Assert.Equal({12}, Sql("SELECT tb_coddist FROM tabhhdc WHERE codditt = @d", "@d", Ditta).Rows.Cast(Of DataRow).Select(Function(x) NTSCInt(x(0))))
+        Assert.Equal(12, NTSCInt(Ordine(5)("td_hhprogdis")))
     End Sub
 
     <Fact>

@@ -125,13 +125,24 @@ Public Class FROORGSORTests
     End Sub
 
     <Fact>
-    Public Sub Salva_PrenotaLaQuantitaECancellaLaRestituisce()
+    Public Sub Salva_PrenotaLaQuantitaUnaVoltaECancellaLaRestituisce()
         Using f = Nuovo()
             Assert.True(Riga(f, "SOAVE", "ec_quant", 10))
+            f.grvRighe.AddNewRow()
             f.tlbSalva.PerformClick()
             Assert.Equal(90, Qtaord())
-            Assert.Equal(1, Sql("SELECT COUNT(*) FROM movord WHERE codditt = @d AND mo_codart = 'SOAVE' AND mo_quant = 10", "@d", Ditta).Rows(0)(0))
-            f.tlbApri.PerformClick()
+            Assert.Equal(1, Sql("SELECT COUNT(*) FROM movord WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+            Risposte(DialogResult.Yes)
+            f.tlbCancella.PerformClick()
+            Assert.Equal(80, Qtaord())
+        End Using
+        Using f = Nuovo()
+            Riga(f, "SOAVE", "ec_quant", 8)
+            f.tlbSalva.PerformClick()
+            f.grvRighe.SetFocusedRowCellValue("ec_quant", 12)
+            f.tlbSalva.PerformClick()
+            f.tlbSalva.PerformClick()
+            Assert.Equal(92, Qtaord())
             Risposte(DialogResult.Yes)
             f.tlbCancella.PerformClick()
         End Using
