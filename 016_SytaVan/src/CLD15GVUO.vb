@@ -26,6 +26,7 @@ Public Class CLD15GVUO
     ''' article, the document's return as its only movement of type R.
     ''' </summary>
     Public Function Salva(ByVal strDitta As String, ByVal ds As DataSet) As Boolean
+        If ds.Tables("TESTMAG").Rows.Count = 0 Then Return True
         Dim t As DataRow = ds.Tables("TESTMAG").Rows(0)
         For Each r As DataRow In ds.Tables("SALHHVUO").Select("", "", DataViewRowState.ModifiedCurrent)
             Dim p() As Object = {"@d", strDitta, "@t", t("tm_tipork"), "@a", t("tm_anno"), "@s", t("tm_serie"), "@n", t("tm_numdoc"), "@art", r("sv_codart"),

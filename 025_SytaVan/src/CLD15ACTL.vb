@@ -734,6 +734,7 @@ Public Class CLD15ACTL
                     'chiusura loop lettura movimenti
                     numero_campo_1 += 1
                 Next
+                If Segnalazione Then ListaOperazioni(ListaOperazioni.Count - 1) &= " *"
 
                 ControlloSintassiOperazioni()
 

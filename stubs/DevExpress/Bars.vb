@@ -254,13 +254,16 @@ Namespace DevExpress.XtraBars
             Show()
         End Sub
 
-        ''' <summary>Builds the tool strip of the bars on the form, once.</summary>
+        ''' <summary>
+        ''' Builds the tool strip of the bars on the form, once, as wide as the form: laid out first at its
+        ''' default width, Mono leaves the buttons it brings back from the overflow menu where that menu drew them.
+        ''' </summary>
         Private Sub Show()
             If strip IsNot Nothing OrElse form_P Is Nothing Then Return
             For Each b As BarItem In Items
                 b.Manager = Me
             Next
-            strip = New ToolStrip With {.Dock = System.Windows.Forms.DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
+            strip = New ToolStrip With {.Dock = System.Windows.Forms.DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .Width = form_P.ClientSize.Width}
             For Each bar As Bar In Bars
                 For Each link As LinkPersistInfo In bar.LinksPersistInfo
                     If link.BeginGroup AndAlso strip.Items.Count > 0 Then strip.Items.Add(New ToolStripSeparator)

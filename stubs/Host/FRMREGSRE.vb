@@ -54,7 +54,7 @@ Public Class FRMREGSRE
     End Sub
 
     Private Sub cmdApri_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdApri.Click
-        If Not oCleGsre.ApriDocumento(DittaCorrente, edTipork.Text.Trim.ToUpper, NTSCInt(edAnno.Text), edSerie.Text, NTSCInt(edNumdoc.Text)) Then Return
+        If Not oCleGsre.ApriDocumento(DittaCorrente, edTipork.Text.Trim.ToUpper, NTSCInt(edAnno.Text), If(edSerie.Text.Trim = "", " ", edSerie.Text.Trim), NTSCInt(edNumdoc.Text)) Then Return
         dcCorpo.DataSource = oCleGsre.dttEc
         grRighe.DataSource = dcCorpo
     End Sub

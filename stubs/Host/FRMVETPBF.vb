@@ -58,7 +58,7 @@ Public Class FRMVETPBF
         NtsBarManager1.Bars.Add(tlbMain)
         NtsBarManager1.Form = Me
         grLista = New NTSGrid With {.Dock = DockStyle.Left, .Width = 260, .Name = "grLista"}
-        grvLista = New NTSGridView With {.Name = "grvLista", .NTSAllowInsert = False, .NTSAllowUpdate = False}
+        grvLista = New NTSGridView With {.Name = "grvLista", .NTSAllowInsert = False, .NTSAllowUpdate = False, .NTSAllowDelete = False}
         grLista.MainView = grvLista
         grvLista.Columns.Add(New NTSGridColumn With {.FieldName = "tb_codtpbf", .Name = "xx_codtpbf", .Caption = "Codice", .Width = 60, .Visible = True, .VisibleIndex = 0})
         grvLista.Columns.Add(New NTSGridColumn With {.FieldName = "tb_destpbf", .Name = "xx_destpbf", .Caption = "Descrizione", .Width = 150, .Visible = True, .VisibleIndex = 1})
@@ -143,7 +143,11 @@ Public Class FRMVETPBF
     End Sub
 
     Public Overridable Sub tlbCancella_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbCancella.ItemClick
-        If Not grvLista.NTSDeleteRigaCorrente(dcTpbf, True) Then Return
+        ' The list deletes no type of its own (Ctrl+Del): F4 alone lets it delete the focused one.
+        grvLista.NTSAllowDelete = True
+        Dim bCancellato As Boolean = grvLista.NTSDeleteRigaCorrente(dcTpbf, True)
+        grvLista.NTSAllowDelete = False
+        If Not bCancellato Then Return
         oCleTpbf.Salva(True)
     End Sub
 

@@ -98,6 +98,8 @@ Public Class FRM15TELETests
         Sql("UPDATE movmag SET mm_hhinviato = 'N' WHERE codditt = @d", "@d", Ditta)
         Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_tipo, an_indir, an_citta, an_cap, an_pariva) VALUES (@d, 1001, 'Enoteca Rossi', 'C', 'Via Roma 1', 'Verona', '37100', '09876543210')", "@d", Ditta)
         Sql("REPLACE INTO tabtpbf (codditt, tb_codtpbf, tb_destpbf, tb_hhcodope) VALUES (@d, 1, 'DDT vendita', @o)", "@d", Ditta, "@o", strOperazione)
+        Sql("REPLACE INTO comuni (co_codistat, co_denom) VALUES ('023091', 'Verona')")
+        Sql("REPLACE INTO tabhhct (codditt, tb_codhhct, tb_deshhct) VALUES (@d, 'VS', 'Vino sfuso')", "@d", Ditta)
         f.tlbElabora.PerformClick()
         Return f.lboxOperazioni.Items.Cast(Of String).ToArray
     End Function

@@ -88,6 +88,21 @@ Public Class FRM15GVUOTests
     End Sub
 
     <Fact>
+    Public Sub Esci_DopoIlRipristino_SalvaNullaEChiude()
+        Using f = Apri(123)
+            f.grvVuoti.SetFocusedRowCellValue("sv_reso", 4)
+            Risposte(DialogResult.Yes)
+            f.tlbRipristina.PerformClick()
+            Risposte(DialogResult.Yes)
+            f.tlbEsci.PerformClick()
+            Assert.Contains("Salvare le modifiche apportate?", NTSMessaggi.Mostrati)
+            Assert.True(f.IsDisposed)
+        End Using
+        Assert.Equal(0, Sql("SELECT COUNT(*) FROM movhhvuo WHERE codditt = @d AND mvv_tipo = 'R'", "@d", Ditta).Rows(0)(0))
+        Assert.Equal(10, NTSCInt(Sql("SELECT sv_saldo FROM salhhvuo WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub DDTFatturato_ResiNonAmmessi()
         Sql("UPDATE testmag SET tm_flfatt = 'S' WHERE codditt = @d", "@d", Ditta)
         Using f = Apri(123)

@@ -66,6 +66,18 @@ Public Class FRM15ACTLTests
     End Sub
 
     <Fact>
+    Public Sub Elabora_UltimoDocumentoConAvvisi_HaLAsterisco()
+        Sql("UPDATE testmag SET tm_tipork = 'Z', tm_note = 'Reso n. 5!' WHERE codditt = @d AND tm_numdoc = 2", "@d", Ditta)
+        Sql("UPDATE movmag SET mm_tipork = 'Z' WHERE codditt = @d AND mm_numdoc = 2", "@d", Ditta)
+        Sql("UPDATE keymag SET km_tipork = 'Z' WHERE codditt = @d AND km_numdoc = 2", "@d", Ditta)
+        Using f = Apri(Of FRM15ACTL)()
+            Periodo(f, "ALCOAV")
+            f.tlbElabora.PerformClick()
+            Assert.Equal({"DDT vendita - 1 del 05/03/2024", "DDT vendita - 2 del 20/03/2024 *"}, f.lboxOperazioni.Items.Cast(Of String).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Elabora_SenzaTipoDeposito_ChiedeDiSceglierlo()
         Using f = Apri(Of FRM15ACTL)()
             Periodo(f, "")

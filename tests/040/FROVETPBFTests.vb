@@ -91,9 +91,9 @@ Public Class FROVETPBFTests
         End Using
     End Sub
 
-    ''' <summary>A key pressed in the line grid's focused cell, as the keyboard gives it (Ctrl held for Keys.Control).</summary>
-    Private Shared Sub Tasto(ByVal f As FROVETPBF, ByVal k As Keys)
-        Dim t As DataGridView = f.grImpostazioneRighe.Table
+    ''' <summary>A key pressed in the focused cell of the line grid (or of the grid g), as the keyboard gives it (Ctrl held for Keys.Control).</summary>
+    Private Shared Sub Tasto(ByVal f As FROVETPBF, ByVal k As Keys, Optional ByVal g As NTSGrid = Nothing)
+        Dim t As DataGridView = If(g, f.grImpostazioneRighe).Table
         GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {Message.Create(t.Handle, &H100, New IntPtr(k And Keys.KeyCode), IntPtr.Zero), k})
         Application.DoEvents()
     End Sub
@@ -123,11 +123,14 @@ Public Class FROVETPBFTests
     End Sub
 
     <Fact>
-    Public Sub CtrlCanc_CancellaLaRigaFocalizzata_IlSalvaLaToglie()
+    Public Sub CtrlCanc_CancellaLaRigaFocalizzata_IlSalvaLaToglie_NonIlTipoDellaLista()
         Using f = Apri(Of FROVETPBF)()
             f.grvLista.FocusedRowHandle = 1
-            Cella(f, 0, f.tbf_descr)
             Risposte(DialogResult.Yes)
+            Tasto(f, Keys.Control Or Keys.Delete, f.grLista)
+            Assert.Equal(2, f.grvLista.RowCount)
+            Assert.Equal(1, f.grvImpostazioneRighe.RowCount)
+            Cella(f, 0, f.tbf_descr)
             Tasto(f, Keys.Control Or Keys.Delete)
             Assert.Equal(0, f.grvImpostazioneRighe.RowCount)
             f.tlbSalva.PerformClick()
