@@ -109,7 +109,7 @@ Public Class CLD15ACTL
     Private Operazioni As List(Of cOperazione)
     Private Partite As List(Of cAnagraficaPartita)
     Private Lotti As List(Of cAnagraficaLotto)
-    Private FileEsiti As String = ""
+    Public FileEsiti As String = ""
     Private esiti As New List(Of String)
     ''' <summary>
     ''' This is True when a warning was raised for the current document, and it drives the " *"
@@ -232,6 +232,7 @@ Public Class CLD15ACTL
             Me.AnagraficaProdotti = New List(Of cAnagraficaProdotto)
             Me.Operazioni = New List(Of cOperazione)
             Me.stampa = New List(Of Stampe)
+            Me.esiti = New List(Of String)
             Dim sb As New StringBuilder(500)
 
             'CORRETTIVE GALLEFEN

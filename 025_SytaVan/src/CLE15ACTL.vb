@@ -158,6 +158,7 @@ Public Class CLE15ACTL
 
             ' The LOG subfolder is relative to Percorso and is not created here.
             NomeLog = Path.Combine(Percorso, NomeLog)
+            oCldTele.FileEsiti = NomeLog
 
             ' The data layer receives strDittaCorrente, while the file names above use oApp.Ditta.
             oCldTele.DatiElab.strDitta = strDittaCorrente

@@ -91,6 +91,11 @@ Namespace DevExpress.XtraEditors
                 If bInvariato Then b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation
             End Try
         End Sub
+        ''' <summary>Typed text takes the place of a text that is only blanks (a new record's or a window's empty code).</summary>
+        Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+            If Not Char.IsControl(e.KeyChar) AndAlso Text <> "" AndAlso Text.Trim = "" Then SelectAll()
+            MyBase.OnKeyPress(e)
+        End Sub
     End Class
 
     Public Class TextEdit

@@ -50,6 +50,13 @@ Namespace DevExpress.XtraGrid
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
         End Function
 
+        ''' <summary>A click on a row's header makes that row the current one, as on .NET (Mono only selects it).</summary>
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            Dim h As HitTestInfo = HitTest(e.X, e.Y)
+            If h.Type = DataGridViewHitTestType.RowHeader AndAlso h.RowIndex >= 0 AndAlso ColumnCount > 0 Then CurrentCell = Rows(h.RowIndex).Cells(Math.Max(CurrentCellAddress.X, 0))
+            MyBase.OnMouseDown(e)
+        End Sub
+
         Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
             Dim v As Views.Grid.GridView = TryCast(griglia.MainView, Views.Grid.GridView)
             If e.KeyData = Keys.Down AndAlso v IsNot Nothing AndAlso CurrentCellAddress.Y = RowCount - 1 AndAlso v.NuovaRigaDaTastiera() Then

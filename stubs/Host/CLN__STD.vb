@@ -214,6 +214,15 @@ Public Module CLN__STD
         End If
         Process.Start(strFile, strArgs)
     End Sub
+
+    ''' <summary>Stands in for the VB run-time's Shell (Windows program paths): the program, by its name alone
+    ''' (C:\Windows\system32\notepad.exe gives notepad, found on PATH), and its arguments, with \ as /, go to NTSProcessStart.</summary>
+    Public Function Shell(ByVal PathName As String, ByVal Style As AppWinStyle) As Integer
+        Dim s As String = PathName.Replace("\"c, "/"c) & " "
+        Dim i As Integer = s.IndexOf(" "c)
+        NTSProcessStart(Path.GetFileNameWithoutExtension(s.Substring(0, i)), s.Substring(i).Trim)
+        Return 0
+    End Function
 End Module
 
 ''' <summary>Stand-in for the host's string helper module (imported by the parts).</summary>

@@ -37,6 +37,9 @@ Public Class FRMREGSRE
         If Not oCleGsre.Init(oApp, oScript, oMenu.oCleComm, "", False, "", "") Then Return False
         edAnno.Text = Date.Today.Year.ToString
         grRighe.MainView = grvRighe
+        For Each c In {({"ec_codart", "Articolo"}), ({"ec_descr", "Descrizione"}), ({"ec_quant", "Quantità"})}
+            grvRighe.Columns.Add(New NTSGridColumn With {.Caption = c(1), .FieldName = c(0), .Name = c(0), .Visible = True, .VisibleIndex = grvRighe.Columns.Count, .Width = 200})
+        Next
         Text = "Gestione documenti"
         Size = New Drawing.Size(900, 500)
         Dim pnl As New Panel With {.Dock = DockStyle.Top, .Height = 40}

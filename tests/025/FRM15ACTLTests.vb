@@ -70,10 +70,20 @@ Public Class FRM15ACTLTests
         Sql("UPDATE testmag SET tm_tipork = 'Z', tm_note = 'Reso n. 5!' WHERE codditt = @d AND tm_numdoc = 2", "@d", Ditta)
         Sql("UPDATE movmag SET mm_tipork = 'Z' WHERE codditt = @d AND mm_numdoc = 2", "@d", Ditta)
         Sql("UPDATE keymag SET km_tipork = 'Z' WHERE codditt = @d AND km_numdoc = 2", "@d", Ditta)
+        Dim strLog As String = IO.Path.Combine(oMenu.App.AscDir, "Telematico", "LOG", Ditta & "_" & Today.ToString("ddMMyyyy") & ".txt")
+        If IO.File.Exists(strLog) Then IO.File.Delete(strLog)
+        ProcessiAvviati.Clear()
         Using f = Apri(Of FRM15ACTL)()
             Periodo(f, "ALCOAV")
             f.tlbElabora.PerformClick()
             Assert.Equal({"DDT vendita - 1 del 05/03/2024", "DDT vendita - 2 del 20/03/2024 *"}, f.lboxOperazioni.Items.Cast(Of String).ToArray)
+            Assert.Contains("Nel documento Bolla Mov. Int. 2024  2 le note contengono caratteri non validi", IO.File.ReadAllText(strLog))
+            Assert.Equal("notepad """ & strLog & """", ProcessiAvviati.Single)
+            Sql("UPDATE testmag SET tm_note = '' WHERE codditt = @d", "@d", Ditta)
+            ProcessiAvviati.Clear()
+            f.tlbElabora.PerformClick()
+            Assert.Equal({"ESITO TRASMISSIONI", " "}, IO.File.ReadAllLines(strLog))
+            Assert.Empty(ProcessiAvviati)
         End Using
     End Sub
 

@@ -113,6 +113,7 @@ Public Class FROREGSRETests
     <Fact>
     Public Sub EventiDellEntita_EliminaCauERigaTolta_CauziospesCauzioni()
         Using f = ApriDocumento(False)
+            Assert.Equal("CASSA", f.grRighe.Table.Rows(1).Cells("ec_codart").Value)
             f.oClfGsre.ThrowRemoteEvent(New NTSEventArgs("ELIMINACAU", "2|x"))
             Assert.Equal(1, f.oClfGsre.dttEc.Select("").Length)
             Assert.Equal("ROSSO75", f.oClfGsre.dttEc.Select("")(0)("ec_codart"))

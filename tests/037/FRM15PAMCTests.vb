@@ -26,6 +26,16 @@ Public Class FRM15PAMCTests
         c.NTSValida()
     End Sub
 
+    ''' <summary>Clicks in the box after its text (where a click leaves the caret), types the text key by key and leaves it.</summary>
+    Private Shared Sub Digita(ByVal f As FRM15PAMC, ByVal c As NTSTextBox, ByVal testo As String)
+        f.ActiveControl = c
+        c.Select(c.TextLength, 0)
+        For Each ch As Char In testo
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {Message.Create(c.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)})
+        Next
+        c.NTSValida()
+    End Sub
+
     Private Shared Function Simula(ByVal f As FRM15PAMC) As String
         NTSMessaggi.Testi.Enqueue("1000")
         f.tlbSimulazione.PerformClick()
@@ -119,7 +129,7 @@ Public Class FRM15PAMCTests
         Using f = Apri(Of FRM15PAMC)()
             f.tlbNuovo.PerformClick()
             Assert.True(f.edPmc_codart.Enabled)
-            Scrivi(f, f.edPmc_codart, "uva2")
+            Digita(f, f.edPmc_codart, "uva2")
             Assert.Equal("Uva Cabernet", f.lbXx_codart.Text)
             Scrivi(f, f.edPmc_graspiperc, "4")
             Risposte(DialogResult.Yes)

@@ -122,20 +122,33 @@ Public Class FROVETPBFTests
         End Using
     End Sub
 
+    ''' <summary>A mouse click on the row header of line nRiga of the line grid, as the DataGridView gets it.</summary>
+    Private Shared Sub ClicIntestazioneRiga(ByVal f As FROVETPBF, ByVal nRiga As Integer)
+        Dim t As DataGridView = f.grImpostazioneRighe.Table
+        Dim r As Rectangle = t.GetRowDisplayRectangle(nRiga, False)
+        Dim m As New MouseEventArgs(MouseButtons.Left, 1, t.RowHeadersWidth \ 2, r.Y + r.Height \ 2, 0)
+        For Each s As String In {"OnMouseDown", "OnMouseUp", "OnClick", "OnMouseClick"}
+            GetType(Control).GetMethod(s, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {m})
+        Next
+        Application.DoEvents()
+    End Sub
+
     <Fact>
     Public Sub CtrlCanc_CancellaLaRigaFocalizzata_IlSalvaLaToglie_NonIlTipoDellaLista()
+        Sql("INSERT INTO tabhhtpbf (codditt, tbf_codtpbf, tbf_progr, tbf_descr) VALUES (@d, 2, 2, 'Seconda')", "@d", Ditta)
         Using f = Apri(Of FROVETPBF)()
             f.grvLista.FocusedRowHandle = 1
             Risposte(DialogResult.Yes)
             Tasto(f, Keys.Control Or Keys.Delete, f.grLista)
             Assert.Equal(2, f.grvLista.RowCount)
-            Assert.Equal(1, f.grvImpostazioneRighe.RowCount)
+            Assert.Equal(2, f.grvImpostazioneRighe.RowCount)
             Cella(f, 0, f.tbf_descr)
+            ClicIntestazioneRiga(f, 1)
             Tasto(f, Keys.Control Or Keys.Delete)
-            Assert.Equal(0, f.grvImpostazioneRighe.RowCount)
+            Assert.Equal(1, f.grvImpostazioneRighe.RowCount)
             f.tlbSalva.PerformClick()
         End Using
-        Assert.Equal(0, Sql("SELECT * FROM tabhhtpbf WHERE codditt = @d", "@d", Ditta).Rows.Count)
+        Assert.Equal({1}, Sql("SELECT tbf_progr FROM tabhhtpbf WHERE codditt = @d", "@d", Ditta).Rows.Cast(Of DataRow).Select(Function(r) CInt(r!tbf_progr)).ToArray)
     End Sub
 
     <Fact>
