@@ -125,8 +125,8 @@ namespace SytaVan
 				{
 					base.GestisciEventiEntityBoll(RuntimeHelpers.GetObjectValue(sender), ref e);
 					// Guards Substring(0, 10) below; a shorter trimmed event type cannot carry the
-					// code. Individual parts shorter than 10 characters still throw and end up in
-					// the catch.
+					// code. Individual parts shorter than 10 characters are skipped in the loop
+					// below.
 					if (e.TipoEvento.Trim().Length < 10)
 					{
 						return;
@@ -136,7 +136,7 @@ namespace SytaVan
 					int num = array.Length - 1;
 					for (int i = 0; i <= num; i++)
 					{
-						if (Operators.CompareString(array[i].Substring(0, 10), "ELIMINACAU", false) == 0)
+						if (array[i].Length >= 10 && Operators.CompareString(array[i].Substring(0, 10), "ELIMINACAU", false) == 0)
 						{
 							parti = e.Message.Split(new char[] { '|' });
 							// Any message without exactly two parts is ignored, so nothing is

@@ -84,6 +84,9 @@ namespace SytaVan.CsTests
                 boll.ThrowRemoteEvent(new NTSEventArgs("ELIMINACAU", "2|x"));
                 Assert.Single(boll.dttEC.Rows);
                 Assert.Equal(1, CLN__STD.NTSCInt(boll.dttEC.Rows[0]["ec_riga"]));
+                // A shorter code before it in the list does not stop the deletion.
+                boll.ThrowRemoteEvent(new NTSEventArgs("GRIAGG|ELIMINACAU", "1|x"));
+                Assert.Empty(boll.dttEC.Rows);
             }
         }
     }
