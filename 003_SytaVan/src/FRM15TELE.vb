@@ -566,7 +566,7 @@ Partial Public Class FRM15TELE
             If e.TipoEvento.Trim.Length < 10 Then Exit Sub
             Dim aEventi() As String = e.TipoEvento.Split(CChar("|"))
             For nElem As Integer = 0 To aEventi.Length - 1
-                Dim sElemCorr As String = aEventi(nElem).Substring(0, 10)
+                Dim sElemCorr As String = Strings.Left(aEventi(nElem), 10)
                 Select Case sElemCorr
                     Case "ELABORAMES"
                         lbStatus.Text = e.Message

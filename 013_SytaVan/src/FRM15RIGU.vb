@@ -315,7 +315,7 @@ Public Class FRM15RIGU
         If e.TipoEvento.Trim.Length >= 10 Then
             strvettevento = e.TipoEvento.Split("|")
             For nCont = 0 To strvettevento.Length - 1
-                Select Case strvettevento(nCont).Substring(0, 9)
+                Select Case Strings.Left(strvettevento(nCont), 9)
                     Case "AGGGRADO:"
                         edGrado.Text = NTSCDec(strvettevento(nCont).Substring(9)).ToString
                 End Select
@@ -332,7 +332,7 @@ Public Class FRM15RIGU
                 strvettevento = e.TipoEvento.Split("|")
                 For nCont = 0 To strvettevento.Length - 1
 
-                    Select Case strvettevento(nCont).Substring(0, 10)
+                    Select Case Strings.Left(strvettevento(nCont), 10)
 
                         Case "AGGRIGLIA:"
                         Case "AGGGRADO:"

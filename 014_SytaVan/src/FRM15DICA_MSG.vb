@@ -481,15 +481,14 @@ Partial Public Class FRM15DICA
 
 
         ' Events come as one string of "|"-separated entries, each opening with a 10-character
-        ' code such as "AGGRIGLIA:". The length check covers the whole string only, and
-        ' Substring(0, 10) needs every entry to have at least 10 characters.
+        ' code such as "AGGRIGLIA:". An entry shorter than 10 characters matches no code.
         If e.TipoEvento.Trim.Length >= 10 Then
             Dim aEventi As String() = e.TipoEvento.Split("|"c)
 
 
             For nIndice = 0 To aEventi.Length - 1
 
-                Dim sEventi As String = aEventi(nIndice).Substring(0, 10)
+                Dim sEventi As String = Strings.Left(aEventi(nIndice), 10)
 
                 ' gestisco gli eventi comuni a tutte le generazioni di stampa
 
@@ -518,7 +517,7 @@ Partial Public Class FRM15DICA
 
             For nIndice = 0 To aEventi.Length - 1
 
-                Dim sEventi As String = aEventi(nIndice).Substring(0, 10)
+                Dim sEventi As String = Strings.Left(aEventi(nIndice), 10)
 
                 ' gestisco gli eventi comuni a tutte le generazioni di stampa
                 Select Case sEventi

@@ -165,15 +165,14 @@ Partial Public Class FRM15ACTL
     MyBase.GestisciEventiEntity(sender, e)
 
     Try
-      ' TipoEvento is a "|"-separated list whose parts begin with a ten-character code. This
-      ' guard checks only the whole string; a single part shorter than ten characters makes
-      ' Substring throw, and GestErr reports it.
+      ' TipoEvento is a "|"-separated list whose parts begin with a ten-character code; a part
+      ' shorter than ten characters matches no code.
       If e.TipoEvento.Trim.Length < 10 Then
         Exit Sub
       End If
 
       For Each sApp As String In e.TipoEvento.Split("|"c)
-        Select Case sApp.Substring(0, 10)
+        Select Case Strings.Left(sApp, 10)
           Case "ELABORAMES"
             ' ELABORAMES progress messages are shown in the status label.
             lbStatus.Text = e.Message
@@ -200,7 +199,7 @@ Partial Public Class FRM15ACTL
       End If
 
       For Each sApp As String In e.TipoEvento.Split("|"c)
-        Select Case sApp.Substring(0, 10)
+        Select Case Strings.Left(sApp, 10)
           Case "ELABORAMES"
         End Select
 

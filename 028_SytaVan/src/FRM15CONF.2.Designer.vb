@@ -339,7 +339,7 @@ Partial Class FRM15CONF
         If e.TipoEvento.Trim.Length >= 10 Then
             sEventi = e.TipoEvento.Split("|"c)
             For nIndice = 0 To sEventi.Length - 1
-                Select Case sEventi(nIndice).Substring(0, 10)
+                Select Case Strings.Left(sEventi(nIndice), 10)
                     Case "AGGBILANC:"
                         Me.edPesoBilancia.Text = CLN__STD.NTSCDec(sEventi(nIndice).Substring(11)).ToString
                 End Select
@@ -354,7 +354,7 @@ Partial Class FRM15CONF
 
             sEventi = e.TipoEvento.Split("|"c)
             For nIndice = 0 To sEventi.Length - 1
-                Select Case sEventi(nIndice).Substring(0, 10)
+                Select Case Strings.Left(sEventi(nIndice), 10)
 
                     Case "AGGRIGLIA:"
                         dcConfSocio.DataSource = dsConf.Tables("RIEPILOGO")

@@ -33,9 +33,8 @@ Public Class FROREGSRE
             Dim xTipoEvento As String()
             For nCnt As Integer = 0 To aTipiEventi.Length - 1
                 Dim curTipoEv As String = aTipiEventi(nCnt)
-                ' Only the first ten characters pick the case, so each part between pipes must be
-                ' at least ten long. A shorter part ends in the Catch below.
-                curTipoEv = curTipoEv.Substring(0, 10)
+                ' Only the first ten characters pick the case; a shorter part matches none.
+                curTipoEv = Strings.Left(curTipoEv, 10)
                 Select Case curTipoEv
                     Case "ELIMINACAU"
                         ' Message must be exactly "row|other". The first part is matched against

@@ -27,13 +27,12 @@ Partial Public Class FRORETOTA
         End If
       End If
 
-      ' Each event code is read from its first 10 characters, so shorter strings stop here before
-      ' Substring can fail.
+      ' Each event code is read from its first 10 characters, so shorter strings stop here.
       If e.TipoEvento.Trim.Length < 10 Then Return
 
       args = e.TipoEvento.Split("|"c)
       For i As Integer = 0 To args.Length - 1
-        Select Case args(i).Substring(0, 10)
+        Select Case Strings.Left(args(i), 10)
 
 
           Case "ELIMINACAU"

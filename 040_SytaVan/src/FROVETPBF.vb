@@ -150,14 +150,14 @@ Public Class FROVETPBF
         End If
         Call MyBase.GestisciEventiEntity(sender, e)
         Try
-            ' The check covers only the whole string, not each segment. Each segment is matched on
-            ' its first 10 characters, and "CODTPBF__:" is exactly 10 long.
+            ' Each segment is matched on its first 10 characters, and "CODTPBF__:" is exactly 10
+            ' long.
             If e.TipoEvento.Length < 10 Then
                 Return
             End If
             arrMsg = e.TipoEvento.Split("|"c)
             For nIndex = 0 To arrMsg.Length - 1
-                Select Case arrMsg(nIndex).Substring(0, 10)
+                Select Case Strings.Left(arrMsg(nIndex), 10)
                     Case "CODTPBF__:"
                         ' Answers the entity with the type code currently shown in the header.
                         e.RetValue = edTb_codtpbf.Text

@@ -80,14 +80,16 @@ Public Class FROVETPBFTests
     End Sub
 
     <Fact>
-    Public Sub EventoCodTpbf_RispostaIlCodiceMostrato_PartiBreviSegnalate()
+    Public Sub EventoCodTpbf_RispostaIlCodiceMostrato_PartiBreviIgnorate()
         Using f = Apri(Of FROVETPBF)()
             f.edTb_codtpbf.Text = "7"
             Dim e As New NTSEventArgs("CODTPBF__:", "")
             f.oCleTpbf.ThrowRemoteEvent(e)
             Assert.Equal("7", e.RetValue)
-            f.oCleTpbf.ThrowRemoteEvent(New NTSEventArgs("CODTPBF__:|X", ""))
-            Assert.Single(NTSMessaggi.Mostrati)
+            e = New NTSEventArgs("X|CODTPBF__:", "")
+            f.oCleTpbf.ThrowRemoteEvent(e)
+            Assert.Equal("7", e.RetValue)
+            Assert.Empty(NTSMessaggi.Mostrati)
         End Using
     End Sub
 
