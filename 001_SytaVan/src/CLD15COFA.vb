@@ -38,7 +38,7 @@ Public Class CLD15COFA
 
         Dim dsUvaTipo As DataTable
 
-        Dim miCount As Integer
+        Dim nSuperficie As Integer
         Dim dsScheda As DataTable
         Dim dsLiquidazione As DataTable
         Try
@@ -116,12 +116,12 @@ Public Class CLD15COFA
 
                         ' Reset per row so a member without productive vineyard rows does not
                         ' inherit the previous member's area.
-                        miCount = 0
+                        nSuperficie = 0
                         If dsLiquidazione.Rows.Count > 0 Then
                             If strTipoPenalita = "D" Then
-                                miCount = NTSCInt(dsLiquidazione.Rows(0)("SupDoc"))
+                                nSuperficie = NTSCInt(dsLiquidazione.Rows(0)("SupDoc"))
                             Else
-                                miCount = NTSCInt(dsLiquidazione.Rows(0)("SupTotale"))
+                                nSuperficie = NTSCInt(dsLiquidazione.Rows(0)("SupTotale"))
                             End If
                         End If
 
@@ -131,7 +131,7 @@ Public Class CLD15COFA
                         strSQL = strSQL & "VALUES (" & CStrSQL(strDitta) & ", " & Instid & ", " & lID_t & ", " & rwUvaTipo("cu_conto") & ", " & CStrSQL(rwUvaTipo("cu_codart")) & ", "
                         ' In type "3", tt_grado holds the area and tt_qualita is always 'O',
                         ' so reports for this type must not read tt_grado as a grade.
-                        strSQL = strSQL & CDblSQL(miCount) & ", 'O', " & CStrSQL(rwUvaTipo("an_descr1")) & ", "
+                        strSQL = strSQL & CDblSQL(nSuperficie) & ", 'O', " & CStrSQL(rwUvaTipo("an_descr1")) & ", "
                         strSQL = strSQL & CStrSQL(rwUvaTipo("an_descr2")) & ", " & CStrSQL(rwUvaTipo("ar_descr")) & ", " & CDblSQL(rwUvaTipo("Netto")) & ");"
 
                         nExec = Execute(strSQL)
@@ -643,11 +643,11 @@ Public Class CLD15COFA
             Dim nTipPaga As Integer = NTSCInt(GetCampoTabella("TABPAGA", "tb_tippaga", "tb_codpaga=" & lcodpaga, dbConn))
             Dim lcodbanc As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_codbanc", "an_conto=" & lConto, dbConn))
             Dim strRifRiba As String = NTSCStr(GetCampoTabella("ANAGRA", "an_rifriba", "an_conto=" & lConto, dbConn))
-            Dim nRappel1 As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_agente", "an_conto=" & lConto, dbConn))
-            Dim nRappel4 As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_abi", "an_conto=" & lConto, dbConn))
-            Dim nRappel5 As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_cab", "an_conto=" & lConto, dbConn))
-            Dim strRappel6 As String = NTSCStr(GetCampoTabella("ANAGRA", "an_banc1", "an_conto=" & lConto, dbConn))
-            Dim strRappel7 As String = NTSCStr(GetCampoTabella("ANAGRA", "an_banc2", "an_conto=" & lConto, dbConn))
+            Dim nAgente As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_agente", "an_conto=" & lConto, dbConn))
+            Dim nAbi As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_abi", "an_conto=" & lConto, dbConn))
+            Dim nCab As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_cab", "an_conto=" & lConto, dbConn))
+            Dim strBanc1 As String = NTSCStr(GetCampoTabella("ANAGRA", "an_banc1", "an_conto=" & lConto, dbConn))
+            Dim strBanc2 As String = NTSCStr(GetCampoTabella("ANAGRA", "an_banc2", "an_conto=" & lConto, dbConn))
 
             If strScaden = "S" Then
 
@@ -675,10 +675,10 @@ Public Class CLD15COFA
                 End If
 
                 strSQL = strSQL & "," & CStrSQL(strAlfdoc) & "," & lNumdoc & ", 'N'," &
-                            lcodpaga & "," & nTipPaga & "," & lcodbanc & ", 0,0,0,0," & nRappel1 & "," &
-                            nRappel4 & "," & nRappel5 & "," & CStrSQL(strRifRiba) & ",0,0," &
+                            lcodpaga & "," & nTipPaga & "," & lcodbanc & ", 0,0,0,0," & nAgente & "," &
+                            nAbi & "," & nCab & "," & CStrSQL(strRifRiba) & ",0,0," &
                             CDblSQL(TotDoc) & ",' ',"
-                strSQL = strSQL & CStrSQL(strRappel6) & "," & CStrSQL(strRappel7) & ",'N', 'N','N',"
+                strSQL = strSQL & CStrSQL(strBanc1) & "," & CStrSQL(strBanc2) & ",'N', 'N','N',"
                 strSQL = strSQL & "NULL,'',NULL,0,0,0,0,0,"
                 ' sc_integr 'N' is the value TestNewDoc filters on, so this row is what blocks
                 ' re-posting the same partita.
@@ -780,9 +780,8 @@ Public Class CLD15COFA
 
                     lriga = lriga + 1
 
-                    ' Both loops keep the name nCauAuto; here it holds CauFat, in the
-                    ' self-invoice loop CauAuto.
-                    Dim nCauAuto As Integer = CauFat
+                    ' The reason code is CauFat here and CauAuto in the self-invoice loop.
+                    Dim nCausale As Integer = CauFat
 
                     Dim strTipodoc As String = "L"
                     ' "A" in strConSottC puts the member line on credit; the "D" values below
@@ -817,14 +816,14 @@ Public Class CLD15COFA
                     Dim strGestDTCiva As String
 
 
-                    lTmconiva = NTSCInt(GetCampoTabella("TABCAUC", "tb_contiva", "tb_codcauc = " & nCauAuto, dbConn))
-                    lTmconiva2 = NTSCInt(GetCampoTabella("TABCAUC", "tb_contiva2", "tb_codcauc = " & nCauAuto, dbConn))
-                    nNumregi2 = NTSCInt(GetCampoTabella("TABCAUC", "tb_numregi2", "tb_codcauc = " & nCauAuto, dbConn))
-                    strTregiva = NTSCStr(GetCampoTabella("TABCAUC", "tb_tipreg", "tb_codcauc = " & nCauAuto, dbConn))
-                    strTregiva2 = NTSCStr(GetCampoTabella("TABCAUC", "tb_tipreg2", "tb_codcauc = " & nCauAuto, dbConn))
+                    lTmconiva = NTSCInt(GetCampoTabella("TABCAUC", "tb_contiva", "tb_codcauc = " & nCausale, dbConn))
+                    lTmconiva2 = NTSCInt(GetCampoTabella("TABCAUC", "tb_contiva2", "tb_codcauc = " & nCausale, dbConn))
+                    nNumregi2 = NTSCInt(GetCampoTabella("TABCAUC", "tb_numregi2", "tb_codcauc = " & nCausale, dbConn))
+                    strTregiva = NTSCStr(GetCampoTabella("TABCAUC", "tb_tipreg", "tb_codcauc = " & nCausale, dbConn))
+                    strTregiva2 = NTSCStr(GetCampoTabella("TABCAUC", "tb_tipreg2", "tb_codcauc = " & nCausale, dbConn))
 
                     'Test se il conto, presileva dalla causale, gestisce le date di competenza
-                    strGestDTCiva = NTSCStr(GetCampoTabella("TABCAUC", "tb_gestdtciva", "tb_codcauc = " & nCauAuto, dbConn))
+                    strGestDTCiva = NTSCStr(GetCampoTabella("TABCAUC", "tb_gestdtciva", "tb_codcauc = " & nCausale, dbConn))
 
                     'Gestisco solo causali con registro IVA acquisti
                     If strTregiva <> strCFCF Then
@@ -881,7 +880,7 @@ Public Class CLD15COFA
                     ' The member line carries year, series and number as its partita, which is
                     ' what TestNewDoc and AggScaden match on. It has no VAT register, so Wripn
                     ' writes no MOVIVA row for it.
-                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCauAuto, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, nTmAnno, strTmSerie, nTmnumdoc1, NTSCDate(TmDataDoc), TmSerie, nTmnumdoc, dbConn)
+                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCausale, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, nTmAnno, strTmSerie, nTmnumdoc1, NTSCDate(TmDataDoc), TmSerie, nTmnumdoc, dbConn)
 
 
                     If Not bPrimaNota Then
@@ -894,7 +893,7 @@ Public Class CLD15COFA
                     End If
 
                     'AGGIORNO IL MONTE PARTITE A COGE SUL FORNITORE
-                    bPrimaNota = AggScaden(CInt(rw("ft_codana")), CStr(DatReg), lNumreg, nCauAuto, TmDataDoc, nTmnumdoc, TmSerie, nTmAnno, strTmSerie, nTmnumdoc1, strConSottC, dImporto, lNumprot, dbConn)
+                    bPrimaNota = AggScaden(CInt(rw("ft_codana")), CStr(DatReg), lNumreg, nCausale, TmDataDoc, nTmnumdoc, TmSerie, nTmAnno, strTmSerie, nTmnumdoc1, strConSottC, dImporto, lNumprot, dbConn)
 
                     If Not bPrimaNota Then
                         'ERRORE IN INSERIMENTO SU PRINOT/MOVIVA/SCADEN
@@ -928,7 +927,7 @@ Public Class CLD15COFA
 
                     ' The sub-account line carries no partita and no document series or
                     ' number; lControp links it to the member account.
-                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCauAuto, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, 0, " ", 0, CDate(TmDataDoc), " ", 0, dbConn)
+                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCausale, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, 0, " ", 0, CDate(TmDataDoc), " ", 0, dbConn)
 
                     If Not bPrimaNota Then
                         'ERRORE IN INSERIMENTO SU PRINOT/MOVIVA/SCADEN
@@ -965,7 +964,7 @@ Public Class CLD15COFA
                     strTregivaRiga = strCFCF
                     nCodIva = NTSCInt(rw("ft_codiva"))
 
-                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCauAuto, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, nTmAnno, strTmSerie, nTmnumdoc1, CDate(TmDataDoc), TmSerie, nTmnumdoc, dbConn)
+                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCausale, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, nTmAnno, strTmSerie, nTmnumdoc1, CDate(TmDataDoc), TmSerie, nTmnumdoc, dbConn)
 
                     If Not bPrimaNota Then
                         'ERRORE IN INSERIMENTO SU PRINOT/MOVIVA/SCADEN
@@ -1044,7 +1043,7 @@ Public Class CLD15COFA
 
                     lriga = lriga + 1
 
-                    Dim nCauAuto As Integer = CauAuto
+                    Dim nCausale As Integer = CauAuto
 
                     Dim strTipodoc As String = "L"
                     Dim strCFCF As String = "A"
@@ -1072,14 +1071,14 @@ Public Class CLD15COFA
                     Dim strGestDTCiva As String
 
 
-                    lTmconiva = NTSCInt(GetCampoTabella("TABCAUC", "tb_contiva", "tb_codcauc = " & nCauAuto, dbConn))
-                    lTmconiva2 = NTSCInt(GetCampoTabella("TABCAUC", "tb_contiva2", "tb_codcauc = " & nCauAuto, dbConn))
-                    nNumregi2 = NTSCInt(GetCampoTabella("TABCAUC", "tb_numregi2", "tb_codcauc = " & nCauAuto, dbConn))
-                    strTregiva = NTSCStr(GetCampoTabella("TABCAUC", "tb_tipreg", "tb_codcauc = " & nCauAuto, dbConn))
-                    strTregiva2 = NTSCStr(GetCampoTabella("TABCAUC", "tb_tipreg2", "tb_codcauc = " & nCauAuto, dbConn))
+                    lTmconiva = NTSCInt(GetCampoTabella("TABCAUC", "tb_contiva", "tb_codcauc = " & nCausale, dbConn))
+                    lTmconiva2 = NTSCInt(GetCampoTabella("TABCAUC", "tb_contiva2", "tb_codcauc = " & nCausale, dbConn))
+                    nNumregi2 = NTSCInt(GetCampoTabella("TABCAUC", "tb_numregi2", "tb_codcauc = " & nCausale, dbConn))
+                    strTregiva = NTSCStr(GetCampoTabella("TABCAUC", "tb_tipreg", "tb_codcauc = " & nCausale, dbConn))
+                    strTregiva2 = NTSCStr(GetCampoTabella("TABCAUC", "tb_tipreg2", "tb_codcauc = " & nCausale, dbConn))
 
                     'Test se il conto, presileva dalla causale, gestisce le date di competenza
-                    strGestDTCiva = NTSCStr(GetCampoTabella("TABCAUC", "tb_gestdtciva", "tb_codcauc = " & nCauAuto, dbConn))
+                    strGestDTCiva = NTSCStr(GetCampoTabella("TABCAUC", "tb_gestdtciva", "tb_codcauc = " & nCausale, dbConn))
 
                     'Gestisco solo causali con registro IVA acquisti
                     If strTregiva <> strCFCF Then
@@ -1129,7 +1128,7 @@ Public Class CLD15COFA
                     strTregivaRiga = " "
                     nCodIva = 0
 
-                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCauAuto, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, nTmAnno, strTmSerie, nTmnumdoc1, NTSCDate(TmDataDoc), TmSerie, nTmnumdoc, dbConn)
+                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCausale, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, nTmAnno, strTmSerie, nTmnumdoc1, NTSCDate(TmDataDoc), TmSerie, nTmnumdoc, dbConn)
 
 
                     If Not bPrimaNota Then
@@ -1142,7 +1141,7 @@ Public Class CLD15COFA
                     End If
 
                     'AGGIORNO IL MONTE PARTITE A COGE SUL FORNITORE
-                    bPrimaNota = AggScaden(CInt(rw("ft_codana")), CStr(DatReg), lNumreg, nCauAuto, TmDataDoc, nTmnumdoc, TmSerie, nTmAnno, strTmSerie, nTmnumdoc1, strConSottC, dImporto, lNumprot, dbConn)
+                    bPrimaNota = AggScaden(CInt(rw("ft_codana")), CStr(DatReg), lNumreg, nCausale, TmDataDoc, nTmnumdoc, TmSerie, nTmAnno, strTmSerie, nTmnumdoc1, strConSottC, dImporto, lNumprot, dbConn)
 
                     If Not bPrimaNota Then
                         'ERRORE IN INSERIMENTO SU PRINOT/MOVIVA/SCADEN
@@ -1174,7 +1173,7 @@ Public Class CLD15COFA
                     strTregivaRiga = " "
                     nCodIva = 0
 
-                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCauAuto, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, 0, " ", 0, CDate(TmDataDoc), " ", 0, dbConn)
+                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCausale, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, 0, " ", 0, CDate(TmDataDoc), " ", 0, dbConn)
 
                     If Not bPrimaNota Then
                         'ERRORE IN INSERIMENTO SU PRINOT/MOVIVA/SCADEN
@@ -1207,7 +1206,7 @@ Public Class CLD15COFA
                     strTregivaRiga = strCFCF
                     nCodIva = NTSCInt(rw("ft_codiva"))
 
-                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCauAuto, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, nTmAnno, strTmSerie, nTmnumdoc1, CDate(TmDataDoc), TmSerie, nTmnumdoc, dbConn)
+                    bPrimaNota = Wripn(DatReg, lNumreg, lriga, lConto, strDescr, nCausale, dImporto, strDarave, nNregiva, strTregivaRiga, nCodIva, dImponib, lNumprot, dImpVal, dImponibval, lControp, nTmAnno, strTmSerie, nTmnumdoc1, CDate(TmDataDoc), TmSerie, nTmnumdoc, dbConn)
 
                     If Not bPrimaNota Then
                         'ERRORE IN INSERIMENTO SU PRINOT/MOVIVA/SCADEN

@@ -33,7 +33,7 @@ Public Module Estensioni
     ''' <param name="pStringa">Stringa da convertire</param>
     Public Function ToCrystalString(ByVal pStringa As String) As String
         'converte lo stringa eliminando i caratteri speciali
-        Dim lStringa As String = pStringa.ToString.Replace("à", "a").Replace("è", "e").Replace("ò", "o").Replace("ù", "u").Replace("ì", "i").Replace("é", "e")
+        Dim lStringa As String = pStringa.Replace("à", "a").Replace("è", "e").Replace("ò", "o").Replace("ù", "u").Replace("ì", "i").Replace("é", "e")
         ' Only the listed lowercase letters are mapped; accented capitals pass through
         ' unchanged.
         lStringa = lStringa.Replace("°", " ").Replace("ç", "c")
