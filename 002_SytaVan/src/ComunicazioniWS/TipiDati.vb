@@ -1,4 +1,4 @@
-' Types the generated classes of this namespace name but the first commit does not hold, in the shape of
+' Types the generated classes of this namespace name but no generated file holds, in the shape of
 ' the code beside them. Members and enum values are those their users imply (the registry's schema is not
 ' in the repository); a class whose members nothing shows is left without members.
 Imports System.Xml.Serialization

@@ -1,4 +1,4 @@
-' The request and response messages of wsRegVinoInterService's operations, which the first commit does not hold:
+' The request and response messages of wsRegVinoInterService's operations, which no generated file holds:
 ' each request carries the login header SOAPAutenticazione, and each message its operation's Input or Output
 ' element where the repository holds that class (InsAggProdSincrSiRPV uses ProdSincrSiRPVInput/Output).
 Namespace VinoWS
