@@ -120,7 +120,7 @@ Partial Public Class CLE15TELE
     End Sub
 
     Public Overridable Sub ControllaArticoli(ByVal Magazzino As Integer, ByVal Tipobf As Integer, ByVal datini As String, ByVal datfin As String, ByVal segna As Boolean)
-        Dim dr As DataTable
+        Dim dtArticoli As DataTable
         Dim lstArticScartati As New List(Of String)
 
         Try
@@ -138,12 +138,12 @@ Partial Public Class CLE15TELE
             esiti = New List(Of String)
             FileEsiti = NomeLog
 
-            dr = oCldTele.ControllaArticoli(strDittaCorrente, Magazzino, Tipobf, datini, datfin, PDB_FamigliaConfezioni)
-            If dr.Rows.Count > 0 Then
+            dtArticoli = oCldTele.ControllaArticoli(strDittaCorrente, Magazzino, Tipobf, datini, datfin, PDB_FamigliaConfezioni)
+            If dtArticoli.Rows.Count > 0 Then
                 If segna Then
                     InserisciSegnalazione("MARCA ARTICOLI SENZA CATEGORIA TELEMATICA PER ESCLUDERLI DAL CONTROLLO")
                     InserisciSegnalazione(" ")
-                    For Each myRow As DataRow In dr.Rows
+                    For Each myRow As DataRow In dtArticoli.Rows
                         ' marco l'articolo
                         oCldTele.MarcaArticolo(strDittaCorrente, NTSCStr(myRow("mm_codart")))
 
@@ -157,7 +157,7 @@ Partial Public Class CLE15TELE
                 Else
                     InserisciSegnalazione("ARTICOLI SENZA CATEGORIA TELEMATICA NEI MOVIMENTI DEL PERIODO INDICATO")
                     InserisciSegnalazione(" ")
-                    For Each myRow As DataRow In dr.Rows
+                    For Each myRow As DataRow In dtArticoli.Rows
                         If Not lstArticScartati.Contains(NTSCStr(myRow("mm_codart"))) Then
                             lstArticScartati.Add(NTSCStr(myRow("mm_codart")))
                             InserisciSegnalazione("CODICE " & NTSCStr(myRow("mm_codart")) & " " & NTSCStr(myRow("ar_descr")))

@@ -121,25 +121,25 @@ Partial Public Class CLE15TELE
                             Else
                                 Call InserisciSegnalazione($"Il soggetto {NTSCStr(.Item("an_conto"))} {NTSCStr(.Item("an_descr1"))} non ha il CAP, non è possibile inviarlo al SIAN.")
                             End If
-                            Dim o As String = ""
+                            Dim strCodIstat As String = ""
 
                             ' The ISTAT code is looked up by town code first, then by town name. A
                             ' result of "0" or blank counts as not found.
                             If NTSCStr(.Item("an_codcomu")).Trim > "" Then
-                                o = oCldTele.GetCampoTabella("COMUNI", "co_codistat", $"co_codcomu={CStrSQL(.Item("an_codcomu"))}")
+                                strCodIstat = oCldTele.GetCampoTabella("COMUNI", "co_codistat", $"co_codcomu={CStrSQL(.Item("an_codcomu"))}")
                             End If
 
-                            If o = "0" Or o.Trim = "" Then
-                                o = oCldTele.GetCampoTabella("COMUNI", "co_codistat", $"co_denom={CStrSQL(NTSCStr(.Item("an_citta")).Trim)}")
+                            If strCodIstat = "0" Or strCodIstat.Trim = "" Then
+                                strCodIstat = oCldTele.GetCampoTabella("COMUNI", "co_codistat", $"co_denom={CStrSQL(NTSCStr(.Item("an_citta")).Trim)}")
                             End If
 
-                            If o = "0" Or o.Trim = "" Then
+                            If strCodIstat = "0" Or strCodIstat.Trim = "" Then
                                 Call InserisciSegnalazione($"Il soggetto {NTSCStr(.Item("an_conto"))} {NTSCStr(.Item("an_descr1"))} non ha una città di residenza valida, non è possibile inviarlo al SIAN. Verificare il codice ISTAT del comune di residenza.")
                                 ' Cleared so that Comune is left empty rather than holding "0".
-                                o = ""
+                                strCodIstat = ""
                             End If
 
-                            odSog.Comune = o
+                            odSog.Comune = strCodIstat
 
                         End If
 

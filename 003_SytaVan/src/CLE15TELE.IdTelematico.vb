@@ -56,10 +56,10 @@ Partial Public Class CLE15TELE
 
                         Dim um = NTSCStr(rwO("ar_unmis"))
                         ' The parameter holds the carton and box units, separated by ";".
-                        Dim l = New List(Of String)(UMCartoneScatola.Split(";"c))
+                        Dim lstUMCartoneScatola = New List(Of String)(UMCartoneScatola.Split(";"c))
                         ' Example: a carton unit of 6 bottles with ar_conver 4.5 and a quantity of
                         ' 2 gives NumConf 12 and VolNominale 0.75.
-                        If NTSCDec(rwO("ar_qtacon2")) > 1 And l.Contains(um) Then
+                        If NTSCDec(rwO("ar_qtacon2")) > 1 And lstUMCartoneScatola.Contains(um) Then
                             oParti.NumConf = NTSCInt(QtaMov) * NTSCInt(rwO("ar_qtacon2"))
                             oParti.VolNominale = Math.Round(NTSCDec(rwO("ar_conver")) / NTSCInt(rwO("ar_qtacon2")), 3, MidpointRounding.AwayFromZero)
                         Else
@@ -107,10 +107,9 @@ Partial Public Class CLE15TELE
 
     Public Overridable Function GestioneIdTelematico(rwO As DataRow, bConfezionatoSenzaCertificato As Boolean) As Tuple(Of String, String, String, String, String, Short, Decimal)
 
-        Dim InterrompiConWarning As Boolean = False
+        Dim VinoCertificato As Boolean = False
         ' The ByRef flag comes back True only when a certificate number was appended to the code.
-        ' So InterrompiConWarning here means "certificate present".
-        GestioneIdTelematico = componiIdTelematico(rwO, bConfezionatoSenzaCertificato, InterrompiConWarning)
+        GestioneIdTelematico = componiIdTelematico(rwO, bConfezionatoSenzaCertificato, VinoCertificato)
 
         ' Codes longer than 100 characters are reported, but the value is still returned.
         If GestioneIdTelematico.Item1.Length > 100 Then
@@ -121,7 +120,7 @@ Partial Public Class CLE15TELE
 
         ' A wine marked "1" must not carry a certificate. Certified wine ("2") needs one when bulk
         ' or bottled without label, but not when packaged.
-        If InterrompiConWarning Then
+        If VinoCertificato Then
             If NTSCStr(rwO("ar_hhattocert")) = "1" Then 'vino atto
                 InserisciSegnalazione(String.Format("Articolo {0} è un vino atto, ma è stato indicato un certificato sul documento {1} {2} {3} {4}. Non è possibile inviarlo al SIAN.",
                                                             NTSCStr(rwO("mm_codart")), TraduciTipoDocumento(NTSCStr(rwO("tm_tipork")).Trim),
@@ -144,8 +143,8 @@ Partial Public Class CLE15TELE
     End Function
 
     Public Overridable Function componiIdTelematico(rwO As DataRow, bConfezionatoSenzaCertificato As Boolean) As Tuple(Of String, String, String, String, String, Short, Decimal)
-        Dim d As Boolean = False
-        Return componiIdTelematico(rwO, bConfezionatoSenzaCertificato, d)
+        Dim VinoCertificato As Boolean = False
+        Return componiIdTelematico(rwO, bConfezionatoSenzaCertificato, VinoCertificato)
     End Function
 
 
@@ -312,8 +311,8 @@ Partial Public Class CLE15TELE
     Public Overridable Function PDB_VerificaUM(Categoria As String, Unmis As String, Confez2 As String, unmis2 As String) As String
 
         ' LT, LT. and L. are normalised to L, and KG. to KG, before comparing.
-        Dim cat As String = CStr(oCldTele.GetCampoTabella("TABHHCT", "tb_unmis", "tb_codhhct = " & CStrSQL(Categoria))).ToUpper
-        Dim um As String = CStr(Unmis).ToUpper
+        Dim cat As String = oCldTele.GetCampoTabella("TABHHCT", "tb_unmis", "tb_codhhct = " & CStrSQL(Categoria)).ToUpper
+        Dim um As String = Unmis.ToUpper
         If um = "LT" Then
             um = "L"
         End If
@@ -327,7 +326,7 @@ Partial Public Class CLE15TELE
             um = "KG"
         End If
 
-        Dim um2 As String = CStr(unmis2).ToUpper
+        Dim um2 As String = unmis2.ToUpper
         If um2 = "LT" Then
             um2 = "L"
         End If
@@ -341,7 +340,7 @@ Partial Public Class CLE15TELE
             um2 = "KG"
         End If
 
-        Dim cfz2 As String = CStr(Confez2).ToUpper
+        Dim cfz2 As String = Confez2.ToUpper
         If cfz2 = "LT" Then
             cfz2 = "L"
         End If

@@ -26,10 +26,10 @@ Partial Public Class CLE15TELE
                 .GgInvecchiamento = NTSCInt(rwO("ar_hhgginvecchiam"))
                 }
             'controllo UM
-            Dim fCT = (PDB_VerificaUM(NTSCStr(rwO("ar_hhcodcategoria")), NTSCStr(rwO("ar_unmis")), NTSCStr(rwO("ar_confez2")), NTSCStr(rwO("ar_unmis2"))))
+            Dim errUM = (PDB_VerificaUM(NTSCStr(rwO("ar_hhcodcategoria")), NTSCStr(rwO("ar_unmis")), NTSCStr(rwO("ar_confez2")), NTSCStr(rwO("ar_unmis2"))))
             ' Unit and DOP-IGP problems only add warnings. The product is still built and added.
-            If fCT > "" Then
-                InserisciSegnalazione("Articolo " & NTSCStr(rwO("mm_codart")) & " con unità di misura non corretta non è possibile inviarlo al SIAN. " & fCT & ".")
+            If errUM > "" Then
+                InserisciSegnalazione("Articolo " & NTSCStr(rwO("mm_codart")) & " con unità di misura non corretta non è possibile inviarlo al SIAN. " & errUM & ".")
             End If
             'controllo dopigp
             Dim errdopigp As String = PDB_ControlloDOPIGP(prod.CodDopIgp)
@@ -145,8 +145,8 @@ Partial Public Class CLE15TELE
     Public Overridable Function ControlloUMCategoria(ByVal rwO As DataRow, ByVal QtaMov As Decimal) As Decimal
         Dim cat As String = NTSCStr(rwO("mm_ump")).ToUpper.Trim
         Dim arunmis As String = NTSCStr(rwO("ar_unmis")).ToUpper.Trim
-        Dim arunmis2 As String = NTSCStr(rwO("ar_confez2")).ToUpper.Trim
-        Dim arunmis3 As String = NTSCStr(rwO("ar_unmis2")).ToUpper.Trim
+        Dim arconfez2 As String = NTSCStr(rwO("ar_confez2")).ToUpper.Trim
+        Dim arunmis2 As String = NTSCStr(rwO("ar_unmis2")).ToUpper.Trim
         Dim htUMCat As String = NTSCStr(Me.oCldTele.GetCampoTabella("TABHHCT", "tb_unmis", "tb_codhhct=" & CStrSQL(rwO("ar_hhcodcategoria")))).ToUpper.Trim
         ' Only the document and article units are normalised to L or KG. The category unit is just
         ' upper-cased and trimmed, so it must already be stored in that form.
@@ -157,17 +157,17 @@ Partial Public Class CLE15TELE
         If arunmis = "LT" Then arunmis = "L"
         If arunmis = "LT." Then arunmis = "L"
         If arunmis = "L." Then arunmis = "L"
-        If arunmis2 = "L." Then arunmis2 = "L"
+        If arconfez2 = "L." Then arconfez2 = "L"
+        If arconfez2 = "LT" Then arconfez2 = "L"
+        If arconfez2 = "LT." Then arconfez2 = "L"
         If arunmis2 = "LT" Then arunmis2 = "L"
         If arunmis2 = "LT." Then arunmis2 = "L"
-        If arunmis3 = "LT" Then arunmis3 = "L"
-        If arunmis3 = "LT." Then arunmis3 = "L"
-        If arunmis3 = "L." Then arunmis3 = "L"
+        If arunmis2 = "L." Then arunmis2 = "L"
 
         If cat = "KG." Then cat = "KG"
         If arunmis = "KG." Then arunmis = "KG"
+        If arconfez2 = "KG." Then arconfez2 = "KG"
         If arunmis2 = "KG." Then arunmis2 = "KG"
-        If arunmis3 = "KG." Then arunmis3 = "KG"
 
         Dim bFlagControllo As Boolean = False
         ' If no unit matches, the quantity is still returned unchanged. Only a warning marks it.
@@ -179,12 +179,12 @@ Partial Public Class CLE15TELE
 
         ' Both conversions run if both secondary units equal the category unit. Example: 750 with
         ' ar_qtacon2 0.75 gives 1000, and 10 / 3 gives 3.333, with halves rounded away from zero.
-        If cat <> htUMCat And arunmis2 = htUMCat Then
+        If cat <> htUMCat And arconfez2 = htUMCat Then
             'prendo la prima unità di misura
             ControlloUMCategoria = Math.Round(ControlloUMCategoria / NTSCDec(rwO("ar_qtacon2")), 3, MidpointRounding.AwayFromZero)
             bFlagControllo = True
         End If
-        If cat <> htUMCat And arunmis3 = htUMCat Then
+        If cat <> htUMCat And arunmis2 = htUMCat Then
             'prendo la prima unità di misura
             ControlloUMCategoria = Math.Round(ControlloUMCategoria * NTSCDec(rwO("ar_conver")), 3, MidpointRounding.AwayFromZero)
             bFlagControllo = True

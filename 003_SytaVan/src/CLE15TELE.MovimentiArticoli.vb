@@ -18,15 +18,15 @@ Partial Public Class CLE15TELE
         Dim InfoStampa As Stampe
         Dim oProdotto As cProdotto
         Dim oOperazione As cOperazione
-        Dim nRigheAgg, numOperazione, NumRigaLibera, contadoc As Integer
-        Dim annoCorrente, contaVasca As Integer
+        Dim nRigheAgg, numOperazione, posPrecedente, contadoc As Integer
+        Dim annoCorrente, posPrecedenteReale As Integer
         Dim serieDocCorrente, TipoDoc As String
         Dim numDocCorrente As Integer
         Dim QuantMovimento As Decimal
         Dim bInclude As Boolean
         Dim strDocCorrente As String
         Dim TotUMQuant As Decimal
-        Dim InfoPartita As String
+        Dim SuffissoNumeroEsterno As String
 
         ds = New DataSet
 
@@ -34,7 +34,7 @@ Partial Public Class CLE15TELE
         If oCldTele.LeggiMovimenti(strDittaCorrente, Magazzino, Tipobf, datini, datfin, FamigliaConfezioni, ds) Then
             Segnalazione = False
 
-            InfoPartita = ""
+            SuffissoNumeroEsterno = ""
             For Each drMovimento As DataRow In ds.Tables("MOVMAG").Rows
                 ' Rows must arrive grouped by document: a change in year, series, type or number
                 ' starts a new document, so a document whose rows are not contiguous is listed and
@@ -84,10 +84,10 @@ Partial Public Class CLE15TELE
                     'inizializzo i contatori
                     nRigheAgg = 0
                     numOperazione = 1
-                    contaVasca = 0
-                    NumRigaLibera = 0
+                    posPrecedenteReale = 0
+                    posPrecedente = 0
                     bInclude = False
-                    InfoPartita = ""
+                    SuffissoNumeroEsterno = ""
                     ' Invoices of type C or F and operations with exemption code "3" skip the
                     ' subject check. For them bInclude stays False. The commit account is checked
                     ' before the main account, and both write the same ByRef flag.
@@ -236,20 +236,20 @@ Partial Public Class CLE15TELE
                     oOperazione.CodCommittente = ""
                 End If
 
-                ValutaOperazioni(oOperazione, numOperazione, NumRigaLibera, contaVasca, nRigheAgg, InfoPartita, drMovimento, infocert.Item1)
+                ValutaOperazioni(oOperazione, numOperazione, posPrecedente, posPrecedenteReale, nRigheAgg, SuffissoNumeroEsterno, drMovimento, infocert.Item1)
 
                 oOperazione.DataOperazione = NTSCDate(drMovimento("tm_datdoc"))
 
-                Dim operazioneTemp As Boolean = True
+                Dim nuovaOperazione As Boolean = True
                 ' The row-count check runs only once the document has reached 10 added rows.
                 If nRigheAgg >= 10 Then
-                    ControllaNumeroRigheDocumenti(EvidenziaDoc10Righe, oOperazione, nRigheAgg, InfoPartita, drMovimento)
+                    ControllaNumeroRigheDocumenti(EvidenziaDoc10Righe, oOperazione, nRigheAgg, SuffissoNumeroEsterno, drMovimento)
                 End If
 
                 'Controllo se e' presente in lista
                 If Operazioni.Contains(oOperazione) Then
                     oOperazione = Operazioni.Item(Operazioni.IndexOf(oOperazione))
-                    operazioneTemp = False
+                    nuovaOperazione = False
                 End If
 
                 oOperazione.EsoneroDeroga = NTSCStr(drMovimento("tm_codhhod")).Trim()
@@ -312,7 +312,7 @@ Partial Public Class CLE15TELE
                 End If
                 ' An operation taken from the list keeps its products; only a new one starts an
                 ' empty list.
-                If operazioneTemp Then
+                If nuovaOperazione Then
                     oOperazione.Prodotto = New List(Of cProdotto)
                 End If
 
@@ -387,11 +387,11 @@ Partial Public Class CLE15TELE
                 End If
 
                 'Controlli Aggiuntivi
-                ControlliAggiuntivi(oProdotto, oOperazione, numOperazione, contaVasca, nRigheAgg, drMovimento, aggiungiProdotto)
+                ControlliAggiuntivi(oProdotto, oOperazione, numOperazione, posPrecedenteReale, nRigheAgg, drMovimento, aggiungiProdotto)
 
 
                 'Inserisco l'operazione nella lista
-                If operazioneTemp Then
+                If nuovaOperazione Then
                     ' Only a newly built operation is added, so each operation appears once.
                     Operazioni.Add(oOperazione)
                 End If

@@ -179,8 +179,8 @@ Partial Public Class CLE15TELE
                     If Not oAnagrafica Is Nothing Then
                         ' One warning is added for each variety with a positive percentage, so one
                         ' row can produce several identical warnings.
-                        For Each oView As cVarieta In oAnagrafica.Varieta
-                            If oView.Percentuale > 0 Then InserisciSegnalazione(String.Format("Nel documento {0} {1} {2} {3} alla riga {4} l'articolo non deve avere la percentuale varietale. ", TraduciTipoDocumento(NTSCStr(rwO("tm_tipork")).Trim()), NTSCStr(rwO("tm_anno")).Trim(), NTSCStr(rwO("tm_serie")).Trim(), NTSCInt(rwO("tm_numdoc")), NTSCInt(rwO("mm_riga"))))
+                        For Each oVarieta As cVarieta In oAnagrafica.Varieta
+                            If oVarieta.Percentuale > 0 Then InserisciSegnalazione(String.Format("Nel documento {0} {1} {2} {3} alla riga {4} l'articolo non deve avere la percentuale varietale. ", TraduciTipoDocumento(NTSCStr(rwO("tm_tipork")).Trim()), NTSCStr(rwO("tm_anno")).Trim(), NTSCStr(rwO("tm_serie")).Trim(), NTSCInt(rwO("tm_numdoc")), NTSCInt(rwO("mm_riga"))))
                         Next
                     End If
                 End If
