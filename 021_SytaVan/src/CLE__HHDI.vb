@@ -207,10 +207,10 @@ Public Class CLE__HHDI
 
         Dim dttCredenziali As New DataTable
         Dim dttSian As New Dictionary(Of String, DatiDopIgp)
-        Dim dttAggiunti As New List(Of String)
-        Dim dttModificati As New List(Of String)
-        Dim dttEliminati As New List(Of String)
-        Dim dttNonEliminati As New Dictionary(Of String, List(Of String))
+        Dim lstAggiunti As New List(Of String)
+        Dim lstModificati As New List(Of String)
+        Dim lstEliminati As New List(Of String)
+        Dim dicNonEliminati As New Dictionary(Of String, List(Of String))
 
         Try
 
@@ -224,18 +224,18 @@ Public Class CLE__HHDI
                 ' Rows(0) assumes LeggiCredenziali returns at least one row when it succeeds.
                 If LeggiCodiciDaSian(NTSCStr(dttCredenziali.Rows(0)("tb_utentews")), NTSCStr(dttCredenziali.Rows(0)("tb_passwordws")), dttSian) Then
 
-                    For Each FlagInSian In dttSian
+                    For Each DopIgpSian In dttSian
 
                         ' The lookup runs against the dataset loaded in Apri, not the database.
-                        Dim drHhdi() As DataRow = dsShared.Tables("TABHHDI").Select($"tb_codhhdi = {CStrSQL(FlagInSian.Value.CodiceDopIgp)}")
+                        Dim drHhdi() As DataRow = dsShared.Tables("TABHHDI").Select($"tb_codhhdi = {CStrSQL(DopIgpSian.Value.CodiceDopIgp)}")
 
                         If drHhdi.Length = 0 Then
                             'Non trovato, da inserire
-                            oCldHhdi.AggiornaCodiceDopIgp("N", FlagInSian.Value.CodiceDopIgp, FlagInSian.Value.Descrizione, FlagInSian.Value.Tipo, FlagInSian.Value.CodicePregresso, dttAggiunti, dttModificati, dttEliminati)
+                            oCldHhdi.AggiornaCodiceDopIgp("N", DopIgpSian.Value.CodiceDopIgp, DopIgpSian.Value.Descrizione, DopIgpSian.Value.Tipo, DopIgpSian.Value.CodicePregresso, lstAggiunti, lstModificati, lstEliminati)
                         Else
                             'Aggiorno solo se cambiato
-                            If FlagInSian.Value.Descrizione <> NTSCStr(drHhdi(0)("tb_deshhdi")).Trim OrElse FlagInSian.Value.CodicePregresso <> NTSCStr(drHhdi(0)("tb_codalt")).Trim Then
-                                oCldHhdi.AggiornaCodiceDopIgp("M", FlagInSian.Value.CodiceDopIgp, FlagInSian.Value.Descrizione, FlagInSian.Value.Tipo, FlagInSian.Value.CodicePregresso, dttAggiunti, dttModificati, dttEliminati)
+                            If DopIgpSian.Value.Descrizione <> NTSCStr(drHhdi(0)("tb_deshhdi")).Trim OrElse DopIgpSian.Value.CodicePregresso <> NTSCStr(drHhdi(0)("tb_codalt")).Trim Then
+                                oCldHhdi.AggiornaCodiceDopIgp("M", DopIgpSian.Value.CodiceDopIgp, DopIgpSian.Value.Descrizione, DopIgpSian.Value.Tipo, DopIgpSian.Value.CodicePregresso, lstAggiunti, lstModificati, lstEliminati)
 
                             End If
                         End If
@@ -245,40 +245,40 @@ Public Class CLE__HHDI
                     For Each rowHhdi As DataRow In dsShared.Tables("TABHHDI").Rows
 
                         ' A local code missing from SIAN is removed only when VerificaCodiceDopIgp
-                        ' allows it. Codes still in use on an article go into dttNonEliminati and
+                        ' allows it. Codes still in use on an article go into dicNonEliminati and
                         ' are logged as not removed.
                         If Not dttSian.ContainsKey(NTSCStr(rowHhdi("tb_codhhdi"))) Then
-                            If oCldHhdi.VerificaCodiceDopIgp(NTSCStr(rowHhdi("tb_codhhdi")), dttNonEliminati) Then
-                                oCldHhdi.AggiornaCodiceDopIgp("E", NTSCStr(rowHhdi("tb_codhhdi")), "", "", "", dttAggiunti, dttModificati, dttEliminati)
+                            If oCldHhdi.VerificaCodiceDopIgp(NTSCStr(rowHhdi("tb_codhhdi")), dicNonEliminati) Then
+                                oCldHhdi.AggiornaCodiceDopIgp("E", NTSCStr(rowHhdi("tb_codhhdi")), "", "", "", lstAggiunti, lstModificati, lstEliminati)
                             End If
                         End If
 
                     Next
 
                     LogWrite("Codici aggiunti:", False)
-                    For Each Cod As String In dttAggiunti
+                    For Each Cod As String In lstAggiunti
                         LogWrite($"{Cod}", False)
                     Next
 
                     LogWrite("Codici modificati:", False)
-                    For Each Cod As String In dttModificati
+                    For Each Cod As String In lstModificati
                         LogWrite($"{Cod}", False)
                     Next
 
                     LogWrite("Codici eliminati:", False)
-                    For Each Cod As String In dttEliminati
+                    For Each Cod As String In lstEliminati
                         LogWrite($"{Cod}", False)
                     Next
 
                     LogWrite("Codici da eliminare ma in uso su almeno un articolo:", False)
-                    For Each Cod As KeyValuePair(Of String, List(Of String)) In dttNonEliminati
+                    For Each Cod As KeyValuePair(Of String, List(Of String)) In dicNonEliminati
                         LogWrite($"{Cod.Key}", False)
                         For Each Articolo As String In Cod.Value
                             LogWrite($"-- Articolo: {Articolo}", False)
                         Next
                     Next
 
-                    If dttAggiunti.Count > 0 OrElse dttModificati.Count > 0 OrElse dttEliminati.Count > 0 OrElse dttNonEliminati.Count > 0 Then
+                    If lstAggiunti.Count > 0 OrElse lstModificati.Count > 0 OrElse lstEliminati.Count > 0 OrElse dicNonEliminati.Count > 0 Then
                         LogWrite("", True)
                     End If
 
@@ -380,18 +380,18 @@ Public Class CLE__HHDI
                 'Controllo esito
                 If output.Esito Is Nothing Then
 
-                    For Each FlagInSian As SytaVan.VinoWS.ListaDopIgp In output.ListaDopIgp
+                    For Each DopIgpSian As SytaVan.VinoWS.ListaDopIgp In output.ListaDopIgp
 
                         ' Codes are trimmed before use as keys. If the response repeats a code,
                         ' the later entry overwrites the earlier one.
-                        If Not dttSian.ContainsKey(FlagInSian.CodDopIgp.Trim) Then
-                            dttSian.Add(FlagInSian.CodDopIgp.Trim, New DatiDopIgp)
+                        If Not dttSian.ContainsKey(DopIgpSian.CodDopIgp.Trim) Then
+                            dttSian.Add(DopIgpSian.CodDopIgp.Trim, New DatiDopIgp)
                         End If
-                        With dttSian(FlagInSian.CodDopIgp.Trim)
-                            .CodiceDopIgp = FlagInSian.CodDopIgp.Trim
-                            .Descrizione = EliminaNonAscii(FlagInSian.Descrizione.Trim)
-                            .Tipo = FlagInSian.TipologiaVino.Trim
-                            .CodicePregresso = EliminaNonAscii(NTSCStr(FlagInSian.CodPregresso).Trim)
+                        With dttSian(DopIgpSian.CodDopIgp.Trim)
+                            .CodiceDopIgp = DopIgpSian.CodDopIgp.Trim
+                            .Descrizione = EliminaNonAscii(DopIgpSian.Descrizione.Trim)
+                            .Tipo = DopIgpSian.TipologiaVino.Trim
+                            .CodicePregresso = EliminaNonAscii(NTSCStr(DopIgpSian.CodPregresso).Trim)
                         End With
 
                     Next
