@@ -524,7 +524,7 @@ Partial Public Class FRM15HHAL
             strFormula = ""
             vetStampe = oMenu.ReportPEInit(oApp.Ditta, Me, "BS15HHAL", "Reports1", " ", 0, nDestin, "BS15HHAL.RPT", False, "Aliquote Accisa", False)
 
-            'rif.Bug Report #1184872
+            ' With no report set up (Nothing), nothing is printed.
             If vetStampe Is Nothing Then
                 Exit Sub
             End If
