@@ -74,25 +74,22 @@ Public Class CLD15ANCO
 
 				' Calcolo valore iva 
 				Dim riga As DataRow
-				Dim rigaO As DataRow
 				Dim strTemp As String
 				For Each riga In ds.Tables("TABHHSOCI").Rows()
-					rigaO = riga
-
-					rigaO("xx_codiva") = ""
-					rigaO("xx_rappresentante") = ""
+					riga("xx_codiva") = ""
+					riga("xx_rappresentante") = ""
 
 					' A code of 0 or less means no VAT code, so the description stays empty.
-					If NTSCInt(rigaO("an_codiva")) > 0 Then
+					If NTSCInt(riga("an_codiva")) > 0 Then
 						strResult = ""
-						If ValCodiceDb(rigaO("an_codiva").ToString, strDitta, "TABCIVA", "N", strResult) Then
-							rigaO("xx_codiva") = strResult
+						If ValCodiceDb(riga("an_codiva").ToString, strDitta, "TABCIVA", "N", strResult) Then
+							riga("xx_codiva") = strResult
 						End If
 					End If
 
-					If NTSCInt(rigaO("an_rappresentante")) > 0 Then
+					If NTSCInt(riga("an_rappresentante")) > 0 Then
 						strResult = ""
-						If ValCodiceDb(rigaO("an_rappresentante").ToString, strDitta, "ANAGRA", "N", strResult, dstTemp) Then
+						If ValCodiceDb(riga("an_rappresentante").ToString, strDitta, "ANAGRA", "N", strResult, dstTemp) Then
 							If dstTemp.Rows.Count = 1 Then
 
 								' Creo la descrizione del rappresentante
@@ -100,12 +97,11 @@ Public Class CLD15ANCO
 								strTemp += NTSCStr(dstTemp.Rows(0).Item("an_descr2")) + vbCrLf
 								strTemp += NTSCStr(dstTemp.Rows(0).Item("an_indir")) + vbCrLf
 								strTemp += NTSCStr(dstTemp.Rows(0).Item("an_cap")) + " " + NTSCStr(dstTemp.Rows(0).Item("an_citta")) + " " + NTSCStr(dstTemp.Rows(0).Item("an_prov"))
-								rigaO("xx_rappresentante") = strTemp
+								riga("xx_rappresentante") = strTemp
 
 							End If
 						End If
 					End If
-					rigaO = Nothing
 				Next
 
 
@@ -125,53 +121,50 @@ Public Class CLD15ANCO
 
 				' Calcolo della descrizione delle uva
 				For Each riga In ds.Tables("TABHHVISO").Rows()
-					rigaO = riga
-
-					rigaO("xx_desuva") = ""
-					rigaO("xx_desuva1") = ""
-					rigaO("xx_desuva2") = ""
-					rigaO("xx_desuva3") = ""
-					rigaO("xx_desuva4") = ""
-					rigaO("xx_desuva5") = ""
+					riga("xx_desuva") = ""
+					riga("xx_desuva1") = ""
+					riga("xx_desuva2") = ""
+					riga("xx_desuva3") = ""
+					riga("xx_desuva4") = ""
+					riga("xx_desuva5") = ""
 
 					' A blank variety code is not looked up, and its description stays empty.
-					If NTSCStr(rigaO("vs_codiceuva")) > "" Then
+					If NTSCStr(riga("vs_codiceuva")) > "" Then
 						strResult = ""
-						If ValCodiceDb(rigaO("vs_codiceuva").ToString, strDitta, "ARTICO", "S", strResult) Then
-							rigaO("xx_desuva") = strResult
+						If ValCodiceDb(riga("vs_codiceuva").ToString, strDitta, "ARTICO", "S", strResult) Then
+							riga("xx_desuva") = strResult
 						End If
 					End If
-					If NTSCStr(rigaO("vs_codiceuva1")) > "" Then
+					If NTSCStr(riga("vs_codiceuva1")) > "" Then
 						strResult = ""
-						If ValCodiceDb(rigaO("vs_codiceuva1").ToString, strDitta, "ARTICO", "S", strResult) Then
-							rigaO("xx_desuva1") = strResult
+						If ValCodiceDb(riga("vs_codiceuva1").ToString, strDitta, "ARTICO", "S", strResult) Then
+							riga("xx_desuva1") = strResult
 						End If
 					End If
-					If NTSCStr(rigaO("vs_codiceuva2")) > "" Then
+					If NTSCStr(riga("vs_codiceuva2")) > "" Then
 						strResult = ""
-						If ValCodiceDb(rigaO("vs_codiceuva2").ToString, strDitta, "ARTICO", "S", strResult) Then
-							rigaO("xx_desuva2") = strResult
+						If ValCodiceDb(riga("vs_codiceuva2").ToString, strDitta, "ARTICO", "S", strResult) Then
+							riga("xx_desuva2") = strResult
 						End If
 					End If
-					If NTSCStr(rigaO("vs_codiceuva3")) > "" Then
+					If NTSCStr(riga("vs_codiceuva3")) > "" Then
 						strResult = ""
-						If ValCodiceDb(rigaO("vs_codiceuva3").ToString, strDitta, "ARTICO", "S", strResult) Then
-							rigaO("xx_desuva3") = strResult
+						If ValCodiceDb(riga("vs_codiceuva3").ToString, strDitta, "ARTICO", "S", strResult) Then
+							riga("xx_desuva3") = strResult
 						End If
 					End If
-					If NTSCStr(rigaO("vs_codiceuva4")) > "" Then
+					If NTSCStr(riga("vs_codiceuva4")) > "" Then
 						strResult = ""
-						If ValCodiceDb(rigaO("vs_codiceuva4").ToString, strDitta, "ARTICO", "S", strResult) Then
-							rigaO("xx_desuva4") = strResult
+						If ValCodiceDb(riga("vs_codiceuva4").ToString, strDitta, "ARTICO", "S", strResult) Then
+							riga("xx_desuva4") = strResult
 						End If
 					End If
-					If NTSCStr(rigaO("vs_codiceuva5")) > "" Then
+					If NTSCStr(riga("vs_codiceuva5")) > "" Then
 						strResult = ""
-						If ValCodiceDb(rigaO("vs_codiceuva5").ToString, strDitta, "ARTICO", "S", strResult) Then
-							rigaO("xx_desuva5") = strResult
+						If ValCodiceDb(riga("vs_codiceuva5").ToString, strDitta, "ARTICO", "S", strResult) Then
+							riga("xx_desuva5") = strResult
 						End If
 					End If
-					rigaO = Nothing
 				Next
 
 
@@ -187,16 +180,13 @@ Public Class CLD15ANCO
 
 				' Calcolo della descrizione delle uva
 				For Each riga In ds.Tables("TABUVA").Rows()
-					rigaO = riga
-
-					rigaO("xx_descrizione") = ""
-					If NTSCStr(rigaO("tb_coduva")) > "" Then
+					riga("xx_descrizione") = ""
+					If NTSCStr(riga("tb_coduva")) > "" Then
 						strResult = ""
-						If ValCodiceDb(rigaO("tb_coduva").ToString, strDitta, "ARTICO", "S", strResult) Then
-							rigaO("xx_descrizione") = strResult
+						If ValCodiceDb(riga("tb_coduva").ToString, strDitta, "ARTICO", "S", strResult) Then
+							riga("xx_descrizione") = strResult
 						End If
 					End If
-					rigaO = Nothing
 				Next
 
 				GetData = True

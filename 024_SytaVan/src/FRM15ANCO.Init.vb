@@ -78,9 +78,9 @@ Partial Public Class FRM15ANCO
             Me.cbAn_tipcon.NTSSetParam("Tipo controllo supero")
             Me.cbAn_tipsup.NTSSetParam("Tipo supero quant./perc.")
 
-            DirectCast(Me.edAn_codiva, NTSTextBox).NTSSetParamZoom("ZOOMTABCIVA")
+            Me.edAn_codiva.NTSSetParamZoom("ZOOMTABCIVA")
             ' The member code is the only field marked as required.
-            DirectCast(Me.edAn_conto, NTSTextBox).NTSSetRichiesto()
+            Me.edAn_conto.NTSSetRichiesto()
 
             Me.grvTerreni.NTSSetParam(oMenu, oApp.Tr(Me, 128230023168975422, "Griglia riepilogo terreni"))
             Me.tb_coduva.NTSSetParamSTR(oMenu, "Uva", 18, False)
@@ -178,10 +178,10 @@ Partial Public Class FRM15ANCO
     ''' </summary>
     Public Overridable Sub CaricaCombo()
 
-        Dim dttFatturaAuto As New DataTable
+        Dim dttAssegno As New DataTable
         Dim dttStatoSelez As New DataTable
         Dim dttConfTot As New DataTable
-        Dim dttControllo As New DataTable
+        Dim dttFatturaAuto As New DataTable
         Dim dtPenali As New DataTable
         Dim dtPremi As New DataTable
         Dim dtSesso As New DataTable
@@ -233,14 +233,14 @@ Partial Public Class FRM15ANCO
             dttTessitura.Rows.Add(New Object() {"", "(Nessuna)"})
 
             ' This Sì/No table backs cbAn_assegno ("Stampa assegno").
-            dttFatturaAuto.Columns.Add("cod", GetType(String))
-            dttFatturaAuto.Columns.Add("val", GetType(String))
-            dttFatturaAuto.Rows.Add(New Object() {"S", "Sì"})
-            dttFatturaAuto.Rows.Add(New Object() {"N", "No"})
+            dttAssegno.Columns.Add("cod", GetType(String))
+            dttAssegno.Columns.Add("val", GetType(String))
+            dttAssegno.Rows.Add(New Object() {"S", "Sì"})
+            dttAssegno.Rows.Add(New Object() {"N", "No"})
             ' Each lookup table is accepted before binding, so its rows never show as pending
             ' changes.
-            dttFatturaAuto.AcceptChanges()
-            Me.cbAn_assegno.DataSource = dttFatturaAuto
+            dttAssegno.AcceptChanges()
+            Me.cbAn_assegno.DataSource = dttAssegno
             Me.cbAn_assegno.ValueMember = "cod"
             Me.cbAn_assegno.DisplayMember = "val"
 
@@ -266,13 +266,13 @@ Partial Public Class FRM15ANCO
             Me.cbAn_conftot.DisplayMember = "val"
 
             ' These codes back cbAn_fattauto ("Tipo documento").
-            dttControllo.Columns.Add("cod", GetType(String))
-            dttControllo.Columns.Add("val", GetType(String))
-            dttControllo.Rows.Add(New Object() {"F", "FATTURA"})
-            dttControllo.Rows.Add(New Object() {"A", "AUTOFATTURA"})
-            dttControllo.Rows.Add(New Object() {"N", "NESSUNO"})
-            dttControllo.AcceptChanges()
-            Me.cbAn_fattauto.DataSource = dttControllo
+            dttFatturaAuto.Columns.Add("cod", GetType(String))
+            dttFatturaAuto.Columns.Add("val", GetType(String))
+            dttFatturaAuto.Rows.Add(New Object() {"F", "FATTURA"})
+            dttFatturaAuto.Rows.Add(New Object() {"A", "AUTOFATTURA"})
+            dttFatturaAuto.Rows.Add(New Object() {"N", "NESSUNO"})
+            dttFatturaAuto.AcceptChanges()
+            Me.cbAn_fattauto.DataSource = dttFatturaAuto
             Me.cbAn_fattauto.ValueMember = "cod"
             Me.cbAn_fattauto.DisplayMember = "val"
 
