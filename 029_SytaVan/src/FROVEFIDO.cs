@@ -244,35 +244,35 @@ namespace SytaVan
 		{
 			// Base controls are set up before the added columns are configured.
 			base.InitControls();
-			Control control = this;
+			Control form = this;
 			// Opens an init block that is closed at the end of the method. The close runs even if
 			// translation fails, because the catch does not rethrow.
-			base.InitControlsBeginEndInit(ref control, false);
-			object oDoc;
+			base.InitControlsBeginEndInit(ref form, false);
+			object self;
 			try
 			{
-				// oDoc is passed by ref, so the call may replace it. It is reset to this before
+				// self is passed by ref, so the call may replace it. It is reset to this before
 				// each call so that every translation gets the form itself.
-				oDoc = this;
+				self = this;
 				// The captions set in InitializeComponent are the fallback text. On failure, the
 				// columns keep the captions that were already applied.
-				tm_hhdaa.NTSSetParamSTR(ref oMenu, oApp.Tr(ref oDoc, 129055174941790376L, "Numero DRAFT"), 0, true);
-				oDoc = this;
-				tm_hhda.NTSSetParamSTR(ref oMenu, oApp.Tr(ref oDoc, 129055174941790377L, "Numero D.A."), 0, true);
-				oDoc = this;
-				tm_hhCMRNumero.NTSSetParamSTR(ref oMenu, oApp.Tr(ref oDoc, 129055174941790379L, "Numero CMR"), 0, true);
+				tm_hhdaa.NTSSetParamSTR(ref oMenu, oApp.Tr(ref self, 129055174941790376L, "Numero DRAFT"), 0, true);
+				self = this;
+				tm_hhda.NTSSetParamSTR(ref oMenu, oApp.Tr(ref self, 129055174941790377L, "Numero D.A."), 0, true);
+				self = this;
+				tm_hhCMRNumero.NTSSetParamSTR(ref oMenu, oApp.Tr(ref self, 129055174941790379L, "Numero CMR"), 0, true);
 			}
 			catch (Exception ex)
 			{
 				// Sets the project error and clears it after GestErr, so the error state does not
 				// carry over into later code.
 				ProjectData.SetProjectError(ex);
-				oDoc = this;
-				CLN__STD.GestErr(ex, ref oDoc, "");
+				self = this;
+				CLN__STD.GestErr(ex, ref self, "");
 				ProjectData.ClearProjectError();
 			}
-			control = this;
-			base.InitControlsBeginEndInit(ref control, true);
+			form = this;
+			base.InitControlsBeginEndInit(ref form, true);
 		}
 	}
 }

@@ -42,9 +42,8 @@ namespace SytaVan
 				catch (Exception exc)
 				{
 					ProjectData.SetProjectError(exc);
-					Exception ex = exc;
-					object obj = this;
-					CLN__STD.GestErr(ex, ref obj, "");
+					object self = this;
+					CLN__STD.GestErr(exc, ref self, "");
 					settaTestata = false;
 					ProjectData.ClearProjectError();
 				}
@@ -102,9 +101,8 @@ namespace SytaVan
 				catch (Exception exc)
 				{
 					ProjectData.SetProjectError(exc);
-					Exception ex = exc;
-					object obj = this;
-					CLN__STD.GestErr(ex, ref obj, "");
+					object self = this;
+					CLN__STD.GestErr(exc, ref self, "");
 					scriviRigaDocDaNotaPre_Pers = false;
 					ProjectData.ClearProjectError();
 				}
@@ -131,12 +129,12 @@ namespace SytaVan
 					{
 						return;
 					}
-					string[] array = e.TipoEvento.Split(new char[] { '|' });
+					string[] codici = e.TipoEvento.Split(new char[] { '|' });
 					string[] parti;
-					int num = array.Length - 1;
-					for (int i = 0; i <= num; i++)
+					int ultimoCodice = codici.Length - 1;
+					for (int i = 0; i <= ultimoCodice; i++)
 					{
-						if (array[i].Length >= 10 && Operators.CompareString(array[i].Substring(0, 10), "ELIMINACAU", false) == 0)
+						if (codici[i].Length >= 10 && Operators.CompareString(codici[i].Substring(0, 10), "ELIMINACAU", false) == 0)
 						{
 							parti = e.Message.Split(new char[] { '|' });
 							// Any message without exactly two parts is ignored, so nothing is
@@ -144,8 +142,8 @@ namespace SytaVan
 							if (parti.Length == 2)
 							{
 								int riga = CLN__STD.NTSCInt(parti[0]);
-								int num2 = oCleBoll.dttEC.Rows.Count - 1;
-								for (int j = 0; j <= num2; j++)
+								int ultimaRiga = oCleBoll.dttEC.Rows.Count - 1;
+								for (int j = 0; j <= ultimaRiga; j++)
 								{
 									if (CLN__STD.NTSCInt(RuntimeHelpers.GetObjectValue(oCleBoll.dttEC.Rows[j]["ec_riga"])) == riga)
 									{
@@ -171,9 +169,8 @@ namespace SytaVan
 			catch (Exception exc)
 			{
 				ProjectData.SetProjectError(exc);
-				Exception ex = exc;
-				object obj = this;
-				CLN__STD.GestErr(ex, ref obj, "");
+				object self = this;
+				CLN__STD.GestErr(exc, ref self, "");
 				ProjectData.ClearProjectError();
 			}
 		}

@@ -35,9 +35,8 @@ namespace SytaVan
 			catch (Exception exc)
 			{
 				ProjectData.SetProjectError(exc);
-				Exception ex = exc;
-				object obj = this;
-				CLN__STD.GestErr(ex, ref obj, strSQL);
+				object self = this;
+				CLN__STD.GestErr(exc, ref self, strSQL);
 				getRiga = false;
 				ProjectData.ClearProjectError();
 			}
