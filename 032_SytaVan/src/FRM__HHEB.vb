@@ -67,7 +67,7 @@ Public Class FRM__HHEB
               Optional ByRef SharedControls As CLE__EVNT = Nothing) As Boolean
 
         Dim sErrore As String = ""
-        Dim oCLeAnag As Object = Nothing
+        Dim oEnt As Object = Nothing
         oMenu = Menu
         oApp = oMenu.App
         oCallParams = Param
@@ -82,13 +82,13 @@ Public Class FRM__HHEB
         ' Istanzia la Classe di Bisinesso
         If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, _
             "BN__HHEB", "BE__HHEB", _
-            oCLeAnag, sErrore, False, "", "") Then
+            oEnt, sErrore, False, "", "") Then
             oApp.MsgBoxErr(oApp.Tr(Me, 128182574024687500, "ERRORE in fase di creazione Entity:" & vbCrLf & _
                 "|" & sErrore & "|"))
             ' On False the caller must not show the form, because oCleHheb was never assigned.
             Return False
         End If
-        oCleHheb = oCLeAnag
+        oCleHheb = oEnt
         ' The handler is attached before the entity's Init, so events raised during Init also
         ' reach GestisciEventiEntity.
         AddHandler CType(oCleHheb, CLE__BASN).RemoteEvent, AddressOf GestisciEventiEntity

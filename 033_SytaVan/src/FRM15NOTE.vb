@@ -50,7 +50,7 @@ Partial Public Class FRM15NOTE
 
     Public Function Init(ByRef Menu As CLE__MENU, ByRef Param As CLE__CLDP, Optional ByVal Ditta As String = "", Optional ByRef SharedControls As CLE__EVNT = Nothing) _
                 As Boolean
-        Dim P__ As String
+        Dim sErrore As String
         Dim oTabe As Object = Nothing
 
 
@@ -70,10 +70,10 @@ Partial Public Class FRM15NOTE
         MinimumSize = Size
         '--------- QUESTA REGIONE E` PROTETTA, NON MODIFICARE --------------STOP
 
-        P__ = ""
+        sErrore = ""
         ' Crea le istanze di tutti gli oggetti Entity
-        If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15NOTE", "BE15NOTE", oTabe, P__, False, "", "") Then
-            oApp.MsgBoxErr(oApp.Tr(Me, 128182574024687500, "ERRORE in fase di creazione Entity:" + vbCrLf + "|" + P__ + "|"))
+        If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15NOTE", "BE15NOTE", oTabe, sErrore, False, "", "") Then
+            oApp.MsgBoxErr(oApp.Tr(Me, 128182574024687500, "ERRORE in fase di creazione Entity:" + vbCrLf + "|" + sErrore + "|"))
             Return False
         End If
         ocleTabe = oTabe
@@ -131,18 +131,18 @@ Partial Public Class FRM15NOTE
 
             ' The designer turns sorting and filtering off on every column. Here they are turned
             ' back on for description, date and text only, so the account column stays unsortable.
-            CType(tb_desconto, NTSGridColumn).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
-            CType(tb_desconto, NTSGridColumn).OptionsFilter.AllowFilter = True
+            tb_desconto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
+            tb_desconto.OptionsFilter.AllowFilter = True
 
             ' The description is both disabled and read-only, so it cannot be edited from the
             ' grid.
             tb_desconto.Enabled = False
-            CType(tb_desconto, NTSGridColumn).OptionsColumn.ReadOnly = True
-            CType(tb_datanota, NTSGridColumn).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
-            CType(tb_datanota, NTSGridColumn).OptionsFilter.AllowFilter = True
+            tb_desconto.OptionsColumn.ReadOnly = True
+            tb_datanota.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
+            tb_datanota.OptionsFilter.AllowFilter = True
 
-            CType(tb_testo, NTSGridColumn).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
-            CType(tb_testo, NTSGridColumn).OptionsFilter.AllowFilter = True
+            tb_testo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
+            tb_testo.OptionsFilter.AllowFilter = True
 
             tb_conto.NTSSetRichiesto()
             tb_datanota.NTSSetRichiesto()

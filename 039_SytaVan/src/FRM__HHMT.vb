@@ -65,7 +65,7 @@ Partial Public Class FRM__HHMT
                          Optional ByRef SharedControls As CLE__EVNT = Nothing) As Boolean
 
         Dim strErr As String = ""
-        Dim objCom As Object = Nothing
+        Dim oEnt As Object = Nothing
 
         oMenu = Menu
         oApp = oMenu.App
@@ -80,12 +80,12 @@ Partial Public Class FRM__HHMT
 
         'Crea oCleHhmt
         If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir,
-                             "BN__HHMT", "BE__HHMT", objCom, strErr, False, "", "") Then
+                             "BN__HHMT", "BE__HHMT", oEnt, strErr, False, "", "") Then
             oApp.MsgBoxErr(oApp.Tr(Me, 128182574024687500, "ERRORE in fase di creazione Entity:" & vbCrLf & "|" & strErr & "|"))
             Return False
         End If
 
-        oCleHhmt = CType(objCom, CLE__HHMT)
+        oCleHhmt = CType(oEnt, CLE__HHMT)
         ' The handler is attached before the entity's Init, so events raised from that point on
         ' are handled.
         AddHandler oCleHhmt.RemoteEvent, AddressOf GestisciEventiEntity

@@ -92,7 +92,7 @@ Public Class FROVETPBF
                 .Rows.Add(" ", "Non movimenta")
                 Dim drEstrazione As DataRow
                 ' Rows are read for the current company of the entity.
-                If oMenu.LeggiTabellaSemplice(DirectCast(oCleTpbf, CLE__BASN).strDittaCorrente, "TABHHOP", dsTipoEsitoEstrazione) Then
+                If oMenu.LeggiTabellaSemplice(oCleTpbf.strDittaCorrente, "TABHHOP", dsTipoEsitoEstrazione) Then
                     For Each drEstrazione In dsTipoEsitoEstrazione.Tables(0).Rows
                         .Rows.Add(NTSCStr(drEstrazione!tb_codhhop), NTSCStr(drEstrazione!tb_deshhop))
                     Next
