@@ -315,7 +315,7 @@ CREATE TABLE IF NOT EXISTS movdis (
   md_codfigli VARCHAR(50) NOT NULL DEFAULT '', md_quant DECIMAL(18,3) NOT NULL DEFAULT 0,
   PRIMARY KEY (codditt, md_coddb, md_riga));
 
--- 021 (issue) host documents, written and read by the document entity stand-in CLEVEBOLL (parts 001, 013,
+-- Host documents, written and read by the document entity stand-in CLEVEBOLL (parts 001, 013,
 -- 016, 025, 028 ...): headers TESTMAG (et_* as tm_*), rows MOVMAG (ec_* as mm_*); units of measure TABUMIS.
 CREATE TABLE IF NOT EXISTS testmag (
   codditt VARCHAR(12) NOT NULL, tm_tipork CHAR(1) NOT NULL, tm_anno SMALLINT NOT NULL,
