@@ -567,15 +567,15 @@ Public Class CLE15DIBE
             ' When CuaaPG is blank, CuaaPF is sent in its place.
             If String.IsNullOrWhiteSpace(CuaaPG) Then CuaaPG = CuaaPF
             Dim oCleSian As New CLE15SIAN(UtenteWs, PasswordWs, CuaaPG, Icqrf, AmbienteReale)
-            Dim v As New VinoWS.VisVasiSiRPVOutput
+            Dim oOutput As New VinoWS.VisVasiSiRPVOutput
             ' Success needs both a completed call and no Esito. When Esito is present, its message
             ' and code are returned as "message (code)". When the call itself fails, Messaggio
             ' keeps whatever LeggiVasiVinari set.
-            If oCleSian.LeggiVasiVinari(v, Messaggio) Then
-                If v.Esito Is Nothing Then
+            If oCleSian.LeggiVasiVinari(oOutput, Messaggio) Then
+                If oOutput.Esito Is Nothing Then
                     bOk = True
                 Else
-                    Messaggio = $"{v.Esito.messaggio} ({v.Esito.codice})"
+                    Messaggio = $"{oOutput.Esito.messaggio} ({oOutput.Esito.codice})"
                 End If
             End If
         Catch ex As Exception

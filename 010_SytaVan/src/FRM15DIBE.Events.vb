@@ -27,14 +27,14 @@ Partial Public Class FRM15DIBE
 
         'Creo l'Entity
         Dim sErr As String = ""
-        Dim Obj As Object = Nothing
+        Dim oEntity As Object = Nothing
         ' If the entity cannot be created, the error is shown and Init returns False, so the form
         ' must not be used.
-        If CLN__STD.NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15DIBE", "BE15DIBE", Obj, sErr, False, "", "") = False Then
+        If CLN__STD.NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15DIBE", "BE15DIBE", oEntity, sErr, False, "", "") = False Then
             oApp.MsgBoxErr(oApp.Tr(Me, 128050437330625000, "ERRORE in fase di creazione Entity:" & vbNewLine & "|" & sErr & "|"))
             Return False
         End If
-        oCleDibe = Obj
+        oCleDibe = oEntity
         ' The handler is attached before oCleDibe.Init, so any event raised during Init already
         ' reaches GestisciEventiEntity.
         AddHandler oCleDibe.RemoteEvent, AddressOf GestisciEventiEntity
