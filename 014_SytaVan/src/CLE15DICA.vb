@@ -2097,10 +2097,10 @@ Public Class CLE15DICA
 
             ' Each new Senu row takes the next lProg and the header's year.
             lProg += 1
-            CType(e.Row, DataRow)("tt_olprogr") = lProg
+            e.Row("tt_olprogr") = lProg
 
             ' Anno ordine sulla nuova riga
-            CType(e.Row, DataRow)("tt_moanno") = nSenuAnno
+            e.Row("tt_moanno") = nSenuAnno
 
 
         Catch ex As Exception
@@ -2341,7 +2341,7 @@ Public Class CLE15DICA
         Try
             ' A row whose tt_olprogr is still 0 is numbered on its first edit of any other column.
             If e.Column.ColumnName <> "tt_olprogr" Then
-                If CType(e.Row, DataRow).Item("tt_olprogr").ToString = "0" Then SenuOnAddNew(sender, e)
+                If e.Row.Item("tt_olprogr").ToString = "0" Then SenuOnAddNew(sender, e)
             End If
 
             If CLN__STD.ValoriUguali(e.ProposedValue.ToString(), e.Row.Item(e.Column.ColumnName).ToString()) Then

@@ -23,14 +23,14 @@ Partial Public Class FRM15DICA
             ' INIZIALIZZO TESTATA
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             Me.edNumDist.NTSSetParam(Me.oMenu, Me.oApp.Tr(Me, 129055175458314006, "Numero distinta di carico"), "0", 9, 0, 999999999)
-            CType(Me.edNumDist, SytaVan.NTSTextBox).NTSSetParamZoom("ZOOMTABHHDC")
+            Me.edNumDist.NTSSetParamZoom("ZOOMTABHHDC")
 
             Me.edAnnoDis.NTSSetParam(Me.oMenu, Me.oApp.Tr(Me, 129055175458314007, "Anno distinta di carico"), "0", 9, 0, 999999999)
-            CType(Me.edAnnoDis, SytaVan.NTSTextBox).NTSForzaVisZoom = False
+            Me.edAnnoDis.NTSForzaVisZoom = False
             ' The year editor is shown and enabled only when the entity uses a year. oCleDica must
             ' already exist, so Init has to come first.
             Me.GctlSetVisEnab(Me.edAnnoDis, Me.oCleDica.bAnnoDistinta)
-            CType(Me.edAnnoDis, SytaVan.NTSTextBox).Visible = Me.oCleDica.bAnnoDistinta
+            Me.edAnnoDis.Visible = Me.oCleDica.bAnnoDistinta
 
             Me.edCommento.NTSSetParam(Me.oMenu, Me.oApp.Tr(Me, 129055175458314015, "Commento"), 255, True)
 
@@ -277,7 +277,7 @@ Partial Public Class FRM15DICA
 
                 Me.oCleDica.DataDistinta = Me.edDataDist.TextData
                 Me.oCleDica.DataSpedizione = Me.edDataSped.TextData
-                Me.oCleDica.CodVettore = NTSCShort(CType(Me.edCodVett, SytaVan.NTSTextBox).Text)
+                Me.oCleDica.CodVettore = NTSCShort(Me.edCodVett.Text)
                 Me.oCleDica.Commento = Me.edCommento.TextStr
 
             End If
@@ -321,7 +321,7 @@ Partial Public Class FRM15DICA
                             If CLN__STD.NTSCStr(rw("xx_flsel")) = "S" Then
                                 ' The carrier code goes to the order as a Short from the editor
                                 ' text, while the row gets TextInt from the same editor.
-                                If oCleDica.AggiornaVettoreOrdine(CLN__STD.NTSCInt(rw("td_anno")), CLN__STD.NTSCStr(rw("td_serie")), CLN__STD.NTSCInt(rw("td_numord")), CLN__STD.NTSCShort(CType(Me.edCodVett, SytaVan.NTSTextBox).Text)) Then
+                                If oCleDica.AggiornaVettoreOrdine(CLN__STD.NTSCInt(rw("td_anno")), CLN__STD.NTSCStr(rw("td_serie")), CLN__STD.NTSCInt(rw("td_numord")), CLN__STD.NTSCShort(Me.edCodVett.Text)) Then
                                     rw("td_vettor") = Me.edCodVett.TextInt
                                     rw("xx_vettor") = Me.xxCodVett.Text
                                     rw("td_acuradi") = "V"
@@ -398,15 +398,15 @@ Partial Public Class FRM15DICA
                     Me.tlbRimuoviOrdine.Enabled = False
 
                     Me.edNumDist.Enabled = True
-                    CType(Me.edAnnoDis, SytaVan.NTSTextBox).Visible = Me.oCleDica.bAnnoDistinta
+                    Me.edAnnoDis.Visible = Me.oCleDica.bAnnoDistinta
                     Me.edAnnoDis.Enabled = True
 
-                    CType(Me.edAnnoDis, SytaVan.NTSTextBox).Text = Today.Year.ToString
+                    Me.edAnnoDis.Text = Today.Year.ToString
                     ' Cleared here so the next save of a newly opened list is not taken as new
                     ' unless set again.
                     oCleDica.bNew = False
 
-                    CType(Me.edNumDist, SytaVan.NTSTextBox).Text = "0"
+                    Me.edNumDist.Text = "0"
 
                     Me.xxTipoStampa.Text = ""
 
@@ -423,7 +423,7 @@ Partial Public Class FRM15DICA
                     Me.ckFileSpedizioniere.Checked = False
                     Me.ckFileSpedizioniere2.Checked = False
 
-                    CType(Me.edCommento, SytaVan.NTSTextBox).Text = ""
+                    Me.edCommento.Text = ""
 
                     Me.NTSFormClearDataBinding(Me)
 
@@ -439,7 +439,7 @@ Partial Public Class FRM15DICA
 
                     Me.edNumDist.Enabled = False
 
-                    If oCleDica.bAnnoDistinta Then CType(Me.edAnnoDis, SytaVan.NTSTextBox).Enabled = False
+                    If oCleDica.bAnnoDistinta Then Me.edAnnoDis.Enabled = False
                     Me.GctlSetVisEnab(Me.tlbSalva, False)
                     Me.GctlSetVisEnab(Me.tlbCancella, False)
                     Me.GctlSetVisEnab(Me.tlbRipristina, False)
@@ -601,16 +601,16 @@ Partial Public Class FRM15DICA
 
                 ' SetStato already resets number and year. These lines also clear the carrier,
                 ' comment and dates, which SetStato leaves untouched.
-                CType(Me.edNumDist, SytaVan.NTSTextBox).Text = "0"
-                CType(Me.edAnnoDis, SytaVan.NTSTextBox).Text = Today.Year.ToString
-                CType(Me.edCodVett, SytaVan.NTSTextBox).Text = "0"
+                Me.edNumDist.Text = "0"
+                Me.edAnnoDis.Text = Today.Year.ToString
+                Me.edCodVett.Text = "0"
                 Me.xxCodVett.Text = ""
-                CType(Me.edCommento, SytaVan.NTSTextBox).Text = ""
+                Me.edCommento.Text = ""
                 Me.edDataDist.TextData = Today
                 Me.edDataSped.TextData = Today
 
                 ' Selects the number so the next list number can be typed straight away.
-                CType(Me.edNumDist, DevExpress.XtraEditors.TextEdit).SelectAll()
+                Me.edNumDist.SelectAll()
 
             End If
 

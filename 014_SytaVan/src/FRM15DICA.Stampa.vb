@@ -13,18 +13,18 @@ Partial Public Class FRM15DICA
   ''' </summary>
   Public Overridable Sub Stampa(ByVal nDestin As Integer)
     Dim nRis As Integer = 0
-    Dim sOBJ As String = ""
+    Dim sMiste As String = ""
 
     Dim i As Integer
     Dim j As Integer
     Dim PrevNumSottoConto As String = ""
-    Dim sNSC As String
+    Dim sDisc As String
 
-    Dim sRpt As String = "BSVICONF.rpt"
+    Dim sImb As String = "BSVICONF.rpt"
     Dim sTipoDoc As String
     Dim sVini As String
     Dim sEtic As String
-    Dim sCod As String
+    Dim sConf As String
     Dim oObj As Object
 
     Try
@@ -65,17 +65,17 @@ Partial Public Class FRM15DICA
 
       'Setta la selection formula per la distinta
       '-------------------------------------------
-      sNSC = "{TTHHSTDISC.instid}=" & oCleDica.lIIGedisc & " AND " & "{TTHHSTDISC.codditt} = " & CLN__STD.CStrSQL(DittaCorrente)
-      ' sOBJ filters TTHHSTMISTE and is used only by the mixed-load reports.
-      sOBJ = "{TTHHSTMISTE.instid}=" & oCleDica.lIIGedisc & " AND " & "{TTHHSTMISTE.codditt} = " & CLN__STD.CStrSQL(DittaCorrente)
-      ' This assignment replaces the initial value of sRpt before any read. From here on sRpt is
+      sDisc = "{TTHHSTDISC.instid}=" & oCleDica.lIIGedisc & " AND " & "{TTHHSTDISC.codditt} = " & CLN__STD.CStrSQL(DittaCorrente)
+      ' sMiste filters TTHHSTMISTE and is used only by the mixed-load reports.
+      sMiste = "{TTHHSTMISTE.instid}=" & oCleDica.lIIGedisc & " AND " & "{TTHHSTMISTE.codditt} = " & CLN__STD.CStrSQL(DittaCorrente)
+      ' This assignment replaces the initial value of sImb before any read. From here on sImb is
       ' the TTHHSTIMB filter used by the packaging totals report.
-      sRpt = "{TTHHSTIMB.instid}=" & oCleDica.lIIGedisc & " AND " & "{TTHHSTIMB.codditt} = " & CLN__STD.CStrSQL(DittaCorrente)
+      sImb = "{TTHHSTIMB.instid}=" & oCleDica.lIIGedisc & " AND " & "{TTHHSTIMB.codditt} = " & CLN__STD.CStrSQL(DittaCorrente)
       ' sVini filters TTHHSTVINI and is used by the wine totals report.
       sVini = "{TTHHSTVINI.instid}=" & oCleDica.lIIGedisc & " AND " & "{TTHHSTVINI.codditt} = " & CLN__STD.CStrSQL(DittaCorrente)
       ' sEtic filters TTHHSTETIC and is used by the labels report.
       sEtic = "{TTHHSTETIC.instid}=" & oCleDica.lIIGedisc & " AND " & "{TTHHSTETIC.codditt} = " & CLN__STD.CStrSQL(DittaCorrente)
-      sCod = "{TTHHSTCONF.instid}=" & oCleDica.lIIGedisc & " AND " & "{TTHHSTCONF.codditt} = " & CLN__STD.CStrSQL(DittaCorrente)
+      sConf = "{TTHHSTCONF.instid}=" & oCleDica.lIIGedisc & " AND " & "{TTHHSTCONF.codditt} = " & CLN__STD.CStrSQL(DittaCorrente)
 
       ' A sender section prints only when ElaboraOrdini set bMittente and the user ticked the
       ' sender box. Both operands are always evaluated because And is used rather than AndAlso.
@@ -93,9 +93,9 @@ Partial Public Class FRM15DICA
           ' Columns start at 1, so column 0 of the second dimension is never read as a job.
           For i = 1 To UBound(oObj, 2)
             ' Row 0 of each column is the job handle. Row 2 is the selection template, which
-            ' CrpeResolveFormula combines with sNSC.
+            ' CrpeResolveFormula combines with sDisc.
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             ' Rows 3 to 12 hold formula names and rows 13 to 22 hold their expressions, paired by
             ' j + 10. For example, the name in row 5 takes the expression in row 15. Blank names
             ' are skipped, so a report may use fewer than ten.
@@ -134,7 +134,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -164,7 +164,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -194,7 +194,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -223,7 +223,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -253,9 +253,9 @@ Partial Public Class FRM15DICA
                                     "", 0, nDestin, "bsvimisr.RPT", False, "Distinta di Carico Mittente: VINI/CONFEZIONI MISTE")
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
-            ' Mixed reports read TTHHSTMISTE through sOBJ, not the manifest table behind sNSC.
+            ' Mixed reports read TTHHSTMISTE through sMiste, not the manifest table behind sDisc.
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sOBJ))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sMiste))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -292,7 +292,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sOBJ))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sMiste))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -323,7 +323,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sOBJ))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sMiste))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -359,7 +359,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -387,7 +387,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -415,7 +415,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -444,7 +444,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -472,7 +472,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -503,7 +503,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sOBJ))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sMiste))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -533,7 +533,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sOBJ))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sMiste))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -563,7 +563,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sOBJ))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sMiste))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -600,7 +600,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -628,7 +628,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -656,7 +656,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -684,7 +684,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -712,7 +712,7 @@ Partial Public Class FRM15DICA
           If oObj Is Nothing Then Exit Sub
           For i = 1 To UBound(oObj, 2)
             nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sNSC))
+                                               CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sDisc))
             For j = 3 To 12
               If Trim(oObj.GetValue(j, i)) <> "" Then
                 nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -783,7 +783,7 @@ Partial Public Class FRM15DICA
               If oObj Is Nothing Then Exit Sub
               For i = 1 To UBound(oObj, 2)
                 nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                                   CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sOBJ))
+                                                   CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sMiste))
                 For j = 3 To 12
                   If Trim(oObj.GetValue(j, i)) <> "" Then
                     nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -817,7 +817,7 @@ Partial Public Class FRM15DICA
               If oObj Is Nothing Then Exit Sub
               For i = 1 To UBound(oObj, 2)
                 nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                                   CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sOBJ))
+                                                   CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sMiste))
                 For j = 3 To 12
                   If Trim(oObj.GetValue(j, i)) <> "" Then
                     nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -848,7 +848,7 @@ Partial Public Class FRM15DICA
               If oObj Is Nothing Then Exit Sub
               For i = 1 To UBound(oObj, 2)
                 nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                                   CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sOBJ))
+                                                   CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sMiste))
                 For j = 3 To 12
                   If Trim(oObj.GetValue(j, i)) <> "" Then
                     nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
@@ -882,13 +882,13 @@ Partial Public Class FRM15DICA
       'Report Riepilogativo imballi
       If ckTotali.Checked Then
         ' The packaging totals report uses the "Reports2" section and the TTHHSTIMB filter held in
-        ' sRpt.
+        ' sImb.
         oObj = oMenu.ReportPEInit(DittaCorrente, Me, "BS15DICA", "Reports2", _
                                   "", 0, nDestin, "bsviimbr.RPT", False, "Distinta Riepilogativa: Tutti gli imablli")
         If oObj Is Nothing Then Exit Sub
         For i = 1 To UBound(oObj, 2)
           nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _
-                                             CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sRpt))
+                                             CrpeResolveFormula(Me, CStr(oObj.GetValue(2, i)), sImb))
           For j = 3 To 12
             If Trim(oObj.GetValue(j, i)) <> "" Then
               nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oObj.GetValue(0, i)), _

@@ -273,14 +273,14 @@ Partial Public Class FRM15DICN
 
         Try
 
-            Dim PrntDrv As New DataTable
-            oMenu.ValCodiceDb(DittaCorrente, DittaCorrente, "TABANAZ", "S", "", PrntDrv, "", "", "")
+            Dim dtAnaz As New DataTable
+            oMenu.ValCodiceDb(DittaCorrente, DittaCorrente, "TABANAZ", "S", "", dtAnaz, "", "", "")
 
             With dcs
                 .lConto = lConto
                 ' Only the first row of TABANAZ is read. An empty result throws here, and GestErr
                 ' handles it before the child form is opened.
-                .nEscomp = NTSCInt(PrntDrv.Rows(0).Item("tb_escomp"))
+                .nEscomp = NTSCInt(dtAnaz.Rows(0).Item("tb_escomp"))
                 ' The date is passed as a short date string in the current culture's format.
                 .strData = Date.Now.ToShortDateString
                 .bVisForm = True

@@ -36,7 +36,7 @@ Partial Public Class FRM15DICA
             End If
 
             'Apre in modalità inserimento
-            SetStato(0, False)
+            SetStato(StatoArchivio.Visualizzazione, False)
 
         Catch ex As Exception
             GestErr(ex, Me, "")
@@ -91,7 +91,7 @@ Partial Public Class FRM15DICA
                 Exit Sub
             End If
 
-            Me.SetStato(0, False)
+            Me.SetStato(StatoArchivio.Visualizzazione, False)
             Me.ValidaLastControl()
 
             'Rilegge il numdist per ripristinarlo nel caso sia stato modificato durante la gestione 
@@ -165,7 +165,7 @@ Partial Public Class FRM15DICA
             Call Me.Bindcontrols()
 
             'Apre in modalità modifica
-            Me.SetStato(1, False)
+            Me.SetStato(StatoArchivio.Inserimento, False)
 
         Catch ex As Exception
             GestErr(ex, Me, "")
@@ -262,7 +262,7 @@ Partial Public Class FRM15DICA
                         End If
                         ' After deleting, the form returns to insert mode with number 0 selected,
                         ' ready for a new number.
-                        SetStato(0, False)
+                        SetStato(StatoArchivio.Visualizzazione, False)
                         Me.edNumDist.Text = "0"
                         Me.edNumDist.SelectAll()
                 End Select
@@ -351,10 +351,10 @@ Partial Public Class FRM15DICA
             Call oFrm15DICN.Init(oMenu, Nothing, Me.DittaCorrente, Nothing)
             ' The dialog shares this business object and gets its events only while it is open.
             ' The handler is removed after ShowDialog so the closed dialog stops receiving them.
-            AddHandler CType(Me.oCleDica, CLE__BASN).RemoteEvent, AddressOf oFrm15DICN.GestisciEventiEntity
+            AddHandler Me.oCleDica.RemoteEvent, AddressOf oFrm15DICN.GestisciEventiEntity
             oFrm15DICN.oCleDica = Me.oCleDica
             oFrm15DICN.ShowDialog()
-            RemoveHandler CType(Me.oCleDica, CLE__BASN).RemoteEvent, AddressOf oFrm15DICN.GestisciEventiEntity
+            RemoveHandler Me.oCleDica.RemoteEvent, AddressOf oFrm15DICN.GestisciEventiEntity
 
             If oFrm15DICN.bOK = False Then
                 Exit Sub
@@ -395,7 +395,7 @@ Partial Public Class FRM15DICA
             Call Me.Bindcontrols()
 
             'Apre in modalità modifica
-            Me.SetStato(1, False)
+            Me.SetStato(StatoArchivio.Inserimento, False)
             ' This runs after SetStato, so a manifest just created here keeps delete disabled
             ' whatever SetStato set.
             Me.tlbCancella.Enabled = False
@@ -449,7 +449,7 @@ Partial Public Class FRM15DICA
 
             Call Me.Stampa(1)
 
-            Me.SetStato(0, False)
+            Me.SetStato(StatoArchivio.Visualizzazione, False)
 
         Catch ex As Exception
             GestErr(ex, Me, "")
@@ -471,7 +471,7 @@ Partial Public Class FRM15DICA
 
             Me.Stampa(0)
 
-            Me.SetStato(0, False)
+            Me.SetStato(StatoArchivio.Visualizzazione, False)
 
         Catch ex As Exception
             GestErr(ex, Me, "")
@@ -582,7 +582,7 @@ Partial Public Class FRM15DICA
                     ocDCA.strDescr = Me.oCleDica.GetWhereHltd(i)
                     ocDCA.strTipo = "A"
                     ocDCA.nTipologia = 1
-                    ocDCA.nCodStab = CType(oCleDica, CLE__BASN).dtoGestStab.nCodStab
+                    ocDCA.nCodStab = oCleDica.dtoGestStab.nCodStab
                     Me.NTSZOOM.ZoomStrIn("ZOOMTESTORD", Me.DittaCorrente, ocDCA)
 
             End Select
