@@ -49,10 +49,10 @@ Public Class CLE15DUAR
     End Function
 
     Public Overridable Function ApriTabella(ByVal Codart As String, ByRef ds As DataSet) As Boolean
-        Dim b As Boolean = True
+        Dim bRet As Boolean = True
         Try
-            b = oCldTabe.ApriTabella(strDittaCorrente, Codart, ds)
-            If b Then
+            bRet = oCldTabe.ApriTabella(strDittaCorrente, Codart, ds)
+            If bRet Then
                 If Not dsShared Is Nothing Then
                     If Not dsShared.Tables("DUPARTICO") Is Nothing Then
                         RemoveHandler dsShared.Tables("DUPARTICO").ColumnChanging, AddressOf BeforeColUpdate
@@ -66,19 +66,19 @@ Public Class CLE15DUAR
                 AddHandler dsShared.Tables("DUPARTICO").ColumnChanged, AddressOf AfterColUpdate
                 ' The loaded rows start Unchanged, so only user edits count as changes.
                 ds.AcceptChanges()
-                b = True
+                bRet = True
             End If
         Catch ex As Exception
             GestErr(ex, Me, "")
-            b = False
+            bRet = False
         Finally
         End Try
-        Return b
+        Return bRet
     End Function
 
     Public Overridable Function Elabora(ByVal ckListini As Boolean, ByVal ckSconti As Boolean, ByVal ckProvvigioni As Boolean, ByVal ckArtval As Boolean, ByVal ckKit As Boolean, ByVal ckConai As Boolean, ByVal ckArtfasi As Boolean) As Boolean
 
-        Dim b As Boolean = True
+        Dim bRet As Boolean = True
         Try
 
             Dim dsappoggio As DataSet
@@ -112,12 +112,12 @@ Public Class CLE15DUAR
                     ds2 = New DataSet
                     ds3 = New DataSet
                     DSAppArt = New DataSet
-                    Dim cdart As String = ""
+                    Dim strDescrArt As String = ""
                     Dim dtArt As DataTable = Nothing
                     ' Duplication runs only when the new code does not validate as an existing
                     ' article, so an existing target article is never rebuilt. The
                     ' bill-of-materials update further down still runs in that case.
-                    If oCldTabe.ValCodiceDb(NTSCStr(r("NEW_CODART")), strDittaCorrente, "ARTICO", "S", cdart, dtArt, "", "", "") = False Then
+                    If oCldTabe.ValCodiceDb(NTSCStr(r("NEW_CODART")), strDittaCorrente, "ARTICO", "S", strDescrArt, dtArt, "", "", "") = False Then
 
                         ' This reads the source article. Rows(0) below assumes it exists.
                         oCldTabe.LeggiTabellaSemplice(strDittaCorrente, "ARTICO", DSAppArt, False, "ar_codart = " & CStrSQL(r("ar_codart")))
@@ -191,10 +191,10 @@ Public Class CLE15DUAR
             dsappoggio.AcceptChanges()
         Catch ex As Exception
             GestErr(ex, Me, "")
-            b = False
+            bRet = False
         Finally
         End Try
-        Return b
+        Return bRet
 
     End Function
 
@@ -223,7 +223,7 @@ Public Class CLE15DUAR
         Dim strErr As String = ""
         Dim blnret As Boolean = True
         Try
-            Dim DS1 As New DataSet
+            Dim dsArtico As New DataSet
             Dim newdescr As String = ""
             Dim newdesint As String = ""
             If e.ProposedValue.ToString.Trim <> "" Then
@@ -233,7 +233,7 @@ Public Class CLE15DUAR
                     e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 End If
                 CheckCodartStd(e.ProposedValue.ToString)
-                blnret = oCldTabe.LeggiTabellaSemplice(strDittaCorrente, "ARTICO", DS1, False, "ar_codart = " & CStrSQL(e.ProposedValue))
+                blnret = oCldTabe.LeggiTabellaSemplice(strDittaCorrente, "ARTICO", dsArtico, False, "ar_codart = " & CStrSQL(e.ProposedValue))
                 If Not blnret Then
                     Call ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 127792254860934700, "Codice articolo |" & e.ProposedValue.ToString & "| non corretto")))
                     ' Restoring the current cell value cancels the edit.
@@ -242,9 +242,9 @@ Public Class CLE15DUAR
                 Else
                     ' Descriptions are copied only when exactly one article matches. Otherwise,
                     ' and for a blank code, both description fields are cleared.
-                    If DS1.Tables("ARTICO").Rows.Count = 1 Then
-                        newdescr = NTSCStr(DS1.Tables("ARTICO").Rows(0).Item("ar_descr"))
-                        newdesint = NTSCStr(DS1.Tables("ARTICO").Rows(0).Item("ar_desint"))
+                    If dsArtico.Tables("ARTICO").Rows.Count = 1 Then
+                        newdescr = NTSCStr(dsArtico.Tables("ARTICO").Rows(0).Item("ar_descr"))
+                        newdesint = NTSCStr(dsArtico.Tables("ARTICO").Rows(0).Item("ar_desint"))
                     End If
                 End If
             End If
@@ -326,58 +326,58 @@ Public Class CLE15DUAR
     ''' </summary>
     Public Overrides Function TestPreSalva() As Boolean
         Dim i As Integer = 0
-        Dim b As Boolean = True
+        Dim bRet As Boolean = True
         Try
         Catch ex As Exception
             GestErr(ex, Me, "")
-            b = False
+            bRet = False
         Finally
         End Try
-        Return b
+        Return bRet
     End Function
 
     Public Overridable Function LeggeFatture(ByVal Anno As Integer, ByVal Acconto As String, ByVal DaSocio As Integer, ByVal ASocio As Integer) As Boolean
 
         Dim i As Integer = 0
-        Dim b As Boolean = True
+        Dim bRet As Boolean = True
         Try
             Dim errSQL As NTSEventArgs = Nothing
             ' The results are loaded into the shared dataset.
-            b = oCldTabe.LeggeFatture(strDittaCorrente, Anno, Acconto, DaSocio, ASocio, dsShared)
+            bRet = oCldTabe.LeggeFatture(strDittaCorrente, Anno, Acconto, DaSocio, ASocio, dsShared)
 
         Catch ex As Exception
             GestErr(ex, Me, "")
-            b = False
+            bRet = False
         Finally
         End Try
-        Return b
+        Return bRet
 
     End Function
 
 
     Public Overridable Function edCodart_Validated(ByVal sCod As String, ByRef strDescr As String, ByRef strErr As String) As Boolean
-        Dim b As Boolean = False
+        Dim bRet As Boolean = False
         Dim dtArt As DataTable = Nothing
         Try
 
             ' A blank code is accepted and returns an empty description.
             If sCod.Trim = "" Then
                 strDescr = ""
-                b = True
+                bRet = True
             Else
                 If oCldTabe.ValCodiceDb(sCod, strDittaCorrente, "ARTICO", "S", strDescr, dtArt, "", "", "") = False Then
                     strErr = oApp.Tr(Me, 128846877415886000, "Codice articolo non corretto")
-                    b = False
+                    bRet = False
                 Else
-                    b = True
+                    bRet = True
                 End If
             End If
         Catch ex As Exception
             GestErr(ex, Me, "")
-            b = False
+            bRet = False
         Finally
         End Try
-        Return b
+        Return bRet
 
     End Function
 

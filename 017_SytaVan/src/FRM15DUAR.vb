@@ -445,9 +445,7 @@ Partial Public Class FRM15DUAR
             'una condizione di incongruenza
             If Not grvTabe.NTSRipristinaRigaCorrenteBefore(dcTabe, True) Then Exit Sub
 
-            ' This requires oCleTabe to also be a CLEMGARTI. Otherwise the cast throws and GestErr
-            ' handles it.
-            DirectCast(oCleTabe, CLEMGARTI).Ripristina(dcTabe.Position, dcTabe.Filter)
+            oCleTabe.Ripristina(dcTabe.Position, dcTabe.Filter)
             grvTabe.NTSRipristinaRigaCorrenteAfter()
 
         Catch ex As Exception
@@ -574,7 +572,7 @@ Partial Public Class FRM15DUAR
                 Case DialogResult.No
                     'In fase di caricamento il dattaset viene forzatamente accettato,
                     'quindi nei reject si elimina tutto in appendice
-                    DirectCast(oCleTabe, CLEMGARTI).Ripristina(dcTabe.Position, dcTabe.Filter)
+                    oCleTabe.Ripristina(dcTabe.Position, dcTabe.Filter)
                 Case DialogResult.Cancel
                     Salva = False
                 Case DialogResult.Abort
