@@ -156,8 +156,7 @@ Public Class CLD15ACTL
     ''' </summary>
     Public Overridable Function ScriviLog(ByVal NomeFile As String) As Boolean
         Dim ret As Boolean
-        Dim nfilepath As String = ""
-        Dim vuotosegnalazioni As Boolean = False
+        Dim ciSonoSegnalazioni As Boolean = False
         Dim IDProc As Integer = 0
         Dim idx As Integer = 0
 
@@ -166,24 +165,23 @@ Public Class CLD15ACTL
                 If Not IO.Directory.Exists(IO.Path.GetDirectoryName(NomeFile)) Then
                     IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(NomeFile))
                 End If
-                nfilepath = NomeFile
-                If IO.File.Exists(nfilepath) Then IO.File.Delete(nfilepath)
-                Using ssr As New IO.StreamWriter(nfilepath, False)
+                If IO.File.Exists(NomeFile) Then IO.File.Delete(NomeFile)
+                Using ssr As New IO.StreamWriter(NomeFile, False)
                     ssr.WriteLine("ESITO TRASMISSIONI")
                     ssr.WriteLine(" ")
                     For Each s As String In esiti
-                        vuotosegnalazioni = True
+                        ciSonoSegnalazioni = True
                         ssr.WriteLine(s)
                         ssr.WriteLine(" ")
                     Next
                     ssr.Close()
                 End Using
-                If vuotosegnalazioni Then
-                    IDProc = Shell("C:\Windows\system32\notepad.exe """ & nfilepath & """", AppWinStyle.NormalFocus)
+                If ciSonoSegnalazioni Then
+                    IDProc = Shell("C:\Windows\system32\notepad.exe """ & NomeFile & """", AppWinStyle.NormalFocus)
                 End If
             End If
 
-            ret = vuotosegnalazioni
+            ret = ciSonoSegnalazioni
         Catch ex As Exception
             Call CLN__STD.GestErr(ex, Me, "")
         End Try
@@ -221,7 +219,7 @@ Public Class CLD15ACTL
         Dim qtacolli As Decimal = 0
         Dim DatiDestinazione As String = ""
         Dim apSoggetto As New cSoggetto
-        Dim dtmovimentoDoc As DataTable
+        Dim dtAzienda As DataTable
 
         Try
             Me.Soggetti = New List(Of cSoggetto)
@@ -339,13 +337,13 @@ Public Class CLD15ACTL
 
 
             strSQL = "SELECT tb_azcodf, tb_azpiva FROM tabanaz WHERE codditt=" & CLN__STD.CStrSQL(DatiElab.strDitta)
-            dtmovimentoDoc = OpenRecordset(strSQL)
+            dtAzienda = OpenRecordset(strSQL)
 
             ' When tabanaz does not return exactly one row, the company VAT number and tax code
             ' stay empty for ControllaSoggetto.
-            If dtmovimentoDoc.Rows.Count = 1 Then
-                AziendaPiva = CLN__STD.NTSCStr(dtmovimentoDoc.Rows(0)("tb_azpiva"))
-                aziendaCodFisc = CLN__STD.NTSCStr(dtmovimentoDoc.Rows(0)("tb_azcodf"))
+            If dtAzienda.Rows.Count = 1 Then
+                AziendaPiva = CLN__STD.NTSCStr(dtAzienda.Rows(0)("tb_azpiva"))
+                aziendaCodFisc = CLN__STD.NTSCStr(dtAzienda.Rows(0)("tb_azcodf"))
             End If
 
             strSQL = ComponiQueryMovimenti(DatiElab.strDitta, DatiElab.Magazzino, DatiElab.tipobf, DatiElab.datini, DatiElab.datfin, DatiElab.TipoDeposito, DatiElab.NomeAzienda, DatiElab.CampoArticoloPeso)
@@ -783,7 +781,7 @@ Public Class CLD15ACTL
                 ' Document type "0" is expanded by direction and CPA. Incoming gives DASC;
                 ' outgoing gives DAS for CPA E430 and DAS2 otherwise. Any other non-empty type is
                 ' sent as it is.
-                If TipoDoc.ToString = "0" Then
+                If TipoDoc = "0" Then
                     If Esistenza = 1 Then
                         ImpostaTipoDocumento = "DASC"
                     Else
@@ -1559,7 +1557,6 @@ Public Class CLD15ACTL
         Catch ex As Exception
             Throw New NTSException(CLN__STD.GestErr(ex, Me, ""))
         End Try
-        Componilotto = Componilotto
     End Function
     ''' <summary>
     ''' Example: "A1", "T", 1, "X ", 7 and 3 give "A1T1X_7_3".

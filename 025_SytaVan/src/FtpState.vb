@@ -88,13 +88,12 @@ Public Class FtpState
         Dim fname = New System.IO.FileInfo(file).Name
         Dim u = New Uri(String.Format("{0}{1}/{2}", sito, UploadDirectory, fname))
         Console.WriteLine(String.Format("{0} {1}", u.AbsoluteUri, userName))
-        Dim filePath = file
         Dim state = New FtpState
         Dim Request = CType(FtpWebRequest.Create(u), FtpWebRequest)
         Request.Method = WebRequestMethods.Ftp.UploadFile
         Request.Credentials = New NetworkCredential(userName, password)
         state.Request = Request
-        state.FileName = filePath
+        state.FileName = file
         Dim operationDone As ManualResetEvent = state.OperationComplete
 
         ' An exception thrown here reaches the caller directly instead of producing Nothing.

@@ -709,7 +709,7 @@ Public Class cEDAS
                 ' "idem", in any case, keeps the account data.
                 If Destinazione > 0 AndAlso GetCampoTabella("destdiv", "dd_nomdest", String.Format("destdiv.codditt = {0} AND dd_conto={1} AND dd_coddest = {2}", CStrSQL(strDitta), Conto, Destinazione)).ToLower <> "idem" Then
                     ' The subject code becomes account/destination, for example "1234/2".
-                    ControllaSoggetto.CodiceSoggetto = ControllaSoggetto.CodiceSoggetto.ToString & "/" & Destinazione.ToString
+                    ControllaSoggetto.CodiceSoggetto = ControllaSoggetto.CodiceSoggetto & "/" & Destinazione.ToString
 
                     strSql = "SELECT * FROM destdiv"
                     strSql += " LEFT JOIN anaext ON destdiv.codditt = anaext.codditt AND dd_conto = ax_conto AND dd_coddest = ax_coddest"
@@ -750,7 +750,7 @@ Public Class cEDAS
 
     Public Overridable Function GetCampoTabella(NomeTabella As String, NomeCampo As String, ClausolaWhere As String) As String
         Dim strSql As String = ""
-        Dim dtSoggetto As New DataTable
+        Dim dtCampo As New DataTable
         ' Returns "0" when no row matches, and "" when the field is NULL or the query fails.
         ' Callers that compare the result must allow for both.
         Dim Valore As String = "0"
@@ -758,15 +758,15 @@ Public Class cEDAS
             'composizione query
             strSql = "SELECT " & NomeCampo & " AS ValoreCampo FROM " & NomeTabella & " WHERE " & ClausolaWhere
             'carico soggetto
-            dtSoggetto = ocldBase.OpenRecordset(strSql, CLE__APP.DBTIPO.DBAZI, Nothing)
-            If dtSoggetto.Rows.Count > 0 Then
-                If Not IsDBNull(dtSoggetto.Rows(0)("ValoreCampo")) Then
-                    Valore = dtSoggetto.Rows(0)("ValoreCampo").ToString
+            dtCampo = ocldBase.OpenRecordset(strSql, CLE__APP.DBTIPO.DBAZI, Nothing)
+            If dtCampo.Rows.Count > 0 Then
+                If Not IsDBNull(dtCampo.Rows(0)("ValoreCampo")) Then
+                    Valore = dtCampo.Rows(0)("ValoreCampo").ToString
                 Else
                     Valore = ""
                 End If
             End If
-            dtSoggetto.Clear()
+            dtCampo.Clear()
         Catch ex As Exception
             Valore = ""
             GestErr(ex, Me, strSql)

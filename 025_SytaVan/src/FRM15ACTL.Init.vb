@@ -35,14 +35,14 @@ Partial Public Class FRM15ACTL
 
         '-- Istanza Entity
 
-        Dim StrErr As String = "", oMsg As Object = Nothing
+        Dim StrErr As String = "", oEntityObject As Object = Nothing
 
-        If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15ACTL", "BE15ACTL", oMsg, StrErr) Then
+        If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15ACTL", "BE15ACTL", oEntityObject, StrErr) Then
             oApp.MsgBoxErr(oApp.Tr(Me, 128589409211093750, "ERRORE in fase di creazione Entity:" & vbCrLf & "|" & StrErr & "|"))
             Return False
         End If
 
-        oCleTele = oMsg
+        oCleTele = oEntityObject
         ' Attached before Init so events raised while the entity initialises already reach the
         ' form.
         AddHandler oCleTele.RemoteEvent, AddressOf GestisciEventiEntity
@@ -55,14 +55,14 @@ Partial Public Class FRM15ACTL
 
         StrErr = ""
         ' Cleared so the second creation starts without the first entity's object or error text.
-        oMsg = Nothing
+        oEntityObject = Nothing
 
-        If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BNVEBOLL", "BEVEBOLL", oMsg, StrErr) Then
+        If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BNVEBOLL", "BEVEBOLL", oEntityObject, StrErr) Then
             oApp.MsgBoxErr(oApp.Tr(Me, 127791222114531250, "ERRORE in fase di creazione Entity:" & vbCrLf & "|" & StrErr & "|"))
             Return False
         End If
 
-        oCleBoll = oMsg
+        oCleBoll = oEntityObject
         AddHandler oCleBoll.RemoteEvent, AddressOf GestisciEventiEntityVEBOLL
 
         If Not oCleBoll.Init(oApp, oScript, oMenu.oCleComm, "", False, "", "") Then
@@ -72,7 +72,7 @@ Partial Public Class FRM15ACTL
                 Return False
             End If
             'Imposto l'entity in modo tale che la verifica della quantità sui lotti non venga fatta
-            DirectCast(oCleBoll, CLEMGDOCU).lNoModifQuantSuColli = -1
+            oCleBoll.lNoModifQuantSuColli = -1
 
         End If
 

@@ -160,7 +160,7 @@ Partial Public Class FRM15ACTL
             ' Validation of the document object is switched off while the bindings are rebuilt.
             ' The Finally block switches it back on even if binding fails, so the flag is never
             ' left set.
-            CType(oCleBoll, CLEMGDOCU).bNonValidare = True
+            oCleBoll.bNonValidare = True
 
 
             ' Existing bindings are cleared first, so repeated calls do not stack duplicate
@@ -187,7 +187,7 @@ Partial Public Class FRM15ACTL
         Catch ex As Exception
             GestErr(ex, Me)
         Finally
-            CType(oCleBoll, CLEMGDOCU).bNonValidare = False
+            oCleBoll.bNonValidare = False
         End Try
     End Sub
 
@@ -241,8 +241,7 @@ Partial Public Class FRM15ACTL
             LeggiEdasRecent()
 
             Dim version As Integer = FileVersionInfo.GetVersionInfo(Me.GetType.Module.FullyQualifiedName).ProductPrivatePart
-            Dim sz_version As String = version.ToString
-            Me.Text = Me.Text + String.Format(" (Versione: {0})", sz_version)
+            Me.Text = Me.Text + String.Format(" (Versione: {0})", version)
         Catch ex As Exception
             GestErr(ex, Me)
         End Try
