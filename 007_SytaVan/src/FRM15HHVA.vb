@@ -425,7 +425,7 @@ Public Class FRM15HHVA
 #Region " Stampa "
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
         Dim oRpt As Object
-        Dim nCount As Integer = 0
+        Dim nRet As Integer = 0
         Dim strFormula As String = ""
 
         Try
@@ -440,8 +440,8 @@ Public Class FRM15HHVA
             ' Each column from 1 onward is one report job. Row 0 holds the job handle and row 2
             ' holds that job's base formula.
             For i As Integer = 1 To UBound(oRpt, 2)
-                nCount = oMenu.PESetSelectionFormula(NTSCInt(oRpt(0, i)), CrpeResolveFormula(Me, CStr(oRpt(2, i)), strFormula))
-                nCount = oMenu.ReportPEVai(NTSCInt(oRpt(0, i)))
+                nRet = oMenu.PESetSelectionFormula(NTSCInt(oRpt(0, i)), CrpeResolveFormula(Me, CStr(oRpt(2, i)), strFormula))
+                nRet = oMenu.ReportPEVai(NTSCInt(oRpt(0, i)))
             Next
         Catch ex As Exception
             GestErr(ex, Me, "")

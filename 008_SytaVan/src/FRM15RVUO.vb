@@ -198,16 +198,16 @@ Partial Public Class FRM15RVUO
         MinimumSize = Size
 
         Dim sErrore As String = ""
-        Dim oObj As Object = Nothing
+        Dim oEntityObject As Object = Nothing
         ' If the entity cannot be created, Init returns False and the form has no oCleRvuo.
-        If Not CLN__STD.NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15RVUO", "BE15RVUO", oObj, sErrore) Then
+        If Not CLN__STD.NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15RVUO", "BE15RVUO", oEntityObject, sErrore) Then
             oApp.MsgBoxErr(oApp.Tr(Me, 128589409211093750, "ERRORE in fase di creazione Entity:" & vbCrLf & "|" & sErrore & "|"))
             Return False
         End If
-        oCleRvuo = CType(oObj, CLE15RVUO)
+        oCleRvuo = CType(oEntityObject, CLE15RVUO)
         ' Hooked before oCleRvuo.Init, so events the entity raises during its own Init already
         ' reach the form.
-        AddHandler CType(oCleRvuo, CLE__BASN).RemoteEvent, AddressOf GestisciEventiEntity
+        AddHandler oCleRvuo.RemoteEvent, AddressOf GestisciEventiEntity
         If Not oCleRvuo.Init(oApp, NTSScript, oMenu.oCleComm, "TABANAZ") Then Return False
 
         Return True
@@ -344,7 +344,7 @@ Partial Public Class FRM15RVUO
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
         Dim oParamRO As Object
         Dim nCount As Integer = 0
-        Dim bRis As Integer = 0
+        Dim nRis As Integer = 0
         Dim sFormula As String = ""
         Dim sSubRep As String = ""
         Dim sRPT As String = ""
@@ -421,12 +421,12 @@ Partial Public Class FRM15RVUO
             ' oParamRO is two-dimensional: row 0 of each column holds the job number and row 2
             ' what CrpeResolveFormula adapts the filter to. Columns start at 1.
             For nCount = 1 To UBound(oParamRO, 2)
-                bRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), CrpeResolveFormula(Me, oParamRO.GetValue(2, nCount), sFormula))
-                bRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "DADATA", CLN__STD.CStrSQL(edDatini.Text))
-                bRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "ADATA", CLN__STD.CStrSQL(edDatfin.Text))
-                bRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "DESAZ", CLN__STD.CStrSQL(UCase(CLN__STD.CStrSQL(oApp.Ditta))))
-                bRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "PROVADEF", CLN__STD.ConvStrRpt(sProvadef))
-                bRis = oMenu.ReportPEVai(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)))
+                nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), CrpeResolveFormula(Me, oParamRO.GetValue(2, nCount), sFormula))
+                nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "DADATA", CLN__STD.CStrSQL(edDatini.Text))
+                nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "ADATA", CLN__STD.CStrSQL(edDatfin.Text))
+                nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "DESAZ", CLN__STD.CStrSQL(UCase(CLN__STD.CStrSQL(oApp.Ditta))))
+                nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "PROVADEF", CLN__STD.ConvStrRpt(sProvadef))
+                nRis = oMenu.ReportPEVai(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)))
             Next nCount
 
             ' Registro also prints a second report, from TTHHSTVUOR, with the same dates, company
@@ -441,12 +441,12 @@ Partial Public Class FRM15RVUO
                 End If
                 sFormula = "{TTHHSTVUOR.codditt} = " & CLN__STD.CStrSQL(oApp.Ditta) & " AND {TTHHSTVUOR.instid}=" & oCleRvuo.lIITT
                 For nCount = 1 To UBound(oParamRO, 2)
-                    bRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), CrpeResolveFormula(Me, oParamRO.GetValue(2, nCount), sFormula))
-                    bRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "DADATA", CLN__STD.CStrSQL(edDatini.Text))
-                    bRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "ADATA", CLN__STD.CStrSQL(edDatfin.Text))
-                    bRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "DESAZ", CLN__STD.CStrSQL(UCase(CLN__STD.CStrSQL(oApp.Ditta))))
-                    bRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "PROVADEF", CLN__STD.ConvStrRpt(sProvadef))
-                    bRis = oMenu.ReportPEVai(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)))
+                    nRis = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), CrpeResolveFormula(Me, oParamRO.GetValue(2, nCount), sFormula))
+                    nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "DADATA", CLN__STD.CStrSQL(edDatini.Text))
+                    nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "ADATA", CLN__STD.CStrSQL(edDatfin.Text))
+                    nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "DESAZ", CLN__STD.CStrSQL(UCase(CLN__STD.CStrSQL(oApp.Ditta))))
+                    nRis = oMenu.PESetFormula(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)), "PROVADEF", CLN__STD.ConvStrRpt(sProvadef))
+                    nRis = oMenu.ReportPEVai(CLN__STD.NTSCInt(oParamRO.GetValue(0, nCount)))
                 Next nCount
             End If
             lbStatus.Text = "Pronto"

@@ -88,15 +88,15 @@ Public Class FRM15HHCN
         ' This must follow InitializeComponent, so the minimum size is the designer size.
         MinimumSize = Size
 
-        Dim s As String = ""
-        Dim nRet As Object = Nothing
+        Dim strErrore As String = ""
+        Dim oEntityObject As Object = Nothing
         ' The entity is created by name at run time. If that fails, the form reports the error and
         ' Init returns False.
-        If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15HHCN", "BE15HHCN", nRet, s) Then
-            oApp.MsgBoxErr(oApp.Tr(Me, 127791222114375000, "ERRORE in fase di creazione Entity:" & vbCrLf & "|" & s & "|"))
+        If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15HHCN", "BE15HHCN", oEntityObject, strErrore) Then
+            oApp.MsgBoxErr(oApp.Tr(Me, 127791222114375000, "ERRORE in fase di creazione Entity:" & vbCrLf & "|" & strErrore & "|"))
             Return False
         End If
-        oCleHhcn = CType(nRet, CLE15HHCN)
+        oCleHhcn = CType(oEntityObject, CLE15HHCN)
         ' The handler is attached before oCleHhcn.Init runs, so events raised during Init already
         ' reach the form.
         AddHandler oCleHhcn.RemoteEvent, AddressOf GestisciEventiEntity
@@ -359,7 +359,7 @@ Public Class FRM15HHCN
     End Function
 
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
-        Dim strReturn As Object
+        Dim oRpt As Object
         Dim nRet As Integer = 0
         Dim strfilter As String = ""
 
@@ -367,7 +367,7 @@ Public Class FRM15HHCN
             ' The report is limited to records of oApp.Ditta.
             strfilter = "{TABHHCN.codditt} = '" & oApp.Ditta & "'"
 
-            strReturn = oMenu.ReportPEInit(oApp.Ditta, Me, _
+            oRpt = oMenu.ReportPEInit(oApp.Ditta, Me, _
                                            "BS15HHCN", "Reports1", _
                                            " ", 0, nDestin, _
                                            "BS15HHCN.RPT", _
@@ -375,18 +375,18 @@ Public Class FRM15HHCN
 
 
             ' Nothing means no report is to be run.
-            If strReturn Is Nothing Then
+            If oRpt Is Nothing Then
                 Exit Sub
             End If
 
             Dim i As Integer
             ' Column 0 of each entry is the report handle and column 2 is its selection formula.
             ' The loop starts at 1, so entry 0 is never run.
-            For i = 1 To UBound(strReturn, 2)
-                nRet = oMenu.PESetSelectionFormula(NTSCInt(strReturn.GetValue(0, i)), _
-                                                   CrpeResolveFormula(Me, CStr(strReturn.GetValue(2, i)), strfilter))
+            For i = 1 To UBound(oRpt, 2)
+                nRet = oMenu.PESetSelectionFormula(NTSCInt(oRpt.GetValue(0, i)), _
+                                                   CrpeResolveFormula(Me, CStr(oRpt.GetValue(2, i)), strfilter))
 
-                nRet = oMenu.ReportPEVai(NTSCInt(strReturn.GetValue(0, i)))
+                nRet = oMenu.ReportPEVai(NTSCInt(oRpt.GetValue(0, i)))
             Next
         Catch ex As Exception
             GestErr(ex, Me)
