@@ -30,7 +30,7 @@ Public Class FROREGSRE
 
 			Dim aTipiEventi As String()
 			aTipiEventi = e.TipoEvento.Split("|")
-            Dim xTipoEvento As String()
+            Dim aMessaggio As String()
             For nCnt As Integer = 0 To aTipiEventi.Length - 1
                 Dim curTipoEv As String = aTipiEventi(nCnt)
                 ' Only the first ten characters pick the case; a shorter part matches none.
@@ -39,10 +39,10 @@ Public Class FROREGSRE
                     Case "ELIMINACAU"
                         ' Message must be exactly "row|other". The first part is matched against
                         ' ec_riga, so "3|x" deletes the line whose ec_riga is 3.
-                        xTipoEvento = e.Message.Split("|")
-                        If xTipoEvento.Length = 2 Then
+                        aMessaggio = e.Message.Split("|")
+                        If aMessaggio.Length = 2 Then
                             Dim dr As DataRow = Nothing
-                            Dim nriga As Integer = NTSCInt(xTipoEvento(0))
+                            Dim nriga As Integer = NTSCInt(aMessaggio(0))
                             For i As Integer = 0 To Me.dcCorpo.List.Count - 1
                                 If NTSCInt(CType(Me.dcCorpo(i), System.Data.DataRowView).Item("ec_riga")) = nriga Then
                                     ' The line is made current first, because the delete works on

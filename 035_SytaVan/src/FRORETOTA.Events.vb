@@ -18,7 +18,7 @@ Partial Public Class FRORETOTA
     MyBase.GestisciEventiEntity(sender, e)
 
     Dim args() As String
-    Dim argsLight() As String
+    Dim aMessaggio() As String
     Try
 
       If e.TipoEvento.Trim = "CAUZIOSPES" Then
@@ -36,12 +36,12 @@ Partial Public Class FRORETOTA
 
 
           Case "ELIMINACAU"
-            argsLight = e.Message.Split("|"c)
+            aMessaggio = e.Message.Split("|"c)
             ' The message must split into exactly two parts; the first is the row number compared
             ' with ec_riga.
-            If argsLight.Length = 2 Then
+            If aMessaggio.Length = 2 Then
               Dim drEliminazione As DataRow = Nothing
-              Dim intRiga As Integer = NTSCInt(argsLight(0))
+              Dim intRiga As Integer = NTSCInt(aMessaggio(0))
               Dim corpo = CType(frmParent, FROREGSRE)
               For ind As Integer = 0 To corpo.dcCorpo.List.Count - 1
                 If NTSCInt(CType(corpo.dcCorpo(ind), DataRowView)("ec_riga")) = intRiga Then
@@ -74,7 +74,7 @@ Partial Public Class FRORETOTA
     If oClfGsre.PDB_AttivaVuoti Then
       ' The tab is shown only when the header's et_tipork matches the PDB_TIPIDOCUMENTO pattern;
       ' this assumes dttEt has a first row.
-      tcPaga.NTSTabPages("tabPageVuoti").PageVisible = CType(oClfGsre, CLERECORE).dttEt.Rows(0)("et_tipork").ToString() Like oClfGsre.PDB_TIPIDOCUMENTO
+      tcPaga.NTSTabPages("tabPageVuoti").PageVisible = oClfGsre.dttEt.Rows(0)("et_tipork").ToString() Like oClfGsre.PDB_TIPIDOCUMENTO
     Else
       tcPaga.NTSTabPages("tabPageVuoti").PageVisible = False
     End If
