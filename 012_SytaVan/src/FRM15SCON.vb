@@ -96,7 +96,7 @@ Partial Public Class FRM15SCON
         oCleScon = oTmp
         ' The handler is attached before oCleScon.Init, so remote events raised during Init are
         ' already handled.
-        AddHandler CType(oCleScon, CLE__BASN).RemoteEvent, AddressOf GestisciEventiEntity
+        AddHandler oCleScon.RemoteEvent, AddressOf GestisciEventiEntity
         If Not oCleScon.Init(oApp, oScript, oMenu.oCleComm, "TABSCON") Then Return False
 
         Return True
@@ -495,19 +495,19 @@ Partial Public Class FRM15SCON
     ''' Bad input is reset to "0" instead.
     ''' </summary>
     Private Sub edCentro_Validated(sender As Object, e As EventArgs) Handles edCentro.Validating
-        Dim sCodice = String.Empty
+        Dim sDescr = String.Empty
         Dim sErrore = String.Empty
 
         Try
             ' Validation can be raised before the entity exists, and then it does nothing.
             If oCleScon Is Nothing Then Exit Sub
 
-            If Not oCleScon.edCentro_Validated(CLN__STD.NTSCInt(edCentro.Text), sCodice, sErrore) Then
+            If Not oCleScon.edCentro_Validated(CLN__STD.NTSCInt(edCentro.Text), sDescr, sErrore) Then
                 oApp.MsgBoxErr(sErrore)
                 edCentro.Text = "0"
                 xxCentro.Text = ""
             Else
-                xxCentro.Text = sCodice
+                xxCentro.Text = sDescr
             End If
         Catch ex As Exception
             GestErr(ex, Me)
@@ -515,19 +515,19 @@ Partial Public Class FRM15SCON
     End Sub
 
     Private Sub edDaSocio_Validated(sender As Object, e As EventArgs) Handles edDaSocio.Validating
-        Dim sCodice = String.Empty
+        Dim sDescr = String.Empty
         Dim sErrore = String.Empty
 
         Try
 
             If oCleScon Is Nothing Then Exit Sub
 
-            If Not oCleScon.edConto_Validated(CLN__STD.NTSCInt(edDaSocio.Text), sCodice, sErrore) Then
+            If Not oCleScon.edConto_Validated(CLN__STD.NTSCInt(edDaSocio.Text), sDescr, sErrore) Then
                 oApp.MsgBoxErr(sErrore)
                 edDaSocio.Text = "0"
                 xxDaSocio.Text = ""
             Else
-                xxDaSocio.Text = sCodice
+                xxDaSocio.Text = sDescr
                 ' A from-member of 0 reopens the range to the sentinel. Any other valid code
                 ' narrows the range to that single member.
                 If edDaSocio.Text = "0" Then
@@ -545,7 +545,7 @@ Partial Public Class FRM15SCON
 
     Private Sub edASocio_Validated(sender As Object, e As EventArgs) Handles edASocio.Validating
 
-        Dim sCodice = String.Empty
+        Dim sDescr = String.Empty
         Dim sErrore = String.Empty
 
         Try
@@ -554,12 +554,12 @@ Partial Public Class FRM15SCON
                 xxASocio.Text = ""
                 Exit Sub
             End If
-            If Not oCleScon.edConto_Validated(CLN__STD.NTSCInt(edASocio.Text), sCodice, sErrore) Then
+            If Not oCleScon.edConto_Validated(CLN__STD.NTSCInt(edASocio.Text), sDescr, sErrore) Then
                 oApp.MsgBoxErr(sErrore)
                 edASocio.Text = "0"
                 xxASocio.Text = ""
             Else
-                xxASocio.Text = sCodice
+                xxASocio.Text = sDescr
             End If
         Catch ex As Exception
             GestErr(ex, Me)
@@ -568,7 +568,7 @@ Partial Public Class FRM15SCON
 
     Private Sub edDaUva_Validated(sender As Object, e As EventArgs) Handles edDaUva.Validating
 
-        Dim sCodice = String.Empty
+        Dim sDescr = String.Empty
         Dim sErrore = String.Empty
 
         Try
@@ -576,12 +576,12 @@ Partial Public Class FRM15SCON
             If oCleScon Is Nothing Then Exit Sub
             ' The code is uppercased before lookup, and the uppercased text stays in the field.
             edDaUva.Text = edDaUva.Text.ToUpper
-            If Not oCleScon.edCodart_Validated(edDaUva.Text, sCodice, sErrore) Then
+            If Not oCleScon.edCodart_Validated(edDaUva.Text, sDescr, sErrore) Then
                 oApp.MsgBoxErr(sErrore)
                 edDaUva.Text = ""
                 xxDaUva.Text = ""
             Else
-                xxDaUva.Text = sCodice
+                xxDaUva.Text = sDescr
             End If
 
         Catch ex As Exception
@@ -591,7 +591,7 @@ Partial Public Class FRM15SCON
 
     Private Sub edAUva_Validated(sender As Object, e As EventArgs) Handles edAUva.Validating
 
-        Dim sCodice = String.Empty
+        Dim sDescr = String.Empty
         Dim sErrore = String.Empty
 
         Try
@@ -603,12 +603,12 @@ Partial Public Class FRM15SCON
                 Exit Sub
             End If
             edAUva.Text = edAUva.Text.ToUpper
-            If Not oCleScon.edCodart_Validated(edAUva.Text, sCodice, sErrore) Then
+            If Not oCleScon.edCodart_Validated(edAUva.Text, sDescr, sErrore) Then
                 oApp.MsgBoxErr(sErrore)
                 edAUva.Text = ""
                 xxAUva.Text = ""
             Else
-                xxAUva.Text = sCodice
+                xxAUva.Text = sDescr
             End If
 
         Catch ex As Exception

@@ -266,7 +266,7 @@ Public Class CLD15RIGU
                                          , ByRef TotConferito As Decimal _
                                          , ByRef TotDisponibile As Decimal) As Boolean
 		Dim strSQL As String = ""
-		Dim strCOdart As String = ""
+		Dim strDescrArt As String = ""
 		Dim Ris As Boolean = False
 		Dim dttArtico As DataTable = New DataTable
 		Dim dttMovhhconf As DataTable = New DataTable
@@ -299,7 +299,7 @@ Public Class CLD15RIGU
 				ds = OpenRecordset(strSQL, DBTIPO.DBPRINC, "RIEPILOGO", ds)
 
 				For Each Riga As DataRow In ds.Tables("RIEPILOGO").Rows
-					Ris = ValCodiceDb(NTSCStr(Riga.Item("cu_codart")), strDitta, "ARTICO", "S", strCOdart, dttArtico, "", "", "")
+					Ris = ValCodiceDb(NTSCStr(Riga.Item("cu_codart")), strDitta, "ARTICO", "S", strDescrArt, dttArtico, "", "", "")
 
 					If Ris = True Then
 						If NTSCStr(dttArtico.Rows(0).Item("ar_hhgruppouva")) = "C" Or NTSCStr(dttArtico.Rows(0).Item("ar_hhgruppouva")) = "S" Then
@@ -367,7 +367,7 @@ Public Class CLD15RIGU
 
 	Public Overridable Function LetturaSituazioneSocio(ByVal strDitta As String, ByVal nAnno As Integer, ByVal lConto As Integer, ByRef ds As DataSet) As Boolean
 		Dim strSQL As String = ""
-		Dim strCOdart As String = ""
+		Dim strDescrArt As String = ""
 		Dim Ris As Boolean = False
 		Dim dttArtico As DataTable = New DataTable
 		Dim GestioneUva As Boolean = False
@@ -391,7 +391,7 @@ Public Class CLD15RIGU
 			ds = OpenRecordset(strSQL, DBTIPO.DBPRINC, "RIEPILOGO", ds)
 
 			For Each Riga As DataRow In ds.Tables("RIEPILOGO").Rows
-				Ris = ValCodiceDb(NTSCStr(Riga.Item("cu_codart")), strDitta, "ARTICO", "S", strCOdart, dttArtico, "", "", "")
+				Ris = ValCodiceDb(NTSCStr(Riga.Item("cu_codart")), strDitta, "ARTICO", "S", strDescrArt, dttArtico, "", "", "")
 
 				If Ris = True Then
 					If NTSCStr(dttArtico.Rows(0).Item("ar_hhgruppouva")) = "C" Or NTSCStr(dttArtico.Rows(0).Item("ar_hhgruppouva")) = "S" Then
@@ -502,7 +502,7 @@ Public Class CLD15RIGU
 	Public Overridable Function DeleteDoc(ByVal strState As String, ByRef ds As DataSet, ByRef dbConn As DbConnection) As Boolean
 		Dim Ris As Boolean
 		Dim strSQL As String = ""
-		Dim ris3 As Integer
+		Dim nEsito As Integer
 
 		Dim NumeroRegistrazione As String = ""
 
@@ -517,11 +517,11 @@ Public Class CLD15RIGU
 			strSQL = strSQL & " AND cu_numreg = " & CDblSQL(ds.Tables("MOVHHCONF").Rows(0).Item("cu_numreg").ToString)
 
 			' The delete runs on the caller's connection so it belongs to the open transaction.
-			ris3 = Execute(strSQL, DBTIPO.DBPRINC, dbConn)
+			nEsito = Execute(strSQL, DBTIPO.DBPRINC, dbConn)
 
 			' On -1 the transaction is rolled back and the connection closed before throwing. The
 			' handler below checks state again, so the rollback and close do not happen twice.
-			If ris3 = -1 Then
+			If nEsito = -1 Then
 				If IsInTrans() Then AnnullaTrans()
 				dbConn.Close()
 				Throw New NTSException(oApp.Tr(Me, 127791221369375333, "Si è verificato un errore in fase di cancellazione conferimento: Conferimento non cancellato"))

@@ -292,7 +292,7 @@ Public Class CLE15RIGU
     '
     Public Overridable Function ApriDoc(ByVal strDitta As String, ByVal bNew As Boolean, ByVal nAnno As Integer, ByVal lCentro As Integer, ByVal lNumdoc As Integer, ByRef ds As DataSet) As Boolean
         Dim bRet As Boolean = False, bTrovatoAbbinamento As Boolean = False, strCodart As String, NumMovimentoMadre As Integer = 0
-        Dim strErrorMessage As String = "" : Dim strSelect As String = ""
+        Dim strDescrArt As String = "" : Dim strSelect As String = ""
         '
         Try
             ' La ditta corrente deve essere SEMPRE persistente, perchè inserita come parametro nella query di lettura ad apertura documento
@@ -334,7 +334,7 @@ Public Class CLE15RIGU
                 Dim dttArt As New DataTable
                 ' Legge il contenuto dell'articolo
                 If strCodart > "" Then
-                    bTrovatoAbbinamento = oCldConf.ValCodiceDb(strCodart, strDittaCorrente, "ARTICO", "S", strErrorMessage, dttArt, "", "", "")
+                    bTrovatoAbbinamento = oCldConf.ValCodiceDb(strCodart, strDittaCorrente, "ARTICO", "S", strDescrArt, dttArt, "", "", "")
                     If bTrovatoAbbinamento Then
                         bTrovatoAbbinamento = SituazioneUvaSocio(strCodart, dttArt, True)
                     End If
@@ -554,7 +554,7 @@ Public Class CLE15RIGU
     End Sub
     Public Overridable Sub BeforeColUpdate_MOVHHCONF(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
         Dim Appoggio As String = "", strFunctionName As String
-        Dim i As System.Reflection.MethodInfo
+        Dim miHandler As System.Reflection.MethodInfo
 
         Try
             ' Se il valore non è cambiato lo memorizza ed esce
@@ -574,10 +574,10 @@ Public Class CLE15RIGU
             ' lower-case column name, taking (Object, DataColumnChangeEventArgs). Its Boolean
             ' result is ignored, so a handler rejects a value only by rewriting e.ProposedValue.
             ' Exceptions it throws arrive wrapped in TargetInvocationException.
-            i = Me.GetType.GetMethod(strFunctionName)
+            miHandler = Me.GetType.GetMethod(strFunctionName)
             '
-            If Not i Is Nothing Then
-                i.Invoke(Me, New Object() {sender, e})
+            If Not miHandler Is Nothing Then
+                miHandler.Invoke(Me, New Object() {sender, e})
             End If
             '
         Catch ex As Exception
@@ -751,7 +751,7 @@ Public Class CLE15RIGU
     End Function
     Public Overridable Sub AfterColUpdate_MOVHHCONF(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
         Dim strFunctionName As String
-        Dim i As System.Reflection.MethodInfo
+        Dim miHandler As System.Reflection.MethodInfo
 
         Try
             ' Marca il RS come modificato
@@ -767,10 +767,10 @@ Public Class CLE15RIGU
                 '
                 ' Controllo se esiste una funzione specifica per intercettare le modifiche della colonna.
                 strFunctionName = "AfterColUpdate_" & e.Column.ColumnName.ToLower
-                i = Me.GetType.GetMethod(strFunctionName)
+                miHandler = Me.GetType.GetMethod(strFunctionName)
                 '
-                If Not i Is Nothing Then
-                    i.Invoke(Me, New Object() {sender, e})
+                If Not miHandler Is Nothing Then
+                    miHandler.Invoke(Me, New Object() {sender, e})
                 End If
                 '
             End If

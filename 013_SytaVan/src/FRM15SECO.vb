@@ -49,17 +49,17 @@ Partial Public Class FRM15SECO
 
         MinimizeBox = False
         Dim sError As String = ""
-        Dim obj As Object = Nothing
+        Dim oDynEnt As Object = Nothing
 
         ' Istanziazione dell'entity
-        If Not CLN__STD.NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15SECO", "BE15RIGU", obj, sError, False, "", "") Then
+        If Not CLN__STD.NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15SECO", "BE15RIGU", oDynEnt, sError, False, "", "") Then
             ' If the entity cannot be created, Init returns False and oCleConf stays unset.
             oApp.MsgBoxErr(oApp.Tr(Me, _
                     128581693721641409, "ERRORE in fase di creazione Entity:" & vbCrLf & _
                 "|" & sError & "|"))
             Return (False)
         End If
-        oCleConf = CType(obj, CLE15RIGU)
+        oCleConf = CType(oDynEnt, CLE15RIGU)
         oCleConf.Init(oApp, oScript, oMenu.oCleComm, "", False, "", "")
         ' Remote events raised by the entity are routed to GestisciEventiEntity.
         AddHandler oCleConf.RemoteEvent, AddressOf GestisciEventiEntity

@@ -193,7 +193,7 @@ Public Class CLE15GVUO
     End Function
 
     Public Overridable Function SettaCondCommerciali_IstanziaNTSCondCommerciali() As Boolean
-        Dim o As Object
+        Dim oDllObj As Object
         Dim strErr As String
         Try
             ' Reuses the instance already created and only clears its data, so the library is
@@ -204,13 +204,13 @@ Public Class CLE15GVUO
             End If
 
             strErr = ""
-            o = Nothing
+            oDllObj = Nothing
             ' If the library fails to load, an exception is thrown and handled by GestErr. The
             ' function then returns its default, False, and no price is set.
-            If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BE15GVUO", "BN__STD.NTSCondCommerciali", o, strErr, False, "", "") Then
+            If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BE15GVUO", "BN__STD.NTSCondCommerciali", oDllObj, strErr, False, "", "") Then
                 Throw New NTSException(oApp.Tr(Me, 131317289010753670, "ERRORE in fase di creazione Entity:" & vbCrLf & "|" & strErr & "|"))
             End If
-            oCondCommerciali = CType(o, NTSCondCommerciali)
+            oCondCommerciali = CType(oDllObj, NTSCondCommerciali)
 
             Return True
         Catch ex As Exception
@@ -371,16 +371,16 @@ Public Class CLE15GVUO
         End Try
     End Sub
     Public Overridable Function edConto_Validated(ByVal nCod As Integer, ByRef strDescr As String, ByRef strErr As String) As Boolean
-        Dim strLink As String = ""
-        Dim trd As New DataTable
+        Dim strDescrConto As String = ""
+        Dim dttConto As New DataTable
         Try
             ' A zero code means no account: the description is cleared and the check passes.
             If NTSCInt(nCod) <> 0 Then
-                If Not oCldGvuo.ValCodiceDb(NTSCStr(nCod), strDittaCorrente, "ANAGRA", "N", strLink, trd, "", "", "") Then
+                If Not oCldGvuo.ValCodiceDb(NTSCStr(nCod), strDittaCorrente, "ANAGRA", "N", strDescrConto, dttConto, "", "", "") Then
                     strErr = oApp.Tr(Me, 128641511137141250, "Codice conto inesistente.")
                     Return False
                 Else
-                    strDescr = strLink
+                    strDescr = strDescrConto
                 End If
             Else
                 strDescr = ""

@@ -83,7 +83,7 @@ Partial Public Class FRM15GVUO
             oCleGvuo = oEntity
             ' The handler is attached before the entity's Init, so events raised during Init
             ' already reach the form.
-            AddHandler CType(oCleGvuo, CLE__BASN).RemoteEvent, AddressOf Me.GestisciEventiEntity
+            AddHandler oCleGvuo.RemoteEvent, AddressOf Me.GestisciEventiEntity
             If oCleGvuo.Init(oApp, NTSScript, oMenu.oCleComm, "SALHHVUO", False, "", "") = False Then
                 Init = False
             Else
