@@ -119,16 +119,16 @@ Partial Public Class FRO__DESG
       cbDd_hhserviziaccessori.ValueMember = "cod"
       cbDd_hhserviziaccessori.DisplayMember = "val"
 
-      Dim dtFlEGZ01 As New DataTable
-      dtFlEGZ01.Columns.Add("cod", GetType(String))
-      dtFlEGZ01.Columns.Add("val", GetType(String))
+      Dim dtInvioMailTracking As New DataTable
+      dtInvioMailTracking.Columns.Add("cod", GetType(String))
+      dtInvioMailTracking.Columns.Add("val", GetType(String))
 
       ' This list has no blank row, so "N" is the no-mail value.
-      dtFlEGZ01.Rows.Add(New Object() {"N", "No"})
-      dtFlEGZ01.Rows.Add(New Object() {"E", "Utilizza mail destinazione"})
-      dtFlEGZ01.Rows.Add(New Object() {"O", "Utilizza mail ruolo TRCK"})
-      dtFlEGZ01.AcceptChanges()
-      cbDd_hhinviomailtracking.DataSource = dtFlEGZ01
+      dtInvioMailTracking.Rows.Add(New Object() {"N", "No"})
+      dtInvioMailTracking.Rows.Add(New Object() {"E", "Utilizza mail destinazione"})
+      dtInvioMailTracking.Rows.Add(New Object() {"O", "Utilizza mail ruolo TRCK"})
+      dtInvioMailTracking.AcceptChanges()
+      cbDd_hhinviomailtracking.DataSource = dtInvioMailTracking
       cbDd_hhinviomailtracking.ValueMember = "cod"
       cbDd_hhinviomailtracking.DisplayMember = "val"
 
@@ -142,18 +142,12 @@ Partial Public Class FRO__DESG
 
   Public Overridable Sub cmdSeed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSeed1.Click
     Dim SEEDurl As String = CLE__APP.Impostazione("SYTAVAN_SEED_URL", "http://ec.europa.eu/taxation_customs/dds2/seed/seed_list.jsp?Lang=it&Excnr={0}&offset=1")
-    Dim edDd_hhaccisaN As NTSTextBoxStr
-    Dim ckDd_hhaccisavN As NTSCheckBox
-    Dim edDd_hhaccisadataN As NTSTextBoxData
     Dim Seed As String = ""
     Try
-      edDd_hhaccisaN = edDd_hhaccisa
-      ckDd_hhaccisavN = ckDd_hhaccisaver
-      edDd_hhaccisadataN = edDd_hhaccisadata
       ' An empty or blank code sends no request and leaves the date and check box unchanged.
-      If edDd_hhaccisaN.Text.Trim > "" Then
+      If edDd_hhaccisa.Text.Trim > "" Then
         ' The code text goes into the query as typed, untrimmed.
-        Dim SEED_Request As System.Net.WebRequest = System.Net.WebRequest.Create(String.Format(SEEDurl, edDd_hhaccisaN.Text))
+        Dim SEED_Request As System.Net.WebRequest = System.Net.WebRequest.Create(String.Format(SEEDurl, edDd_hhaccisa.Text))
         Dim SEED_Response As System.Net.WebResponse = SEED_Request.GetResponse()
         Dim SEED_Stream As Stream = SEED_Response.GetResponseStream()
         Dim SEED_Reader As New IO.StreamReader(SEED_Stream)
@@ -170,12 +164,12 @@ Partial Public Class FRO__DESG
         ' Then the date is cleared and the box unchecked. Any other reply text marks the code
         ' verified with today's date.
         If Seed.Trim.ToLower.StartsWith("nessuna") Then
-          edDd_hhaccisadataN.Text = ""
-          ckDd_hhaccisavN.Checked = False
+          edDd_hhaccisadata.Text = ""
+          ckDd_hhaccisaver.Checked = False
         Else
           ' Today carries no time part, so only the date is stamped.
-          edDd_hhaccisadataN.TextData = Today
-          ckDd_hhaccisavN.Checked = True
+          edDd_hhaccisadata.TextData = Today
+          ckDd_hhaccisaver.Checked = True
         End If
       End If
     Catch ex As Exception

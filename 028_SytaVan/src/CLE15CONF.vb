@@ -173,16 +173,16 @@ Public Class CLE15CONF
 
   Public Overridable Function NuovoNumero(ByVal CentroRaccolta As Integer, ByVal AnnoConferimento As Integer) As Integer
 
-    Dim strRet As Integer = 0
+    Dim nRet As Integer = 0
 
     Try
-      strRet = oCldConf.NuovoNumero(strDittaCorrente, CentroRaccolta, AnnoConferimento)
+      nRet = oCldConf.NuovoNumero(strDittaCorrente, CentroRaccolta, AnnoConferimento)
     Catch ex As Exception
       GestErr(ex, Me)
-      strRet = 0
+      nRet = 0
     End Try
 
-    Return strRet
+    Return nRet
 
   End Function
 

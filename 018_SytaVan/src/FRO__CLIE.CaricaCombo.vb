@@ -26,120 +26,120 @@ Partial Public Class FRO__CLIE
         MyBase.CaricaCombo()
 
         Try
-            Dim dtTrasp As New DataTable
-            dtTrasp.Columns.Add("cod", GetType(System.String))
-            dtTrasp.Columns.Add("val", GetType(System.String))
+            Dim dtTipoDestinazione As New DataTable
+            dtTipoDestinazione.Columns.Add("cod", GetType(System.String))
+            dtTipoDestinazione.Columns.Add("val", GetType(System.String))
             ' The cod column is String, so the integers passed here are stored as "0", "1" and so
             ' on. Saved values must match those strings.
-            dtTrasp.Rows.Add(0, " ")
-            dtTrasp.Rows.Add(1, "Deposito fiscale (articolo 17 comma 1.a.i della Direttiva)")
-            dtTrasp.Rows.Add(2, "Destinatario registrato (articolo 17 comma 1.a.ii della Direttiva)")
-            dtTrasp.Rows.Add(3, "Destinatario registrato temporaneamente (articolo 17 comma 1.a.ii e articolo 19 della Direttiva)")
-            dtTrasp.Rows.Add(4, "Consegna diretta (articolo 17 comma 2 della Direttiva)")
-            dtTrasp.Rows.Add(5, "Destinatario esentato (articolo 17 comma 1.a.iv della Direttiva)")
-            dtTrasp.Rows.Add(6, "Esportazione (articolo 17 comma 1.a.iii della Direttiva)")
-            dtTrasp.Rows.Add(8, "Destinazione ignota (articolo 22 della Direttiva)")
-            dtTrasp.AcceptChanges()
+            dtTipoDestinazione.Rows.Add(0, " ")
+            dtTipoDestinazione.Rows.Add(1, "Deposito fiscale (articolo 17 comma 1.a.i della Direttiva)")
+            dtTipoDestinazione.Rows.Add(2, "Destinatario registrato (articolo 17 comma 1.a.ii della Direttiva)")
+            dtTipoDestinazione.Rows.Add(3, "Destinatario registrato temporaneamente (articolo 17 comma 1.a.ii e articolo 19 della Direttiva)")
+            dtTipoDestinazione.Rows.Add(4, "Consegna diretta (articolo 17 comma 2 della Direttiva)")
+            dtTipoDestinazione.Rows.Add(5, "Destinatario esentato (articolo 17 comma 1.a.iv della Direttiva)")
+            dtTipoDestinazione.Rows.Add(6, "Esportazione (articolo 17 comma 1.a.iii della Direttiva)")
+            dtTipoDestinazione.Rows.Add(8, "Destinazione ignota (articolo 22 della Direttiva)")
+            dtTipoDestinazione.AcceptChanges()
 
-            cbAn_hhtipodestinazione.DataSource = dtTrasp
+            cbAn_hhtipodestinazione.DataSource = dtTipoDestinazione
             cbAn_hhtipodestinazione.ValueMember = "cod"
             cbAn_hhtipodestinazione.DisplayMember = "val"
 
 
-            Dim dtTarjoPesocubo As New DataTable
-            dtTarjoPesocubo.Columns.Add("cod", GetType(System.String))
-            dtTarjoPesocubo.Columns.Add("val", GetType(System.String))
-            dtTarjoPesocubo.Rows.Add(0, " ")
-            dtTarjoPesocubo.Rows.Add(1, "Presentazione standard")
-            dtTarjoPesocubo.AcceptChanges()
+            Dim dtTipoMessaggio As New DataTable
+            dtTipoMessaggio.Columns.Add("cod", GetType(System.String))
+            dtTipoMessaggio.Columns.Add("val", GetType(System.String))
+            dtTipoMessaggio.Rows.Add(0, " ")
+            dtTipoMessaggio.Rows.Add(1, "Presentazione standard")
+            dtTipoMessaggio.AcceptChanges()
 
-            cbAn_hhtipomessaggio.DataSource = dtTarjoPesocubo
+            cbAn_hhtipomessaggio.DataSource = dtTipoMessaggio
             cbAn_hhtipomessaggio.ValueMember = "cod"
             cbAn_hhtipomessaggio.DisplayMember = "val"
 
 
-            Dim dtTrasp1 As New DataTable
-            dtTrasp1.Columns.Add("cod", GetType(System.String))
-            dtTrasp1.Columns.Add("val", GetType(System.String))
+            Dim dtChiusura As New DataTable
+            dtChiusura.Columns.Add("cod", GetType(System.String))
+            dtChiusura.Columns.Add("val", GetType(System.String))
             ' The blank entry uses a single space as its code, not an empty string, so the field
             ' must hold " " for the blank row to be selected.
-            dtTrasp1.Rows.Add(" ", " ")
-            dtTrasp1.Rows.Add("T", "Tutto il giorno")
-            dtTrasp1.Rows.Add("M", "Mattino")
-            dtTrasp1.Rows.Add("P", "Pomeriggio")
-            dtTrasp1.AcceptChanges()
+            dtChiusura.Rows.Add(" ", " ")
+            dtChiusura.Rows.Add("T", "Tutto il giorno")
+            dtChiusura.Rows.Add("M", "Mattino")
+            dtChiusura.Rows.Add("P", "Pomeriggio")
+            dtChiusura.AcceptChanges()
 
-            ' The five weekday combos share the one dtTrasp1 instance, so any change to its rows
+            ' The five weekday combos share the one dtChiusura instance, so any change to its rows
             ' appears in all of them.
-            cbAn_hhchiusolun.DataSource = dtTrasp1
+            cbAn_hhchiusolun.DataSource = dtChiusura
             cbAn_hhchiusolun.ValueMember = "cod"
             cbAn_hhchiusolun.DisplayMember = "val"
-            cbAn_hhchiusomar.DataSource = dtTrasp1
+            cbAn_hhchiusomar.DataSource = dtChiusura
             cbAn_hhchiusomar.ValueMember = "cod"
             cbAn_hhchiusomar.DisplayMember = "val"
-            cbAn_hhchiusomer.DataSource = dtTrasp1
+            cbAn_hhchiusomer.DataSource = dtChiusura
             cbAn_hhchiusomer.ValueMember = "cod"
             cbAn_hhchiusomer.DisplayMember = "val"
-            cbAn_hhchiusogio.DataSource = dtTrasp1
+            cbAn_hhchiusogio.DataSource = dtChiusura
             cbAn_hhchiusogio.ValueMember = "cod"
             cbAn_hhchiusogio.DisplayMember = "val"
-            cbAn_hhchiusoven.DataSource = dtTrasp1
+            cbAn_hhchiusoven.DataSource = dtChiusura
             cbAn_hhchiusoven.ValueMember = "cod"
             cbAn_hhchiusoven.DisplayMember = "val"
 
-            Dim dtTrasp6 As New DataTable
-            dtTrasp6.Columns.Add("cod", GetType(System.String))
-            dtTrasp6.Columns.Add("val", GetType(System.String))
-            dtTrasp6.Rows.Add(" ", "Nessuna")
-            dtTrasp6.Rows.Add("0", "Consegna tassativa entro il")
-            dtTrasp6.Rows.Add("1", "Consegna tassativa solo il")
-            dtTrasp6.Rows.Add("2", "Scarico prenotato il")
-            dtTrasp6.Rows.Add("3", "Consegna tassativa per il")
-            dtTrasp6.Rows.Add("4", "Consegna tassativa dopo il")
-            dtTrasp6.AcceptChanges()
+            Dim dtConsegnaTassativa As New DataTable
+            dtConsegnaTassativa.Columns.Add("cod", GetType(System.String))
+            dtConsegnaTassativa.Columns.Add("val", GetType(System.String))
+            dtConsegnaTassativa.Rows.Add(" ", "Nessuna")
+            dtConsegnaTassativa.Rows.Add("0", "Consegna tassativa entro il")
+            dtConsegnaTassativa.Rows.Add("1", "Consegna tassativa solo il")
+            dtConsegnaTassativa.Rows.Add("2", "Scarico prenotato il")
+            dtConsegnaTassativa.Rows.Add("3", "Consegna tassativa per il")
+            dtConsegnaTassativa.Rows.Add("4", "Consegna tassativa dopo il")
+            dtConsegnaTassativa.AcceptChanges()
 
-            cbAn_hhtipoconstass.DataSource = dtTrasp6
+            cbAn_hhtipoconstass.DataSource = dtConsegnaTassativa
             cbAn_hhtipoconstass.ValueMember = "cod"
             cbAn_hhtipoconstass.DisplayMember = "val"
 
-            Dim dtTrasp10 As New DataTable
-            dtTrasp10.Columns.Add("cod", GetType(System.String))
-            dtTrasp10.Columns.Add("val", GetType(System.String))
-            dtTrasp10.Rows.Add(" ", "Nessuna")
-            dtTrasp10.Rows.Add("B", "Non sbancalare")
-            dtTrasp10.Rows.Add("C", "Merce su bancali")
-            dtTrasp10.Rows.Add("E", "Espresso")
-            dtTrasp10.Rows.Add("F", "Fermo deposito")
-            dtTrasp10.Rows.Add("N", "Non sovrapporre")
-            dtTrasp10.Rows.Add("R", "A.D.R.")
-            dtTrasp10.Rows.Add("S", "Special")
-            dtTrasp10.Rows.Add("U", "Urgente")
-            dtTrasp10.Rows.Add("X", "Consegna con sponda")
-            dtTrasp10.Rows.Add("Z", "Consegna al piano")
+            Dim dtDisposizioni As New DataTable
+            dtDisposizioni.Columns.Add("cod", GetType(System.String))
+            dtDisposizioni.Columns.Add("val", GetType(System.String))
+            dtDisposizioni.Rows.Add(" ", "Nessuna")
+            dtDisposizioni.Rows.Add("B", "Non sbancalare")
+            dtDisposizioni.Rows.Add("C", "Merce su bancali")
+            dtDisposizioni.Rows.Add("E", "Espresso")
+            dtDisposizioni.Rows.Add("F", "Fermo deposito")
+            dtDisposizioni.Rows.Add("N", "Non sovrapporre")
+            dtDisposizioni.Rows.Add("R", "A.D.R.")
+            dtDisposizioni.Rows.Add("S", "Special")
+            dtDisposizioni.Rows.Add("U", "Urgente")
+            dtDisposizioni.Rows.Add("X", "Consegna con sponda")
+            dtDisposizioni.Rows.Add("Z", "Consegna al piano")
             ' Items show in the order they are added, not sorted by code.
-            dtTrasp10.Rows.Add("Y", "Cons.mezzo apertura laterale")
-            dtTrasp10.Rows.Add("6", "Facchinaggio autorizzato")
-            dtTrasp10.AcceptChanges()
+            dtDisposizioni.Rows.Add("Y", "Cons.mezzo apertura laterale")
+            dtDisposizioni.Rows.Add("6", "Facchinaggio autorizzato")
+            dtDisposizioni.AcceptChanges()
 
-            cbAn_hhdisposizioni.DataSource = dtTrasp10
+            cbAn_hhdisposizioni.DataSource = dtDisposizioni
             cbAn_hhdisposizioni.ValueMember = "cod"
             cbAn_hhdisposizioni.DisplayMember = "val"
 
-            Dim dtTrasp11 As New DataTable
-            dtTrasp11.Columns.Add("cod", GetType(System.String))
-            dtTrasp11.Columns.Add("val", GetType(System.String))
-            dtTrasp11.Rows.Add(" ", "Nessuno")
+            Dim dtServiziAccessori As New DataTable
+            dtServiziAccessori.Columns.Add("cod", GetType(System.String))
+            dtServiziAccessori.Columns.Add("val", GetType(System.String))
+            dtServiziAccessori.Rows.Add(" ", "Nessuno")
             ' These codes are two-character strings; "28" and "65" are not numbers.
-            dtTrasp11.Rows.Add("28", "Fragile")
-            dtTrasp11.Rows.Add("65", "Consegna con transpallet")
-            dtTrasp11.Rows.Add("B6", "Alla consegna ritira merce")
-            dtTrasp11.Rows.Add("B8", "Consegna con furgone")
-            dtTrasp11.Rows.Add("RK", "Consegna con mezzo piccolo")
-            dtTrasp11.Rows.Add("A3", "Fare facchinaggio")
-            dtTrasp11.Rows.Add("A6", "Consegna al piano")
-            dtTrasp11.AcceptChanges()
+            dtServiziAccessori.Rows.Add("28", "Fragile")
+            dtServiziAccessori.Rows.Add("65", "Consegna con transpallet")
+            dtServiziAccessori.Rows.Add("B6", "Alla consegna ritira merce")
+            dtServiziAccessori.Rows.Add("B8", "Consegna con furgone")
+            dtServiziAccessori.Rows.Add("RK", "Consegna con mezzo piccolo")
+            dtServiziAccessori.Rows.Add("A3", "Fare facchinaggio")
+            dtServiziAccessori.Rows.Add("A6", "Consegna al piano")
+            dtServiziAccessori.AcceptChanges()
 
-            cbAn_hhserviziaccessori.DataSource = dtTrasp11
+            cbAn_hhserviziaccessori.DataSource = dtServiziAccessori
             cbAn_hhserviziaccessori.ValueMember = "cod"
             cbAn_hhserviziaccessori.DisplayMember = "val"
 
@@ -345,8 +345,7 @@ Partial Public Class FRO__CLIE
 
             Return result
         Catch ex As Exception
-            Dim strerror As String
-            strerror = CLN__STD.GestErr(ex, Me, "")
+            CLN__STD.GestErr(ex, Me, "")
             Return source
         End Try
 
