@@ -18,19 +18,16 @@ Public Class CLFORGSOR
     ''' Reorder line quantities as loaded at open; used to remove them from, or restore them to,
     ''' TABHHAS booked totals.
     ''' </summary>
-    Dim Assegnati As New List(Of Assegnato) 'TASK FREE006
+    Dim Assegnati As New List(Of Assegnato)
 
-    'FREE016
     Public PDB_AttivaCtrlQta As Boolean
-    Public PDB_AttivaMinimoOrdinabile As Boolean 'TASK FREE022
-    'FREE080
+    Public PDB_AttivaMinimoOrdinabile As Boolean
     Public PDB_AttivaCtrlProvv As Boolean
     Public PDB_ControlloBio As Boolean
     Public PDB_GiorniSelezioneFrequenti As Short
     Public PDB_DocumentiSelezioneFrequenti As Short
     Public PDB_FrequentiImporta As Boolean
     Public PDB_CreaRecordAssegnatoAgente As Boolean
-    'FREE0126
     Public PDB_FamigliaConfezioni As String
     Public PDB_ArticoloIVA04 As String
     Public PDB_ArticoloIVA10 As String
@@ -47,7 +44,7 @@ Public Class CLFORGSOR
     Public Overridable Function AfterColUpdate_TESTA_et_hhaggcontrop(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs) As Boolean
         AfterColUpdate_TESTA_et_hhaggcontrop = False
         Try
-            'AGBUG020 - Se valorizzato agente contropartita - Propongo quello per tutte le vendite (Eccetto confezioni) e non solo per contabilizzazione da Ldv
+            'Se valorizzato agente contropartita - Propongo quello per tutte le vendite (Eccetto confezioni) e non solo per contabilizzazione da Ldv
             If NTSCInt(e.Row("et_hhaggcontrop")) > 0 Then
                 lAgControp = NTSCInt(e.Row("et_hhaggcontrop"))
             End If
@@ -88,7 +85,6 @@ Public Class CLFORGSOR
                 If strValore = "" Then strValore = " "
                 e.Row("et_hhtipoconstass") = strValore
             End If
-            'FREE0117
             If BeforeColUpdate_TESTA_et_contoSTD And PDB_ControlloBio Then
                 For n = 0 To 9 : strAnaext_Check(n) = "N" : Next
                 strAnagr_tipo = NTSCStr(CType(oCldGsor, CLHORGSOR).GetCampoTabella(strDittaCorrente, "ANAGRA", "an_tipo", "an_conto=" & NTSCInt(e.ProposedValue)))
@@ -158,7 +154,7 @@ Public Class CLFORGSOR
                 ' A destination reads the type from its DESTDIV record; destination 0 falls back
                 ' to the customer's ANAGRA record.
                 If NTSCInt(e.ProposedValue) > 0 Then
-                    strValore = "" 'FREE014
+                    strValore = ""
                     If Not PDB_vCampo(strDittaCorrente, "DESTDIV", "dd_hhtipoconstass", String.Format("dd_conto={0} AND dd_coddest ={1}", NTSCInt(e.Row("et_conto")), NTSCInt(e.ProposedValue)), strValore) Then
                         strValore = " "
                     End If
@@ -166,7 +162,7 @@ Public Class CLFORGSOR
                     If strValore = "" Then strValore = " "
                     e.Row("et_hhtipoconstass") = strValore
                 Else
-                    strValore = "" 'FREE014
+                    strValore = ""
                     If Not PDB_vCampo(strDittaCorrente, "ANAGRA", "an_hhtipoconstass", String.Format("an_conto={0}", NTSCInt(e.Row("et_conto"))), strValore) Then
                         strValore = " "
                     End If
@@ -236,7 +232,7 @@ Public Class CLFORGSOR
         AfterColUpdate_CORPO_ec_colli = MyBase.AfterColUpdate_CORPO_ec_colli(sender, e)
         If AfterColUpdate_CORPO_ec_colli Then
             Try
-                ' AGBUG021 - Se il controllo sulle quantità è attivo assegno in automatico la quantità in base al peso del contenitore selezionato
+                ' Se il controllo sulle quantità è attivo assegno in automatico la quantità in base al peso del contenitore selezionato
                 If PDB_AttivaCtrlQta Then
                     If NTSCShort(e.Row("ec_codhhcn")) > 0 Then
                         ' Quantity follows the container: pieces per container × packages, e.g. 24
@@ -257,7 +253,7 @@ Public Class CLFORGSOR
         BeforeColUpdate_CORPO_ec_datcons = MyBase.BeforeColUpdate_CORPO_ec_datcons(sender, e)
         If BeforeColUpdate_CORPO_ec_datcons Then
             Try
-                'BUG AGENTI DISTINTA BUG DATA CONSEGNA VALORIZZATA ERRATAMENTO SE DATA MINORE
+                ' The assigned figures are shown again for the new delivery date.
                 VisuaAssegnato(NTSCStr(e.Row("ec_codart")),
                                NTSCShort(dttET.Rows(0)("et_codagen")),
                                NTSCDate(e.ProposedValue),
@@ -283,7 +279,6 @@ Public Class CLFORGSOR
     Public Overrides Function BeforeColUpdate_CORPO_ec_colli(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs) As Boolean
         Dim nMinOrd As Decimal = 0
 
-        'TASK FREE006
         If PDB_AttivaMinimoOrdinabile Then
             If PDB_vCampo(strDittaCorrente, "artico", "ar_minord", "ar_codart = " & CStrSQL(NTSCStr(e.Row("ec_codart"))), nMinOrd) Then
                 If nMinOrd > 0 Then
@@ -352,7 +347,7 @@ Public Class CLFORGSOR
         Dim strTest As String = "N"
         Dim TipoAssegnato As String = "N"
         Try
-            'FREQ BUG AGENTE RIORDINI SE IN QUADRATURA SOLO PER ORDINI
+            ' Only a reorder reads the assigned figures, for articles other than "D" and "M".
             If dttET.Rows(0)("et_tipork").ToString = "R" AndAlso strCodart <> "D" AndAlso strCodart <> "M" Then
                 LeggiAssegnato(strCodart, nAgente, DataConsegna.Year, nAssegnato, nPrenotato, strTest, nCliente, TipoAssegnato)
                 nDisponibile = nAssegnato - nPrenotato
@@ -373,13 +368,13 @@ Public Class CLFORGSOR
     End Sub
 
     Public Overridable Sub LeggiAssegnato(ByVal strCodart As String, ByVal nAgente As Short, ByVal AnnoConsegna As Integer, ByRef nAssegnato As Integer, ByRef nPrenotato As Integer, ByRef strTest As String, ByVal nCliente As Integer, ByRef TipoAssegnato As String)
-        ' AGBUG038 - Se non trovo assegnato per agente controllo per cliente
+        ' Se non trovo assegnato per agente controllo per cliente
         Try
             nAssegnato = 0
             nPrenotato = 0
             strTest = "N"
             TipoAssegnato = "N"
-            'AGBUG033 - Aggiunto test AND strCodart <> "M"
+            ' Articles "D" and "M" read no assigned figures.
             If dttET.Rows(0)("et_tipork").ToString = "R" AndAlso strCodart <> "D" AndAlso strCodart <> "M" Then
                 Dim dsRis As DataSet = Nothing
                 ' The year-0 rows are tried first, for the agent or the customer. Exactly one row
@@ -447,7 +442,6 @@ Public Class CLFORGSOR
             ' Zero quantities and "D"/"M" lines are not checked, so clearing a quantity always
             ' passes.
             If strCodart <> "D" And strCodart <> "M" And dQuant <> 0 Then
-                ' AGBUG-033 - Utilizzo SP per leggere assegnato
                 LeggiAssegnato(strCodart, lCodcage, AnnoConsegna, nAssegnato, nPrenotato, strTest, lConto, TipoAssegnato)
 
                 ' Example: 100 assigned, 80 already ordered, 30 requested gives -10, which
@@ -498,9 +492,8 @@ Public Class CLFORGSOR
         ApriOrdine = MyBase.ApriOrdine(strDitta, bNew, strTipoDoc, nAnno, strSerie, lNumdoc, ds)
         If ApriOrdine Then
             Try
-                'AGBUG028
                 Assegnati.Clear()
-                'FREE006 - Se ordine di riordino creo array con assegnato per poter svincolare quantità
+                'Se ordine di riordino creo array con assegnato per poter svincolare quantità
                 If strTipoDoc = "R" AndAlso ds.Tables("CORPO").Rows.Count > 0 Then
                     For Each dtrow As DataRow In ds.Tables("CORPO").Rows
                         SalvaAssegnato("APRI", NTSCDate(dtrow("ec_datcons")).Year, NTSCStr(dtrow("ec_codart")), NTSCShort(ds.Tables("TESTA").Rows(0)("et_codagen")), NTSCDec(dtrow("ec_quant")), strDitta, NTSCInt(ds.Tables("TESTA").Rows(0)("et_conto")))
@@ -547,7 +540,6 @@ Public Class CLFORGSOR
                 End If
 
                 If strOperazione = "SALVA" Then
-                    'AGBUG038
                     If PDB_CreaRecordAssegnatoAgente Then
                         Dim strDescrart As String = CType(oCldGsor, CLHORGSOR).GetCampoTabella(strDittaCorrente, "ARTICO", "ar_descr", $"ar_codart={CStrSQL(strCodart)}")
                         Dim strDescag As String = CType(oCldGsor, CLHORGSOR).GetCampoTabella(strDittaCorrente, "TABCAGE", "tb_descage", $"tb_codcage={lCodcage}")
@@ -577,7 +569,6 @@ Public Class CLFORGSOR
     End Sub
 
     Public Overrides Function SalvaOrdine(ByVal strState As String) As Boolean
-        'TASK FREE006
         Try
             If PDB_FrequentiImporta Then
                 Dim bDoCheck As Boolean
@@ -589,7 +580,6 @@ Public Class CLFORGSOR
                     bDoCheck = False
                     For i As Integer = 0 To dttEC.Rows.Count - 1
                         Dim objrow As DataRow = dttEC.Rows(i)
-                        'AGBUG033
                         If NTSCDec(objrow("ec_quant")) = 0 AndAlso NTSCStr(objrow("ec_codart")) <> "D" Then
                             dttEC.Rows(i).Delete()
                             dttEC.AcceptChanges()
@@ -618,7 +608,7 @@ Public Class CLFORGSOR
         ' A deleted order adds nothing back, so its quantities stay subtracted.
         If SalvaOrdine AndAlso strState <> "D" Then
             Try
-                'TASK FREE006 - Se ordine di riordino creo array con assegnato per poter svincolare quantità e lo aumento in scrittura
+                'Se ordine di riordino creo array con assegnato per poter svincolare quantità e lo aumento in scrittura
                 If NTSCStr(dsShared.Tables("TESTA").Rows(0)("et_tipork")) = "R" AndAlso dsShared.Tables("CORPO").Rows.Count > 0 Then
                     For Each dtrow As DataRow In dsShared.Tables("CORPO").Rows
                         SalvaAssegnato("SALVA", NTSCDate(dtrow("ec_datcons")).Year, NTSCStr(dtrow("ec_codart")), NTSCShort(dsShared.Tables("TESTA").Rows(0)("et_codagen")), NTSCDec(dtrow("ec_quant")), strDittaCorrente, NTSCInt(dsShared.Tables("TESTA").Rows(0)("et_conto")))
@@ -638,9 +628,7 @@ Public Class CLFORGSOR
     Public Overrides Function RipristinaDocumento() As Boolean
         Dim AggAssegnato As Assegnato
 
-        'AGBUG028
         Try
-            'FREE006
             For Each AggAssegnato In Assegnati
                 SalvaAssegnato("RIPRISTINA", AggAssegnato.nAnno, AggAssegnato.strcodhhar, AggAssegnato.lcodhhca, AggAssegnato.dQuant, strDittaCorrente, AggAssegnato.lConto)
             Next
@@ -659,10 +647,8 @@ Public Class CLFORGSOR
         NuovoOrdine = MyBase.NuovoOrdine(strDitta, strTipoDoc, nAnno, strSerie, lNumdoc, strModello)
         If NuovoOrdine Then
             Try
-                'FREE006
                 Assegnati.Clear()
 
-                'FREE0118
                 Dim strFldDibe As String = ""
                 Select Case strTipoDoc
                     Case "R"
@@ -715,7 +701,6 @@ Public Class CLFORGSOR
         If TestPreSalvaTestord Then
             Try
                 If dttET.Rows(0)("et_tipork").ToString = "R" Then
-                    'FREE062
                     If Not String.IsNullOrWhiteSpace(dttET.Rows(0)("et_hhtipoconstass").ToString) Then
                         ' For a reorder with a mandatory-delivery type set, a delivery date
                         ' earlier than the document date stops the save.
@@ -768,8 +753,6 @@ Public Class CLFORGSOR
                                 End If
                             End If
                         Next
-
-                        'FREE006 - Rimosso Else Assegnato.Clear() dopo SalvaAssegnato("RIPRISTINA") ==> Array viene riempito al salvataggio poi svuotato
 
                         For Each myassegnato In CtrlAssegnato
                             ' Agent and customer come from the header for every article. The first
@@ -850,29 +833,28 @@ Public Class CLFORGSOR
         If LeggiRegistroDoc Then
             'florovivaisti
             KEY2 = "."
-            KEY3 = "PDB_AttivaCtrlQta" 'FREE016
+            KEY3 = "PDB_AttivaCtrlQta"
             ' The default "-1" turns the container quantity check on; options with default "0" are
             ' off unless configured.
             PDB_AttivaCtrlQta = CBool(oCldGsor.GetSettingBusDitt(strDittaCorrente, "Bsorgsor", "Opzioni", KEY2, KEY3, "0", " ", "-1"))
 
-            KEY3 = "PDB_AttivaCtrlProvv" 'FREE080
+            KEY3 = "PDB_AttivaCtrlProvv"
             PDB_AttivaCtrlProvv = CBool(oCldGsor.GetSettingBusDitt(strDittaCorrente, "Bsorgsor", "Opzioni", KEY2, KEY3, "0", " ", "0"))
 
-            KEY3 = "PDB_ControlloBio" 'FREE0117
+            KEY3 = "PDB_ControlloBio"
             PDB_ControlloBio = CBool(oCldGsor.GetSettingBusDitt(strDittaCorrente, "Bsorgsor", "Opzioni", KEY2, KEY3, "0", " ", "0"))
 
             KEY2 = "."
-            KEY3 = "PDB_GiorniSelezioneFrequenti" 'FREE080
+            KEY3 = "PDB_GiorniSelezioneFrequenti"
             ' Defaults: 60 days and 1 document for the frequent-items lookup.
             PDB_GiorniSelezioneFrequenti = NTSCShort(oCldGsor.GetSettingBusDitt(strDittaCorrente, "BSVEBOLL", "Opzioni", KEY2, KEY3, "0", " ", "60"))
 
-            KEY3 = "PDB_DocumentiSelezioneFrequenti" 'FREE080
+            KEY3 = "PDB_DocumentiSelezioneFrequenti"
             PDB_DocumentiSelezioneFrequenti = NTSCShort(oCldGsor.GetSettingBusDitt(strDittaCorrente, "BSVEBOLL", "Opzioni", KEY2, KEY3, "0", " ", "1"))
 
-            KEY3 = "PDB_FrequentiImporta" 'FREE080
+            KEY3 = "PDB_FrequentiImporta"
             PDB_FrequentiImporta = CBool(oCldGsor.GetSettingBusDitt(strDittaCorrente, "BSORGSOR", "Opzioni", KEY2, KEY3, "0", " ", "0"))
 
-            'FREE0126
             KEY2 = "."
             KEY3 = "PDB_FamigliaConfezioni"
             PDB_FamigliaConfezioni = oCldGsor.GetSettingBusDitt(strDittaCorrente, "BSVEBOLL", "Opzioni", KEY2, KEY3, "", " ", "")
@@ -883,12 +865,11 @@ Public Class CLFORGSOR
             KEY3 = "PDB_ArticoloIVA22"
             PDB_ArticoloIVA22 = oCldGsor.GetSettingBusDitt(strDittaCorrente, "BSVEBOLL", "Opzioni", KEY2, KEY3, "", " ", "")
 
-            'FREE080
-            KEY3 = "PDB_CreaRecordAssegnatoAgente" 'FREE005 - Creo record in TABHHAS anche se nAgente = 0
+            KEY3 = "PDB_CreaRecordAssegnatoAgente" 'Creo record in TABHHAS anche se nAgente = 0
             ' The default "-1" turns record creation on.
             PDB_CreaRecordAssegnatoAgente = CBool(oCldGsor.GetSettingBusDitt(strDittaCorrente, "BSORGSOR", "Opzioni", KEY2, KEY3, "", " ", "-1"))
 
-            KEY3 = "PDB_AttivaMinimoOrdinabile" 'TASK FREE022
+            KEY3 = "PDB_AttivaMinimoOrdinabile"
             PDB_AttivaMinimoOrdinabile = CBool(oCldGsor.GetSettingBusDitt(strDittaCorrente, "BSORGSOR", "Opzioni", KEY2, KEY3, "", " ", "0"))
 
 
@@ -1255,7 +1236,6 @@ Public Class CLFORGSOR
     Public Overrides Function ColoraCelle(dtrRow As DataRow) As Boolean
         ColoraCelle = MyBase.ColoraCelle(dtrRow)
         Try
-            'FREE0126
             If NTSCStr(dtrRow("ec_hhflrigaconf")) = "S" Then
                 dtrRow("backcolor_row") = Color.OrangeRed.ToArgb
             End If
@@ -1448,12 +1428,11 @@ Public Class CLFORGSOR
 #End Region
 
 #Region "FREQUENTI"
-    'FREQ
     Public Overridable Function FrequentiApri(ByVal SelDestinazione As Boolean, ByRef dsFrequenti As DataSet) As Boolean
         FrequentiApri = False
         Try
 
-            'FREQQQ Calcolo se è un pronta consegna o un'ordine Bnlordrq   le tipologia per i frequenti devono essere uguali
+            'Calcolo se è un pronta consegna o un'ordine Bnlordrq   le tipologia per i frequenti devono essere uguali
             Dim strTipork As String = "[ABC]"
             ' Types L, M, J and O look up frequent items among L and M documents, every other type
             ' among A, B and C.
@@ -1468,7 +1447,7 @@ Public Class CLFORGSOR
             End If
 
 
-            'FREQQ - Forzo la lettura dei frequenti su un solo documento
+            'Forzo la lettura dei frequenti su un solo documento
             If PDB_FrequentiImporta Then
                 ' This overwrites the configured document count until LeggiRegistroDoc reads it
                 ' again.
