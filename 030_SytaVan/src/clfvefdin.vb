@@ -106,7 +106,7 @@ Public Class CLFVEFDIN
         '-----------------------------------------------------------------------
 
         Dim bRitorno As Boolean
-        Dim legenda As DataTable = Nothing
+        Dim dttTestmagcDDT As DataTable = Nothing
 
         ' Richiama la sub della classe padre
         bRitorno = MyBase.DDTAggiungi(dttIn)
@@ -120,31 +120,31 @@ Public Class CLFVEFDIN
                 ' document is not being modified.
                 If PDB_AttivaVuoti = True AndAlso (NTSCStr(dttET.Rows(0)("tm_tipork")) = "D" OrElse NTSCStr(dttET.Rows(0)("tm_tipork")) = "£") AndAlso bDaModificaDocumento = False Then
                     For Each dtrDDT As DataRow In dttIn.Rows
-                        If CType(oCldFdin, CLHVEFDIN).GetTestmagcDDT(strDittaCorrente, dtrDDT("tm_tipork").ToString, NTSCInt(dtrDDT("tm_anno")), dtrDDT("tm_serie").ToString, NTSCInt(dtrDDT("tm_numdoc")), legenda) Then
+                        If CType(oCldFdin, CLHVEFDIN).GetTestmagcDDT(strDittaCorrente, dtrDDT("tm_tipork").ToString, NTSCInt(dtrDDT("tm_anno")), dtrDDT("tm_serie").ToString, NTSCInt(dtrDDT("tm_numdoc")), dttTestmagcDDT) Then
                             ' Exactly one header row is required; a missing or duplicated header
                             ' skips that linked document.
-                            If legenda.Rows.Count = 1 Then
+                            If dttTestmagcDDT.Rows.Count = 1 Then
                                 ' MAX_VUOTI must match the numbered column sets tm_hhvuoto1..60
                                 ' and the related columns on both tables.
                                 For i As Integer = 1 To MAX_VUOTI
-                                    If NTSCStr(legenda.Rows(0)("tm_hhvuoto" & i.ToString)).Trim > "" Then
+                                    If NTSCStr(dttTestmagcDDT.Rows(0)("tm_hhvuoto" & i.ToString)).Trim > "" Then
                                         For i1 As Integer = 1 To MAX_VUOTI
                                             ' Takes the first slot that is empty or already holds
                                             ' the same container code, so repeated codes add up in
                                             ' one slot. If all 60 slots hold other codes, this
                                             ' container is not written at all.
-                                            If NTSCStr(dttETC.Rows(0)("tm_hhvuoto" & i1.ToString)).Trim = "" OrElse NTSCStr(dttETC.Rows(0)("tm_hhvuoto" & i1.ToString)).Trim = NTSCStr(legenda.Rows(0)("tm_hhvuoto" & i.ToString)).Trim Then
-                                                dttETC.Rows(0)("tm_hhvuoto" & i1.ToString) = legenda.Rows(0)("tm_hhvuoto" & i.ToString)
-                                                dttETC.Rows(0)("tm_hhdesvuoto" & i1.ToString) = legenda.Rows(0)("tm_hhdesvuoto" & i.ToString)
-                                                dttETC.Rows(0)("tm_hhprzvuoto" & i1.ToString) = legenda.Rows(0)("tm_hhprzvuoto" & i.ToString)
+                                            If NTSCStr(dttETC.Rows(0)("tm_hhvuoto" & i1.ToString)).Trim = "" OrElse NTSCStr(dttETC.Rows(0)("tm_hhvuoto" & i1.ToString)).Trim = NTSCStr(dttTestmagcDDT.Rows(0)("tm_hhvuoto" & i.ToString)).Trim Then
+                                                dttETC.Rows(0)("tm_hhvuoto" & i1.ToString) = dttTestmagcDDT.Rows(0)("tm_hhvuoto" & i.ToString)
+                                                dttETC.Rows(0)("tm_hhdesvuoto" & i1.ToString) = dttTestmagcDDT.Rows(0)("tm_hhdesvuoto" & i.ToString)
+                                                dttETC.Rows(0)("tm_hhprzvuoto" & i1.ToString) = dttTestmagcDDT.Rows(0)("tm_hhprzvuoto" & i.ToString)
                                                 ' Merges one linked document into the slot: its
                                                 ' delivered quantity lowers the carried balance and
                                                 ' its returned quantity raises it. For example, prec
                                                 ' 10, cons 4, reso 1 gives prec 7, and cons and reso
                                                 ' each grow by the linked amounts.
-                                                dttETC.Rows(0)("tm_hhprecvuoto" & i1.ToString) = NTSCInt(dttETC.Rows(0)("tm_hhprecvuoto" & i1.ToString)) - NTSCInt(legenda.Rows(0)("tm_hhconsvuoto" & i.ToString)) + NTSCInt(legenda.Rows(0)("tm_hhresovuoto" & i.ToString))
-                                                dttETC.Rows(0)("tm_hhconsvuoto" & i1.ToString) = NTSCInt(dttETC.Rows(0)("tm_hhconsvuoto" & i1.ToString)) + NTSCInt(legenda.Rows(0)("tm_hhconsvuoto" & i.ToString))
-                                                dttETC.Rows(0)("tm_hhresovuoto" & i1.ToString) = NTSCInt(dttETC.Rows(0)("tm_hhresovuoto" & i1.ToString)) + NTSCInt(legenda.Rows(0)("tm_hhresovuoto" & i.ToString))
+                                                dttETC.Rows(0)("tm_hhprecvuoto" & i1.ToString) = NTSCInt(dttETC.Rows(0)("tm_hhprecvuoto" & i1.ToString)) - NTSCInt(dttTestmagcDDT.Rows(0)("tm_hhconsvuoto" & i.ToString)) + NTSCInt(dttTestmagcDDT.Rows(0)("tm_hhresovuoto" & i.ToString))
+                                                dttETC.Rows(0)("tm_hhconsvuoto" & i1.ToString) = NTSCInt(dttETC.Rows(0)("tm_hhconsvuoto" & i1.ToString)) + NTSCInt(dttTestmagcDDT.Rows(0)("tm_hhconsvuoto" & i.ToString))
+                                                dttETC.Rows(0)("tm_hhresovuoto" & i1.ToString) = NTSCInt(dttETC.Rows(0)("tm_hhresovuoto" & i1.ToString)) + NTSCInt(dttTestmagcDDT.Rows(0)("tm_hhresovuoto" & i.ToString))
 
                                                 Exit For
                                             End If
