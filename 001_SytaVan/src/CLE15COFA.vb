@@ -295,18 +295,22 @@ Public Class CLE15COFA
       'Legge il tipo bolla/fattura
       If Not oCldTabe.ValCodiceDb(TipoBF.ToString, strDittaCorrente, "TABTPBF", "N", cNomeRel, dttTipiBF) Then
         ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128244740143308074, "Non esiste il tipo bolla/fattura per generare i movimenti per l'articolo |M|.")))
+        Return
       End If
 
       If NTSCShort(dttTipiBF.Rows(0).Item("tb_tmagazz")) = 0 Then
         ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128244740143308074, "Sul tipo bolla/fattura non è specificato il magazzino. Non è possibile generare i movimenti per l'articolo |M|.")))
+        Return
       End If
 
       If Not oCldTabe.ValCodiceDb(NTSCShort(dttTipiBF.Rows(0).Item("tb_tmagazz")).ToString, strDittaCorrente, "TABMAGA", "N", cNomeRel, dttMagazzini) Then
         ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128244740143308074, "Non esiste il magazzino per generare i movimenti per l'articolo |M|.")))
+        Return
       End If
 
       If dttMagazzini.Rows.Count = 0 Then
         ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128244740143308074, "Non esiste il magazzino per generare i movimenti per l'articolo |M|.")))
+        Return
       End If
 
 
@@ -393,9 +397,15 @@ Public Class CLE15COFA
         AddHandler oCleBoll.RemoteEvent, AddressOf GestisciEventiEntityBoll
 
         ' Init parametrico della cle
-        If Not oCleBoll.Init(oApp, oScript, oCleComm, "", False, "", "") Then Return False
+        If Not oCleBoll.Init(oApp, oScript, oCleComm, "", False, "", "") Then
+          oCleBoll = Nothing
+          Return False
+        End If
 
-        If Not oCleBoll.InitExt() Then Return False
+        If Not oCleBoll.InitExt() Then
+          oCleBoll = Nothing
+          Return False
+        End If
 
         oCleBoll.ApriDoc(strDittaCorrente, True, "B", 0, " ", 0, dttParag)
         oCleBoll.ResetVar()
@@ -469,7 +479,9 @@ Public Class CLE15COFA
 
           nRigaEC += 1
 
-          GeneraDocMag_ScriviRigaDoc(nRiga, dttArt.Rows(nRiga), nCodmaga, nCodcausale)
+          If Not GeneraDocMag_ScriviRigaDoc(nRiga, dttArt.Rows(nRiga), nCodmaga, nCodcausale) AndAlso NTSCStr(dttArt.Rows(nRiga).Item("tt_tiporiga")) = "C" Then
+            Return False
+          End If
         Next
 
         '-------------------------------------

@@ -71,7 +71,7 @@ Public Class FRM15COFATests
     End Sub
 
     <Fact>
-    Public Sub ElaboraDocumento_UnDocumentoDiMagazzinoPerFatturaEAutofattura_NessunoSenzaArticolo()
+    Public Sub ElaboraDocumento_UnDocumentoDiMagazzinoPerFatturaEAutofattura_NessunoSenzaArticoloOMagazzino()
         Sql("DELETE FROM artico WHERE codditt = @d AND ar_codart = 'M'", "@d", Ditta)
         Sql("REPLACE INTO tabtpbf (codditt, tb_codtpbf, tb_destpbf, tb_tmagazz, tb_tcaumag) VALUES (@d, 12, 'Carico uve', 1, 5)", "@d", Ditta)
         Sql("REPLACE INTO tabmaga (codditt, tb_codmaga, tb_desmaga) VALUES (@d, 1, 'Cantina')", "@d", Ditta)
@@ -99,6 +99,12 @@ Public Class FRM15COFATests
         Dim r = Sql("SELECT mm_codart, mm_quant, mm_prezzo FROM movmag WHERE codditt = @d", "@d", Ditta)
         Assert.Equal("M", r.Rows(0)("mm_codart"))
         Assert.Equal(1D, NTSCDec(r.Rows(0)("mm_quant")))
+        Sql("UPDATE tabtpbf SET tb_tmagazz = 0 WHERE codditt = @d AND tb_codtpbf = 12", "@d", Ditta)
+        Fattura(2)
+        Risposte()
+        Elabora()
+        Assert.Contains("Sul tipo bolla/fattura non è specificato il magazzino. Non è possibile generare i movimenti per l'articolo |M|.", NTSMessaggi.Mostrati)
+        Assert.Equal(2, NTSCInt(Sql("SELECT COUNT(*) FROM testmag WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
     End Sub
 
     <Fact>
