@@ -6,10 +6,10 @@ Public Module Estensioni
     Public Function ToXMLDecimal(ByVal pValore As Decimal) As String
         Dim lValore As String = ""
 
-        ' Relies on a culture where "." groups thousands and "," marks decimals, then swaps
+        ' Formats in it-IT, where "." groups thousands and "," marks decimals, then swaps
         ' them to XML form and rounds to two places. Example: 1234.5 gives "1.234,50", then
         ' "1234.50".
-        lValore = pValore.ToString("N2")
+        lValore = pValore.ToString("N2", New System.Globalization.CultureInfo("it-IT"))
         lValore = lValore.Replace(".", "")
         lValore = lValore.Replace(",", ".")
 
