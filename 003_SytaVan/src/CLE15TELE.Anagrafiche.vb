@@ -115,7 +115,7 @@ Partial Public Class CLE15TELE
                             odSog.Cap = NTSCStr(.Item("an_cap")).Trim
 
                             If odSog.Cap > "" Then
-                                If Not ValidaRegEx(odSog.Cap, "[0-9][0-9][0-9][0-9][0-9]") Then
+                                If Not ValidaRegEx(odSog.Cap, "^[0-9][0-9][0-9][0-9][0-9]$") Then
                                     Call InserisciSegnalazione($"Il soggetto {NTSCStr(.Item("an_conto"))} {NTSCStr(.Item("an_descr1"))} ha un CAP non valido, non è possibile inviarlo al SIAN.")
                                 End If
                             Else
