@@ -81,7 +81,9 @@ Public Class cTelematicoXml
                 Dim sc As XmlSchemaSet = New XmlSchemaSet()
                 ' Passing Nothing as target namespace makes the schema's own target namespace
                 ' apply.
-                sc.Add(Nothing, New XmlTextReader(System.IO.Path.Combine(percorsoBus, "schema.xsd")))
+                Using xsdReader As New XmlTextReader(System.IO.Path.Combine(percorsoBus, "schema.xsd"))
+                    sc.Add(Nothing, xsdReader)
+                End Using
                 Dim settings As XmlReaderSettings = New XmlReaderSettings
                 settings.ValidationType = ValidationType.Schema
                 settings.Schemas = sc
@@ -146,7 +148,7 @@ Public Class cTelematicoXml
     Private Function TrovaElementoErrato(exception As XmlSchemaException) As Boolean
         TrovaElementoErrato = False
         If exception.Message.StartsWith("L'elemento 'Comune' non è valido") Then
-            TrovaElementoErrato = EstraeElemento("Soggetto", "Codice soggetto", "Comune", exception.Message)
+            TrovaElementoErrato = EstraeElemento("soggetto", "Codice soggetto", "Comune", exception.Message)
         ElseIf exception.Message.StartsWith("L'elemento 'PraticheEnologiche' non è valido") Then
             TrovaElementoErrato = EstraeElemento("anagraficaProdotto", "ID telematico prodotto", "PraticheEnologiche", exception.Message)
         ElseIf exception.Message.StartsWith("L'elemento 'Biologico' non è valido") Then
@@ -176,7 +178,7 @@ Public Class cTelematicoXml
             'se trovo elementi allora stampo i valori degli attributi "ID..."
             If xmlNodeList.Count > 0 Then
                 For Each elemento As XmlElement In xmlNodeList
-                    ErroriXml.AppendLine(String.Format("{0}: {1}", DesElementoPadre, elemento("id").InnerText))
+                    ErroriXml.AppendLine(String.Format("{0}: {1}", DesElementoPadre, If(elemento("id"), elemento("CodiceSoggetto")).InnerText))
                 Next
                 ErroriXml.AppendLine("")
                 EstraeElemento = True

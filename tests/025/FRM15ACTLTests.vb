@@ -107,6 +107,18 @@ Public Class FRM15ACTLTests
         End Using
         Assert.Equal(2, XDocument.Load(FileTel).Descendants("MOVIMENTO").Count)
     End Sub
+
+    <Fact>
+    Public Sub Elabora_OlioSenzaPesoNetto_IDocumentiSeguentiRestanoSottoRoot()
+        Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES ('BS15ACTL', 'Opzioni', '.', 'NomeAzienda', 'GALLEFEN')")
+        Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr, ar_unmis, ar_codnomc, ar_hhtipodeposito, ar_famprod) VALUES (@d, '2', 'Gasolio autotrazione', 'LT', '27102011', 'OLIMDC', 'OLI')", "@d", Ditta)
+        Sql("UPDATE movmag SET mm_codart = '2' WHERE codditt = @d", "@d", Ditta)
+        Using f = Apri(Of FRM15ACTL)()
+            Periodo(f, "OLIMDC")
+            f.tlbElabora.PerformClick()
+        End Using
+        Assert.Equal(2, XDocument.Load(FileTel).Root.Elements("MOVIMENTO").Count)
+    End Sub
     Private Sub ApriDocumento(ByVal f As FRM15ACTL, ByVal nNumero As Integer)
         f.cbTipoDoc.SelectedValue = "B"
         f.edAnnoDoc.Text = "2024"
@@ -127,6 +139,9 @@ Public Class FRM15ACTLTests
             Assert.Equal("CT", r("xex_tipoimballaggio"))
             Assert.Equal("CPA1", r("xex_cpa"))
             Assert.Equal(Math.Round(10D / 0.99D, 2), r("xex_volume"))
+            Sql("UPDATE movmag SET mm_hhdensita = 0 WHERE codditt = @d", "@d", Ditta)
+            ApriDocumento(f, 2)
+            Assert.Equal(0D, f.dsBoll.Tables("CORPO").Rows(0)("xex_volume"))
         End Using
     End Sub
 
@@ -158,10 +173,12 @@ Public Class FRM15ACTLTests
 
     <Fact>
     Public Sub Edas_ScriveIlFileDelDocumento()
+        Sql("UPDATE movmag SET mm_colli = 1200 WHERE codditt = @d AND mm_riga = 1", "@d", Ditta)
         Dim strFile As String = Edas("")
         Assert.Contains("File telematico EDAS generato: " & strFile.Replace("/", "\"), NTSMessaggi.Mostrati.Select(Function(m) m.Replace("/", "\")))
         Dim x = XDocument.Load(strFile)
         Assert.Equal("Trasporti Bianchi", x.Descendants("AZIENDATRASPORTO").Single.Attribute("RAGSOC").Value)
+        Assert.Equal("1200", x.Descendants("IMBALLAGGIO").First.Attribute("NUMEROIMBALLAGGI").Value)
     End Sub
 
     <Fact>
