@@ -52,7 +52,7 @@ Partial Public Class CLE15TELE
             ' no batch code and only a warning is recorded.
             If NTSCStr(rwO("ar_hhcodpartita")).Trim <> "" Then
                 'controllo regex prima di aggiungere la partita
-                If Not ValidaRegEx(NTSCStr(rwO("ar_hhcodpartita")).Trim, "^[a-zA-Z0-9'-\/%\.]*$") Then
+                If Not ValidaRegEx(NTSCStr(rwO("ar_hhcodpartita")).Trim, "^[a-zA-Z0-9'\-\/%\.]*$") Then
 
                     InserisciSegnalazione($"L'articolo {NTSCStr(rwO("mm_codart"))} ha il codice partita {NTSCStr(rwO("ar_hhcodpartita")).Trim()} non valido: i caratteri ammessi sono lettere, numeri e ' (apice) - (meno) / (diviso) % (percento) e . (punto). Il file telematico non è valido.")
                 Else
@@ -113,7 +113,7 @@ Partial Public Class CLE15TELE
                         prod.DataCertDOP = NTSCDate(dstLotti.Tables(0).Rows(0)("alo_hhdatacertdop"))
 
                         prod.NumCertDOP = NTSCStr(dstLotti.Tables(0).Rows(0)("alo_hhnumcertdop")).Trim().ToUpper
-                        If Not ValidaRegEx(prod.NumCertDOP, "^[a-zA-Z0-9'-\/%\.]*$") Then
+                        If Not ValidaRegEx(prod.NumCertDOP, "^[a-zA-Z0-9'\-\/%\.]*$") Then
 
                             Me.InserisciSegnalazione("L'articolo " & codart & " lotto " & NTSCStr(dstLotti.Tables(0).Rows(0)("alo_lottox")) & " ha il certificato DOP " & prod.NumCertDOP & " non valido: i caratteri ammessi sono lettere, numeri e ' (apice) - (meno) / (diviso) % (percento) e . (punto). Il file telematico non è valido.")
                         End If
@@ -126,7 +126,7 @@ Partial Public Class CLE15TELE
                     If NumCertificatoArticolo.Trim <> "" Then
                         prod.DataCertDOP = DataCertificatoArticolo
                         prod.NumCertDOP = NumCertificatoArticolo.Trim
-                        If Not ValidaRegEx(prod.NumCertDOP, "^[a-zA-Z0-9'-\/%\.]*$") Then
+                        If Not ValidaRegEx(prod.NumCertDOP, "^[a-zA-Z0-9'\-\/%\.]*$") Then
 
                             Me.InserisciSegnalazione("L'articolo " & codart & " ha il certificato DOP " & prod.NumCertDOP & " non valido: i caratteri ammessi sono lettere, numeri e ' (apice) - (meno) / (diviso) % (percento) e . (punto). Il file telematico non è valido.")
                         End If

@@ -122,7 +122,7 @@ Public Class FRM15TELETests
     End Sub
 
     <Fact>
-    Public Sub Elabora_FileControllatoSulloSchemaSpedito_CodiceDopIgpFuoriElencoSegnalato()
+    Public Sub Elabora_FileControllatoSulloSchemaSpedito_CodiceDopIgpFuoriElencoEPartitaNonValidaSegnalati()
         Sql("REPLACE INTO tabhhdi (codditt, tb_codhhdi, tb_deshhdi, tb_codalt) VALUES (@d, 160, 'Prosecco', ''), (@d, 999, 'Fuori elenco', '')", "@d", Ditta)
         Sql("UPDATE artico SET ar_hhcoddopigp = '160' WHERE codditt = @d AND ar_codart = 'ROSSO'", "@d", Ditta)
         Using f = Dietro()
@@ -132,6 +132,9 @@ Public Class FRM15TELETests
             Elabora(f)
             Assert.Contains(f.oCleTele.esiti, Function(s) s.Contains("CodDopIgp"))
             Assert.Contains("Il file telematico non è valido", f.oCleTele.esiti)
+            Sql("UPDATE artico SET ar_hhcodpartita = 'P(1)' WHERE codditt = @d AND ar_codart = 'ROSSO'", "@d", Ditta)
+            Elabora(f)
+            Assert.Contains(f.oCleTele.esiti, Function(s) s.Contains("codice partita P(1) non valido"))
         End Using
     End Sub
 
