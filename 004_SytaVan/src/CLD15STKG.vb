@@ -72,7 +72,8 @@ Public Class CLD15STKG
                 cSQL &= "INNER JOIN anagra ON movhhconf.codditt = anagra.codditt " &
                 "AND cu_conto = an_conto "
                 cSQL &= "WHERE artico.codditt = " & CLN__STD.CStrSQL(strDitta) &
-                        "AND cu_anno = " & Anno
+                        " AND cu_anno = " & Anno &
+                        " AND cu_conto BETWEEN " & ContoDa & " AND " & ContoA
                 cSQL &= String.Format(" AND cu_datareg BETWEEN {0} AND {1}",
                     CLN__STD.CDataSQL(DataInizio),
                     CLN__STD.CDataSQL(DataFine))
@@ -100,7 +101,8 @@ Public Class CLD15STKG
                 cSQL &= "INNER JOIN anagra ON movhhconf.codditt = anagra.codditt " &
                 "AND cu_conto = an_conto "
                 cSQL &= "WHERE artico.codditt = " & CLN__STD.CStrSQL(strDitta) &
-                        "AND cu_anno = " & Anno
+                        " AND cu_anno = " & Anno &
+                        " AND cu_conto BETWEEN " & ContoDa & " AND " & ContoA
                 cSQL &= String.Format(" AND cu_datareg BETWEEN {0} AND {1}",
                     CLN__STD.CDataSQL(DataInizio),
                     CLN__STD.CDataSQL(DataFine))
@@ -188,6 +190,10 @@ Public Class CLD15STKG
                         "AND TABHHVISO.vs_codiceuva = artico.ar_codart "
                 cSQL &= String.Format("WHERE TABHHVISO.codditt = {0} ",
                     CLN__STD.CStrSQL(strDitta))
+                cSQL &= "AND TABHHVISO.vs_conto BETWEEN " & ContoDa & " AND " & ContoA & " "
+                cSQL &= String.Format("AND TABHHVISO.vs_codiceuva BETWEEN {0} AND {1} ",
+                    CLN__STD.CStrSQL(DaUva),
+                    CLN__STD.CStrSQL(AUva))
                 cSQL &= "GROUP BY TABHHVISO.vs_conto, TABHHVISO.vs_codiceuva, " &
                         "anagra.an_descr1, anagra.an_descr2, artico.ar_descr;"
                 Dim dTABHHVISO As DataTable = OpenRecordset(cSQL, CLE__APP.DBTIPO.DBAZI, Nothing)

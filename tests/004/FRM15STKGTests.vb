@@ -106,6 +106,11 @@ Public Class FRM15STKGTests
             Dim righe = Anteprima(f, "3", "N")
             Assert.Contains(righe, Function(r) r.Contains(vbTab & "1002" & vbTab & "MERLOT" & vbTab & "0,8000") AndAlso r.EndsWith(vbTab & "0,000"))
         End Using
+        Using f = Apri(Of FRM15STKG)()
+            ' Vineyards of grapes outside the grape range give no row.
+            Scrivi(f, "edAUva", "CHARD")
+            Assert.DoesNotContain(Anteprima(f, "3", "N"), Function(r) r.Contains("MERLOT"))
+        End Using
     End Sub
 
     <Fact>
