@@ -472,8 +472,8 @@ Public Class CLE15HHIT
                         ' Column 37 holds the telematic ID. A shorter row gives "", and that row
                         ' is still passed to AggiornaDatiSian.
                         elementoCSV.IdTelematico = If(riga.Length > 37, riga(37).Trim(), "")
-                        elementoCSV.Primario = If(riga.Length > 4, riga(3).Trim(), "")
-                        elementoCSV.Secondario = If(riga.Length > 5, riga(4).Trim(), "")
+                        elementoCSV.Primario = If(riga.Length > 3, riga(3).Trim(), "")
+                        elementoCSV.Secondario = If(riga.Length > 4, riga(4).Trim(), "")
                         Elenco.Add(elementoCSV)
                     End If
                 End While
@@ -518,7 +518,7 @@ Public Class CLE15HHIT
                 End If
             Else
                 ' Errore nella chiamata web
-                LogWrite(String.Format("Errore durante la lettura dei dati dal SIAN: {0} ({1})", risultatoProdotti.Esito.messaggio, risultatoProdotti.Esito.codice), True)
+                LogWrite(String.Format("Errore durante la lettura dei dati dal SIAN: {0}", errStr), True)
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
