@@ -429,9 +429,8 @@ Public Class FRM15HHVA
         Dim strFormula As String = ""
 
         Try
-            ' The selection formula limits the report to rows of the application's current
-            ' company.
-            strFormula = "{tabhhva.codditt} = '" & oApp.Ditta & "'"
+            ' The selection formula limits the report to rows of the company the form works on.
+            strFormula = "{tabhhva.codditt} = '" & DittaCorrente & "'"
 
             oRpt = oMenu.ReportPEInit(oApp.Ditta, Me, "BS15HHVA", "Reports1", " ", 0, nDestin, "BS15HHVA.RPT", False, "Vasche/Autoclavi", False)
             If oRpt Is Nothing Then

@@ -107,6 +107,13 @@ Public Class FRM15HHVATests
             Assert.Contains("Autoclave 2", testo)
             Assert.DoesNotContain("Altra ditta", testo)
         End Using
+        ' Opened for T007 while the application's company is another: the report is still T007's.
+        oMenu.App.Ditta = "ALTRA"
+        Using f = CType(oMenu.ApriForm("FRM15HHVA", Ditta), FRM15HHVA)
+            f.Show()
+            f.tlbStampaVideo.PerformClick()
+            Assert.Contains("Autoclave 2", IO.File.ReadAllText(oMenu.ReportScritti.Last))
+        End Using
     End Sub
 
     <Fact>
