@@ -158,6 +158,7 @@ Public Class FRM15HHCN
 
             If Not oCleHhcn.Apri(DittaCorrente, dsHhcn) Then
                 Close()
+                Return
             End If
 
             dcTabe.DataSource = dsHhcn.Tables("TABHHCN")
@@ -364,8 +365,8 @@ Public Class FRM15HHCN
         Dim strfilter As String = ""
 
         Try
-            ' The report is limited to records of oApp.Ditta.
-            strfilter = "{TABHHCN.codditt} = '" & oApp.Ditta & "'"
+            ' The report is limited to records of DittaCorrente.
+            strfilter = "{TABHHCN.codditt} = '" & DittaCorrente & "'"
 
             oRpt = oMenu.ReportPEInit(oApp.Ditta, Me, _
                                            "BS15HHCN", "Reports1", _

@@ -193,6 +193,13 @@ Public Class FRM15HHCNTests
             f.tlbImpostaStampante.PerformClick()
             Assert.Contains("ReportImposta", NTSMessaggi.Mostrati)
         End Using
+        ' Opened for T009 while the application's company is another: the report is still T009's.
+        oMenu.App.Ditta = "ALTRA"
+        Using f = CType(oMenu.ApriForm("FRM15HHCN", Ditta), FRM15HHCN)
+            f.Show()
+            f.tlbStampaVideo.PerformClick()
+            Assert.Contains("Cassetta", IO.File.ReadAllText(oMenu.ReportScritti.Last))
+        End Using
     End Sub
 
     <Fact>
