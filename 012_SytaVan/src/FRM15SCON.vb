@@ -409,7 +409,7 @@ Partial Public Class FRM15SCON
             ' Strings and dates go through ConvStrRpt/ConvDataRpt, while integer fields are
             ' concatenated after NTSCInt. For example, members 10 to 20 give "{MOVHHCONF.cu_conto}
             ' >= 10 AND {MOVHHCONF.cu_conto} <= 20".
-            cFormula = "{MOVHHCONF.codditt} = " & CLN__STD.ConvStrRpt(oApp.Ditta) _
+            cFormula = "{MOVHHCONF.codditt} = " & CLN__STD.ConvStrRpt(DittaCorrente) _
             & " AND {MOVHHCONF.cu_conto} >= " & CLN__STD.NTSCInt(edDaSocio.Text) & " AND {MOVHHCONF.cu_conto} <= " & CLN__STD.NTSCInt(edASocio.Text)
 
             cFormula += " AND {MOVHHCONF.cu_codart} >= " & CLN__STD.ConvStrRpt(edDaUva.Text) & " AND {MOVHHCONF.cu_codart} <= " & CLN__STD.ConvStrRpt(edAUva.Text)
@@ -434,7 +434,7 @@ Partial Public Class FRM15SCON
             ' above are discarded.
             If cbTipoStampa.SelectedIndex = 4 Then
 
-                cFormula = "{MOVHHCONF.codditt} = " & CLN__STD.ConvStrRpt(oApp.Ditta) _
+                cFormula = "{MOVHHCONF.codditt} = " & CLN__STD.ConvStrRpt(DittaCorrente) _
                 & " AND {MOVHHCONF.cu_anno} = " & CLN__STD.NTSCInt(edAnno.Text) _
                 & " AND {MOVHHCONF.cu_datareg} >= " & CLN__STD.ConvDataRpt(edDataInizio.Text) & " AND {MOVHHCONF.cu_datareg} <= " & CLN__STD.ConvDataRpt(edDataFine.Text)
 
@@ -444,7 +444,7 @@ Partial Public Class FRM15SCON
 
             End If
 
-            ArrayListRpt = oMenu.ReportPEInit(oApp.Ditta, Me, "BS15SCON", cCartella, " ", 0, nDestin, cRPT, False, cTitolo, False)
+            ArrayListRpt = oMenu.ReportPEInit(DittaCorrente, Me, "BS15SCON", cCartella, " ", 0, nDestin, cRPT, False, cTitolo, False)
 
             ' Nothing comes back when report initialisation gives no reports, and then nothing is
             ' printed.

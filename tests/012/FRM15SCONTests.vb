@@ -68,6 +68,14 @@ Public Class FRM15SCONTests
         End Using
         Dim r = Report("bsviscsa")
         Assert.Contains("Righe: 3", r)
+        ' Opened for T012 while the application's company is another: the report is still T012's.
+        oMenu.App.Ditta = "ALTRA"
+        Using f = CType(oMenu.ApriForm("FRM15SCON", Ditta), FRM15SCON)
+            f.Show()
+            f.edDataInizio.Text = "01/01/2024"
+            f.tlbStampaVideo.PerformClick()
+        End Using
+        Assert.Contains("Righe: 3", Report("bsviscsa"))
     End Sub
 
     <Fact>
