@@ -62,7 +62,7 @@ Public Class CLD15RIGU
          ' code.
          If dttRis.Rows.Count > 0 Then
             strCodPrincipale = NTSCStr(dttRis.Rows(0).Item("CodiceUva"))
-            QtaDisponibile = NTSCInt(dttRis.Rows(0).Item("Qta"))
+            QtaDisponibile = NTSCDec(dttRis.Rows(0).Item("Qta"))
          End If
 
          dttRis.Clear()
@@ -78,7 +78,7 @@ Public Class CLD15RIGU
             dttRis = OpenRecordset(strSQL)
 
             If dttRis.Rows.Count > 0 Then
-               QtaConferita = NTSCInt(dttRis.Rows(0).Item("Qta"))
+               QtaConferita = NTSCDec(dttRis.Rows(0).Item("Qta"))
             End If
 
             dttRis.Clear()
@@ -127,7 +127,7 @@ Public Class CLD15RIGU
             dttRis = OpenRecordset(strSQL)
 
             If dttRis.Rows.Count > 0 Then
-               QtaDisponibile = NTSCInt(dttRis.Rows(0).Item("Qta"))
+               QtaDisponibile = NTSCDec(dttRis.Rows(0).Item("Qta"))
             End If
 
             dttRis.Clear()
@@ -172,7 +172,7 @@ Public Class CLD15RIGU
          dttRis = OpenRecordset(strSQL)
 
          If dttRis.Rows.Count > 0 Then
-            ConsegnatoContoArticolo = NTSCInt(dttRis.Rows(0).Item("Qta"))
+            ConsegnatoContoArticolo = NTSCDec(dttRis.Rows(0).Item("Qta"))
          End If
 
          dttRis.Clear()
