@@ -315,7 +315,7 @@ Public Class CLE15RIGU
                 .Columns("cu_note").DefaultValue = ""
             End With
             '
-            bNew = False
+            Me.bNew = False
             If Not bRet Then Return False
             '
             ' Cancella i riferimenti agli eventi dell'DS precedente (caso del multidocumento)
@@ -789,7 +789,7 @@ Public Class CLE15RIGU
             ' the column events again, this time with a non-zero value.
             If NTSCInt(e.ProposedValue) = 0 Then
                 Dim dtt As New DataTable
-                oCldConf.ValCodiceDb(strDittaCorrente, "TABANAZ", "S", "", "", dtt, "", "", "")
+                oCldConf.ValCodiceDb(strDittaCorrente, strDittaCorrente, "TABANAZ", "S", "", dtt, "", "", "")
                 dsShared.Tables("MOVHHCONF").Rows(0)("cu_anno") = NTSCInt(dtt.Rows(0)("tb_escomp"))
             End If
             AfterColUpdate_cu_anno = True
@@ -884,6 +884,8 @@ Public Class CLE15RIGU
                 ' Inizializza
                 bRet = oCleBoll.Init(oApp, oScript, oCleComm, "", False, "", "")
                 If Not bRet OrElse Not oCleBoll.InitExt() Then
+                    RemoveHandler oCleBoll.RemoteEvent, AddressOf GestisciEventiEntityBoll
+                    oCleBoll = Nothing
                     Return False
                 Else
                     ' Lancia il metodo per impostare tutte le variabili della boll (gr_xx)
@@ -993,6 +995,7 @@ Public Class CLE15RIGU
     Public Overridable Function GeneraDocMag_ScriviRigaDoc(ByVal i As Integer, ByVal dtrArt As DataRow, ByVal nCodmaga As Integer, ByVal nCodcausale As Integer, ByVal RigaScaricoProduzione As Boolean) As Boolean
         Dim nNumriga As Integer = 0, lQuant As Decimal = 0, dPrezzo As Decimal = 0
         Dim nCodcausaleApp As Integer = 0
+        Dim dtrNuova As DataRow = Nothing
 
         GeneraDocMag_ScriviRigaDoc = False
         Try
@@ -1005,6 +1008,7 @@ Public Class CLE15RIGU
                 'Attiva flag per evitare conversione euro>lire
                 oCleBoll.bInImportRigheOrd = True
                 oCleBoll.dttEC.Rows.Add(oCleBoll.dttEC.NewRow)
+                dtrNuova = oCleBoll.dttEC.Rows(oCleBoll.dttEC.Rows.Count - 1)
                 With oCleBoll.dttEC.Rows(oCleBoll.dttEC.Rows.Count - 1)
                     .Item("codditt") = "."
                     .Item("codditt") = strDittaCorrente
@@ -1045,6 +1049,7 @@ Public Class CLE15RIGU
                 lQuant = NTSCDec(dtrArt("tt_quant"))
                 oCleBoll.bInImportRigheDiba = True
                 oCleBoll.dttECIMP.Rows.Add(oCleBoll.dttECIMP.NewRow())
+                dtrNuova = oCleBoll.dttECIMP.Rows(oCleBoll.dttECIMP.Rows.Count - 1)
                 With oCleBoll.dttECIMP.Rows(oCleBoll.dttECIMP.Rows.Count - 1)
                     .Item("codditt") = "."
                     .Item("codditt") = strDittaCorrente
@@ -1073,7 +1078,7 @@ Public Class CLE15RIGU
                 End If
             End If
         Catch ex As Exception
-            oCleBoll.dttEC.Rows(oCleBoll.dttEC.Rows.Count - 1).Delete()
+            If dtrNuova IsNot Nothing AndAlso dtrNuova.RowState <> DataRowState.Deleted AndAlso dtrNuova.RowState <> DataRowState.Detached Then dtrNuova.Delete()
             Call GestErr(ex, Me, "")
             GeneraDocMag_ScriviRigaDoc = False
         Finally
