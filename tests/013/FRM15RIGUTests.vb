@@ -47,6 +47,7 @@ Public Class FRM15RIGUTests
         Using f = Apri(Of FRM15RIGU)()
             Assert.Equal({1, 5}, Numeri(f.grvSeconf, f.cu_numreg))
             Assert.Equal("Rossi Mario", f.grvSeconf.GetRowCellValue(0, f.xx_conto))
+            Assert.Equal("0,00", f.grSeconf.Table.Rows(0).Cells("cu_gradouva").FormattedValue)
         End Using
     End Sub
 
