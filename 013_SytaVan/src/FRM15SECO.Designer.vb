@@ -599,6 +599,7 @@ Partial Class FRM15SECO
         Me.cu_gradouva.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
         Me.cu_gradouva.Caption = "Grado uva"
         Me.cu_gradouva.Enabled = True
+        Me.cu_gradouva.FieldName = "cu_gradouva"
         Me.cu_gradouva.FilterMode = DevExpress.XtraGrid.ColumnFilterMode.DisplayText
         Me.cu_gradouva.Name = "cu_gradouva"
         Me.cu_gradouva.Visible = True
