@@ -28,8 +28,8 @@ Partial Public Class FRM15DICA
     Dim oObj As Object
 
     Try
-      ' The cursor goes back to default only at the end of a full run. An early Exit Sub or an
-      ' exception leaves it as set here.
+      ' The cursor goes back to default in Finally on every exit path, including an early Exit Sub
+      ' or an exception.
       Cursor = Cursors.WaitCursor
       'Apre il file di log
       If Not oCleDica.LogStart("BN15DICA", "Distinta di carico") Then
@@ -975,6 +975,8 @@ Partial Public Class FRM15DICA
       CLN__STD.GestErr(ex, Me)
 
     Finally
+
+      Cursor = Cursors.Default
 
       'Chiude il file di log
       oCleDica.LogStop()
