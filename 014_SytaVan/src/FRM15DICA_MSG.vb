@@ -365,7 +365,7 @@ Partial Public Class FRM15DICA
             Me.Cursor = Cursors.Default
         End Try
 
-        Return True
+        Return False
 
     End Function
 
