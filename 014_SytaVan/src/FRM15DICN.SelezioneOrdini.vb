@@ -199,7 +199,6 @@ Partial Public Class FRM15DICN
     Public Overridable Sub cmdOK_Click(sender As System.Object, e As System.EventArgs) Handles cmdOK.Click
         Try
             Cursor = Cursors.WaitCursor
-            Cursor = Cursors.Default
 
             ' The single-order path is taken only when dsSenuShared exists and TTOLTOMO has rows.
             ' Otherwise the filters on the form decide.
@@ -216,6 +215,7 @@ Partial Public Class FRM15DICN
 
             ' The form closes whether or not loading succeeded. The caller reads the outcome from
             ' bOK, and an exception leaves bOK as it was.
+            Cursor = Cursors.Default
             Me.Close()
         Catch ex As Exception
             GestErr(ex, Me, "")
