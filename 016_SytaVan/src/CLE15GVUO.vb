@@ -224,7 +224,6 @@ Public Class CLE15GVUO
             bHasChanges = True
         Catch ex As Exception
             GestErr(ex, Me, "")
-            GestErr(ex, Me, "")
         End Try
     End Sub
 
