@@ -153,7 +153,7 @@ Partial Public Class FRM15GVUO
         Me.NtsBarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.NtsBarManager1.DockControls.Add(Me.barDockControlRight)
         Me.NtsBarManager1.Form = Me
-        Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbApri, Me.tlbSalva, Me.tlbRipristina, Me.tlbZoom, Me.tlbStrumenti, Me.tlbImpostaStampante, Me.tlbStampaVideo, Me.tlbStampaVideo, Me.tlbGuida, Me.tlbEsci})
+        Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbApri, Me.tlbSalva, Me.tlbRipristina, Me.tlbZoom, Me.tlbStrumenti, Me.tlbImpostaStampante, Me.tlbStampa, Me.tlbStampaVideo, Me.tlbGuida, Me.tlbEsci})
         Me.NtsBarManager1.MaxItemId = 26
         '
         'tlbMain
