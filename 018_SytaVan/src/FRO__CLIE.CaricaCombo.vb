@@ -209,7 +209,7 @@ Partial Public Class FRO__CLIE
                      "(<( )*(/)( )*script( )*>)", "</script>", _
                      System.Text.RegularExpressions.RegexOptions.IgnoreCase)
             result = System.Text.RegularExpressions.Regex.Replace(result, _
-                     "(<script>).*(</script>)", String.Empty, _
+                     "(<script>).*?(</script>)", String.Empty, _
                      System.Text.RegularExpressions.RegexOptions.IgnoreCase)
 
             ' remove all styles (prepare first by clearing attributes)
@@ -220,7 +220,7 @@ Partial Public Class FRO__CLIE
                      "(<( )*(/)( )*style( )*>)", "</style>", _
                      System.Text.RegularExpressions.RegexOptions.IgnoreCase)
             result = System.Text.RegularExpressions.Regex.Replace(result, _
-                     "(<style>).*(</style>)", String.Empty, _
+                     "(<style>).*?(</style>)", String.Empty, _
                      System.Text.RegularExpressions.RegexOptions.IgnoreCase)
 
             ' insert tabs in spaces of <td> tags
@@ -328,18 +328,17 @@ Partial Public Class FRO__CLIE
                      Chr(13) & vbTab, _
                      System.Text.RegularExpressions.RegexOptions.IgnoreCase)
 
-            ' Initial replacement target string for line breaks
+            ' Replacement target string for line breaks
             Dim breaks As String = Chr(13) & Chr(13) & Chr(13)
             ' Initial replacement target string for tabs
             Dim tabs As String = vbTab & vbTab & vbTab & vbTab & vbTab
-            ' Each pass turns runs of the current target length into two CRs or four tabs, then
-            ' lengthens the target by one. For example, five CRs become four on the first pass and
-            ' two on the second. The loop bound is read once at entry, so the loop does not get
-            ' shorter as result shrinks.
+            ' Each pass turns every three CRs into two, so longer runs shrink pass by pass down to two,
+            ' and turns runs of tabs of the current target length into four tabs, then lengthens the
+            ' tab target by one. For example, seven CRs become five, four, three, then two. The loop
+            ' bound is read once at entry, so the loop does not get shorter as result shrinks.
             For index As Integer = 0 To result.Length - 1
                 result = result.Replace(breaks, Chr(13) & Chr(13))
                 result = result.Replace(tabs, vbTab & vbTab & vbTab & vbTab)
-                breaks = breaks & Chr(13)
                 tabs = tabs & vbTab
             Next
 
