@@ -234,14 +234,16 @@ Partial Public Class FRO__CLIE
       FRM__DESG.ShowDialog()
 
       'Verifico gli indirizzi
-      For nRow = 0 To oDs.Tables("DESTDIV").Rows.Count - 1
+      Dim aRighe(oDs.Tables("DESTDIV").Rows.Count - 1) As DataRow
+      oDs.Tables("DESTDIV").Rows.CopyTo(aRighe, 0)
+      For nRow = 0 To aRighe.Length - 1
         ' Rows deleted in the dialog are not copied back, so they disappear from the table. Rows
         ' whose code is zero or less are also discarded.
-        If oDs.Tables("DESTDIV").Rows(nRow).RowState <> DataRowState.Deleted Then
-          If NTSCInt(oDs.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) > 0 Then
-            dsClie.Tables("DESTDIV").ImportRow(oDs.Tables("DESTDIV").Rows(nRow))
+        If aRighe(nRow).RowState <> DataRowState.Deleted Then
+          If NTSCInt(aRighe(nRow).Item("dd_coddest")) > 0 Then
+            dsClie.Tables("DESTDIV").ImportRow(aRighe(nRow))
           Else
-            oDs.Tables("DESTDIV").Rows(nRow).Delete()
+            aRighe(nRow).Delete()
           End If
         End If
       Next
@@ -361,12 +363,14 @@ Partial Public Class FRO__CLIE
       FRM__DESG.ShowDialog()
 
       'Verifico gli indirizzi
-      For nRow = 0 To oDs.Tables("DESTDIV").Rows.Count - 1
-        If oDs.Tables("DESTDIV").Rows(nRow).RowState <> DataRowState.Deleted Then
-          If NTSCInt(oDs.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) > 0 Then
-            dsClie.Tables("DESTDIV").ImportRow(oDs.Tables("DESTDIV").Rows(nRow))
+      Dim aRighe(oDs.Tables("DESTDIV").Rows.Count - 1) As DataRow
+      oDs.Tables("DESTDIV").Rows.CopyTo(aRighe, 0)
+      For nRow = 0 To aRighe.Length - 1
+        If aRighe(nRow).RowState <> DataRowState.Deleted Then
+          If NTSCInt(aRighe(nRow).Item("dd_coddest")) > 0 Then
+            dsClie.Tables("DESTDIV").ImportRow(aRighe(nRow))
           Else
-            oDs.Tables("DESTDIV").Rows(nRow).Delete()
+            aRighe(nRow).Delete()
           End If
         End If
       Next
