@@ -202,9 +202,9 @@ Partial Public Class FRM__HHSZ
 
 		Try
 
-			' A code that converts to a nonzero number locks the code column for that row;
+			' A non-empty code locks the code column for that row;
 			' otherwise enablement is left to GctlSetVisEnab.
-			If NTSCInt(grvHhsz.GetFocusedRowCellValue(tb_codhhsz)) Then
+			If Convert.ToString(grvHhsz.GetFocusedRowCellValue(tb_codhhsz)) <> "" Then
 				tb_codhhsz.Enabled = False
 			Else
 				GctlSetVisEnab(tb_codhhsz, False)

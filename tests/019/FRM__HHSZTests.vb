@@ -109,13 +109,16 @@ Public MustInherit Class GrigliaCodiciTests(Of T As Form)
     End Sub
 
     <Fact>
-    Public Sub CodiceNumerico_BloccatoSulleRigheSalvate_CodiceTestoResta()
+    Public Sub Codice_BloccatoSulleRigheSalvate_LiberoSullaRigaNuova()
         Using frm = Apri(Of T)()
-            Dim g = Griglia(frm)
+            Dim f As Object = frm, g = Griglia(frm)
             Dim colCodice As NTSGridColumn = CallByName(frm, "tb_cod" & Sigla, CallType.Get)
             Assert.False(colCodice.Enabled)
             g.FocusedRowHandle = 1
+            Assert.False(colCodice.Enabled)
+            f.tlbNuovo.PerformClick()
             Assert.True(colCodice.Enabled)
+            Risposte(DialogResult.No)
         End Using
     End Sub
 
