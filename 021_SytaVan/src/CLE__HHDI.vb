@@ -322,8 +322,8 @@ Public Class CLE__HHDI
                 reader.Close()
 
                 'Modifica XSD
-                Dim IndiceTipoDopIgp As Integer = 0
-                ' If several items are named TipoDopIgp, the last one wins. The value 0 is treated
+                Dim IndiceTipoDopIgp As Integer = -1
+                ' If several items are named TipoDopIgp, the last one wins. The value -1 is treated
                 ' as not found below.
                 For iItem As Integer = 0 To schema.Items.Count - 1
                     Dim aSimpleType As XmlSchemaSimpleType = TryCast(schema.Items(iItem), XmlSchemaSimpleType)
@@ -332,7 +332,7 @@ Public Class CLE__HHDI
                     End If
                 Next
 
-                If IndiceTipoDopIgp > 0 Then
+                If IndiceTipoDopIgp >= 0 Then
                     Dim aSimple As XmlSchemaSimpleType = schema.Items(IndiceTipoDopIgp)
                     ' This requires the type's content to be a restriction. Otherwise the cast
                     ' throws before the file is opened, and schema.xsd stays untouched.
