@@ -315,9 +315,14 @@ Partial Public Class FRM15HHAL
                         NTSFormClearDataBinding(Me)
                     End If
                     'Cancella
+                    Dim drCanc As DataRow = DirectCast(dcHhal.Item(dcHhal.Position), DataRowView).Row
                     dcHhal.RemoveAt(dcHhal.Position)
                     'Salva su disco
-                    oCleHhal.Salva(True)
+                    If Not oCleHhal.Salva(True) Then
+                        If drCanc.RowState = DataRowState.Deleted Then drCanc.RejectChanges()
+                        If bDeleteOnly Then NTSFormAddDataBinding(dcHhal, Me)
+                        Exit Sub
+                    End If
                     If bDeleteOnly Then
                         'invia comando Nuovo
                         tlbNuovo_ItemClick(tlbNuovo, Nothing)
