@@ -184,6 +184,7 @@ Public Class CLE15HHAS
                ' Putting back the current row value cancels the edit while leaving the row as it
                ' was.
                e.ProposedValue = e.Row(e.Column.ColumnName)
+               StrDesc = NTSCStr(e.Row("tb_deshhar"))
                bRit = False
             End If
 
@@ -215,6 +216,7 @@ Public Class CLE15HHAS
                args = New NTSEventArgs("", oApp.Tr(Me, 127792254834134700, "Codice agente |" & e.ProposedValue.ToString & "| non corretto"))
                ThrowRemoteEvent(args)
                e.ProposedValue = e.Row(e.Column.ColumnName)
+               StrDesc = NTSCStr(e.Row("tb_deshhcage"))
                bRit = False
             End If
          End If
@@ -245,6 +247,7 @@ Public Class CLE15HHAS
                args = New NTSEventArgs("", oApp.Tr(Me, 127792254834134975, "Codice cliente |" & e.ProposedValue.ToString & "| non corretto"))
                ThrowRemoteEvent(args)
                e.ProposedValue = e.Row(e.Column.ColumnName)
+               StrDesc = NTSCStr(e.Row("tb_desconto"))
                bRit = False
             End If
          End If
@@ -292,8 +295,8 @@ Public Class CLE15HHAS
             End If
             ' Exactly one of agent or customer must be set. Rejecting both-zero here and
             ' both-non-zero below enforces this.
-            If miaTab(nCount)("tb_codhhcage").ToString = "0" AndAlso
-               miaTab(nCount)("tb_codconto").ToString = "0" Then
+            If NTSCInt(miaTab(nCount)("tb_codhhcage")) = 0 AndAlso
+               NTSCInt(miaTab(nCount)("tb_codconto")) = 0 Then
                args = New NTSEventArgs("", oApp.Tr(Me, 127791222087187582, "Inserire un codice agente/cliente valido."))
                ThrowRemoteEvent(args)
                bRit = False
