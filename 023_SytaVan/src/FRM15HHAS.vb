@@ -238,6 +238,7 @@ Partial Public Class FRM15HHAS
             ' table.
             If Not oCleHhas.Apri(DittaCorrente, dsHhas) Then
                 Me.Close()
+                Return
             End If
 
             dcTabe.DataSource = dsHhas.Tables("TABHHAS")
@@ -566,7 +567,7 @@ Partial Public Class FRM15HHAS
             ' The company and the year from edAnno restrict the report. With edAnno "0" the
             ' condition becomes tb_anno = 0. CrpeResolveFormula merges this string into each
             ' report's own formula.
-            strFormulaFinale = "{tabhhas.codditt} = '" & oApp.Ditta & "' AND {tabhhas.tb_anno} = " & edAnno.Text
+            strFormulaFinale = "{tabhhas.codditt} = '" & DittaCorrente & "' AND {tabhhas.tb_anno} = " & edAnno.Text
             arFields = oMenu.ReportPEInit(oApp.Ditta, Me, "BS15HHAS", "Reports1", " ", 0, nDestin, "BS15HHAS.RPT", False, "Assegnato", False)
 
 

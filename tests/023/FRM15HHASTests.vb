@@ -125,6 +125,7 @@ Public Class FRM15HHASTests
             f.grvTabe.SetFocusedRowCellValue(f.tb_codhhcage, 99)
             Assert.Contains("Codice agente |99| non corretto", NTSMessaggi.Mostrati)
             Assert.Equal(5, NTSCInt(f.grvTabe.GetFocusedRowCellValue("tb_codhhcage")))
+            Assert.Equal("Rossi Mario", f.grvTabe.GetFocusedRowCellValue("tb_deshhcage"))
         End Using
     End Sub
 
@@ -176,6 +177,14 @@ Public Class FRM15HHASTests
         Assert.Contains("{tabhhas.codditt} = 'T023' AND {tabhhas.tb_anno} = 2024", testo)
         Assert.Contains("Righe: 1", testo)
         Assert.Contains("Rossi Mario", testo)
+        ' Opened for T023 while the application's company is another: the report is still T023's.
+        oMenu.App.Ditta = "ALTRA"
+        Using f = CType(oMenu.ApriForm("FRM15HHAS", Ditta), FRM15HHAS)
+            f.Show()
+            Filtra(f.edAnno, "2024")
+            f.tlbStampaVideo.PerformClick()
+        End Using
+        Assert.Contains("Rossi Mario", IO.File.ReadAllText(oMenu.ReportScritti.Last))
     End Sub
 
     <Fact>
