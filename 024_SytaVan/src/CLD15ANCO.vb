@@ -280,7 +280,8 @@ Public Class CLD15ANCO
 			Dim dstData As DataTable
 			Dim decResa As Decimal
 			strSQL = "SELECT * FROM tabhhviso "
-			' Every plot row in the table is read here, without filtering by member.
+			strSQL += "WHERE codditt = " & CStrSQL(strDitta)
+			' Every plot row of the company is read here, without filtering by member.
 			dstData = OpenRecordset(strSQL, , conn)
 
 			' Aggiorno le rese dei conferimenti

@@ -215,11 +215,13 @@ Public Class FRM15ANCOTests
     <Fact>
     Public Sub RicalcoloRese_AggiornaIKgDaArtico()
         Sql("UPDATE artico SET ar_hhresa = 150 WHERE codditt = @d AND ar_codart = 'Y'", "@d", Ditta)
+        Sql("REPLACE INTO tabhhviso (codditt, vs_conto, vs_progr, vs_codiceuva, vs_supdoc) VALUES ('T024B', 24001, 1, 'Y', 9000)")
         Using f = Apri(Of FRM15ANCO)()
             Risposte(DialogResult.Yes)
             f.tlbRicalcoloRese.PerformClick()
             Assert.Contains("Ricalcolo terminato.", NTSMessaggi.Mostrati)
         End Using
+        Sql("DELETE FROM tabhhviso WHERE codditt = 'T024B'")
         Assert.Equal(30D, CDec(Vigneto(1)("vs_qlidoc")))
         Assert.Equal(60D, CDec(Vigneto(2)("vs_qlidoc")))
     End Sub
