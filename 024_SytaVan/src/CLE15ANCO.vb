@@ -1165,6 +1165,7 @@ Public Class CLE15ANCO
 
     If e.Action = DataRowAction.Delete Then
       bHasChanges = True
+      AggiornaTotaleUVE()
     End If
   End Sub
 
