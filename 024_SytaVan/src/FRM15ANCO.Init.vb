@@ -424,7 +424,7 @@ Partial Public Class FRM15ANCO
                     ' stays where it was.
                     If Microsoft.VisualBasic.Left(oCallParams.strParam, 5) = "NUOV;" Then
                         'Nuovo
-                        If dsAnco.Tables("TABHHSOCI").Rows.Count = 1 And dsAnco.Tables("TABHHSOCI").Rows(0).RowState = DataRowState.Added Then
+                        If dsAnco.Tables("TABHHSOCI").Rows.Count = 1 AndAlso dsAnco.Tables("TABHHSOCI").Rows(0).RowState = DataRowState.Added Then
                         Else
                         End If
                     ElseIf Mid(oCallParams.strParam, 6) <> "" Then
