@@ -87,7 +87,7 @@ Partial Public Class FRM15ANST
             edAConferente.NTSSetParamTabe(oMenu, "Codice conferente", 5)
             edCodUva.NTSSetParamTabe(oMenu, "Codice uva", 1, True)
 
-            Me.cbCodSelez.NTSSetParam(oApp.Tr(Me, 128230023057624077, "Tipo di stampa"))
+            Me.cbTipoStampa.NTSSetParam(oApp.Tr(Me, 128230023057624077, "Tipo di stampa"))
             Me.cbCodSelez.NTSSetParam(oApp.Tr(Me, 128230023057624073, "Codice di selezione"))
 
             NTSScriptExec("InitControls", Me, Nothing)
