@@ -88,9 +88,12 @@ Partial Public Class FRM15ACTL
           dr("xex_dimensioni") = 0
           ' The volume is the net quantity divided by xex_densita15, rounded to two decimals
           ' with Math.Round's default to-even rounding. For example, 8400 / 0.84 = 10000.00. If
-          ' xex_densita15 converts to zero, the Decimal division throws, the Catch reports it,
-          ' and the whole open stops.
-          dr("xex_volume") = Math.Round(NTSCDec(dr("ec_colli")) / NTSCDec(dr("xex_densita15")), 2)
+          ' xex_densita15 converts to zero, the volume of that line is set to 0.
+          If NTSCDec(dr("xex_densita15")) <> 0 Then
+            dr("xex_volume") = Math.Round(NTSCDec(dr("ec_colli")) / NTSCDec(dr("xex_densita15")), 2)
+          Else
+            dr("xex_volume") = 0
+          End If
           dr("xex_contatore") = 0
           dr("xex_marchio") = ""
           dr("xex_cpa") = dsTemp.Tables("artico").Rows(0).Item(oCleTele.oCldTele.DatiElab.CampoArticoloCPA)
