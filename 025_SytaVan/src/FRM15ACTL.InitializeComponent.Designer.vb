@@ -503,7 +503,7 @@ Partial Class FRM15ACTL
         Me.NtsBarManager1.DockControls.Add(Me.barDockControlRight)
         Me.NtsBarManager1.Form = Me
         Me.NtsBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tlbElabora, Me.tlbStrumenti, Me.tlbStampa, Me.tlbStampaVideo, Me.tlbZoom, Me.tlbGuida, Me.tlbEsci, Me.tlbSbloccaMovimenti, Me.tlbMarcaArticoli, Me.tlbControllaArticoli, Me.tlbEvidenziaDoc10Righe})
-        Me.NtsBarManager1.MaxItemId = 10
+        Me.NtsBarManager1.MaxItemId = 12
         '
         'tlbMain
         '
@@ -530,7 +530,7 @@ Partial Class FRM15ACTL
         'tlbZoom
         '
         Me.tlbZoom.Caption = "Zoom"
-        Me.tlbZoom.Id = 5
+        Me.tlbZoom.Id = 10
         Me.tlbZoom.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F5)
         Me.tlbZoom.Name = "tlbZoom"
         Me.tlbZoom.Visible = True
@@ -569,7 +569,7 @@ Partial Class FRM15ACTL
         'tlbEvidenziaDoc10Righe
         '
         Me.tlbEvidenziaDoc10Righe.Caption = "Evidenzia doc. con oltre 10 prodotti"
-        Me.tlbEvidenziaDoc10Righe.Id = 9
+        Me.tlbEvidenziaDoc10Righe.Id = 11
         Me.tlbEvidenziaDoc10Righe.Name = "tlbEvidenziaDoc10Righe"
         Me.tlbEvidenziaDoc10Righe.NTSIsCheckBox = True
         Me.tlbEvidenziaDoc10Righe.Visible = True
