@@ -147,8 +147,8 @@ Partial Public Class FRM15ACTL
             edNumDoc.NTSSetParam(oMenu, oApp.Tr(Me, 129055176648091474, "Numero documento"), "0", 9, 0, 999999999)
 
             ' Start time is typed as hours.minutes in one decimal, e.g. 14:30 is entered as 14.30.
-            ' The upper bound 24.59 is the same encoding applied to the last minute.
-            edEt_oriniz.NTSSetParam(oMenu, oApp.Tr(Me, 129055177539721894, "Ora inizio trasporto"), "00.00", 5, 0, NTSCDec(24.59))
+            ' The upper bound 23.59 is the same encoding applied to the last minute.
+            edEt_oriniz.NTSSetParam(oMenu, oApp.Tr(Me, 129055177539721894, "Ora inizio trasporto"), "00.00", 5, 0, NTSCDec(23.59))
             edEt_dtiniz.NTSSetParam(oMenu, oApp.Tr(Me, 129055177598785150, "Data inizio trasporto"), True)
             edEt_coddest.NTSSetParamTabe(oMenu, oApp.Tr(Me, 129055176549798273, "Destinazione diversa"), NTSTab.tabeAnana)
             ' Ties the alternative-destination field to the customer/supplier field, so it depends
@@ -174,7 +174,7 @@ Partial Public Class FRM15ACTL
 
             edDurataTrasporto.NTSSetParam(oMenu, oApp.Tr(Me, 128644905943671174, "Durata trasporto"), "0")
             CType(edDurataTrasporto, NTSTextBox).nMaxLen = 2
-            edDurataTrasporto.Properties.MaxLength = 3
+            edDurataTrasporto.Properties.MaxLength = 2
 
             cbResponsabileTrasporto.NTSSetParam(oApp.Tr(Me, 128644905943671175, "Responsabile trasporto"))
             cbTipoSpeditore.NTSSetParam(oApp.Tr(Me, 128644905943671176, "Tipo speditore"))
