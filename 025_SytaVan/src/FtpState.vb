@@ -103,6 +103,7 @@ Public Class FtpState
         ' There is no timeout: every path through the callbacks sets the event, and nothing else
         ' does.
         operationDone.WaitOne()
+        operationDone.Close()
         If (Not (state.OperationException Is Nothing)) Then
             Console.WriteLine(String.Format("{0} Errore: {1} Stack: {2}", Date.Now.ToString, state.OperationException.Message, state.OperationException.StackTrace))
             Return Nothing
@@ -137,6 +138,12 @@ Public Class FtpState
             Console.WriteLine(String.Format("{0} Errore: {1} Stack: {2}", Date.Now.ToString, ex.Message, ex.StackTrace))
             ' Store the exception before Set, so the waiting thread sees it when it wakes.
             state.OperationException = ex
+            If requestStream IsNot Nothing Then
+                Try
+                    requestStream.Close()
+                Catch
+                End Try
+            End If
             state.OperationComplete.Set()
         End Try
 
