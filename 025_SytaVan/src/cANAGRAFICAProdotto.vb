@@ -25,7 +25,7 @@ Public Class cAnagraficaProdotto
     ''' </summary>
     Public Property NC As String
         Get
-            Return mNC.Replace(".", "")
+            Return If(mNC Is Nothing, Nothing, mNC.Replace(".", ""))
         End Get
         Set(ByVal value As String)
             mNC = value
