@@ -2,10 +2,11 @@ Imports System.IO
 Imports System.Xml
 Imports System.Text
 Imports System.Net
+Imports System.Globalization
 ''' <summary>
 ''' Builds one excise accompanying document as XML from the public fields below. Call GeneraEDAS,
-''' which validates first and then writes the file. Every writer method catches its own exceptions
-''' and hands them to GestErr, so a failure does not stop the caller.
+''' which validates first and then writes the file. Every writer method passes its exceptions on
+''' to GeneraEDAS, which hands them to GestErr, so a failure stops the document from being sent.
 ''' </summary>
 Public Class cEDAS
 
@@ -324,7 +325,7 @@ Public Class cEDAS
             xw.WriteEndElement() 'tag fine documento
 
         Catch ex As Exception
-            GestErr(ex, Me, "")
+            Throw
         End Try
     End Sub
 
@@ -352,9 +353,8 @@ Public Class cEDAS
                 xw.WriteAttributeString("DENSITA", DecimalXML(NTSCDec(prod("xex_densita"))))
             End If
             xw.WriteAttributeString("TEMPERATURA", DecimalXML(NTSCDec(prod("xex_temperatura"))))
-            ' "N0" rounds to a whole number and uses the current culture's group separator from
-            ' 1000 up.
-            xw.WriteAttributeString("DIMENSIONIPRODUTTORE", NTSCDec(prod("xex_dimensioni")).ToString("N0"))
+            ' "0" rounds to a whole number and writes no group separator.
+            xw.WriteAttributeString("DIMENSIONIPRODUTTORE", NTSCDec(prod("xex_dimensioni")).ToString("0", CultureInfo.InvariantCulture))
             xw.WriteAttributeString("TARICC", NTSCStr(prod("xex_taric")))
             xw.WriteAttributeString("CADD", NTSCStr(prod("xex_cadd")))
             xw.WriteAttributeString("VOLUME", DecimalXML(NTSCDec(prod("xex_volume"))))
@@ -374,7 +374,7 @@ Public Class cEDAS
 
             xw.WriteEndElement()
         Catch ex As Exception
-            GestErr(ex, Me, "")
+            Throw
         End Try
     End Sub
 
@@ -402,7 +402,7 @@ Public Class cEDAS
             xw.WriteAttributeString("CADD", NTSCStr(prod("xex_cadd")))
             xw.WriteEndElement()
         Catch ex As Exception
-            GestErr(ex, Me, "")
+            Throw
         End Try
     End Sub
 
@@ -419,13 +419,13 @@ Public Class cEDAS
                NTSCStr(prod("xex_tipoimballaggio")) <> "VY" AndAlso
                NTSCStr(prod("xex_tipoimballaggio")) <> "VO" AndAlso
                NTSCStr(prod("xex_tipoimballaggio")) <> "VR" Then
-                xw.WriteAttributeString("NUMEROIMBALLAGGI", NTSCDec(prod("xex_numeroimballaggi")).ToString("N0"))
+                xw.WriteAttributeString("NUMEROIMBALLAGGI", NTSCDec(prod("xex_numeroimballaggi")).ToString("0", CultureInfo.InvariantCulture))
                 xw.WriteAttributeString("IDENTIFCOMMSIGILLI", NTSCStr(prod("xex_identificativosigilli")))
                 xw.WriteAttributeString("INFOSIGILLI", NTSCStr(prod("xex_infosigilli")))
             End If
             xw.WriteEndElement()
         Catch ex As Exception
-            GestErr(ex, Me, "")
+            Throw
         End Try
     End Sub
 
@@ -445,7 +445,7 @@ Public Class cEDAS
             End If
             xw.WriteEndElement()
         Catch ex As Exception
-            GestErr(ex, Me, "")
+            Throw
         End Try
     End Sub
 
@@ -460,7 +460,7 @@ Public Class cEDAS
             xw.WriteAttributeString("IDTELPARAMENTO", IDTelematicoVersamento)
             xw.WriteEndElement()
         Catch ex As Exception
-            GestErr(ex, Me, "")
+            Throw
         End Try
     End Sub
 
@@ -500,7 +500,7 @@ Public Class cEDAS
             ScriveSoggetto(xw, "CLIENTE", Dest)
             xw.WriteEndElement()
         Catch ex As Exception
-            GestErr(ex, Me, "")
+            Throw
         End Try
     End Sub
 
@@ -528,7 +528,7 @@ Public Class cEDAS
 
             xw.WriteEndElement()
         Catch ex As Exception
-            GestErr(ex, Me, "")
+            Throw
         End Try
     End Sub
 
@@ -556,7 +556,7 @@ Public Class cEDAS
             xw.WriteAttributeString("STANDARD", If(deposito.Standard, "1", "0"))
             xw.WriteEndElement()
         Catch ex As Exception
-            GestErr(ex, Me, "")
+            Throw
         End Try
     End Sub
 #End Region
