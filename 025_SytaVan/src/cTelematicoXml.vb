@@ -625,10 +625,12 @@ Public Class cTelematicoXml
 
 
     Private Sub ScriveProdotto(ByVal xw As XmlWriter, NomeElemento As String, ByVal Prodotto As cProdotto)
+        Dim aperto As Boolean = False
 
         Try
 
             xw.WriteStartElement(NomeElemento)
+            aperto = True
             xw.WriteAttributeString("CODICEART", Prodotto.Articolo.Articolo)
             ' For S400 and S300 the weight is fixed at 0, and the hydrated and anhydrous litres
             ' plus the article density are sent instead.
@@ -672,8 +674,10 @@ Public Class cTelematicoXml
 
 
             xw.WriteEndElement()
+            aperto = False
 
         Catch ex As Exception
+            If aperto AndAlso xw.WriteState <> WriteState.Error Then xw.WriteEndElement()
             GestErr(ex, Me, "")
         End Try
 
