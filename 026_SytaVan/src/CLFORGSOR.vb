@@ -1350,6 +1350,7 @@ Public Class CLFORGSOR
                     ' quantity. Only non-package components add value.
                     PDB_ScorreDistintaBaseConfezione(NTSCStr(dtrCon("md_codfigli")), NTSCDec(dtrCon("md_quant")), dVal04, dVal10, dVal22)
                 Else
+                    nCodiva = 0
                     PDB_vCampo(strDittaCorrente, "ARTICO", "ar_codiva", "ar_codart=" & CStrSQL(dtrCon("md_codfigli")), nCodiva)
                     ' Codes 1004 and 1010 add to the 04 and 10 totals. Every other code, including
                     ' 0 when the article has no readable code, adds to the 22 total.
