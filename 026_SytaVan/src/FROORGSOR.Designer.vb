@@ -138,7 +138,7 @@ Partial Class FROORGSOR
       Me.ec_hhflrigaconf.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
       Me.ec_hhflrigaconf.OptionsFilter.AllowFilter = False
       Me.ec_hhflrigaconf.Visible = True
-      Me.ec_hhflrigaconf.VisibleIndex = 52
+      Me.ec_hhflrigaconf.VisibleIndex = 53
       '
       'fm15Gradi
       '
