@@ -260,6 +260,7 @@ Partial Class FROORGSOR
       Dim ClpPar As New CLE__CLDP
       Dim frm As FRMHHFREO = Nothing
       Dim bConfDefault As Boolean
+      Dim bConfSalvato As Boolean = False
       Try
 
          frm = New FRMHHFREO
@@ -268,6 +269,7 @@ Partial Class FROORGSOR
          frm.ShowDialog()
 
          bConfDefault = CType(Me.oCleGsor, CLEMGDOCU).bDisabilitaMsgQuantZero
+         bConfSalvato = True
          ' The current setting is kept so it can be restored once the import loop ends. With
          ' PDB_FrequentiImporta set, the zero-quantity message is switched off for the imported
          ' rows.
@@ -328,6 +330,10 @@ Partial Class FROORGSOR
       Catch ex As Exception
          GestErr(ex, Me, "")
       Finally
+
+         If bConfSalvato Then
+            CType(Me.oCleGsor, CLEMGDOCU).bDisabilitaMsgQuantZero = bConfDefault
+         End If
 
          ' The dialog is disposed on both the normal and the error path.
          If frm Is Nothing = False Then

@@ -201,6 +201,16 @@ Public Class FROORGSORTests
             Assert.Equal(30D, NTSCDec(conf("ec_misura2")))
             Assert.Equal(Color.OrangeRed.ToArgb, NTSCInt(righe(0)("backcolor_row")))
         End Using
+        ' A component with no article after a VAT 4 one: its value goes to the 22 share.
+        Sql("INSERT INTO artico (codditt, ar_codart, ar_famprod) VALUES (@d, 'CONF2', 'CONF')", "@d", Ditta)
+        Sql("INSERT INTO movdis (codditt, md_coddb, md_riga, md_codfigli, md_quant) VALUES (@d, 'CONF2', 1, 'OLIO', 1), (@d, 'CONF2', 2, 'TAPPO', 1)", "@d", Ditta)
+        Sql("INSERT INTO hostprezzi (codditt, codart, conto, prezzo) VALUES (@d, 'TAPPO', 1001, 5)", "@d", Ditta)
+        Using f = Nuovo()
+            Riga(f, "CONF2", "ec_quant", 1, "ec_prezzo", 20)
+            Dim righe = f.oCleGsor.dttEC.Select("ec_hhflrigaconf = 'S'", "ec_codart")
+            Assert.Equal({"IVA04", "IVA22"}, righe.Select(Function(r) NTSCStr(r("ec_codart"))))
+            Assert.Equal({10D, 10D}, righe.Select(Function(r) NTSCDec(r("ec_prezzo"))))
+        End Using
     End Sub
 
     <Fact>
@@ -209,12 +219,15 @@ Public Class FROORGSORTests
         Sql("INSERT INTO movmag (codditt, mm_tipork, mm_anno, mm_serie, mm_numdoc, mm_riga, mm_codart, mm_quant) VALUES (@d, 'B', 2024, ' ', 1, 1, 'SOAVE', 12)", "@d", Ditta)
         Opzione("PDB_GiorniSelezioneFrequenti", "60", "BSVEBOLL")
         Opzione("PDB_DocumentiSelezioneFrequenti", "1", "BSVEBOLL")
+        Opzione("PDB_FrequentiImporta", "-1")
         Using f = Nuovo()
+            Dim bOk As Boolean = True
             Dim t As New Timer With {.Interval = 50}
             AddHandler t.Tick, Sub()
                                    Dim d = Application.OpenForms.OfType(Of FRMHHFREO).FirstOrDefault
                                    If d Is Nothing OrElse Not d.Visible Then Return
                                    t.Stop()
+                                   If Not bOk Then d.Close() : Return
                                    d.dsFrequenti.Tables(0).Rows(0)("fr_qtaric") = 5
                                    d.cmdOk.PerformClick()
                                End Sub
@@ -223,6 +236,11 @@ Public Class FROORGSORTests
             Dim r = f.oCleGsor.dttEC.Rows.Cast(Of DataRow).Single
             Assert.Equal("SOAVE", r("ec_codart"))
             Assert.Equal(5D, NTSCDec(r("ec_quant")))
+            ' The dialog closed without OK: the zero-quantity message is on again.
+            bOk = False
+            t.Start()
+            Frequenti(f).PerformClick()
+            Assert.False(f.oCleGsor.bDisabilitaMsgQuantZero)
         End Using
     End Sub
 
