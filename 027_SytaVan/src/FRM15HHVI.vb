@@ -477,7 +477,7 @@ Partial Public Class FRM15HHVI : Inherits FRM__CHIL
                 If Not oCleHhvi.TestPreSalva() Then
                     Salva = False : Exit Function
                 End If
-                Select Case oApp.MsgBoxInfoYesNo_DefYes(oApp.Tr(Me,
+                Select Case oApp.MsgBoxInfoYesNoCancel_DefYes(oApp.Tr(Me,
                              128167832379378693, "Salvo il vitigno?"))
                     Case Windows.Forms.DialogResult.Cancel
                         Salva = False : Exit Function
