@@ -397,6 +397,7 @@ Public Class CLD15CONF
             ApriTrans(cnSalva)
             If Not SalvaConferimentoBeforeDelete(ds, strState, strError, cnSalva) Then
                 If IsInTrans Then AnnullaTrans()
+                cnSalva.Close()
                 Return False
             End If
 
@@ -545,7 +546,7 @@ Public Class CLD15CONF
 
         Catch ex As Exception
             If IsInTrans Then AnnullaTrans()
-            If cnSalva.State = ConnectionState.Open Then cnSalva.Close()
+            If cnSalva IsNot Nothing AndAlso cnSalva.State = ConnectionState.Open Then cnSalva.Close()
             GestErr(ex, Me)
             Return False
         End Try
