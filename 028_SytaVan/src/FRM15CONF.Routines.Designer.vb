@@ -238,6 +238,7 @@ Partial Class FRM15CONF
             Return True
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me, "")
+            Return False
         Finally
             'ripristino il cursore
             Me.Cursor = Cursors.Default
