@@ -311,6 +311,8 @@ Partial Public Class FRM15CONF
 
         Catch ex As Exception
             GestErr(ex, Me, "")
+        Finally
+            Cursor = Cursors.Default
         End Try
     End Sub
 
