@@ -188,9 +188,9 @@ Public Class FRM__HHEB
                                             ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) _
                                             Handles grvHheb.NTSFocusedRowChanged
         Try
-            ' A nonzero code marks a row that already exists, so its key column is locked. A zero
-            ' or empty code takes the new-row branch.
-            If NTSCInt(grvHheb.GetFocusedRowCellValue(tb_codhheb)) <> 0 Then
+            ' A nonempty code marks a row that already exists, so its key column is locked. An
+            ' empty code takes the new-row branch.
+            If Convert.ToString(grvHheb.GetFocusedRowCellValue(tb_codhheb)).Trim() <> "" Then
                 'modifica
                 tb_codhheb.Enabled = False
             Else
