@@ -215,7 +215,7 @@ Public Class FRM__HHOP
 
         Try
 
-            If NTSCInt(grvHhop.GetFocusedRowCellValue(tb_codhhop)) Then
+            If Convert.ToString(grvHhop.GetFocusedRowCellValue(tb_codhhop)) <> "" Then
                 tb_codhhop.Enabled = False
             Else
                 GctlSetVisEnab(tb_codhhop, False)
