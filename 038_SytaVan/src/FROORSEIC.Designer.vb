@@ -179,6 +179,7 @@ Partial Public Class FROORSEIC
         CType(Me.edAnnoDistintaCarico.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.opUnaDistintaCarico.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.opTutteDistinteCarico.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.frClientiSpecifici, System.ComponentModel.ISupportInitialize).EndInit()
 
     End Sub
 
