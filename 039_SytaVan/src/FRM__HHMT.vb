@@ -201,9 +201,9 @@ Partial Public Class FRM__HHMT
                                          ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles grvHhmt.NTSFocusedRowChanged
 
         Try
-            ' If the code converts to a non-zero number, the row is treated as existing and its
+            ' If the code is not empty, the row is treated as existing and its
             ' code is locked. Otherwise GctlSetVisEnab decides whether the column can be edited.
-            If NTSCInt(grvHhmt.GetFocusedRowCellValue(tb_codhhmt)) <> 0 Then
+            If Convert.ToString(grvHhmt.GetFocusedRowCellValue(tb_codhhmt)).Trim() <> "" Then
                 tb_codhhmt.Enabled = False
             Else
                 GctlSetVisEnab(tb_codhhmt, False)
