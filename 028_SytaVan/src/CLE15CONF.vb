@@ -1361,6 +1361,7 @@ Public Class CLE15CONF
 
     End Try
 
+    If Not bRes Then oCleBoll = Nothing
     Return bRes
 
   End Function
