@@ -345,7 +345,7 @@ Public Class CLE15CONF
 
       End With
 
-      bNew = False
+      Me.bNew = False
 
 
       If Not bRet Then Return False
@@ -1511,6 +1511,7 @@ Public Class CLE15CONF
     Dim strprzpernet As String = ""
     Dim nCoAcTrasf As Integer = 0
     Dim arrRow As DataRow() = Nothing
+    Dim dtrNuova As DataRow = Nothing
     '------------------------------
     Try
       Try
@@ -1522,6 +1523,7 @@ Public Class CLE15CONF
           nCauDoc = nCodcausale
           CType(oCleBoll, CLEMGDOCU).bInImportRigheOrd = True
           CType(oCleBoll, CLEMGDOCU).dttEC.Rows.Add(CType(oCleBoll, CLEMGDOCU).dttEC.NewRow)
+          dtrNuova = CType(oCleBoll, CLEMGDOCU).dttEC.Rows(CType(oCleBoll, CLEMGDOCU).dttEC.Rows.Count - 1)
           With CType(oCleBoll, CLEMGDOCU).dttEC.Rows(CType(oCleBoll, CLEMGDOCU).dttEC.Rows.Count - 1)
             .Item("codditt") = "."
             .Item("codditt") = strDittaCorrente
@@ -1563,6 +1565,7 @@ Public Class CLE15CONF
           dQta = NTSCDec(dtrArt.Item("tt_quant"))
           CType(oCleBoll, CLEMGDOCU).bInImportRigheDiba = True
           CType(oCleBoll, CLEMGDOCU).dttECIMP.Rows.Add(CType(oCleBoll, CLEMGDOCU).dttECIMP.NewRow)
+          dtrNuova = CType(oCleBoll, CLEMGDOCU).dttECIMP.Rows(CType(oCleBoll, CLEMGDOCU).dttECIMP.Rows.Count - 1)
           With CType(oCleBoll, CLEMGDOCU).dttECIMP.Rows(CType(oCleBoll, CLEMGDOCU).dttECIMP.Rows.Count - 1)
             .Item("codditt") = "."
             .Item("codditt") = strDittaCorrente
@@ -1589,7 +1592,7 @@ Public Class CLE15CONF
           End If
         End If
       Catch ex As Exception
-        CType(oCleBoll, CLEMGDOCU).dttEC.Rows(CType(oCleBoll, CLEMGDOCU).dttEC.Rows.Count - 1).Delete()
+        If dtrNuova IsNot Nothing AndAlso dtrNuova.RowState <> DataRowState.Deleted AndAlso dtrNuova.RowState <> DataRowState.Detached Then dtrNuova.Delete()
         GestErr(ex, Me)
         bRes = False
       End Try
