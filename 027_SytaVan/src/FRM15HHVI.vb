@@ -288,6 +288,7 @@ Partial Public Class FRM15HHVI : Inherits FRM__CHIL
                 If dsHhvi.Tables("TABHHVI").Rows.Count = 1 Then
                     Me.NTSFormClearDataBinding(Me)
                 End If
+                Dim drCanc As DataRow = DirectCast(dcHhvi.Item(dcHhvi.Position), DataRowView).Row
                 dcHhvi.RemoveAt(dcHhvi.Position)
                 If oCleHhvi.Salva(True) Then
                     If dsHhvi.Tables("TABHHVI").Rows.Count > 0 Then
@@ -298,8 +299,9 @@ Partial Public Class FRM15HHVI : Inherits FRM__CHIL
                         Call Me.SetStato(2)
                     End If
                 Else
-                    ' On a failed delete, the current item is refreshed and controls are rebound,
+                    ' On a failed delete, the removed row is put back and controls are rebound,
                     ' because the bindings may have been cleared above.
+                    If drCanc.RowState = DataRowState.Deleted Then drCanc.RejectChanges()
                     dcHhvi.ResetItem(dcHhvi.Position)
                     Me.Bindcontrols()
                 End If
