@@ -225,7 +225,7 @@ Partial Public Class FRM15HHAL
 
     ''' <summary>
     ''' Returns True when nothing changed, when the user answers No (changes are then undone), or
-    ''' when the save succeeds. It returns False when the rule check or the save fails. If an
+    ''' when the save succeeds. It returns False on Cancel or when the rule check or the save fails. If an
     ''' exception is caught, the result keeps its default of False, so callers stay on the record
     ''' and FormClosing cancels the close.
     ''' </summary>
@@ -237,7 +237,7 @@ Partial Public Class FRM15HHAL
             If oCleHhal.RecordIsChanged Then
                 If Not GctlControllaOutNotEqual() Then Return False
 
-                selezione = oApp.MsgBoxInfoYesNo_DefYes(oApp.Tr(Me, 127791952559218750, "Salvo le aliquote accisa per lo stato indicato?"))
+                selezione = oApp.MsgBoxInfoYesNoCancel_DefYes(oApp.Tr(Me, 127791952559218750, "Salvo le aliquote accisa per lo stato indicato?"))
                 If selezione = System.Windows.Forms.DialogResult.Cancel Then
                     Salva = False
                     Exit Function

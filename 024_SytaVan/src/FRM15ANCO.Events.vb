@@ -381,7 +381,7 @@ Partial Public Class FRM15ANCO
                     If Not oCleAnco.TestPreSalva Then
                         Return False
                     End If
-                    Select Case oApp.MsgBoxInfoYesNo_DefYes(oApp.Tr(Me, 128167832379378693L, "Salvo il conferente?"))
+                    Select Case oApp.MsgBoxInfoYesNoCancel_DefYes(oApp.Tr(Me, 128167832379378693L, "Salvo il conferente?"))
                         Case vbCancel
                             Return False
                         Case vbYes
