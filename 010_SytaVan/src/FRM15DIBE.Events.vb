@@ -231,7 +231,7 @@ Partial Public Class FRM15DIBE
                 ' Cancel leaves Salva False, which keeps the form open when closing. Yes also
                 ' leaves it False if File_Aggiorna fails, so a failed write never lets the form
                 ' close.
-                Select Case oApp.MsgBoxInfoYesNo_DefYes(oApp.Tr(Me, 128056616807812500, "Salvo la personalizzazione?"))
+                Select Case oApp.MsgBoxInfoYesNoCancel_DefYes(oApp.Tr(Me, 128056616807812500, "Salvo la personalizzazione?"))
                     Case MsgBoxResult.Cancel
                         Exit Function
                     Case MsgBoxResult.Yes

@@ -289,7 +289,7 @@ Partial Public Class FRM15PAMC
                 ' one can stop the save.
                 If Not GctlControllaOutNotEqual() Then Return False
                 If Not oClePAMC.TestPreSalva() Then Return False
-                Select Case oApp.MsgBoxInfoYesNo_DefYes(oApp.Tr(Me, 128167832379378693, "Salvo il parametro movimenti di cantina?"))
+                Select Case oApp.MsgBoxInfoYesNoCancel_DefYes(oApp.Tr(Me, 128167832379378693, "Salvo il parametro movimenti di cantina?"))
                     Case System.Windows.Forms.DialogResult.Cancel
                         Return False
                     Case System.Windows.Forms.DialogResult.Yes
