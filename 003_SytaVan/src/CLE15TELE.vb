@@ -407,6 +407,7 @@ Partial Public Class CLE15TELE
                         Call PDB_ScorreDistintaBaseConfezione(sTipork, nAnno, sSerie, nNumdoc, nRiga, NTSCStr(dr("md_codfigli")), NTSCDec(dr("md_quant")), DataMov, dsOper)
                     Else
 
+                        CategoriaTelematica = ""
                         PDB_vCampo(strDittaCorrente, "ARTICO", "ar_hhcodcategoria", "ar_codart=" & CStrSQL(dr("md_codfigli")), CategoriaTelematica)
 
 
