@@ -62,7 +62,7 @@ Public Class CLD15CONF
             dttRead = OpenRecordset(strSQL)
             If dttRead.Rows.Count > 0 Then
                 ArticoloLotto = NTSCStr(dttRead.Rows(0).Item("CodiceUva"))
-                Disp = NTSCInt(dttRead.Rows(0).Item("Qta"))
+                Disp = NTSCDec(dttRead.Rows(0).Item("Qta"))
             End If
             dttRead.Clear()
             If ArticoloLotto > "" Then
@@ -71,7 +71,7 @@ Public Class CLD15CONF
                 strSQL &= " FROM MOVHHCONF"
                 strSQL &= String.Format(" WHERE codditt = {0} AND cu_conto = {1} AND cu_codart = {2} AND cu_anno = {3}", CStrSQL(strDitta), Conto.ToString, CStrSQL(ArticoloLotto), AnnoConferimento.ToString)
                 dttRead = OpenRecordset(strSQL)
-                If dttRead.Rows.Count > 0 Then QtaPrinc = NTSCInt(dttRead.Rows(0).Item("Qta"))
+                If dttRead.Rows.Count > 0 Then QtaPrinc = NTSCDec(dttRead.Rows(0).Item("Qta"))
                 dttRead.Clear()
                 ' A zero total counts as no delivery on the main code, so the code is dropped and
                 ' the outputs are zeroed.
@@ -119,7 +119,7 @@ Public Class CLD15CONF
                     strSQL &= String.Format(" WHERE codditt = {0} AND vs_conto = {1} AND vs_produttivo = 'S' AND vs_codiceuva{2} = {3}", CStrSQL(strDitta), Conto.ToString, Derivata.ToString, CStrSQL(Codart))
                 End If
                 dttRead = OpenRecordset(strSQL)
-                If dttRead.Rows.Count > 0 Then QtaDisponibile = NTSCInt(dttRead.Rows(0).Item("Qta"))
+                If dttRead.Rows.Count > 0 Then QtaDisponibile = NTSCDec(dttRead.Rows(0).Item("Qta"))
                 dttRead.Clear()
             Else
                 strSQL = "SELECT ISNULL(SUM(vs_supvitata), 0) AS Qta"
@@ -150,7 +150,7 @@ Public Class CLD15CONF
             strSQL &= " FROM MOVHHCONF"
             strSQL &= String.Format(" WHERE codditt = {0} AND cu_conto = {1} AND cu_codart = {2} AND cu_anno = {3}", CStrSQL(strDitta), Conto.ToString, CStrSQL(Codart), Anno.ToString)
             dttRead = OpenRecordset(strSQL)
-            If dttRead.Rows.Count > 0 Then ConsegnatoContoArticolo = NTSCInt(dttRead.Rows(0).Item("Qta"))
+            If dttRead.Rows.Count > 0 Then ConsegnatoContoArticolo = NTSCDec(dttRead.Rows(0).Item("Qta"))
             dttRead.Clear()
         Catch ex As Exception
             GestErr(ex, Me, strSQL)
