@@ -193,27 +193,29 @@ Partial Public Class FRO__CLIE
 
       'sposto nel dataset temporaneo gli indirizzi del tipo trovato
       oDs.Tables.Add(dsClie.Tables("DESTDIV").Clone)
+      Dim aDestdiv(dsClie.Tables("DESTDIV").Rows.Count - 1) As DataRow
+      dsClie.Tables("DESTDIV").Rows.CopyTo(aDestdiv, 0)
       ' The rows of the matched address group are moved into the temporary dataset and marked
       ' deleted here. The dialog sees only that group: one special type, or all rows outside the
       ' four special types.
       Select Case nContoInt
         Case oCleClie.lDestdomf, oCleClie.lDestsedel, oCleClie.lDestresan, oCleClie.lDestcorr
           'cerco l'indirizzo speciale
-          For nRow = 0 To dsClie.Tables("DESTDIV").Rows.Count - 1
-            If NTSCInt(dsClie.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) = nContoInt Then
-              oDs.Tables("DESTDIV").ImportRow(dsClie.Tables("DESTDIV").Rows(nRow))
-              dsClie.Tables("DESTDIV").Rows(nRow).Delete()
+          For nRow = 0 To aDestdiv.Length - 1
+            If NTSCInt(aDestdiv(nRow).Item("dd_coddest")) = nContoInt Then
+              oDs.Tables("DESTDIV").ImportRow(aDestdiv(nRow))
+              aDestdiv(nRow).Delete()
             End If
           Next
         Case Else
           'cerco gli altri
-          For nRow = 0 To dsClie.Tables("DESTDIV").Rows.Count - 1
-            If NTSCInt(dsClie.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) <> oCleClie.lDestdomf And
-                NTSCInt(dsClie.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) <> oCleClie.lDestsedel And
-                NTSCInt(dsClie.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) <> oCleClie.lDestresan And
-                NTSCInt(dsClie.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) <> oCleClie.lDestcorr Then
-              oDs.Tables("DESTDIV").ImportRow(dsClie.Tables("DESTDIV").Rows(nRow))
-              dsClie.Tables("DESTDIV").Rows(nRow).Delete()
+          For nRow = 0 To aDestdiv.Length - 1
+            If NTSCInt(aDestdiv(nRow).Item("dd_coddest")) <> oCleClie.lDestdomf And
+                NTSCInt(aDestdiv(nRow).Item("dd_coddest")) <> oCleClie.lDestsedel And
+                NTSCInt(aDestdiv(nRow).Item("dd_coddest")) <> oCleClie.lDestresan And
+                NTSCInt(aDestdiv(nRow).Item("dd_coddest")) <> oCleClie.lDestcorr Then
+              oDs.Tables("DESTDIV").ImportRow(aDestdiv(nRow))
+              aDestdiv(nRow).Delete()
             End If
           Next
       End Select
@@ -328,24 +330,26 @@ Partial Public Class FRO__CLIE
 
       'sposto nel dataset temporaneo gli indirizzi del tipo trovato
       oDs.Tables.Add(dsClie.Tables("DESTDIV").Clone)
+      Dim aDestdiv(dsClie.Tables("DESTDIV").Rows.Count - 1) As DataRow
+      dsClie.Tables("DESTDIV").Rows.CopyTo(aDestdiv, 0)
       Select Case nContoInt
         Case oCleClie.lDestdomf, oCleClie.lDestsedel, oCleClie.lDestresan, oCleClie.lDestcorr
           'cerco l'indirizzo speciale
-          For nRow = 0 To dsClie.Tables("DESTDIV").Rows.Count - 1
-            If NTSCInt(dsClie.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) = nContoInt Then
-              oDs.Tables("DESTDIV").ImportRow(dsClie.Tables("DESTDIV").Rows(nRow))
-              dsClie.Tables("DESTDIV").Rows(nRow).Delete()
+          For nRow = 0 To aDestdiv.Length - 1
+            If NTSCInt(aDestdiv(nRow).Item("dd_coddest")) = nContoInt Then
+              oDs.Tables("DESTDIV").ImportRow(aDestdiv(nRow))
+              aDestdiv(nRow).Delete()
             End If
           Next
         Case Else
           'cerco gli altri
-          For nRow = 0 To dsClie.Tables("DESTDIV").Rows.Count - 1
-            If NTSCInt(dsClie.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) <> oCleClie.lDestdomf And
-                NTSCInt(dsClie.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) <> oCleClie.lDestsedel And
-                NTSCInt(dsClie.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) <> oCleClie.lDestresan And
-                NTSCInt(dsClie.Tables("DESTDIV").Rows(nRow).Item("dd_coddest")) <> oCleClie.lDestcorr Then
-              oDs.Tables("DESTDIV").ImportRow(dsClie.Tables("DESTDIV").Rows(nRow))
-              dsClie.Tables("DESTDIV").Rows(nRow).Delete()
+          For nRow = 0 To aDestdiv.Length - 1
+            If NTSCInt(aDestdiv(nRow).Item("dd_coddest")) <> oCleClie.lDestdomf And
+                NTSCInt(aDestdiv(nRow).Item("dd_coddest")) <> oCleClie.lDestsedel And
+                NTSCInt(aDestdiv(nRow).Item("dd_coddest")) <> oCleClie.lDestresan And
+                NTSCInt(aDestdiv(nRow).Item("dd_coddest")) <> oCleClie.lDestcorr Then
+              oDs.Tables("DESTDIV").ImportRow(aDestdiv(nRow))
+              aDestdiv(nRow).Delete()
             End If
           Next
       End Select

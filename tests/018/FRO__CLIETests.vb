@@ -105,6 +105,18 @@ Public Class FRO__CLIETests
     End Sub
 
     <Fact>
+    Public Sub DestinatarioEad_Gestione_TieneGliIndirizziNonSalvati()
+        Using f = Apri(Of FRO__CLIE)("1001")
+            f.dsClie.Tables("DESTDIV").Rows.Add(Ditta, 1001, 7, "Non salvato")
+            f.dsClie.Tables("DESTDIV").Rows.Add(Ditta, 1001, 8, "Altro non salvato")
+            AllApertura(Of FRO__DESG)(Sub(d) Return)
+            f.edAn_hhdestinead.NTSZoomGestisci()
+            f.tlbSalva.PerformClick()
+        End Using
+        Assert.Equal({"Magazzino", "Non salvato", "Altro non salvato"}, {1, 7, 8}.Select(Function(c) NTSCStr(Dest(c)?("dd_nomdest"))).ToArray)
+    End Sub
+
+    <Fact>
     Public Sub LuogoDestEad_SenzaCodice_NuovoIndirizzo()
         Using f = Apri(Of FRO__CLIE)("1001")
             AllApertura(Of FRO__DESG)(Sub(d)
