@@ -232,12 +232,12 @@ Partial Public Class FRO__DESG
       'Strip script section
       result = Regex.Replace(result, "<( )*script([^>])*>", "<script>", RegexOptions.IgnoreCase)
       result = Regex.Replace(result, "(<( )*(/)( )*script( )*>)", "</script>", RegexOptions.IgnoreCase)
-      result = Regex.Replace(result, "(<script>).*(</script>)", String.Empty, RegexOptions.IgnoreCase)
+      result = Regex.Replace(result, "(<script>).*?(</script>)", String.Empty, RegexOptions.IgnoreCase)
 
       'Strip style section
       result = Regex.Replace(result, "<( )*style([^>])*>", "<style>", RegexOptions.IgnoreCase)
       result = Regex.Replace(result, "(<( )*(/)( )*style( )*>)", "</style>", RegexOptions.IgnoreCase)
-      result = Regex.Replace(result, "(<style>).*(</style>)", String.Empty, RegexOptions.IgnoreCase)
+      result = Regex.Replace(result, "(<style>).*?(</style>)", String.Empty, RegexOptions.IgnoreCase)
 
       'Strip out td
       result = Regex.Replace(result, "<( )*td([^>])*>", Chr(9), RegexOptions.IgnoreCase)
@@ -292,13 +292,11 @@ Partial Public Class FRO__DESG
 
       Dim breaks As String = Chr(13) + Chr(13) + Chr(13)
       Dim tabs As String = Chr(9) + Chr(9) + Chr(9) + Chr(9) + Chr(9)
-      ' Each pass collapses the current run length, then lengthens the pattern by one. Example:
-      ' five CRs become four on the first pass, then two on the second. Runs end at two CRs or
-      ' four tabs.
+      ' Each pass turns every three CRs into two, so runs shrink down to two CRs. For tabs each pass
+      ' collapses the current run length, then lengthens the pattern by one.
       For index As Integer = 0 To result.Length - 1
         result = result.Replace(breaks, Chr(13) + Chr(13))
         result = result.Replace(tabs, Chr(9) + Chr(9) + Chr(9) + Chr(9))
-        breaks = breaks + Chr(13)
         tabs = tabs + Chr(9)
       Next
 
