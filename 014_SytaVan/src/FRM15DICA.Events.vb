@@ -402,6 +402,8 @@ Partial Public Class FRM15DICA
 
         Catch ex As Exception
             GestErr(ex, Me, "")
+        Finally
+            Cursor = Cursors.Default
         End Try
 
     End Sub

@@ -87,6 +87,7 @@ Public Class FRM15DICATests
             Assert.Equal("8", f.edNumDist.Text)
             Assert.Equal("PROVA", f.xxTipoStampa.Text)
             Assert.Equal("17", f.edTotColli.Text)
+            Assert.Equal(Cursors.Default, f.Cursor)
         End Using
     End Sub
 
