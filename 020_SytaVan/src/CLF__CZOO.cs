@@ -32,38 +32,38 @@ namespace SytaVan
 
         public override void Zoom(string strPrgZoom, ref ButtonEdit edCtrl, string strDitta, string strFiltriVb6, CLE__CLDP oFiltriTb)
         {
-            string oldagent_name = "";
-            string oldconf_name = "";
+            string agentName = "";
+            string confName = "";
             if (Microsoft.VisualBasic.CompilerServices.Operators.CompareString(strPrgZoom, "ZOOMCONFERIMENTI", false) == 0)
             {
                 object filtriObj;
                 try
                 {
-                    string confName;
-                    confName = this.oMenu.GetSettingBus("OPZIONI", ".", ".", strPrgZoom, "", " ", "");
-                    if (Microsoft.VisualBasic.CompilerServices.Operators.CompareString(confName, "", false) != 0)
+                    string setting;
+                    setting = this.oMenu.GetSettingBus("OPZIONI", ".", ".", strPrgZoom, "", " ", "");
+                    if (Microsoft.VisualBasic.CompilerServices.Operators.CompareString(setting, "", false) != 0)
                     {
                         string[] confNameArray;
                         // Only the first ";"-separated entry of the setting is ever used.
-                        confNameArray = Strings.Split(confName, ";", -1, Constants.vbTextCompare);
+                        confNameArray = Strings.Split(setting, ";", -1, Constants.vbTextCompare);
                         if (Information.UBound(confNameArray) >= Information.LBound(confNameArray))
                         {
-                            string[] agentNameArray;
-                            agentNameArray = Strings.Split(confNameArray[0], ".", -1, Constants.vbTextCompare);
-                            if (Information.UBound(agentNameArray) == Information.LBound(agentNameArray))
+                            string[] nameParts;
+                            nameParts = Strings.Split(confNameArray[0], ".", -1, Constants.vbTextCompare);
+                            if (Information.UBound(nameParts) == Information.LBound(nameParts))
                             {
-                                oldconf_name = confNameArray[0];
+                                confName = confNameArray[0];
                                 // A setting with no "." names only the form code; the agent name
                                 // is derived by swapping its first two characters for "FRM", e.g.
                                 // "BN15CONF" becomes "FRM15CONF".
-                                oldagent_name = "FRM" + oldconf_name.Substring(2);
+                                agentName = "FRM" + confName.Substring(2);
                             }
                             else
                             {
                                 // With "conf.agent" the first two parts are used; any further
                                 // parts after the second are ignored.
-                                oldconf_name = agentNameArray[0];
-                                oldagent_name = agentNameArray[1];
+                                confName = nameParts[0];
+                                agentName = nameParts[1];
                             }
                         }
                     }
@@ -74,13 +74,13 @@ namespace SytaVan
                         oFiltriTb = new CLE__CLDP();
                     // No usable setting, or an empty first entry, falls back to the default form
                     // and agent.
-                    if (Microsoft.VisualBasic.CompilerServices.Operators.CompareString(oldconf_name, "", false) == 0)
+                    if (Microsoft.VisualBasic.CompilerServices.Operators.CompareString(confName, "", false) == 0)
                     {
-                        oldconf_name = "BN15CONF";
-                        oldagent_name = "FRM15SECO";
+                        confName = "BN15CONF";
+                        agentName = "FRM15SECO";
                     }
                     filtriObj = oFiltriTb;
-                    this.oMenu.RunZoomNet("SytaVan", oldagent_name, "", oldconf_name, strPrgZoom, strDitta, ref filtriObj);
+                    this.oMenu.RunZoomNet("SytaVan", agentName, "", confName, strPrgZoom, strDitta, ref filtriObj);
                     // The non-short-circuit "&" still reads strOut when edCtrl is null; a null or
                     // empty edCtrl with no selection leaves the edit box untouched.
                     if (edCtrl != null & Microsoft.VisualBasic.CompilerServices.Operators.CompareString(oFiltriTb.strOut, "", false) != 0)
