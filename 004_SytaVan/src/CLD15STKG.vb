@@ -128,11 +128,11 @@ Public Class CLD15STKG
                     cSQL = "SELECT ar_hhgruppouva FROM ARTICO " &
                         "WHERE codditt = " & CLN__STD.CStrSQL(strDitta) &
                         " And ar_codart=" & CLN__STD.CStrSQL(cRiga("cu_codart"))
-                    Dim dETABHHRA As DataTable = OpenRecordset(cSQL, CLE__APP.DBTIPO.DBAZI, Nothing)
+                    Dim dtDatiUva As DataTable = OpenRecordset(cSQL, CLE__APP.DBTIPO.DBAZI, Nothing)
                     ' A delivery group whose article is not found exactly once is skipped and gets
                     ' no row.
-                    If dETABHHRA.Rows.Count = 1 Then
-                        TipoCalcolo = CLN__STD.NTSCStr(dETABHHRA.Rows(0)("ar_hhgruppouva"))
+                    If dtDatiUva.Rows.Count = 1 Then
+                        TipoCalcolo = CLN__STD.NTSCStr(dtDatiUva.Rows(0)("ar_hhgruppouva"))
                         ' Articles in group C or S take the declared area (vs_supdoc); all others
                         ' take the total planted area (vs_supvitata). Only plots marked productive
                         ' are summed.
@@ -146,13 +146,13 @@ Public Class CLD15STKG
                         cSQL &= "WHERE codditt = " & CLN__STD.CStrSQL(strDitta) &
                                 " AND vs_codiceuva = " & CLN__STD.CStrSQL(cRiga("cu_codart")) &
                                 " And vs_produttivo = 'S' AND vs_conto = " & cRiga("cu_conto") & ";"
-                        dETABHHRA = OpenRecordset(cSQL, CLE__APP.DBTIPO.DBAZI, Nothing)
+                        dtDatiUva = OpenRecordset(cSQL, CLE__APP.DBTIPO.DBAZI, Nothing)
                         Superficie = 0
-                        If dETABHHRA.Rows.Count > 0 Then
+                        If dtDatiUva.Rows.Count > 0 Then
                             If TipoCalcolo = "D" Then
-                                Superficie = CLN__STD.NTSCDec(dETABHHRA.Rows(0)("SupDoc"))
+                                Superficie = CLN__STD.NTSCDec(dtDatiUva.Rows(0)("SupDoc"))
                             Else
-                                Superficie = CLN__STD.NTSCDec(dETABHHRA.Rows(0)("SupTotale"))
+                                Superficie = CLN__STD.NTSCDec(dtDatiUva.Rows(0)("SupTotale"))
                             End If
                         End If
                         nRiga += 1

@@ -341,10 +341,6 @@ Partial Public Class FRM15STKG
   End Sub
 
   Public Overridable Sub tlbZoom_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
-    Dim oMyArgs As New CLE__CLDP()
-    Dim cSenderName As String = ""
-    Dim ovarEntity As Object = Nothing
-
     Try
       NTSCallStandardZoom()
 
