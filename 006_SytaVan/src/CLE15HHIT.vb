@@ -327,7 +327,7 @@ Public Class CLE15HHIT
     End Function
 
     Public Overridable Sub TestPreSalvaCodice(ByVal codice As String, ByVal strNomeCodice As String)
-        If CLN__STD.NTSCStr(codice.Trim) = "" Then
+        If codice.Trim = "" Then
             Throw New NTSException(oApp.Tr(Me, 129151935550320747, "Inserire un |" & strNomeCodice & "| valido."))
         End If
 
@@ -422,11 +422,6 @@ Public Class CLE15HHIT
     End Sub
 
     Public Overridable Sub AggiornaDaFile(NomeFile As String)
-        Dim dttSian As Dictionary(Of SytaVan.VinoWS.CodiceProdotto, SytaVan.VinoWS.ProdottoCatalogo) = New Dictionary(Of SytaVan.VinoWS.CodiceProdotto, SytaVan.VinoWS.ProdottoCatalogo)
-
-        Dim errStr As String = ""
-        Dim CUAA As String = ""
-
         Dim lisCodici As List(Of cDatiCSV) = Nothing
 
         Try
@@ -487,7 +482,7 @@ Public Class CLE15HHIT
         Return ritorno
     End Function
 
-    Public Overridable Function LeggiCodiciDaSian(UtenteWs As String, PasswordWs As String, CUAA As String, ICQRF As String, ByRef dttSian As Dictionary(Of SytaVan.VinoWS.CodiceProdotto, SytaVan.VinoWS.ProdottoCatalogo)) As Boolean
+    Public Overridable Function LeggiCodiciDaSian(UtenteWs As String, PasswordWs As String, CUAA As String, ICQRF As String, ByRef dctSian As Dictionary(Of SytaVan.VinoWS.CodiceProdotto, SytaVan.VinoWS.ProdottoCatalogo)) As Boolean
         Dim ritorno As Boolean = False
         Dim errStr As String = ""
         Try
@@ -508,7 +503,7 @@ Public Class CLE15HHIT
 
                         ' Dictionary.Add throws on a key that is already present. The catch then
                         ' reports it and the method returns False.
-                        dttSian.Add(prod, prodotto.Designazione)
+                        dctSian.Add(prod, prodotto.Designazione)
                     Next
 
                     ritorno = True
@@ -533,7 +528,7 @@ Public Class CLE15HHIT
 
         Try
             ' A non-zero nCod selects a warehouse record in TABMAGA.
-            If CLN__STD.NTSCInt(nCod) <> 0 Then
+            If nCod <> 0 Then
                 ' Cerco il codice ICQRF nei magazzini
                 If Not oCldHhit.ValCodiceDb(CLN__STD.NTSCStr(nCod), strDittaCorrente, "TABMAGA", "N", strCodDitt, dtMagaTrovato) Then
                     strErr = oApp.Tr(Me, 128641511137031250, "Codice magazzino inesistente.")
