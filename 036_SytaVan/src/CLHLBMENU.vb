@@ -66,7 +66,6 @@ Public Class CLHLBMENU
 
         Dim strSQL As String = ""
         Dim nFaseCicloPadre As Integer
-        Dim dttProven As New DataTable
         Dim strFieldsArVuoti As String = ""
         Dim dttTabmaga As New DataTable
 
