@@ -356,13 +356,12 @@ Public Class CLE15PAMC
     ''' becomes a no-op rather than an error. Only this column is checked for duplicates.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_codart(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim aNewRow As DataRow()
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim aDuplicati As DataRow()
+        Dim strDescr As String = ""
         Try
             'controllo articolo inserito sulla griglia
-            aNewRow = dsShared.Tables("tabhhpamc").Select(String.Format("pmc_codart = '{0}'", e.ProposedValue.ToString.Replace("'", "''")), Nothing, DataViewRowState.CurrentRows)
-            If aNewRow.Length > 0 Then
+            aDuplicati = dsShared.Tables("tabhhpamc").Select(String.Format("pmc_codart = '{0}'", e.ProposedValue.ToString.Replace("'", "''")), Nothing, DataViewRowState.CurrentRows)
+            If aDuplicati.Length > 0 Then
                 'restore the current data
                 e.ProposedValue = e.Row(e.Column.ColumnName)
                 ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 127791222156747150, "Il codice prodotto inserito è già stato utilizzato. Inserire un codice non utilizzato")))
@@ -373,7 +372,7 @@ Public Class CLE15PAMC
                 ' Codes are stored in upper case, and the lookup uses the upper-cased text.
                 e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice articolo inesistente.")))
@@ -383,13 +382,13 @@ Public Class CLE15PAMC
                     ' therefore passes through BeforeColUpdate and AfterColUpdate, which set the
                     ' change flag and raise GRIAGG for that column unless it is listed in
                     ' strPrevCelValue.
-                    e.Row("xx_codart") = strCodice
+                    e.Row("xx_codart") = strDescr
                 End If
             Else
-                ' With no code, strCodice is still empty here, so the xx_ column is cleared. The
+                ' With no code, strDescr is still empty here, so the xx_ column is cleared. The
                 ' xx_ name comes from swapping the pmc_ prefix; for example, pmc_codart gives
                 ' xx_codart.
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -401,24 +400,23 @@ Public Class CLE15PAMC
     ''' anything else is upper-cased and must exist in ARTICO.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_pigiatocod(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString.Trim > "" Then
                 e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ' On an unknown code the old value is restored and the xx_ column keeps what
                     ' it had.
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice articolo inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -429,22 +427,21 @@ Public Class CLE15PAMC
     ''' Same item-code rule, filling xx_mostokgcod.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_mostokgcod(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString.Trim > "" Then
                 e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice articolo inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -455,22 +452,21 @@ Public Class CLE15PAMC
     ''' Same item-code rule, filling xx_graspicod.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_graspicod(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString.Trim > "" Then
                 e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice articolo inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -481,22 +477,21 @@ Public Class CLE15PAMC
     ''' Same item-code rule, filling xx_vinacciacod.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_vinacciacod(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString.Trim > "" Then
                 e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice articolo inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -507,22 +502,21 @@ Public Class CLE15PAMC
     ''' Same item-code rule, filling xx_feccia1cod.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_feccia1cod(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString.Trim > "" Then
                 e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice articolo inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -533,22 +527,21 @@ Public Class CLE15PAMC
     ''' Same item-code rule, filling xx_feccia2cod.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_feccia2cod(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString.Trim > "" Then
                 e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice articolo inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -558,22 +551,21 @@ Public Class CLE15PAMC
     ''' Same item-code rule, filling xx_mostocod.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_mostocod(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString.Trim > "" Then
                 e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice articolo inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -583,22 +575,21 @@ Public Class CLE15PAMC
     ''' Same item-code rule, filling xx_vinocod.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_vinocod(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString.Trim > "" Then
                 e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice articolo inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -608,22 +599,21 @@ Public Class CLE15PAMC
     ''' Same item-code rule, filling xx_vinofercod.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_vinofercod(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString.Trim > "" Then
                 e.ProposedValue = e.ProposedValue.ToString.ToUpper
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice articolo inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -635,23 +625,22 @@ Public Class CLE15PAMC
     ''' an empty string, which is not "0", and goes to the lookup.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_acquisto(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ' The old value is restored, so the row keeps its previous reason and
                     ' description.
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -661,21 +650,20 @@ Public Class CLE15PAMC
     ''' Same reason rule as pmc_acquisto, filling xx_pigiatura.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_pigiatura(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -685,21 +673,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_mostokgcausale.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_mostokgcausale(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -709,21 +696,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_mostokgcausalecar.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_mostokgcausalecar(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -733,21 +719,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_pigiatocausale.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_pigiatocausale(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -757,21 +742,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_pigiatocausalecar.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_pigiatocausalecar(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -781,21 +765,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_graspicausale.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_graspicausale(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -805,21 +788,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_vinacciacausale.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_vinacciacausale(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -829,21 +811,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_feccia1causale.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_feccia1causale(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -853,21 +834,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_feccia2causale.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_feccia2causale(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -877,21 +857,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_mostocausale.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_mostocausale(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -901,21 +880,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_mostocausalecar.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_mostocausalecar(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -925,21 +903,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_vinocausale.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_vinocausale(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -949,21 +926,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_vinofercausale.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_vinofercausale(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -973,21 +949,20 @@ Public Class CLE15PAMC
     ''' Same reason rule, filling xx_vinofercausalecar.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_vinofercausalecar(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABCAUM", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice causale magazzino inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -999,21 +974,20 @@ Public Class CLE15PAMC
     ''' any other value must exist in TABTPBF.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_tipobf(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABTPBF", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABTPBF", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice tipo bolla/fattura inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -1024,21 +998,20 @@ Public Class CLE15PAMC
     ''' Same type rule as pmc_tipobf, filling xx_tipobfproduzione.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_tipobfproduzione(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABTPBF", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABTPBF", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice tipo bolla/fattura inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -1049,21 +1022,20 @@ Public Class CLE15PAMC
     ''' changes.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_tipobfpigiatura(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABTPBF", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABTPBF", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice tipo bolla/fattura inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -1074,21 +1046,20 @@ Public Class CLE15PAMC
     ''' changes.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_tipobfsfecciatura(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABTPBF", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABTPBF", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice tipo bolla/fattura inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)
@@ -1099,21 +1070,20 @@ Public Class CLE15PAMC
     ''' changes.
     ''' </summary>
     Public Overridable Sub BeforeColUpdate_pmc_tipobfsvinatura(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        Dim strCodice As String = ""
-        Dim strMessErr As String = ""
+        Dim strDescr As String = ""
         Try
             'se ho una stringa valida effettuo degli ulteriori controlli
             If e.ProposedValue.ToString = "0" = False Then
                 'controllo sul db
-                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABTPBF", "N", strCodice, Nothing, "", "", "") = False Then
+                If oCldPamc.ValCodiceDb(e.ProposedValue.ToString, strDittaCorrente, "TABTPBF", "N", strDescr, Nothing, "", "", "") = False Then
                     'restore the current data
                     e.ProposedValue = e.Row(e.Column.ColumnName)
                     ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 12498118274568260, "Codice tipo bolla/fattura inesistente.")))
                 Else
-                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                    e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
                 End If
             Else
-                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strCodice
+                e.Row(e.Column.ColumnName.Replace("pmc_", "xx_")) = strDescr
             End If
         Catch ex As Exception
             CLN__STD.GestErr(ex, Me)

@@ -34,8 +34,8 @@ Partial Public Class FRM15PAMC
         Dim dbQuantitaLavorazione As Decimal
         Dim dbQuantitaRaspi As Decimal
         Dim dbQuantitaVinacce As Decimal
-        Dim dbQuantitaFeccia As Decimal
-        Dim dbQuantitaVino As Decimal
+        Dim dbQuantitaFeccia1 As Decimal
+        Dim dbQuantitaFeccia2 As Decimal
 
         Try
             szNumQuantita = "0"
@@ -48,8 +48,8 @@ Partial Public Class FRM15PAMC
             dbQuantitaLavorazione = 0
             dbQuantitaRaspi = 0
             dbQuantitaVinacce = 0
-            dbQuantitaFeccia = 0
-            dbQuantitaVino = 0
+            dbQuantitaFeccia1 = 0
+            dbQuantitaFeccia2 = 0
             ' IsNumeric above catches free text, and TryParse gives the Decimal. A zero quantity
             ' ends the simulation silently with no message.
             If Not Decimal.TryParse(szNumQuantita, dbQuantita) OrElse dbQuantita = 0 Then
@@ -113,12 +113,12 @@ Partial Public Class FRM15PAMC
                             ' summary. The last stage adds no message when it is skipped.
                             If edPmc_feccia1cod.Text.Trim > "" AndAlso edPmc_vinofercod.Text.Trim > "" Then
                                 If oClePAMC.PDB_CalcolaPercSuUva Then
-                                    dbQuantitaFeccia = Math.Round(dbQuantita * CLN__STD.NTSCDec(edPmc_feccia1perc.Text) / 100, 2, MidpointRounding.AwayFromZero)
+                                    dbQuantitaFeccia1 = Math.Round(dbQuantita * CLN__STD.NTSCDec(edPmc_feccia1perc.Text) / 100, 2, MidpointRounding.AwayFromZero)
                                 Else
-                                    dbQuantitaFeccia = Math.Round(dbQuantitaLavorazione * CLN__STD.NTSCDec(edPmc_feccia1perc.Text) / 100, 2, MidpointRounding.AwayFromZero)
+                                    dbQuantitaFeccia1 = Math.Round(dbQuantitaLavorazione * CLN__STD.NTSCDec(edPmc_feccia1perc.Text) / 100, 2, MidpointRounding.AwayFromZero)
                                 End If
-                                dbQuantitaLavorazione = dbQuantitaLavorazione - dbQuantitaFeccia
-                                szSim.AppendLine(String.Format("FECCIA.:{1} {0} {1} {2} {3}", edPmc_feccia1cod.Text.PadRight(20, " "c), ControlChars.Tab, "KG", dbQuantitaFeccia.ToString("#,##0.00").PadLeft(15)))
+                                dbQuantitaLavorazione = dbQuantitaLavorazione - dbQuantitaFeccia1
+                                szSim.AppendLine(String.Format("FECCIA.:{1} {0} {1} {2} {3}", edPmc_feccia1cod.Text.PadRight(20, " "c), ControlChars.Tab, "KG", dbQuantitaFeccia1.ToString("#,##0.00").PadLeft(15)))
                                 ' Same kg-to-litre conversion with the wine density, applied after
                                 ' the first lees are taken.
                                 If CLN__STD.NTSCDec(edPmc_massavol.Text) <> 1 Then
@@ -128,16 +128,15 @@ Partial Public Class FRM15PAMC
                                 Else
                                     szSim.AppendLine(String.Format("V.NUOVO:{1} {0} {1} {2} {3}", edPmc_vinofercod.Text.PadRight(20, " "c), ControlChars.Tab, "LT", dbQuantitaLavorazione.ToString("#,##0.00").PadLeft(15)))
                                 End If
-                                ' The second lees reuse dbQuantitaVino as the deducted amount.
-                                ' What remains is printed as wine.
+                                ' What remains after the second lees is printed as wine.
                                 If edPmc_feccia2cod.Text.Trim > "" AndAlso edPmc_vinocod.Text.Trim > "" Then
                                     If oClePAMC.PDB_CalcolaPercSuUva Then
-                                        dbQuantitaVino = Math.Round(dbQuantita * CLN__STD.NTSCDec(edPmc_feccia2perc.Text) / 100, 2, MidpointRounding.AwayFromZero)
+                                        dbQuantitaFeccia2 = Math.Round(dbQuantita * CLN__STD.NTSCDec(edPmc_feccia2perc.Text) / 100, 2, MidpointRounding.AwayFromZero)
                                     Else
-                                        dbQuantitaVino = Math.Round(dbQuantitaLavorazione * CLN__STD.NTSCDec(edPmc_feccia2perc.Text) / 100, 2, MidpointRounding.AwayFromZero)
+                                        dbQuantitaFeccia2 = Math.Round(dbQuantitaLavorazione * CLN__STD.NTSCDec(edPmc_feccia2perc.Text) / 100, 2, MidpointRounding.AwayFromZero)
                                     End If
-                                    dbQuantitaLavorazione = dbQuantitaLavorazione - dbQuantitaVino
-                                    szSim.AppendLine(String.Format("FECCIA.:{1} {0} {1} {2} {3}", edPmc_feccia2cod.Text.PadRight(20, " "c), ControlChars.Tab, "KG", dbQuantitaVino.ToString("#,##0.00").PadLeft(15)))
+                                    dbQuantitaLavorazione = dbQuantitaLavorazione - dbQuantitaFeccia2
+                                    szSim.AppendLine(String.Format("FECCIA.:{1} {0} {1} {2} {3}", edPmc_feccia2cod.Text.PadRight(20, " "c), ControlChars.Tab, "KG", dbQuantitaFeccia2.ToString("#,##0.00").PadLeft(15)))
                                     szSim.AppendLine(String.Format("VINO...:{1} {0} {1} {2} {3}", edPmc_vinocod.Text.PadRight(20, " "c), ControlChars.Tab, "LT", dbQuantitaLavorazione.ToString("#,##0.00").PadLeft(15)))
                                 End If
                             Else
@@ -341,13 +340,13 @@ Partial Public Class FRM15PAMC
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
         Dim oReportFormula As Object
         Dim nNumForm As Integer = 0
-        Dim nCopySadas As String = ""
+        Dim strFormula As String = ""
 
         Try
             ' If the save is cancelled or fails, nothing is printed.
             If Not Salva() Then Exit Sub
 
-            nCopySadas = ""
+            strFormula = ""
 
             oReportFormula = oMenu.ReportPEInit(oApp.Ditta, Me, "BS15PAMC", "Reports1", " ", 0, nDestin, "BSVIPAMC.RPT", False, "Parametri movimenti di cantina", False)
             ' No formula array means the report could not be set up, so printing stops here.
@@ -359,7 +358,7 @@ Partial Public Class FRM15PAMC
             ' The second dimension runs over the reports. Row 0 holds each report's handle and row
             ' 2 its selection formula, which is resolved against this form before the report runs.
             For i As Integer = LBound(DirectCast(oReportFormula, Array), 2) To UBound(DirectCast(oReportFormula, Array), 2)
-                nNumForm = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(DirectCast(oReportFormula, Array).GetValue(0, i)), CrpeResolveFormula(Me, CStr(DirectCast(oReportFormula, Array).GetValue(2, i)), nCopySadas))
+                nNumForm = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(DirectCast(oReportFormula, Array).GetValue(0, i)), CrpeResolveFormula(Me, CStr(DirectCast(oReportFormula, Array).GetValue(2, i)), strFormula))
                 nNumForm = oMenu.ReportPEVai(CLN__STD.NTSCInt(DirectCast(oReportFormula, Array).GetValue(0, i)))
             Next
 
