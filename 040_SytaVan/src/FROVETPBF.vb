@@ -10,22 +10,22 @@ Public Class FROVETPBF
         ' an error.
         Call InitControlsBeginEndInit(Me, False)
         Try
-            Dim dtUnavolta As New DataTable
-            dtUnavolta.Columns.Add("cod", GetType(String))
-            dtUnavolta.Columns.Add("val", GetType(String))
-            dtUnavolta.Rows.Add("0", "Una volta")
-            dtUnavolta.Rows.Add("3", "Fino a richiesta cambio seq.")
-            dtUnavolta.AcceptChanges()
+            Dim dtTipoOperativita As New DataTable
+            dtTipoOperativita.Columns.Add("cod", GetType(String))
+            dtTipoOperativita.Columns.Add("val", GetType(String))
+            dtTipoOperativita.Rows.Add("0", "Una volta")
+            dtTipoOperativita.Rows.Add("3", "Fino a richiesta cambio seq.")
+            dtTipoOperativita.AcceptChanges()
 
-            Dim dtTipooperativita As New DataTable
-            dtTipooperativita.Columns.Add("cod", GetType(String))
-            dtTipooperativita.Columns.Add("val", GetType(String))
+            Dim dtStatoFisico As New DataTable
+            dtStatoFisico.Columns.Add("cod", GetType(String))
+            dtStatoFisico.Columns.Add("val", GetType(String))
             ' An empty code means any operation mode.
-            dtTipooperativita.Rows.Add("", "Qualsiasi")
-            dtTipooperativita.Rows.Add("1", "Sfuso")
-            dtTipooperativita.Rows.Add("2", "Imbottigliato/confezionato")
-            dtTipooperativita.Rows.Add("3", "Imbottigliato senza etichetta")
-            dtTipooperativita.AcceptChanges()
+            dtStatoFisico.Rows.Add("", "Qualsiasi")
+            dtStatoFisico.Rows.Add("1", "Sfuso")
+            dtStatoFisico.Rows.Add("2", "Imbottigliato/confezionato")
+            dtStatoFisico.Rows.Add("3", "Imbottigliato senza etichetta")
+            dtStatoFisico.AcceptChanges()
 
             Dim dtCalcolo As New DataTable
             dtCalcolo.Columns.Add("cod", GetType(String))
@@ -42,7 +42,7 @@ Public Class FROVETPBF
             cbTb_hhgestvuoti.NTSSetParam("Gestione vuoti")
 
             grvImpostazioneRighe.NTSSetParam(oMenu, oApp.Tr(Me, 128230023165574451, "Impostazione righe"))
-            tbf_codhhsf.NTSSetParamCMB(oMenu, "Stato fisico", dtTipooperativita, "val", "cod")
+            tbf_codhhsf.NTSSetParamCMB(oMenu, "Stato fisico", dtStatoFisico, "val", "cod")
             tbf_codcaum.NTSSetParamNUMTabe(oMenu, "Codice causale", 87)
 
             ' Four-digit code, limited to 0 through 9999; Progressivo uses the same range.
@@ -56,7 +56,7 @@ Public Class FROVETPBF
             xx_deshhct.NTSSetParamSTR(oMenu, "Descrizione categoria", 250, True)
             xx_descaum.NTSSetParamSTR(oMenu, "Descrizione causale", 50, True)
 
-            tbf_tipoop.NTSSetParamCMB(oMenu, oApp.Tr(Me, 128279343548116157, "Tipo operatività"), dtUnavolta, "val", "cod")
+            tbf_tipoop.NTSSetParamCMB(oMenu, oApp.Tr(Me, 128279343548116157, "Tipo operatività"), dtTipoOperativita, "val", "cod")
             ' The checkbox stores "S" when ticked and "N" otherwise; Vasca obbligatoria works the
             ' same way.
             tbf_opzionale.NTSSetParamCHK(oMenu, "Opzionale", "S", "N")
@@ -80,28 +80,28 @@ Public Class FROVETPBF
         Call MyBase.CaricaCombo()
         Try
 
-            Dim dtTipoEsito As New DataTable
+            Dim dtCodiceOperazione As New DataTable
             Dim dtGestioneVuoti As New DataTable
-            Dim dsTipoEsitoEstrazione As New DataSet
+            Dim dsHhop As New DataSet
 
-            With dtTipoEsito
+            With dtCodiceOperazione
                 .Columns.Add("cod", GetType(String))
                 .Columns.Add("val", GetType(String))
                 ' A single space is the "Non movimenta" code and always comes first. If TABHHOP
                 ' cannot be read, it is the only choice.
                 .Rows.Add(" ", "Non movimenta")
-                Dim drEstrazione As DataRow
+                Dim drHhop As DataRow
                 ' Rows are read for the current company of the entity.
-                If oMenu.LeggiTabellaSemplice(oCleTpbf.strDittaCorrente, "TABHHOP", dsTipoEsitoEstrazione) Then
-                    For Each drEstrazione In dsTipoEsitoEstrazione.Tables(0).Rows
-                        .Rows.Add(NTSCStr(drEstrazione!tb_codhhop), NTSCStr(drEstrazione!tb_deshhop))
+                If oMenu.LeggiTabellaSemplice(oCleTpbf.strDittaCorrente, "TABHHOP", dsHhop) Then
+                    For Each drHhop In dsHhop.Tables(0).Rows
+                        .Rows.Add(NTSCStr(drHhop!tb_codhhop), NTSCStr(drHhop!tb_deshhop))
                     Next
                 End If
                 .AcceptChanges()
             End With
 
             With cbTb_hhcodope
-                .DataSource = dtTipoEsito
+                .DataSource = dtCodiceOperazione
                 .ValueMember = "cod"
                 .DisplayMember = "val"
             End With
