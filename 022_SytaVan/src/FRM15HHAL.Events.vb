@@ -386,7 +386,7 @@ Partial Public Class FRM15HHAL
     End Sub
 
     Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
-        Dim xSt As String
+        Dim strCodstat As String
         Dim Index As Integer
         Dim oMyRis As CLE__CLDP
 
@@ -408,15 +408,15 @@ Partial Public Class FRM15HHAL
                 ' Apre la prima tabella della sequenza codici per lo ZOOM
                 NTSZOOM.ZoomStrIn("ZOOMTABSTAT", DittaCorrente, oMyRis)
                 ' Verifica di Input Valido
-                xSt = NTSZOOM.strIn
+                strCodstat = NTSZOOM.strIn
                 ' The lookup returns the chosen code in strIn. The form moves only when a
                 ' different code was picked and it exists in the list; otherwise the position is
                 ' unchanged.
-                If xSt <> edtb_codstat.Text Then
+                If strCodstat <> edtb_codstat.Text Then
                     ' Cerca lo stato
                     With dcHhal.List
                         For Index = 0 To .Count - 1
-                            If DirectCast(dcHhal.Item(Index), DataRowView).Item("tb_codstat").ToString = xSt Then
+                            If DirectCast(dcHhal.Item(Index), DataRowView).Item("tb_codstat").ToString = strCodstat Then
                                 dcHhal.Position = Index
                                 Exit For
                             End If

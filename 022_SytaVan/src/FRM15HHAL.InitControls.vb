@@ -23,8 +23,6 @@ Partial Public Class FRM15HHAL
     ''' "InitControls" scripts last.
     ''' </summary>
     Public Overridable Sub InitControls()
-        Dim Handle As Integer = 0
-
         Try
             ' Any failure while setting a glyph path is swallowed here, so the rest of the setup
             ' still runs. Icons after the failing line keep whatever they had before.
