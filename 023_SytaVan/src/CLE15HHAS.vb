@@ -162,7 +162,6 @@ Public Class CLE15HHAS
    End Sub
 
    Public Overridable Function BeforeColUpdate_tb_codhhar(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs) As Boolean
-      Dim strErr As String = ""
       Dim bRit As Boolean = True
       Dim args As NTSEventArgs
       Try
@@ -200,7 +199,6 @@ Public Class CLE15HHAS
    End Function
 
    Public Overridable Function BeforeColUpdate_tb_codhhcage(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs) As Boolean
-      Dim strErr As String = ""
       Dim bRit As Boolean = True
       Dim args As NTSEventArgs
       Try
@@ -230,7 +228,6 @@ Public Class CLE15HHAS
    End Function
 
    Public Overridable Function BeforeColUpdate_tb_codconto(sender As Object, e As DataColumnChangeEventArgs) As Boolean
-      Dim strErr As String = ""
       Dim bRit As Boolean = True
       Dim StrDesc As String = ""
       Dim args As NTSEventArgs
@@ -277,17 +274,17 @@ Public Class CLE15HHAS
    ''' failing row and returns False.
    ''' </summary>
    Public Overrides Function TestPreSalva() As Boolean
-      Dim miaTab As DataRow()
+      Dim dtrRighe As DataRow()
       Dim nCount As Integer = 0
       Dim bRit As Boolean = True
       Dim args As NTSEventArgs
 
       Try
          'Controllo sequenziale
-         miaTab = dsShared.Tables("tabhhas").Select(Nothing, Nothing, DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
+         dtrRighe = dsShared.Tables("tabhhas").Select(Nothing, Nothing, DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
 
-         For nCount = 0 To miaTab.Length - 1
-            If miaTab(nCount)("tb_codhhar").ToString.Trim = "" Then
+         For nCount = 0 To dtrRighe.Length - 1
+            If dtrRighe(nCount)("tb_codhhar").ToString.Trim = "" Then
                args = New NTSEventArgs("", oApp.Tr(Me, 127791222087187581, "Inserire un codice articolo valido."))
                ThrowRemoteEvent(args)
                bRit = False
@@ -295,14 +292,14 @@ Public Class CLE15HHAS
             End If
             ' Exactly one of agent or customer must be set. Rejecting both-zero here and
             ' both-non-zero below enforces this.
-            If NTSCInt(miaTab(nCount)("tb_codhhcage")) = 0 AndAlso
-               NTSCInt(miaTab(nCount)("tb_codconto")) = 0 Then
+            If NTSCInt(dtrRighe(nCount)("tb_codhhcage")) = 0 AndAlso
+               NTSCInt(dtrRighe(nCount)("tb_codconto")) = 0 Then
                args = New NTSEventArgs("", oApp.Tr(Me, 127791222087187582, "Inserire un codice agente/cliente valido."))
                ThrowRemoteEvent(args)
                bRit = False
                Exit For
-            ElseIf NTSCInt(miaTab(nCount)("tb_codhhcage")) <> 0 AndAlso
-               NTSCInt(miaTab(nCount)("tb_codconto")) <> 0 Then
+            ElseIf NTSCInt(dtrRighe(nCount)("tb_codhhcage")) <> 0 AndAlso
+               NTSCInt(dtrRighe(nCount)("tb_codconto")) <> 0 Then
                args = New NTSEventArgs("", oApp.Tr(Me, 127791222087187582, "Inserire l'agente o il cliente. Non è possibile indicarli entrambi."))
                ThrowRemoteEvent(args)
                bRit = False
@@ -310,10 +307,10 @@ Public Class CLE15HHAS
             End If
             ' An empty agent description is stored as a single space before the duplicate check
             ' and the save.
-            If String.IsNullOrEmpty(NTSCStr(miaTab(nCount)("tb_deshhcage"))) Then miaTab(nCount)("tb_deshhcage") = " "
+            If String.IsNullOrEmpty(NTSCStr(dtrRighe(nCount)("tb_deshhcage"))) Then dtrRighe(nCount)("tb_deshhcage") = " "
 
             ' The duplicate check runs only after the row has passed the field checks.
-            If oCldHhas.CheckRecordEsistente(strDittaCorrente, miaTab(nCount)) Then
+            If oCldHhas.CheckRecordEsistente(strDittaCorrente, dtrRighe(nCount)) Then
                args = New NTSEventArgs("", oApp.Tr(Me, 127791222087187583, "Record già presente con queste caratteristiche"))
                ThrowRemoteEvent(args)
                bRit = False

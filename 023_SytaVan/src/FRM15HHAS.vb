@@ -110,7 +110,7 @@ Partial Public Class FRM15HHAS
 
         'ISTANZIAMENTO Dll 
         If Not NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15HHAS", "BE15HHAS", oEnte, strErrore, False, "", "") Then
-            oApp.MsgBoxErr(oApp.Tr(Me, 127791222114375000, "ERRORE in fase di creazione Entity:" & Chr(13) & Chr(10) & "|" & strErrore & "|"))
+            oApp.MsgBoxErr(oApp.Tr(Me, 127791222114375000, "ERRORE in fase di creazione Entity:" & vbCrLf & "|" & strErrore & "|"))
             Return False
         Else
             oCleHhas = CType(oEnte, CLE15HHAS)
@@ -390,11 +390,6 @@ Partial Public Class FRM15HHAS
 
 
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
-        Dim oCleCldp As New CLE__CLDP
-        Dim strDbCico As String = ""
-        Dim oEnte As Object = Nothing
-
-
         Try
             NTSCallStandardZoom()
         Catch ex As Exception
@@ -463,7 +458,7 @@ Partial Public Class FRM15HHAS
                     If oApp.MsgBoxInfoYesNo_DefNo(oApp.Tr(Me, 127791958958285494, "Il controllo sull'assegnato deve essere bloccante?")) = DialogResult.Yes Then strControllo = "B"
 
                 End If
-                If oCleHhas.CaricaAgentiMancanti(NTSCInt(edAnno.Text), CStr(edCodart.Text), strControllo) Then
+                If oCleHhas.CaricaAgentiMancanti(NTSCInt(edAnno.Text), edCodart.Text, strControllo) Then
                     ' A fresh DataSet is loaded and rebound, so the grid shows the rows the entity
                     ' added.
                     dsHhas = New DataSet
@@ -484,23 +479,23 @@ Partial Public Class FRM15HHAS
 
     ''' <summary>
     ''' Pending edits are saved first, and nothing runs if that fails. Year 0 runs the recalculation
-    ''' with 0, which the form label describes as ignoring the order year. gOk stays False when the
+    ''' with 0, which the form label describes as ignoring the order year. bOk stays False when the
     ''' user declines, so no reload or message follows.
     ''' </summary>
     Public Overridable Sub tlbRicalcoloPrenotato_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRicalcoloPrenotato.ItemClick
-        Dim gOk As Boolean
+        Dim bOk As Boolean
         Dim intAnno As Integer
         Try
-            gOk = False
+            bOk = False
             If Salva() Then
                 intAnno = NTSCInt(edAnno.Text)
                 If intAnno = 0 Then
 
-                    If oApp.MsgBoxInfoYesNo_DefNo(oApp.Tr(Me, 127791958958285311, "Ricalcolo delle quantità prenotate?")) = DialogResult.Yes Then gOk = oCleHhas.RicalcoloPrenotato(intAnno)
+                    If oApp.MsgBoxInfoYesNo_DefNo(oApp.Tr(Me, 127791958958285311, "Ricalcolo delle quantità prenotate?")) = DialogResult.Yes Then bOk = oCleHhas.RicalcoloPrenotato(intAnno)
                 Else
-                    If oApp.MsgBoxInfoYesNo_DefNo(oApp.Tr(Me, 127791958958285312, "Ricalcolo delle quantità prenotate per l'anno " & intAnno.ToString & "?")) = DialogResult.Yes Then gOk = oCleHhas.RicalcoloPrenotato(intAnno)
+                    If oApp.MsgBoxInfoYesNo_DefNo(oApp.Tr(Me, 127791958958285312, "Ricalcolo delle quantità prenotate per l'anno " & intAnno.ToString & "?")) = DialogResult.Yes Then bOk = oCleHhas.RicalcoloPrenotato(intAnno)
                 End If
-                If gOk Then
+                If bOk Then
                     dsHhas = New DataSet
                     oCleHhas.Apri(DittaCorrente, dsHhas)
 
@@ -560,7 +555,7 @@ Partial Public Class FRM15HHAS
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
 
         Dim arFields As Object = Nothing
-        Dim nInd As Integer = 0, intNumParamStandard As Integer = 0
+        Dim nInd As Integer = 0, nRet As Integer = 0
         Dim strFormulaFinale As String = ""
 
         Try
@@ -582,11 +577,11 @@ Partial Public Class FRM15HHAS
                 ' passa tutte le formule degli argomenti formattando le formule generali e di testata inserendo anche i campi delle righe 
                 ' in testata
 
-                intNumParamStandard = oMenu.PESetSelectionFormula(NTSCInt(CType(arFields, Array).GetValue(0, nInd)), CrpeResolveFormula(Me, CStr(CType(arFields, Array).GetValue(2, nInd)), strFormulaFinale))
+                nRet = oMenu.PESetSelectionFormula(NTSCInt(CType(arFields, Array).GetValue(0, nInd)), CrpeResolveFormula(Me, CStr(CType(arFields, Array).GetValue(2, nInd)), strFormulaFinale))
 
                 ' CHIEDE ALLA REPORT ENGINE L'INVIO DEI DATI VERSO LA DESTINAZIONE DI STAMPA
 
-                intNumParamStandard = oMenu.ReportPEVai(NTSCInt(CType(arFields, Array).GetValue(0, nInd)))
+                nRet = oMenu.ReportPEVai(NTSCInt(CType(arFields, Array).GetValue(0, nInd)))
 
             Next nInd
 
@@ -635,13 +630,13 @@ Partial Public Class FRM15HHAS
     Public Overridable Sub edCodart_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles edCodart.Validating
         Try
             Dim strDescr As String = ""
-            Dim okCodSos As Boolean = True
+            Dim okCodice As Boolean = True
             If edCodart.Text.Trim() <> "" Then
-                okCodSos = oCleHhas.ocldBase.ValCodiceDb(edCodart.Text, oCleHhas.strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "")
-                If Not okCodSos Then
+                okCodice = oCleHhas.ocldBase.ValCodiceDb(edCodart.Text, oCleHhas.strDittaCorrente, "ARTICO", "S", strDescr, Nothing, "", "", "")
+                If Not okCodice Then
                     oApp.MsgBoxErr(oApp.Tr(Me, 128659597701562549, "Codice articolo |" & edCodart.Text & "| non corretto"))
                     edCodart.Text = ""
-                    okCodSos = False
+                    okCodice = False
                 End If
             End If
             xxCodart.Text = strDescr
@@ -665,15 +660,15 @@ Partial Public Class FRM15HHAS
     Public Overridable Sub edAgente_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles edAgente.Validating
         Try
             Dim strDescr As String = ""
-            Dim okCodSos As Boolean = True
+            Dim okCodice As Boolean = True
             If NTSCShort(edAgente.Text) <> 0 Then
-                okCodSos = oCleHhas.ocldBase.ValCodiceDb(edAgente.Text, oCleHhas.strDittaCorrente, "TABCAGE", "N", strDescr, Nothing, "", "", "")
-                If Not okCodSos Then
+                okCodice = oCleHhas.ocldBase.ValCodiceDb(edAgente.Text, oCleHhas.strDittaCorrente, "TABCAGE", "N", strDescr, Nothing, "", "", "")
+                If Not okCodice Then
                     oApp.MsgBoxErr(oApp.Tr(Me, 128659597701192549, "Codice agente |" & edAgente.Text & "| non corretto"))
                     ' Resetting to "0" removes the agent from the filter, because FiltraGriglia
                     ' ignores values that are not positive.
                     edAgente.Text = "0"
-                    okCodSos = False
+                    okCodice = False
                 End If
             End If
             xxAgente.Text = strDescr
@@ -694,13 +689,13 @@ Partial Public Class FRM15HHAS
     Public Overridable Sub edCliente_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles edCliente.Validating
         Try
             Dim strDescr As String = ""
-            Dim okCodSos As Boolean = True
+            Dim okCodice As Boolean = True
             If NTSCInt(edCliente.Text) <> 0 Then
-                okCodSos = oCleHhas.ocldBase.ValCodiceDb(edCliente.Text, oCleHhas.strDittaCorrente, "ANAGRA", "N", strDescr, Nothing, "", "", "")
-                If Not okCodSos Then
+                okCodice = oCleHhas.ocldBase.ValCodiceDb(edCliente.Text, oCleHhas.strDittaCorrente, "ANAGRA", "N", strDescr, Nothing, "", "", "")
+                If Not okCodice Then
                     oApp.MsgBoxErr(oApp.Tr(Me, 128659597701192549, "Codice cliente |" & edCliente.Text & "| non corretto"))
                     edCliente.Text = "0"
-                    okCodSos = False
+                    okCodice = False
                 End If
             End If
             xxCliente.Text = strDescr
