@@ -711,24 +711,24 @@ Public Class CLFORGSOR
                     End If
                     If TestPreSalvaTestord Then
                         'Riordino, controllo assegnato
-                        Dim nRec As DataRow
+                        Dim dtrRiga As DataRow
                         Dim strCodart As String
                         Dim nAnno As Integer
                         Dim dQuant As Decimal
                         Dim CtrlAssegnato As New List(Of Assegnato)
                         Dim myassegnato As Assegnato
 
-                        For Each nRec In dttEC.Rows
+                        For Each dtrRiga In dttEC.Rows
                             ' Lines with ec_stasino "M" or "X" count their packages as goods
                             ' discount, all other lines as sold.
-                            If NTSCStr(nRec("ec_stasino")) = "M" Or NTSCStr(nRec("ec_stasino")) = "X" Then
-                                lSconti = lSconti + NTSCInt(nRec("ec_colli"))
+                            If NTSCStr(dtrRiga("ec_stasino")) = "M" Or NTSCStr(dtrRiga("ec_stasino")) = "X" Then
+                                lSconti = lSconti + NTSCInt(dtrRiga("ec_colli"))
                             Else
-                                lVenduti = lVenduti + NTSCInt(nRec("ec_colli"))
+                                lVenduti = lVenduti + NTSCInt(dtrRiga("ec_colli"))
                             End If
-                            strCodart = NTSCStr(nRec("ec_codart"))
-                            nAnno = NTSCDate(nRec("ec_datcons")).Year
-                            dQuant = NTSCDec(nRec("ec_quant"))
+                            strCodart = NTSCStr(dtrRiga("ec_codart"))
+                            nAnno = NTSCDate(dtrRiga("ec_datcons")).Year
+                            dQuant = NTSCDec(dtrRiga("ec_quant"))
                             If strCodart <> "D" AndAlso strCodart <> "M" Then
                                 Dim bTrovato As Boolean = False
 
@@ -796,25 +796,25 @@ Public Class CLFORGSOR
     End Function
 
     Public Overrides Function CalcolaTotali(ByRef oTestata As OutTestata) As Boolean
-        Dim dsArti As DataSet
+        Dim dsHhcn As DataSet
         CalcolaTotali = MyBase.CalcolaTotali(oTestata)
         If CalcolaTotali Then
             Try
                 'TORNO A CICLARE SU MEMORY PER MAGGIORE VELOCITà E PER PROBLEMA IMPORTAZIONI ERRATE SU ORDINI PER CONSEGNE SCAGLIONATE
                 If CalcolaTotali AndAlso dttEC IsNot Nothing Then
-                    dsArti = Nothing
-                    For Each nRec As DataRow In dttEC.Rows
+                    dsHhcn = Nothing
+                    For Each dtrRiga As DataRow In dttEC.Rows
                         'Peso sì ma meglio fare con i c...voli propri
-                        If NTSCShort(nRec("ec_codhhcn")) > 0 Then
-                            Dim strCond As String = $"tb_codhhcn = {NTSCShort(nRec("ec_codhhcn"))}"
-                            oCldGsor.LeggiTabellaSemplice(strDittaCorrente, "TABHHCN", dsArti, False, strCond)
-                            If dsArti.Tables(0).Rows.Count = 1 Then
-                                Dim nPeso As Decimal = NTSCDec(dsArti.Tables(0).Rows(0)("tb_peso"))
+                        If NTSCShort(dtrRiga("ec_codhhcn")) > 0 Then
+                            Dim strCond As String = $"tb_codhhcn = {NTSCShort(dtrRiga("ec_codhhcn"))}"
+                            oCldGsor.LeggiTabellaSemplice(strDittaCorrente, "TABHHCN", dsHhcn, False, strCond)
+                            If dsHhcn.Tables(0).Rows.Count = 1 Then
+                                Dim nPeso As Decimal = NTSCDec(dsHhcn.Tables(0).Rows(0)("tb_peso"))
                                 If nPeso > 0 Then
                                     ' Packages × container weight is added on top of the weight
                                     ' left by the base calculation, e.g. 10 × 2.5 = 25. An unknown
                                     ' container or weight 0 adds nothing.
-                                    dttET.Rows(0)("et_peso") = NTSCDec(dttET.Rows(0)("et_peso")) + (NTSCDec(nRec("ec_colli")) * nPeso)
+                                    dttET.Rows(0)("et_peso") = NTSCDec(dttET.Rows(0)("et_peso")) + (NTSCDec(dtrRiga("ec_colli")) * nPeso)
                                 End If
                             End If
                         End If
@@ -1164,14 +1164,14 @@ Public Class CLFORGSOR
 
         PDB_AggiungeRigaIVA = True
 
-        Dim nControllo As Integer = 0
+        Dim nRigaEliminata As Integer = 0
         Dim nNumriga As Integer = NTSCInt(dtrECPadre("ec_riga"))
 
         Try
             ' An existing VAT line for the same parent and article is removed first. Its line
             ' number is reused so that repeated saves replace the line instead of piling up new
             ' ones.
-            nControllo = PDB_EliminaRigaIVA(CodiceArticolo, nNumriga)
+            nRigaEliminata = PDB_EliminaRigaIVA(CodiceArticolo, nNumriga)
 
             'Cosi riparte la numerazione
             dttEC.Rows.Add(dttEC.NewRow())
@@ -1181,8 +1181,8 @@ Public Class CLFORGSOR
 
                 'Vedo se la riga di iva è già presente.
                 'Se lo è, uso il numero riga del vecchio record
-                If nControllo > 0 Then
-                    .Item("ec_riga") = nControllo
+                If nRigaEliminata > 0 Then
+                    .Item("ec_riga") = nRigaEliminata
                 End If
 
                 .Item("codditt") = strDittaCorrente
@@ -1437,7 +1437,7 @@ Public Class CLFORGSOR
             Dim strTipork As String = "[ABC]"
             ' Types L, M, J and O look up frequent items among L and M documents, every other type
             ' among A, B and C.
-            If NTSCStr(NTSCStr(dttET.Rows(0)("et_tipork"))) Like "[LMJO]" Then
+            If NTSCStr(dttET.Rows(0)("et_tipork")) Like "[LMJO]" Then
                 strTipork = "[LM]"
             End If
 
