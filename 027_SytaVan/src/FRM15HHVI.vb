@@ -525,26 +525,26 @@ Partial Public Class FRM15HHVI : Inherits FRM__CHIL
     End Sub
 
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
-        Dim sArrForm As Object
-        Dim nPo As Integer = 0
-        Dim clediff As String = ""
+        Dim oRpt As Object
+        Dim nRet As Integer = 0
+        Dim strFormula As String = ""
         Try
             ' Pending edits are resolved before printing. Stampa passes nDestin 1 for the print
             ' button and 0 for the on-screen print.
             If Not Me.Salva Then Exit Sub
-            clediff = ""
-            sArrForm = oMenu.ReportPEInit(oApp.Ditta, Me, "BSVIHHVI", "Reports1", " ", 0, nDestin, _
+            strFormula = ""
+            oRpt = oMenu.ReportPEInit(oApp.Ditta, Me, "BSVIHHVI", "Reports1", " ", 0, nDestin, _
                                                                             "BSVIHHVI.RPT", False, _
                                                                             "VITIGNI", False)
             ' A Nothing result from ReportPEInit ends printing without output.
-            If sArrForm Is Nothing Then Exit Sub
+            If oRpt Is Nothing Then Exit Sub
 
             Dim nRep As Integer
             ' Each column of the returned array is one report. Row 0 holds its identifier and row
             ' 2 the selection formula, which is resolved before the report runs.
-            For nRep = LBound(sArrForm, 2) To UBound(sArrForm, 2)
-                nPo = oMenu.PESetSelectionFormula(NTSCInt(CType(sArrForm, Array).GetValue(0, nRep)), CrpeResolveFormula(Me, CType(sArrForm, Array).GetValue(2, nRep), clediff))
-                nPo = oMenu.ReportPEVai(NTSCInt(CType(sArrForm, Array).GetValue(0, nRep)))
+            For nRep = LBound(oRpt, 2) To UBound(oRpt, 2)
+                nRet = oMenu.PESetSelectionFormula(NTSCInt(CType(oRpt, Array).GetValue(0, nRep)), CrpeResolveFormula(Me, CType(oRpt, Array).GetValue(2, nRep), strFormula))
+                nRet = oMenu.ReportPEVai(NTSCInt(CType(oRpt, Array).GetValue(0, nRep)))
             Next
 
         Catch ex As Exception
@@ -553,23 +553,23 @@ Partial Public Class FRM15HHVI : Inherits FRM__CHIL
     End Sub
 
     Public Overridable Sub StampaElenco(ByVal nDestin As Integer)
-        Dim sArrForm As Object
-        Dim nPo As Integer = 0
-        Dim clediff As String = ""
+        Dim oRpt As Object
+        Dim nRet As Integer = 0
+        Dim strFormula As String = ""
         Try
             If Not Me.Salva Then Exit Sub
-            clediff = ""
+            strFormula = ""
             ' Same flow as Stampa, but using the Reports2 section and the variety-item list
             ' report.
-            sArrForm = oMenu.ReportPEInit(oApp.Ditta, Me, "BSVIHHVI", "Reports2", " ", 0, nDestin, _
+            oRpt = oMenu.ReportPEInit(oApp.Ditta, Me, "BSVIHHVI", "Reports2", " ", 0, nDestin, _
                                                                             "BSVIVIAR.RPT", False, _
                                                                             "Vitigni - Articoli", False)
-            If sArrForm Is Nothing Then Exit Sub
+            If oRpt Is Nothing Then Exit Sub
 
             Dim nRep As Integer
-            For nRep = LBound(sArrForm, 2) To UBound(sArrForm, 2)
-                nPo = oMenu.PESetSelectionFormula(NTSCInt(CType(sArrForm, Array).GetValue(0, nRep)), CrpeResolveFormula(Me, CType(sArrForm, Array).GetValue(2, nRep), clediff))
-                nPo = oMenu.ReportPEVai(NTSCInt(CType(sArrForm, Array).GetValue(0, nRep)))
+            For nRep = LBound(oRpt, 2) To UBound(oRpt, 2)
+                nRet = oMenu.PESetSelectionFormula(NTSCInt(CType(oRpt, Array).GetValue(0, nRep)), CrpeResolveFormula(Me, CType(oRpt, Array).GetValue(2, nRep), strFormula))
+                nRet = oMenu.ReportPEVai(NTSCInt(CType(oRpt, Array).GetValue(0, nRep)))
             Next
 
         Catch ex As Exception
