@@ -319,7 +319,6 @@ Public Class CLE15COFA
       ' from the invoice.
       nMagaz = NTSCShort(dttTipiBF.Rows(0).Item("tb_tmagazz"))
       lCodconto = NTSCInt(rwFat.Item("ft_codana"))
-      TipoBF = TipoBF
       nCodcausale = NTSCShort(dttTipiBF.Rows(0).Item("tb_tcaumag"))
 
       'memorizzazione riga
