@@ -136,7 +136,6 @@ Partial Public Class FRO__CLIE
   ''' </summary>
   Public Overridable Sub edAn_hhdestinead_NTSZoomGest(sender As Object, ByRef e As NTSEventArgs) Handles edAn_hhdestinead.NTSZoomGest
 
-    Dim oControl As New Control
     Dim oParam As New CLE__CLDP
     Dim oDs As New DataSet
     Dim nRow As Integer = 0
@@ -163,7 +162,6 @@ Partial Public Class FRO__CLIE
         oParam.strParam = "NUOV;0"
       End If
 
-      oControl.Text = NTSCStr(nCodice)
       oParam.strPar1 = "Altri indirizzi"
       nContoInt = 0
 
@@ -279,7 +277,6 @@ Partial Public Class FRO__CLIE
   ''' </summary>
   Public Overridable Sub edAn_hhluogodestead_NTSZoomGest(sender As Object, ByRef e As NTSEventArgs) Handles edAn_hhluogodestead.NTSZoomGest
 
-    Dim oControl As New Control
     Dim oParam As New CLE__CLDP
     Dim oDs As New DataSet
     Dim nRow As Integer = 0
@@ -302,7 +299,6 @@ Partial Public Class FRO__CLIE
         oParam.strParam = "NUOV;0"
       End If
 
-      oControl.Text = NTSCStr(nCodice)
       oParam.strPar1 = "Altri indirizzi"
       nContoInt = 0
 

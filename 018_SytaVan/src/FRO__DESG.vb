@@ -153,8 +153,8 @@ Partial Public Class FRO__DESG
         Dim SEED_Reader As New IO.StreamReader(SEED_Stream)
         ' Splits on CR and LF separately. The empty pieces from each CRLF pair are dropped, and
         ' every kept line is ended with CRLF again.
-        For Each Riga As String In StripHTML(SEED_Reader.ReadToEnd).Split((Chr(13) & Chr(10)).ToCharArray)
-          If Riga.Trim > "" Then Seed &= Riga & Chr(13) & Chr(10)
+        For Each Riga As String In StripHTML(SEED_Reader.ReadToEnd).Split(vbCrLf.ToCharArray)
+          If Riga.Trim > "" Then Seed &= Riga & vbCrLf
         Next Riga
         SEED_Response.Close()
         Seed = Seed.Replace("back to the begin", "")
