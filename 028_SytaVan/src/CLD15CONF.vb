@@ -377,13 +377,9 @@ Public Class CLD15CONF
     ''' </summary>
     Public Overridable Function SalvaConferimento(ByRef ds As DataSet, ByVal strState As String, ByRef strError As String, ByRef NumMovimento As Integer, ByRef NumMovimentoSupero As Integer, ByRef QtaConf As Decimal, ByRef QtaSupero As Decimal, ByRef ArtConf As String, ByRef ArtSupero As String) As Boolean
         Dim strSQL As String = ""
-        Dim strSQLA As String = ""
         Dim strSQLI As String = ""
         Dim strSQLV As String = ""
         Dim cnSalva As DbConnection = Nothing
-        Dim strTable As String = ""
-        Dim dttRead As DataTable = New DataTable
-        Dim strArt As String = ""
         Dim bSupero As Boolean = False
         Dim NetSup As Decimal = 0
         SalvaConferimento = False
@@ -593,7 +589,6 @@ Public Class CLD15CONF
     Public Overridable Function DeleteDoc(ByVal strState As String, ByRef ds As DataSet, ByRef dbConn As DbConnection) As Boolean
         Dim strSQL As String = ""
         Dim r As Integer
-        Dim Note As String = ""
 
         Try
             strSQL = "DELETE FROM movhhconf WHERE"

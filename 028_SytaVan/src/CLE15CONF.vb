@@ -217,7 +217,7 @@ Public Class CLE15CONF
     Dim bRet As Boolean = False
     Dim sumQta As Decimal
     Dim sumQtaPrinc As Decimal = 0
-    Dim ConsegnatoPrinc As Decimal = 0
+    Dim DispPrinc As Decimal = 0
     Dim i As Integer
     Dim bGedAnzi As Boolean
     Dim sArtPrinc As String
@@ -241,15 +241,15 @@ Public Class CLE15CONF
           bRet = False
         Else
           sumQtaPrinc = 0
-          ConsegnatoPrinc = 0
+          DispPrinc = 0
           If bGedAnzi Then
-            sArtPrinc = oCldConf.ConsegnatoPrincipale(strDittaCorrente, lConto, sCodArt, NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_anno")), sumQtaPrinc, ConsegnatoPrinc)
+            sArtPrinc = oCldConf.ConsegnatoPrincipale(strDittaCorrente, lConto, sCodArt, NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_anno")), sumQtaPrinc, DispPrinc)
             If sArtPrinc <> "" Then
               dsShared.Tables("MOVHHCONF").Rows(0).Item("xx_articoloprincipale") = sArtPrinc
               dsShared.Tables("MOVHHCONF").Rows(0).Item("xx_ConsegnatoPrincipale") = sumQtaPrinc
               If sumQtaPrinc > 0 Then
                 'la Qta disponibile non viene tolta delle tolleranze se presenti
-                sumQta = ConsegnatoPrinc
+                sumQta = DispPrinc
               End If
             End If
           End If
@@ -320,10 +320,8 @@ Public Class CLE15CONF
                                      ByVal lNumdoc As Integer, ByRef ds As DataSet) As Boolean
 
     Dim bRet As Boolean = False
-    Dim bIsUvachecci As Boolean = False
+    Dim bTrovatoAbbinamento As Boolean = False
     Dim cDescr As String = ""
-    Dim lUltimoNumdoc As Integer = 0
-    Dim strtmp As String = ""
 
     Try
       strDittaCorrente = strDitta
@@ -360,9 +358,9 @@ Public Class CLE15CONF
         Dim strcodart As String = NTSCStr(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_codart")).Trim
         Dim dttArticoli As New DataTable
         If strcodart > "" Then
-          bIsUvachecci = oCldConf.ValCodiceDb(strcodart, strDittaCorrente, "ARTICO", "S", cDescr, dttArticoli)
-          If bIsUvachecci Then
-            bIsUvachecci = SituazioneUvaSocio(strcodart, dttArticoli, True)
+          bTrovatoAbbinamento = oCldConf.ValCodiceDb(strcodart, strDittaCorrente, "ARTICO", "S", cDescr, dttArticoli)
+          If bTrovatoAbbinamento Then
+            bTrovatoAbbinamento = SituazioneUvaSocio(strcodart, dttArticoli, True)
           End If
         End If
       End If
@@ -438,7 +436,7 @@ Public Class CLE15CONF
                                                   ByVal dttTmp As DataTable, _
                                                    ByVal bApriDoc As Boolean) As Boolean
     Dim bRet As Boolean = True
-    Dim bIsUvachecci As Boolean = False
+    Dim bIsUvaDoc As Boolean = False
     Dim bIsUvaSup As Boolean = False
 
     Try
@@ -447,30 +445,30 @@ Public Class CLE15CONF
        Or NTSCStr(dttTmp.Rows(0).Item("ar_hhgruppouva")) = "S" Then
         'uva da vino comune o speciale
         dsShared.tables("MOVHHCONF").rows(0).item("xx_articolosupero") = dttTmp.Rows(0).Item("ar_hhartsupero")
-        bIsUvachecci = True
+        bIsUvaDoc = True
         bIsUvaSup = False
       ElseIf NTSCStr(dttTmp.Rows(0).Item("ar_hhgruppouva")) = "E" _
           Or NTSCStr(dttTmp.Rows(0).Item("ar_hhgruppouva")) = "U" Then
         'uva da tavola
         bIsUvaSup = True
-        bIsUvachecci = False
+        bIsUvaDoc = False
       ElseIf NTSCStr(dttTmp.Rows(0).Item("ar_hhgruppouva")) = "F" _
          Or NTSCStr(dttTmp.Rows(0).Item("ar_hhgruppouva")) = "V" Then
      'uva ha superato la grad minima
         bIsUvaSup = True
-        bIsUvachecci = False
+        bIsUvaDoc = False
       Else
         bIsUvaSup = False
-        bIsUvachecci = False
+        bIsUvaDoc = False
           dsShared.tables("MOVHHCONF").rows(0).item("xx_articolosupero") = ""
       End If
       If Not bIsUvaSup Then
         If NTSCStr(dttTmp.Rows(0).Item("ar_hhartsupero")).Trim > "" Then
-          bRet = TrovaAbbinamento(NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_conto")), Codart, bIsUvachecci, _
+          bRet = TrovaAbbinamento(NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_conto")), Codart, bIsUvaDoc, _
                                           NTSCInt(dttTmp.Rows(0).Item("ar_hhresa")), _
                                          NTSCShort(dttTmp.Rows(0).Item("ar_hhpercsupdoc")), Codart, bApriDoc)
         Else
-          bRet = TrovaAbbinamento(NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_conto")), Codart, bIsUvachecci, _
+          bRet = TrovaAbbinamento(NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_conto")), Codart, bIsUvaDoc, _
                                                  NTSCInt(dttTmp.Rows(0).Item("ar_hhresa")), 0, Codart, bApriDoc)
 
         End If
@@ -724,8 +722,6 @@ Public Class CLE15CONF
   Public Overridable Function BeforeColUpdate_cu_gradouva(ByVal sender As Object, _
                                                      ByVal e As DataColumnChangeEventArgs) As Boolean
     Dim bRet As Boolean = False
-    Dim strMsg As String
-    Dim strTmp As String
 
     Try
       If NTSCDec(e.ProposedValue) < NTSCDec(e.row("xx_gradominimouva")) Then
@@ -779,7 +775,6 @@ Public Class CLE15CONF
   Public Overridable Function BeforeColUpdate_cu_netto(ByVal sender As Object, _
                                                      ByVal e As DataColumnChangeEventArgs) As Boolean
     Dim bRet As Boolean = True
-    Dim dValoreCostoStd As Decimal
     Dim strMessaggio As String
 
     Try
@@ -846,8 +841,6 @@ Public Class CLE15CONF
                                                      ByVal e As DataColumnChangeEventArgs) As Boolean
     Dim bRet As Boolean = False
     Dim dtrTmp As New DataTable
-    Dim bIsUvaDoc As Boolean = False
-    Dim bIsUva As Boolean = False
 
     Try
       'forzo il caratteri maiuscolo per la chiave anche se la key del campo è not case sensitive
@@ -914,9 +907,7 @@ Public Class CLE15CONF
   ' Aggiorna la data
   '-------------------------------------------------------------
   Public Overridable Function AfterColUpdate_cu_anno(ByVal sender As System.Object, ByVal e As System.Data.DataColumnChangeEventArgs) As Boolean
-    Dim bRes As Boolean = False
     Dim dttLetto As New DataTable
-    Dim cDescr As String
 
     Try
       'se anno è 0 allora lo metto uguale all'anno esercizio di default.
@@ -1031,13 +1022,13 @@ Public Class CLE15CONF
       End If
 
       bInSalva = True
-      Dim nQuantSupVendibile As Decimal = 0
-      Dim nQuantSupDaAnalizzare As Decimal = 0
-      Dim nLottoKg As Integer = 0
-      Dim nLottoUva As Integer = 0
-      Dim cCodfinito As String = ""
-      Dim cCodDaAnalizzare As String = ""
-      bRes = oCldConf.SalvaConferimento(dsShared, strState, strMsg, nLottoKg, nLottoUva, nQuantSupVendibile, nQuantSupDaAnalizzare, cCodfinito, cCodDaAnalizzare)
+      Dim nQtaConf As Decimal = 0
+      Dim nQtaSupero As Decimal = 0
+      Dim nNumreg As Integer = 0
+      Dim nNumregSupero As Integer = 0
+      Dim cArtConf As String = ""
+      Dim cArtSupero As String = ""
+      bRes = oCldConf.SalvaConferimento(dsShared, strState, strMsg, nNumreg, nNumregSupero, nQtaConf, nQtaSupero, cArtConf, cArtSupero)
       bInSalva = False
 
       If bRes Then
@@ -1066,9 +1057,9 @@ Public Class CLE15CONF
         Dim nTipobf As Short = 0
         Dim nCodpag As Short = 0
         If PDB_TipoDocCaricoUVA <> "N" Then ' è impostato il flag perchè il carico automatico sia attivato
-          If nQuantSupVendibile > 0 Then
+          If nQtaConf > 0 Then
             'Controllo che l'articolo da aprire cioè che quello lasciato sul lotto da vendere sia di tipo uva da MERCATO StCat=D
-            If oCldConf.LeggiTabellaSemplice(strDittaCorrente, "TABHHPAMC", dtseltotaleuva, False, "pmc_codart = " & CStrSQL(cCodfinito), "pmc_codart") Then
+            If oCldConf.LeggiTabellaSemplice(strDittaCorrente, "TABHHPAMC", dtseltotaleuva, False, "pmc_codart = " & CStrSQL(cArtConf), "pmc_codart") Then
               If dtseltotaleuva.Tables(0).Rows.Count = 1 AndAlso NTSCShort(dtseltotaleuva.Tables(0).Rows(0).Item("pmc_tipobf")) > 0 Then
                 If oCldConf.ValCodiceDb(NTSCShort(dtseltotaleuva.Tables(0).Rows(0).Item("pmc_tipobf")).ToString, strDittaCorrente, "TABTPBF", "N", strCodart, dttcausaleuva) AndAlso
                    dttcausaleuva.Rows.Count = 1 AndAlso NTSCShort(dttcausaleuva.Rows(0).Item("tb_tmagazz")) > 0 Then
@@ -1088,9 +1079,9 @@ Public Class CLE15CONF
                        dttconto.Rows.Count = 1 AndAlso NTSCInt(dttconto.Rows(0).Item("an_codpag")) > 0 Then
                       nTipobf = NTSCShort(dtseltotaleuva.Tables(0).Rows(0).Item("pmc_tipobf"))
                       Dim cUbicazioneOfferta As String = ""
-                      If oCldConf.ValCodiceDb(cCodfinito, strDittaCorrente, "ARTICO", "S", strCodart, dttartsupero) Then
+                      If oCldConf.ValCodiceDb(cArtConf, strDittaCorrente, "ARTICO", "S", strCodart, dttartsupero) Then
                         If dttartsupero.Rows(0).Item("ar_gesubic").ToString = "S" Then
-                          Dim EvSnd = New NTSEventArgs("INPUTBOX", oApp.Tr(Me, 127791079255937500, "Articolo |'" & cCodfinito & "'| gestito ad ubicazioni:" & vbCrLf & "Inserire l'ubicazione di destinazione."))
+                          Dim EvSnd = New NTSEventArgs("INPUTBOX", oApp.Tr(Me, 127791079255937500, "Articolo |'" & cArtConf & "'| gestito ad ubicazioni:" & vbCrLf & "Inserire l'ubicazione di destinazione."))
                           ThrowRemoteEvent(EvSnd)
                           If EvSnd.RetValue <> "" Then
                             cUbicazioneOfferta = EvSnd.RetValue
@@ -1102,8 +1093,8 @@ Public Class CLE15CONF
                       nCodpag = NTSCShort(dtseltotaleuva.Tables(0).Rows(0).Item("pmc_acquisto"))
                       'carico la form dsparamtotaleuva prevista dalla interconnessione ad eboll.
                       Dim dttrrow As DataRow = dsparamtotaleuva.NewRow
-                      dttrrow.Item("tt_codart") = cCodfinito
-                      dttrrow.Item("tt_quant") = nQuantSupVendibile
+                      dttrrow.Item("tt_codart") = cArtConf
+                      dttrrow.Item("tt_quant") = nQtaConf
                       dttrrow.Item("tt_causale") = nCodpag
                       dttrrow.Item("tt_massavol") = 0
                       dttrrow.Item("tt_ubicaz") = cUbicazioneOfferta
@@ -1132,7 +1123,7 @@ Public Class CLE15CONF
                                        nMagazz, nTipobf, nCodpag, 0)
                           If bDocCreato Then
                             oCldConf.AggiornaRifDoc(strDittaCorrente, PDB_TipoDocCaricoUVA, NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_anno")), PDB_SerieDocMagazzino, nNumDoc, _
-                                                    NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_centro")), nLottoKg, NTSCDate(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_datareg")).Year)
+                                                    NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_centro")), nNumreg, NTSCDate(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_datareg")).Year)
                             dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_riftipork") = PDB_TipoDocCaricoUVA
                             dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_rifanno") = NTSCDate(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_datareg")).Year
                             dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_rifserie") = PDB_SerieDocMagazzino
@@ -1146,20 +1137,20 @@ Public Class CLE15CONF
                       ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128667189062915124, "Manca il codice pagamento sul fornitore.")))
                     End If
                   Else
-                    ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128667189062915124, String.Format("Manca il conto sul magazzino {0} per carico articolo {1} .", dttcausaleuva.Rows(0).Item("tb_tmagazz"), cCodfinito))))
+                    ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128667189062915124, String.Format("Manca il conto sul magazzino {0} per carico articolo {1} .", dttcausaleuva.Rows(0).Item("tb_tmagazz"), cArtConf))))
                   End If
                 Else
-                  ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128667189062915125, String.Format("Manca magazzino su tipo bolla fattura {0} per carico articolo {1}.", dtseltotaleuva.Tables(0).Rows(0).Item("pmc_tipobf"), cCodfinito))))
+                  ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128667189062915125, String.Format("Manca magazzino su tipo bolla fattura {0} per carico articolo {1}.", dtseltotaleuva.Tables(0).Rows(0).Item("pmc_tipobf"), cArtConf))))
                 End If
               Else
-                ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128667189062915126, String.Format("Manca tipo bolla fattura carico su tabella parametri per articolo {0}.", cCodfinito))))
+                ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128667189062915126, String.Format("Manca tipo bolla fattura carico su tabella parametri per articolo {0}.", cArtConf))))
               End If
             Else
-              ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128667189062915127, String.Format("Manca tabella parametri per articolo {0}.", cCodfinito))))
+              ThrowRemoteEvent(New NTSEventArgs("", oApp.Tr(Me, 128667189062915127, String.Format("Manca tabella parametri per articolo {0}.", cArtConf))))
             End If
           End If
           'Se esiste quantità da analizzare allora faccio carico articolo da analizzare.
-          If nQuantSupDaAnalizzare > 0 AndAlso oCldConf.LeggiTabellaSemplice(strDittaCorrente, "TABHHPAMC", dtseltotaleuva, False, "pmc_codart = " & CStrSQL(cCodDaAnalizzare), "pmc_codart") Then
+          If nQtaSupero > 0 AndAlso oCldConf.LeggiTabellaSemplice(strDittaCorrente, "TABHHPAMC", dtseltotaleuva, False, "pmc_codart = " & CStrSQL(cArtSupero), "pmc_codart") Then
             If dtseltotaleuva.Tables(0).Rows.Count = 1 AndAlso NTSCShort(dtseltotaleuva.Tables(0).Rows(0).Item("pmc_tipobf")) > 0 Then
               If oCldConf.ValCodiceDb(NTSCShort(dtseltotaleuva.Tables(0).Rows(0).Item("pmc_tipobf")).ToString, strDittaCorrente, "TABTPBF", "N", strCodart, dttcausaleuva) AndAlso
                  dttcausaleuva.Rows.Count = 1 AndAlso NTSCShort(dttcausaleuva.Rows(0).Item("tb_tmagazz")) > 0 Then
@@ -1179,9 +1170,9 @@ Public Class CLE15CONF
                      dttconto.Rows.Count = 1 AndAlso NTSCInt(dttconto.Rows(0).Item("an_codpag")) > 0 Then
                     nTipobf = NTSCShort(dtseltotaleuva.Tables(0).Rows(0).Item("pmc_tipobf"))
                     Dim cUbicazioneOffSup As String = ""
-                    If oCldConf.ValCodiceDb(cCodDaAnalizzare, strDittaCorrente, "ARTICO", "S", strCodart, dttartsupero) Then
+                    If oCldConf.ValCodiceDb(cArtSupero, strDittaCorrente, "ARTICO", "S", strCodart, dttartsupero) Then
                       If dttartsupero.Rows(0).Item("ar_gesubic").ToString = "S" Then
-                        Dim EvSnd = New NTSEventArgs("INPUTBOX", oApp.Tr(Me, 127791079255937500, "Articolo |'" & cCodDaAnalizzare & "'| gestito ad ubicazioni:" & vbCrLf & "Inserire l'ubicazione di destinazione."))
+                        Dim EvSnd = New NTSEventArgs("INPUTBOX", oApp.Tr(Me, 127791079255937500, "Articolo |'" & cArtSupero & "'| gestito ad ubicazioni:" & vbCrLf & "Inserire l'ubicazione di destinazione."))
                         ThrowRemoteEvent(EvSnd)
                         If EvSnd.RetValue <> "" Then
                           cUbicazioneOffSup = EvSnd.RetValue
@@ -1193,8 +1184,8 @@ Public Class CLE15CONF
                     nCodpag = NTSCShort(dtseltotaleuva.Tables(0).Rows(0).Item("pmc_acquisto"))
                     'carico la form dsparamtotaleuva prevista dalla interconnessione ad eboll.
                     Dim dttrrowup As DataRow = dsparamtotaleuva.NewRow
-                    dttrrowup.Item("tt_codart") = cCodDaAnalizzare
-                    dttrrowup.Item("tt_quant") = nQuantSupDaAnalizzare
+                    dttrrowup.Item("tt_codart") = cArtSupero
+                    dttrrowup.Item("tt_quant") = nQtaSupero
                     dttrrowup.Item("tt_causale") = nCodpag
                     dttrrowup.Item("tt_massavol") = 0
                     dttrrowup.Item("tt_ubicaz") = cUbicazioneOffSup
@@ -1210,7 +1201,7 @@ Public Class CLE15CONF
                                      nMagazz, nTipobf, nCodpag, 0)
                         If bDocCreato Then
                           oCldConf.AggiornaRifDoc(strDittaCorrente, PDB_TipoDocCaricoUVA, NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_anno")), PDB_SerieDocMagazzino, nNumDoc, _
-                                                  NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_centro")), nLottoUva, NTSCDate(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_datareg")).Year)
+                                                  NTSCInt(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_centro")), nNumregSupero, NTSCDate(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_datareg")).Year)
                           dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_riftipork") = PDB_TipoDocCaricoUVA
                           dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_rifanno") = NTSCDate(dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_datareg")).Year
                           dsShared.Tables("MOVHHCONF").Rows(0).Item("cu_rifserie") = PDB_SerieDocMagazzino
@@ -1225,7 +1216,7 @@ Public Class CLE15CONF
               End If
             End If
           End If
-          'qui ci finisco quando ho gestito nQuantSupDaAnalizzare
+          'qui ci finisco quando ho gestito nQtaSupero
         End If
       End If
       Return bRes
@@ -1298,8 +1289,6 @@ Public Class CLE15CONF
   Public Overridable Function TestPreCancella() As Boolean
 
     Dim bRes As Boolean = True
-    Dim arrRow As DataRow() = Nothing
-    Dim evSnd As NTSEventArgs = Nothing
 
     Try
       'Se documento collegato ad una vinificazione non è cancellabile.
@@ -1501,16 +1490,10 @@ Public Class CLE15CONF
   Public Overridable Function GeneraDocMag_ScriviRigaDoc(ByVal i As Integer, ByVal dtrArt As DataRow, ByVal nCodmaga As Integer, ByVal nCodcausale As Integer, ByVal RigaScaricoProduzione As Boolean) As Boolean
     '------------------------------
     Dim bRes As Boolean = False
-    Dim strCodArt As String = ""
     Dim nRigaDoc As Integer = 0
     Dim dQta As Decimal = 0
-    Dim dQtaA As Decimal = 0
     Dim dPrezzo As Decimal = 0
     Dim nCauDoc As Integer = 0
-    Dim sSeleMagRif As String = ""
-    Dim strprzpernet As String = ""
-    Dim nCoAcTrasf As Integer = 0
-    Dim arrRow As DataRow() = Nothing
     Dim dtrNuova As DataRow = Nothing
     '------------------------------
     Try

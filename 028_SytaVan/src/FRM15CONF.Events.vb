@@ -183,10 +183,6 @@ Partial Public Class FRM15CONF
     End Function
 
     Overridable Sub tlbApri_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbApri.ItemClick
-        Dim arrData() As String = Nothing
-        Dim nProg As Integer = 0
-        Dim strCurrentPh As String = ""
-        Dim dt As New DataTable
         Try
             ' Pending changes are saved first. If the save fails or is refused, the current
             ' delivery stays on screen.

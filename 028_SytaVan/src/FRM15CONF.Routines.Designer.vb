@@ -168,7 +168,6 @@ Partial Class FRM15CONF
 
     Public Overridable Function Salva(ByVal nStampa As Integer, ByVal bAllowCancel As Boolean) As Boolean
         Dim sNew As String = "U"
-        Dim bRet As Boolean = False
 
         Try
             If Not Me.edcu_conto.Visible Then
@@ -248,9 +247,6 @@ Partial Class FRM15CONF
     End Function
 
     Public Overridable Sub SetStato(ByVal nStato As Integer, ByVal bRicaricaGctlInStato1 As Boolean)
-        Dim lRet As Integer = 0
-        Dim sError As String = ""
-        Dim sTmp As String = ""
 
         Try
             Select Case nStato
@@ -332,9 +328,6 @@ Partial Class FRM15CONF
     Public Overrides Sub GestisciEventiEntity(ByVal sender As Object, ByRef e As NTSEventArgs)
         Dim sEventi() As String
         Dim nIndice As Integer = 0
-        Dim nContaEsa As Integer = 0
-        Dim sSubKey As String = ""
-        Dim oParams As CLE__CLDP = Nothing
 
         'gestione letture bilancia
         If e.TipoEvento.Trim.Length >= 10 Then
