@@ -120,7 +120,6 @@ Partial Public Class NTSHHCVUO
     ''' Entity events are passed on to the parent form, which handles them.
     ''' </summary>
     Public Sub GestisciEventiEntity(ByVal sender As Object, ByRef e As NTSEventArgs)
-        Dim ctlFocused As Control = Nothing
         Try
             oParent.GestisciEventiEntity(sender, e)
         Catch ex As Exception
