@@ -211,15 +211,12 @@ Public Class CLD15COFA
     ''' treats as no due-date management.
     ''' </summary>
     Public Overridable Function RitornaContoPrimaRiga(ByVal lTmconto As Integer, ByRef strAnscaden As String, ByVal dbConn As DbConnection) As Integer
-        Dim lResult As Integer
-
         strAnscaden = "S"
         'TEST SE IL CONTO DEL FORNITORE HA ABILITATO LA GESTIONE DELLE SCADENZE 
         strAnscaden = NTSCStr(GetCampoTabella("ANAGRA", "an_scaden", "an_conto=" & lTmconto, dbConn))
 
 
-        lResult = lTmconto
-        Return lResult
+        Return lTmconto
 
     End Function
 
@@ -707,18 +704,12 @@ Public Class CLD15COFA
     ''' </summary>
     Public Overridable Function Elabora(strDitta As String, Anno As Integer, CauAuto As Integer, CauFat As Integer, Sottoconto As Integer, Acconto As String, bAutofatture As Boolean, bFatture As Boolean, DatReg As Date) As Boolean
         Dim strSQL As String = ""
-        Dim bDocElaborato As Boolean = False
         Dim lUpdate As Integer = 0
         Dim dbConn As DbConnection = Nothing
 
         Dim dsSoci As DataTable
         Dim dsAliq As DataTable
         Dim dsHHFatture As DataTable
-
-        Dim Totale As Decimal = 0
-        Dim IVA As Decimal = 0
-        Dim SpeseTrasp As Decimal = 0
-        Dim SpeseAccess As Decimal = 0
 
         Dim strMAIL As String = ""
 
@@ -775,8 +766,6 @@ Public Class CLD15COFA
                     Dim lNumreg As Integer = LegAggRegcDitt(strDitta, DatReg.ToShortDateString, dbConn)
 
                     Dim lriga As Integer = 0
-                    Totale = 0
-                    IVA = 0
 
                     lriga = lriga + 1
 
@@ -790,8 +779,6 @@ Public Class CLD15COFA
                     Dim strConSottC As String = "A"
                     Dim strCausMast As String = "D"
                     Dim strCausMastF As String = "D"
-                    Dim strCausMast1 As String = "D"
-                    Dim strCFCFF As String = "A"
 
                     ' Series number of the purchase register for type 'L', the document series
                     ' and the year; a missing or zero value becomes 1. It is formatted as
@@ -803,9 +790,6 @@ Public Class CLD15COFA
                     If lTmnumprot = 0 Then
                         lTmnumprot = 1
                     End If
-
-                    Dim strAliqiva As String
-                    strAliqiva = "N"
 
                     'Conti IVA ed Identificativo IVA
                     Dim lTmconiva As Integer
@@ -849,7 +833,6 @@ Public Class CLD15COFA
                     Dim dImponib As Double
                     Dim dImpVal As Double
                     Dim dImponibval As Double
-                    Dim lTmconsc1 As Integer
                     Dim strDarave As String
                     Dim lControp As Integer
                     Dim lNumprot As Integer
@@ -867,7 +850,6 @@ Public Class CLD15COFA
                     strDescr = " "
                     dImporto = NTSCDec(rw("ft_totale"))
                     dImpVal = 0
-                    lTmconsc1 = lConto
                     strDarave = strConSottC
                     lControp = 0
                     dImponib = 0
@@ -1038,8 +1020,6 @@ Public Class CLD15COFA
                     Dim lNumreg As Integer = LegAggRegcDitt(strDitta, DatReg.ToShortDateString, dbConn)
 
                     Dim lriga As Integer = 0
-                    Totale = 0
-                    IVA = 0
 
                     lriga = lriga + 1
 
@@ -1050,17 +1030,12 @@ Public Class CLD15COFA
                     Dim strConSottC As String = "A"
                     Dim strCausMast As String = "D"
                     Dim strCausMastF As String = "D"
-                    Dim strCausMast1 As String = "D"
-                    Dim strCFCFF As String = "A"
 
                     Dim lTmnumprot As Integer = NTSCInt(GetCampoTabella("TABNUMA", "tb_numval", "codditt = " & CStrSQL(strDitta) & " AND tb_numtipo = " & "'" & strTipodoc & "'" & " And tb_numserie = " & CStrSQL(TmSerie) & " and tb_numcodl=" & nTmAnno, dbConn))
 
                     If lTmnumprot = 0 Then
                         lTmnumprot = 1
                     End If
-
-                    Dim strAliqiva As String
-                    strAliqiva = "N"
 
                     'Conti IVA ed Identificativo IVA
                     Dim lTmconiva As Integer
@@ -1100,7 +1075,6 @@ Public Class CLD15COFA
                     Dim dImponib As Double
                     Dim dImpVal As Double
                     Dim dImponibval As Double
-                    Dim lTmconsc1 As Integer
                     Dim strDarave As String
                     Dim lControp As Integer
                     Dim lNumprot As Integer
@@ -1118,7 +1092,6 @@ Public Class CLD15COFA
                     strDescr = " "
                     dImporto = NTSCDec(rw("ft_totale"))
                     dImpVal = 0
-                    lTmconsc1 = lConto
                     strDarave = strConSottC
                     lControp = 0
                     dImponib = 0
@@ -1254,8 +1227,6 @@ Exit_:
     ''' </summary>
     Public Overridable Function EsistePenalita(strDitta As String, Anno As Integer, DaSocio As Integer, ASocio As Integer) As Boolean
         Dim strSQL As String = ""
-        Dim bDocElaborato As Boolean = False
-        Dim lUpdate As Integer = 0
         Dim dbConn As DbConnection = Nothing
         Dim dsPenalita As DataTable
 
@@ -1285,8 +1256,6 @@ Exit_:
     ''' </summary>
     Public Overridable Function ElencoDocumenti(strDitta As String, Anno As Integer, Acconto As String, bAutofatture As Boolean, bFatture As Boolean, DatReg As Date, ByRef dsDoc As DataSet) As Boolean
         Dim strSQL As String = ""
-        Dim bDocElaborato As Boolean = False
-        Dim lUpdate As Integer = 0
         Dim dbConn As DbConnection = Nothing
 
 
@@ -1327,7 +1296,6 @@ Exit_:
     ''' </summary>
     Public Overridable Function AggiornaStatoFattura(strDitta As String, IdFattura As Integer, DatReg As Date) As Boolean
         Dim strSQL As String = ""
-        Dim bDocElaborato As Boolean = False
         Dim lUpdate As Integer = 0
 
         Try
@@ -1355,7 +1323,6 @@ Exit_:
     ''' </summary>
     Public Overridable Function ElaboraXML(strDitta As String, Anno As Integer, CauAuto As Integer, CauFat As Integer, Sottoconto As Integer, Acconto As String, bAutofatture As Boolean, bFatture As Boolean, bTicket As Boolean, DatReg As Date, CartellaXML As String, CodiceDestinatarioXML As String) As Boolean
         Dim strSQL As String = ""
-        Dim bDocElaborato As Boolean = False
         Dim lUpdate As Integer = 0
         Dim dbConn As DbConnection = Nothing
 
@@ -1363,15 +1330,7 @@ Exit_:
         Dim dsAliq As DataTable
         Dim dsHHFatture As DataTable
 
-        Dim Totale As Decimal = 0
-        Dim IVA As Decimal = 0
-        Dim SpeseTrasp As Decimal = 0
-        Dim SpeseAccess As Decimal = 0
         Dim status As Boolean
-        Dim aliquota As Decimal = 0
-        Dim imponibile As Decimal = 0
-        Dim iva_impDetr As Decimal = 0
-        Dim nomefile As String = ""
 
         Try
             dbConn = ApriDB()

@@ -97,12 +97,10 @@ Public Class CLE15COFA
   '*****************************
 
   Public Overridable Function edCausale_Validated(ByVal nCod As Integer, ByRef strDescr As String, ByRef strErr As String) As Boolean
-    Dim bRes As Boolean = False
     Try
       ' A code of 0 means an empty field. It is accepted and clears the description.
       If nCod = 0 Then
         strDescr = ""
-        bRes = True
       Else
         If Not oCldTabe.ValCodiceDb(nCod.ToString, strDittaCorrente, "TABCAUC", "N", strDescr) Then
           strErr = oApp.Tr(Me, 128846877415895048, "Codice causale non corretto")
@@ -117,12 +115,10 @@ Public Class CLE15COFA
   End Function
 
   Public Overridable Function edSottoconto_Validated(ByVal nCod As Integer, ByRef strDescr As String, ByRef strErr As String) As Boolean
-    Dim bRes As Boolean = False
     Try
       ' A code of 0 means an empty field. It is accepted and clears the description.
       If nCod = 0 Then
         strDescr = ""
-        bRes = True
       Else
         If Not oCldTabe.ValCodiceDb(nCod.ToString, strDittaCorrente, "ANAGRAS", "N", strDescr) Then
           strErr = oApp.Tr(Me, 128846877415886084, "Codice sottoconto non corretto")
@@ -261,17 +257,12 @@ Public Class CLE15COFA
   Public Sub GeneraDocumentiMag(ByVal Tipork As String, ByVal TipoBF As Int16, ByVal rwFat As DataRow)
     'genera movimenti di magazzino degli acquisti uva
     Dim tbTmpArt As DataTable = New DataTable
-    Dim dsTmpArt As DataSet = New DataSet
     Dim dttTipiBF As DataTable = New DataTable
     Dim dttMagazzini As DataTable = New DataTable
-    Dim dttMopa As DataTable = New DataTable
     Dim cNomeRel As String = ""
-    Dim cValoreRel As String = ""
     Dim nRiga As Integer = 0
     Dim nMagaz As Int16 = 0
     Dim lCodconto As Integer = 0
-    Dim nCodtpbf As Int16 = 0
-    Dim nPartita As Int16 = 0
     Dim nCodcausale As Int16 = 0
     Dim nNumdoc As Int32 = 0
     Dim datReg As Date = Date.Today
@@ -288,7 +279,6 @@ Public Class CLE15COFA
       tbTmpArt.Columns.Add("tt_anno", GetType(Int16))
       tbTmpArt.Columns.Add("tt_acconto", GetType(String))
 
-      dsTmpArt = New DataSet
       dttTipiBF = New DataTable 'tabella con tipo bolla/fattura
       dttMagazzini = New DataTable 'tabella con magazzino
 
@@ -436,8 +426,6 @@ Public Class CLE15COFA
   Public Overridable Function GeneraDocMag(ByVal strTipork As String, ByVal nAnno As Integer, ByVal strSerie As String, ByRef lNumdoc As Integer, ByRef dttArt As DataTable, ByRef bDocCreato As Boolean, ByVal strData As Date, ByVal nCodmaga As Integer, ByVal lCodconto As Integer, ByVal nCodtpbf As Integer, ByVal nCodcausale As Integer, ByVal nPartita As Integer, ByVal sPartita As String, ByVal dPartita As Date) As Boolean
     Dim bRes As Boolean = False
     Dim nRiga As Integer = 0
-    Dim nRigaEC As Integer = -1
-    Dim bArticoloInserito As Boolean = False
 
     bDocCreato = False
     Try
@@ -474,10 +462,6 @@ Public Class CLE15COFA
         'DETTAGLIO
         '------------------------
         For nRiga = 0 To dttArt.Rows.Count - 1
-          bArticoloInserito = False
-
-          nRigaEC += 1
-
           If Not GeneraDocMag_ScriviRigaDoc(nRiga, dttArt.Rows(nRiga), nCodmaga, nCodcausale) AndAlso NTSCStr(dttArt.Rows(nRiga).Item("tt_tiporiga")) = "C" Then
             Return False
           End If
@@ -555,16 +539,9 @@ Public Class CLE15COFA
 
   Public Overridable Function GeneraDocMag_ScriviRigaDoc(ByVal i As Integer, ByVal dtrArt As DataRow, ByVal nCodmaga As Integer, ByVal nCodcausale As Integer, ByVal RigaScaricoProduzione As Boolean) As Boolean
     Dim bRes As Boolean = False
-    Dim cCodart As String = ""
     Dim nRiga As Integer = 0
     Dim nQuant As Decimal = 0
-    Dim nQuantGenerabili As Decimal = 0
     Dim nPrezzo As Decimal = 0
-    Dim nCausriga As Integer = 0
-    Dim TIPORK As String = ""
-    Dim SERIE As String = ""
-    Dim NUMDOC As Integer = 0
-    Dim flDlin2() As DataRow = Nothing
 
     Try
       Try
@@ -574,7 +551,6 @@ Public Class CLE15COFA
           nRiga = i + 1
           nQuant = NTSCDec(dtrArt.Item("tt_quant"))
           nPrezzo = NTSCDec(dtrArt.Item("tt_prezzo"))
-          nCausriga = nCodcausale
           '----------------------
           ' Inserisco una nuova riga sul dataset
           ' di riferimento

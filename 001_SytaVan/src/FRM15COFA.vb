@@ -256,10 +256,6 @@ Partial Public Class FRM15COFA
 #Region " gestione tooLbarButton click "
 
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
-        Dim Cldp As New CLE__CLDP
-        Dim cwhere As String = ""
-        Dim Ret As Object = Nothing
-
         Try
             'Esegue lo zoom
             Me.NTSCallStandardZoom()
