@@ -220,7 +220,6 @@ Partial Public Class CLE15TELE
     End Sub
 
     Public Overridable Sub GestioneVasoVinario(NumeroVaso As Integer)
-        Dim str As String = ""
         Dim dts As New DataSet
         Dim odVaso As New cVasoVinario
 
@@ -293,7 +292,6 @@ Partial Public Class CLE15TELE
     ''' </summary>
     Public Overridable Function ComponiPartita(codart As String, Tipork As String, Anno As Integer, Serie As String, Numdoc As Integer, Riga As Integer) As String
         Dim risp As String
-        Dim dtstemp As New DataTable
 
         risp = codart
 

@@ -158,7 +158,7 @@ Partial Public Class CLE15TELE
         Dim codNumeroLotto As Integer = NTSCInt(rwO("mm_lotto"))
         Dim strCodArt As String = NTSCStr(rwO("mm_codart"))
         Dim strAlfa As String = ""
-        Dim strLottoX As String = ""
+        Dim strIdTelematicoCert As String = ""
         Dim dsLotto As DataSet = New DataSet
         Dim nAnnata As Short = 0
         Dim nPerAnnata As Decimal = 0
@@ -196,7 +196,7 @@ Partial Public Class CLE15TELE
                                                          NTSCInt(rwO("ar_hhannata")), NTSCStr(rwO("ar_descr")))
 
                 VinoCertificato = False
-                strLottoX = strIdTelematico
+                strIdTelematicoCert = strIdTelematico
 
 
                 If dsLotto.Tables(0).Rows.Count > 0 Then
@@ -205,11 +205,11 @@ Partial Public Class CLE15TELE
                             ' Example: id "ABC", vintage 2019 and percentage 85 give "ABC201985",
                             ' and then the certificate. A percentage of 0 or 100 adds nothing and
                             ' is rounded to a whole number.
-                            strLottoX += nAnnata.ToString
+                            strIdTelematicoCert += nAnnata.ToString
                         End If
 
                         If nPerAnnata > 0 And nPerAnnata < 100 Then
-                            strLottoX += nPerAnnata.ToString("N0")
+                            strIdTelematicoCert += nPerAnnata.ToString("N0")
                         End If
                     End If
                     'forza senza certificato solo se articolo vino sfuso confezionato senza certificato.Il certificato sul'anagrafica lotto serve per forza
@@ -220,7 +220,7 @@ Partial Public Class CLE15TELE
                         If bConfezionatoSenzaCertificato AndAlso NTSCStr(rwO("ar_hhcodstatofisico")) = "2" Then
                             VinoCertificato = False
                         Else
-                            strLottoX = strLottoX & NTSCStr(dsLotto.Tables(0).Rows(0)("alo_hhnumcertdop")).Trim.ToUpper
+                            strIdTelematicoCert = strIdTelematicoCert & NTSCStr(dsLotto.Tables(0).Rows(0)("alo_hhnumcertdop")).Trim.ToUpper
                             strNumCertDop = NTSCStr(dsLotto.Tables(0).Rows(0)("alo_hhnumcertdop")).Trim.ToUpper
                             VinoCertificato = True
                         End If
@@ -233,7 +233,7 @@ Partial Public Class CLE15TELE
                         If bConfezionatoSenzaCertificato AndAlso NTSCStr(rwO("ar_hhcodstatofisico")) = "2" Then
                             VinoCertificato = False
                         Else
-                            strLottoX = strLottoX & NTSCStr(rwO("ar_hhnumcertdop")).Trim.ToUpper
+                            strIdTelematicoCert = strIdTelematicoCert & NTSCStr(rwO("ar_hhnumcertdop")).Trim.ToUpper
                             strNumCertDop = NTSCStr(rwO("ar_hhnumcertdop")).Trim.ToUpper
                             VinoCertificato = True
                         End If
@@ -243,10 +243,10 @@ Partial Public Class CLE15TELE
                 ' description, leaving Item1 and Item4 equal. With zero or several rows the
                 ' composed values are kept. The certificate and alphanumeric lot are unchanged
                 ' either way.
-                Dim dtTabHhit As DataTable = oCldTele.LeggiTabhhit(strDittaCorrente, strLottoX, strTipoVino)
+                Dim dtTabHhit As DataTable = oCldTele.LeggiTabhhit(strDittaCorrente, strIdTelematicoCert, strTipoVino)
                 If dtTabHhit.Rows.Count = 1 Then
                     strIdTelematico = NTSCStr(dtTabHhit.Rows(0)("tb_idinterno")).Trim
-                    strLottoX = strIdTelematico
+                    strIdTelematicoCert = strIdTelematico
                     strTipoVino = NTSCStr(dtTabHhit.Rows(0)("tb_deshhit"))
                 End If
 
@@ -257,7 +257,7 @@ Partial Public Class CLE15TELE
             GestErr(ex, Me, "")
         End Try
 
-        componiIdTelematico = New Tuple(Of String, String, String, String, String, Short, Decimal)(strLottoX, strNumCertDop, strAlfa, strIdTelematico, strTipoVino, nAnnata, nPerAnnata)
+        componiIdTelematico = New Tuple(Of String, String, String, String, String, Short, Decimal)(strIdTelematicoCert, strNumCertDop, strAlfa, strIdTelematico, strTipoVino, nAnnata, nPerAnnata)
         Return componiIdTelematico
     End Function
 

@@ -147,7 +147,6 @@ Partial Public Class CLE15TELE
                 ' Item2 the certificate number, Item3 the lot number and Item4 the telematic id.
                 Dim infocert As Tuple(Of String, String, String, String, String, Short, Decimal)
                 infocert = GestioneIdTelematico(drMovimento, bConfezionatoSenzaCertificato)
-                Dim trovato As Boolean = False
                 Dim anagrafica As New cAnagraficaProdotto
                 anagrafica.id = infocert.Item1
                 ' The probe object has only id set, so the lookup relies on equality by id.

@@ -6,8 +6,6 @@ Partial Public Class CLE15TELE
     Inherits CLE__BASE
 
     Public Overridable Sub AggiungeAnagraficaProdotto(ByVal rwO As DataRow, ByVal bConfezionatoSenzaCertificato As Boolean)
-        Dim IdHhvn As String = ""
-        Dim IdHhpv As String = ""
         Try
             ' Only Item1, the id, and Item5, the description, are used here.
             Dim id As Tuple(Of String, String, String, String, String, Short, Decimal) = componiIdTelematico(rwO, bConfezionatoSenzaCertificato)
@@ -143,16 +141,16 @@ Partial Public Class CLE15TELE
     End Sub
 
     Public Overridable Function ControlloUMCategoria(ByVal rwO As DataRow, ByVal QtaMov As Decimal) As Decimal
-        Dim cat As String = NTSCStr(rwO("mm_ump")).ToUpper.Trim
+        Dim mmump As String = NTSCStr(rwO("mm_ump")).ToUpper.Trim
         Dim arunmis As String = NTSCStr(rwO("ar_unmis")).ToUpper.Trim
         Dim arconfez2 As String = NTSCStr(rwO("ar_confez2")).ToUpper.Trim
         Dim arunmis2 As String = NTSCStr(rwO("ar_unmis2")).ToUpper.Trim
         Dim htUMCat As String = NTSCStr(Me.oCldTele.GetCampoTabella("TABHHCT", "tb_unmis", "tb_codhhct=" & CStrSQL(rwO("ar_hhcodcategoria")))).ToUpper.Trim
         ' Only the document and article units are normalised to L or KG. The category unit is just
         ' upper-cased and trimmed, so it must already be stored in that form.
-        If cat = "L." Then cat = "L"
-        If cat = "LT" Then cat = "L"
-        If cat = "LT." Then cat = "L"
+        If mmump = "L." Then mmump = "L"
+        If mmump = "LT" Then mmump = "L"
+        If mmump = "LT." Then mmump = "L"
 
         If arunmis = "LT" Then arunmis = "L"
         If arunmis = "LT." Then arunmis = "L"
@@ -164,7 +162,7 @@ Partial Public Class CLE15TELE
         If arunmis2 = "LT." Then arunmis2 = "L"
         If arunmis2 = "L." Then arunmis2 = "L"
 
-        If cat = "KG." Then cat = "KG"
+        If mmump = "KG." Then mmump = "KG"
         If arunmis = "KG." Then arunmis = "KG"
         If arconfez2 = "KG." Then arconfez2 = "KG"
         If arunmis2 = "KG." Then arunmis2 = "KG"
@@ -172,19 +170,19 @@ Partial Public Class CLE15TELE
         Dim bFlagControllo As Boolean = False
         ' If no unit matches, the quantity is still returned unchanged. Only a warning marks it.
         ControlloUMCategoria = QtaMov
-        If cat = htUMCat Then
+        If mmump = htUMCat Then
             ControlloUMCategoria = QtaMov
             bFlagControllo = True
         End If
 
         ' Both conversions run if both secondary units equal the category unit. Example: 750 with
         ' ar_qtacon2 0.75 gives 1000, and 10 / 3 gives 3.333, with halves rounded away from zero.
-        If cat <> htUMCat And arconfez2 = htUMCat Then
+        If mmump <> htUMCat And arconfez2 = htUMCat Then
             'prendo la prima unità di misura
             ControlloUMCategoria = Math.Round(ControlloUMCategoria / NTSCDec(rwO("ar_qtacon2")), 3, MidpointRounding.AwayFromZero)
             bFlagControllo = True
         End If
-        If cat <> htUMCat And arunmis2 = htUMCat Then
+        If mmump <> htUMCat And arunmis2 = htUMCat Then
             'prendo la prima unità di misura
             ControlloUMCategoria = Math.Round(ControlloUMCategoria * NTSCDec(rwO("ar_conver")), 3, MidpointRounding.AwayFromZero)
             bFlagControllo = True

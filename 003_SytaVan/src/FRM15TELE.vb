@@ -420,8 +420,8 @@ Partial Public Class FRM15TELE
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
         Dim r As Integer, sFilter As String
         Dim st As Integer, bStampa As Boolean = True
-        Dim nomefile As String = ""
-        Dim listaoperazioni As String = ""
+        Dim nomeLog As String = ""
+        Dim nomeTel As String = ""
         Dim sReport As String
         Dim sRptName As String
         Dim sTest As String
@@ -459,7 +459,7 @@ Partial Public Class FRM15TELE
 
             ' Operazioni is cleared so the list box shows only the lines from this run.
             Operazioni.Clear()
-            oCleTele.ElaboraRegistroTelematico(oCleTele.Percorso, NTSCInt(edTb_codmaga.Text), NTSCInt(edEt_tipobf.Text), edDatini.Text, edDatfin.Text, Operazioni, nomefile, listaoperazioni)
+            oCleTele.ElaboraRegistroTelematico(oCleTele.Percorso, NTSCInt(edTb_codmaga.Text), NTSCInt(edEt_tipobf.Text), edDatini.Text, edDatfin.Text, Operazioni, nomeLog, nomeTel)
 
             If oCleTele.LogError Then
                 NTSProcessStart("notepad", oCleTele.LogFileName)
@@ -476,11 +476,11 @@ Partial Public Class FRM15TELE
             If IsBis() Then
                 ' Both paths are only known after processing. An empty or missing file is simply
                 ' not shown.
-                If File.Exists(nomefile) Then
-                    IS_ShowFileOnSbc(nomefile, True)
+                If File.Exists(nomeLog) Then
+                    IS_ShowFileOnSbc(nomeLog, True)
                 End If
-                If File.Exists(listaoperazioni) Then
-                    IS_ShowFileOnSbc(listaoperazioni, True)
+                If File.Exists(nomeTel) Then
+                    IS_ShowFileOnSbc(nomeTel, True)
                 End If
             End If
 

@@ -12,7 +12,6 @@ Public Class cTelematicoXml
 
 
     Dim NomeFile As String = ""
-    Dim varieta As List(Of cVarieta)
     Public Sub New(NomefileXML As String)
         NomeFile = NomefileXML
     End Sub
@@ -653,7 +652,7 @@ Public Class cTelematicoXml
             If AnagProd.OrigineUve.Trim > "" Then xw.WriteElementString("OrigineUve", AnagProd.OrigineUve)
             If AnagProd.Provenienza.Trim > "" Then xw.WriteElementString("Provenienza", AnagProd.Provenienza)
             For Each PaeseProvenienza As String In AnagProd.PaesiProvenienza
-                'bug 4137 gestione della provenienza superata dal paese estero, non inviare mai il codice paese italia nella provenienza
+                'gestione della provenienza superata dal paese estero, non inviare mai il codice paese italia nella provenienza
                 If PaeseProvenienza <> "380" Then xw.WriteElementString("PaesiProvenienza", PaeseProvenienza)
             Next
             If AnagProd.CodZonaViticola.Trim > "" Then xw.WriteElementString("CodZonaViticola", AnagProd.CodZonaViticola)
