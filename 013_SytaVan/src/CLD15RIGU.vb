@@ -504,8 +504,6 @@ Public Class CLD15RIGU
 		Dim strSQL As String = ""
 		Dim nEsito As Integer
 
-		Dim NumeroRegistrazione As String = ""
-
 		Try
 			strSQL = "DELETE FROM movhhconf WHERE"
 

@@ -291,8 +291,8 @@ Public Class CLE15RIGU
     End Function
     '
     Public Overridable Function ApriDoc(ByVal strDitta As String, ByVal bNew As Boolean, ByVal nAnno As Integer, ByVal lCentro As Integer, ByVal lNumdoc As Integer, ByRef ds As DataSet) As Boolean
-        Dim bRet As Boolean = False, bTrovatoAbbinamento As Boolean = False, strCodart As String, NumMovimentoMadre As Integer = 0
-        Dim strDescrArt As String = "" : Dim strSelect As String = ""
+        Dim bRet As Boolean = False, bTrovatoAbbinamento As Boolean = False, strCodart As String
+        Dim strDescrArt As String = ""
         '
         Try
             ' La ditta corrente deve essere SEMPRE persistente, perchè inserita come parametro nella query di lettura ad apertura documento

@@ -197,7 +197,6 @@ Public Class FRM15RIGU
     Public Overridable Function Salva(ByVal nStampa As Integer, ByVal bAllowCancel As Boolean) As Boolean
         Dim ret As DialogResult
         Dim sAction As String = "U"
-        Dim bRet As Boolean = False
         Try
             ' Commits the value of the focused control before RecordIsChanged is checked.
             ValidaLastControl() 'PER ACQUISIRE CONTROLLO FOCUSATO 
@@ -251,9 +250,6 @@ Public Class FRM15RIGU
     Public Overridable Sub SetStato(ByVal nStato As Integer, ByVal bRicaricaGctlInStato1 As Boolean)
         Const STATO_BROWSE As Integer = 0
         Const STATO_EDIT As Integer = 1
-        Dim i As Integer = 0
-        Dim sKey As String = ""
-        Dim sName As String = ""
         Try
             ' Setta lo Stato del Form e abilita/disabilita i tool
             Select Case nStato
@@ -306,9 +302,6 @@ Public Class FRM15RIGU
         Dim strvettevento() As String
 
         Dim nCont As Integer = 0
-        Dim Cont_campi As Integer = 0
-        Dim sChiave As String = ""
-        Dim oEntyParam As CLE__CLDP = Nothing
         ' Each "|"-separated part is matched on its first 9 characters, and the grade is parsed
         ' from character 10 onward. This first pass runs before the IsMyThrowRemoteEvent check, so
         ' it is not filtered by it.
@@ -384,7 +377,7 @@ Public Class FRM15RIGU
                 Dim sReport1 As String = "BSVICONF.rpt"
                 Dim sFormula As String, aReportEsterni
                 Dim nPrintActiveReport As Integer
-                Dim i As Integer, j As Integer, n As Integer, sPar1 As String
+                Dim i As Integer, j As Integer, sPar1 As String
                 sPar1 = "Reports1"
                 ' Limits the report to rows of the current company.
                 sFormula = "{MOVHHCONF.codditt} = " + CStrSQL(DittaCorrente)
@@ -504,10 +497,6 @@ Public Class FRM15RIGU
 
     'inserite queste istruzioni nella creazione del codice da frames
     Public Overridable Sub tlbApri_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbApri.ItemClick
-        Dim vettKey() As String = Nothing
-        Dim j As Integer = 0
-        Dim strkey As String = ""
-        Dim dtChiave As New DataTable
         Try
             'PER ACQUISIRE CONTROLLO FOCUSATO
             If Not Salva(-1, False) Then Exit Sub
@@ -543,7 +532,6 @@ Public Class FRM15RIGU
     End Sub
 
     Public Overridable Sub tlb_Nuovo_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbNuovo.ItemClick
-        Dim nOldclie As Integer = 0
         Try
             If Not Salva(-1, False) Then Exit Sub
             Call Ripristina()
@@ -577,7 +565,6 @@ Public Class FRM15RIGU
     End Sub
 
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
-        Dim oParam As New CLE__CLDP
         Try
         Catch ex As Exception
             GestErr(ex, Me)

@@ -146,8 +146,6 @@ Partial Public Class FRM15SECO
 
     Public Overridable Sub FRM15SECO_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim sError As String = ""
-
         Try
 
             InitControls()
