@@ -70,7 +70,6 @@ Public Class CLD15DICA
             dtt = OpenRecordset(strSQL, CLE__APP.DBTIPO.DBAZI, Nothing)
             ScriviLogVuoti(strSQL, 0)
             Dim dataRow As DataRow
-            Dim i As Integer = 0
             Dim bExist As Boolean
             If dtt.Rows.Count = 1 Then
                 dataRow = ds.Tables("TESTORD").NewRow
@@ -122,7 +121,7 @@ Public Class CLD15DICA
     End Function
     '
     Public Overridable Function InitDsDistinta(ByVal strDitta As String, ByRef ds As DataSet) As Boolean
-        Dim bRet As Boolean = False, strSQL As String = "", strDescr As String = ""
+        Dim bRet As Boolean = False, strSQL As String = ""
 
         Try
             strSQL = "SELECT DISTINCT 'N' AS xx_flsel, 0 AS xx_sequenza, td_anno, td_serie, td_numord, td_datord, td_conto, '' AS xx_conto, td_totlordo, td_acuradi, td_hhprogdis, codditt, td_vettor, '' AS xx_vettor, td_totcoll, td_peso, td_pesonetto "

@@ -274,8 +274,8 @@ Public Class CLE15DICA
             ' Any real change to TESTORD also sets bSenuHasChanges.
             bSenuHasChanges = True
 
-            Dim thrd As New NTSEventArgs("GRIAGG", e.Column.Table.TableName & "§" & e.Column.ColumnName)
-            ThrowRemoteEvent(thrd)
+            Dim evnt As New NTSEventArgs("GRIAGG", e.Column.Table.TableName & "§" & e.Column.ColumnName)
+            ThrowRemoteEvent(evnt)
 
             e.Row.EndEdit()
             e.Row.EndEdit()
@@ -349,11 +349,11 @@ Public Class CLE15DICA
         'Locali
         Dim strSerie As String = ""
         Dim lConto As Integer = 0
-        Dim lIIArt As Integer = 0
+        Dim lCodCn As Integer = 0
         Dim lNumord As Integer = 0
-        Dim lRigord As Integer = 0
+        Dim lNumConf As Integer = 0
         Dim lAnno As Integer = 0
-        Dim lArticolo As Integer = 0
+        Dim lMista As Integer = 0
         Dim dtmDatord As Date = Nothing
         Dim strSQL As String = ""
         Dim strDescrCompleta As String = ""
@@ -702,19 +702,19 @@ Public Class CLE15DICA
 
                             ' tt_numconf groups order rows that share the same mo_note. The
                             ' counter goes up each time a non-null note differs from the previous
-                            ' one, and rows with a null note keep the current number. lRigord and
+                            ' one, and rows with a null note keep the current number. lNumConf and
                             ' strLogMistaArt are declared outside the order loop, so numbering
                             ' runs across all selected orders. A first row of an order whose note
                             ' equals the last note of the previous order joins that group.
                             If Not IsDBNull(.Item("mo_note")) AndAlso strLogMistaArt <> CLN__STD.NTSCStr(.Item("mo_note")) Then
-                                lRigord = lRigord + 1
+                                lNumConf = lNumConf + 1
                                 strLogMistaArt = CLN__STD.NTSCStr(.Item("mo_note"))
                             End If
 
                             ' tt_mista is 1 when the row has no mo_codhhcn and 2 when it has one.
                             ' ElaboraMista uses this to choose between "0" and the colli count in
                             ' the comparison key.
-                            lArticolo = If(CLN__STD.NTSCInt(.Item("mo_codhhcn")) = 0, 1, 2)
+                            lMista = If(CLN__STD.NTSCInt(.Item("mo_codhhcn")) = 0, 1, 2)
 
                             ' A non-numeric or null mo_note counts as "0". For example, note "12"
                             ' gives 12, and note "X" gives 0.
@@ -723,7 +723,7 @@ Public Class CLE15DICA
                             ' tt_codcn is mo_codhhcn when it is set. Otherwise it is the numeric
                             ' note from strNcnf, so a row with no code and a non-numeric note gets
                             ' 0.
-                            lIIArt = If(CLN__STD.NTSCInt(.Item("mo_codhhcn")) = 0, CLN__STD.NTSCInt(strNcnf), CLN__STD.NTSCInt(.Item("mo_codhhcn")))
+                            lCodCn = If(CLN__STD.NTSCInt(.Item("mo_codhhcn")) = 0, CLN__STD.NTSCInt(strNcnf), CLN__STD.NTSCInt(.Item("mo_codhhcn")))
 
                             'Leggo il peso teorico
                             strSQL = String.Format("SELECT ar_pesolor FROM ARTICO WHERE codditt = {0} AND ar_codart = {1}", _
@@ -742,11 +742,11 @@ Public Class CLE15DICA
                                                        CLN__STD.CDblSQL(CLN__STD.NTSCDec(.Item("mo_colli"))), _
                                                        CLN__STD.CDblSQL(CLN__STD.NTSCDec(.Item("mo_quant"))), _
                                                        CLN__STD.CDblSQL(decPesoTeorico * CLN__STD.NTSCDec(.Item("mo_quant"))), _
-                                                       lArticolo, _
-                                                       lIIArt, _
+                                                       lMista, _
+                                                       lCodCn, _
                                                        CLN__STD.CStrSQL(CLN__STD.NTSCStr(row.Item("td_acuradi"))), _
                                                        CLN__STD.NTSCInt(row.Item("td_vettor")), _
-                                                       lRigord)
+                                                       lNumConf)
                             'eseguo la query
                             lRisultato = oCldDica.Execute(strSQL, , dbConn)
 
@@ -785,9 +785,9 @@ Public Class CLE15DICA
 
                     ' Orders left unselected in the grid lose any previous assignment on a
                     ' definitive print.
-                    For Each rowTESTENE As DataRow In dsShared.Tables("TESTORD").Select("xx_flsel = 'N'")
+                    For Each rowTestord As DataRow In dsShared.Tables("TESTORD").Select("xx_flsel = 'N'")
 
-                        With rowTESTENE
+                        With rowTestord
 
                             strSQL = "UPDATE TESTORD SET td_hhprogdis = 0"
                             strSQL = strSQL + String.Format(" WHERE codditt = {0} AND td_tipork= 'R' AND td_anno = {1} AND td_serie = {2} AND td_numord = {3}", _
@@ -2183,7 +2183,6 @@ Public Class CLE15DICA
 
         Dim dtrAggSenu() As DataRow
         Dim dtrSenu() As DataRow
-        Dim strcriterio As String = ""
         Dim lConta As Integer = 0
 
 
@@ -2371,8 +2370,8 @@ Public Class CLE15DICA
 
             bSenuHasChanges = True
 
-            Dim thrd As New NTSEventArgs("GRIAGG", e.Column.Table.TableName & "§" & e.Column.ColumnName)
-            ThrowRemoteEvent(thrd)
+            Dim evnt As New NTSEventArgs("GRIAGG", e.Column.Table.TableName & "§" & e.Column.ColumnName)
+            ThrowRemoteEvent(evnt)
 
             e.Row.EndEdit()
             e.Row.EndEdit()

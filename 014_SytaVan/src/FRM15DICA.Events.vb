@@ -79,8 +79,6 @@ Partial Public Class FRM15DICA
     Public Overridable Sub tlbApri_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbApri.ItemClick
         Dim iNumDist As Integer, iAnnoDist As Integer
 
-        Dim dtb As New DataTable
-
         Try
             ' Number and year are read before saving and changing state, because those steps and
             ' the last control's validation can overwrite the fields.
@@ -334,8 +332,6 @@ Partial Public Class FRM15DICA
     End Sub
 
     Public Overridable Sub tlbNuovo_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbNuovo.ItemClick
-        Dim iAnnoDist As Integer = 0
-
         Dim oFrm15DICN As FRM15DICN = Nothing
 
         Try
@@ -565,9 +561,6 @@ Partial Public Class FRM15DICA
     Public Overridable Sub SelezionaOrdini(ByVal strTipo As String)
         Dim i As Integer = 0
         Dim ocDCA As New CLE__CLDP
-        Dim decImpegnoOrd As Decimal = 0
-        Dim strSubCdg As String = ""
-        Dim iSecondLevel As Integer = 0
 
         Try
             'Azzero la variabile che gestisce lo zoom, per non passare valori di ritorno nel caso successivo.

@@ -17,7 +17,6 @@ Partial Public Class FRM15DICA
 
     Dim i As Integer
     Dim j As Integer
-    Dim PrevNumSottoConto As String = ""
     Dim sDisc As String
 
     Dim sImb As String = "BSVICONF.rpt"

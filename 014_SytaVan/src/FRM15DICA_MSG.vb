@@ -240,7 +240,6 @@ Partial Public Class FRM15DICA
 
         Dim risp As DialogResult
         Dim sStato As String = "U"
-        Dim bOk As Boolean = False
 
         Try
 
@@ -375,10 +374,6 @@ Partial Public Class FRM15DICA
 
     Public Overridable Sub SetStato(ByVal nStato As Integer, ByVal bRicaricaGctlInStato1 As Boolean)
 
-        Dim i As Integer = 0
-        Dim sScriptInit As String = ""
-        Dim sScriptBind As String = ""
-
         Try
 
             Select Case nStato
@@ -475,9 +470,6 @@ Partial Public Class FRM15DICA
     ' gestisco gli eventi scatenati dalla entity
     Public Overrides Sub GestisciEventiEntity(ByVal sender As Object, ByRef e As NTSEventArgs)
         Dim nIndice As Integer = 0
-        Dim nServer As Integer = 0
-        Dim sScript As String = ""
-        Dim oParams As CLE__CLDP = Nothing
 
 
         ' Events come as one string of "|"-separated entries, each opening with a 10-character

@@ -5,7 +5,6 @@ Partial Public Class FRM15DICN
     Inherits SytaVan.FRM__CHIL
 
     Public Overridable Sub FRM15SECO_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
-        Dim sErrore As String = ""
         Try
             'settaggio dei controlli
             InitControls()
