@@ -31,7 +31,6 @@ Public Class CLE15ANCO
 
   Public Overrides Function Salva(bDelete As Boolean) As Boolean
     Dim bRet As Boolean = False
-    Dim s As String = ""
     Try
       ' The grower record is written first, and the plots are written only if that succeeds.
       ' bHasChanges is cleared only when both writes succeed, so a failed save leaves the form
@@ -56,8 +55,6 @@ Public Class CLE15ANCO
   ''' swallowed, and the function returns False.
   ''' </summary>
   Public Overridable Function RecordRipristina(nRow As Integer, strFilter As String) As Boolean
-    Dim r As DataRow = Nothing
-    Dim dr As DataRow() = Nothing
     Try
       Dim rwDato() As DataRow = dsShared.Tables("TABHHVISO").Select(strFilter)
       rwDato(nRow).RejectChanges()
@@ -226,8 +223,6 @@ Public Class CLE15ANCO
   ''' </summary>
   Public Overridable Sub VignetiOnAddNewRow(sender As Object, e As System.Data.DataColumnChangeEventArgs)
     Dim r As DataRow = Nothing
-    Dim dr As DataRow() = Nothing
-    Dim s As String = ""
     Dim pr As Integer = 0
 
     Try
@@ -424,9 +419,6 @@ Public Class CLE15ANCO
   End Sub
 
   Public Overridable Sub BeforeColUpdateVIGNETI_vs_supvitata(sender As Object, e As System.Data.DataColumnChangeEventArgs)
-    Dim str As String = ""
-    Dim dt As New DataTable
-
     Try
       ' Areas are compared as integers through NTSCInt. The planted area may equal the total area
       ' but not exceed it. On a breach the current value is kept.
@@ -439,15 +431,10 @@ Public Class CLE15ANCO
 
     Catch ex As Exception
       GestErr(ex, Me, "")
-    Finally
-      dt.Clear()
     End Try
   End Sub
 
   Public Overridable Sub BeforeColUpdateVIGNETI_vs_supdoc(sender As Object, e As System.Data.DataColumnChangeEventArgs)
-    Dim str As String = ""
-    Dim dt As New DataTable
-
     Try
       ' The DOC area is bounded by the planted area the row already holds.
       If NTSCInt(e.ProposedValue) > NTSCInt(e.Row.Item("vs_supvitata")) Then
@@ -459,14 +446,11 @@ Public Class CLE15ANCO
 
     Catch ex As Exception
       GestErr(ex, Me, "")
-    Finally
-      dt.Clear()
     End Try
   End Sub
 
   Public Overridable Sub BeforeColUpdateVIGNETI_vs_istat(sender As Object, e As System.Data.DataColumnChangeEventArgs)
     Dim str As String = ""
-    Dim dt As New DataTable
 
     Try
       If e.ProposedValue.ToString() <> e.ProposedValue.ToString.ToUpper() Then e.ProposedValue = e.ProposedValue.ToString.ToUpper()
@@ -486,8 +470,6 @@ Public Class CLE15ANCO
 
     Catch ex As Exception
       GestErr(ex, Me, "")
-    Finally
-      dt.Clear()
     End Try
   End Sub
 
@@ -808,8 +790,6 @@ Public Class CLE15ANCO
   End Sub
 
   Public Overridable Sub AfterColUpdateVIGNETI_vs_produttivo(sender As Object, e As System.Data.DataColumnChangeEventArgs)
-    Dim str As String = ""
-
     Try
       AggiornaTotaleUVE()
 
@@ -875,8 +855,6 @@ Public Class CLE15ANCO
   End Sub
 
   Public Overridable Sub AfterColUpdateVIGNETI_vs_suptotale(sender As Object, e As System.Data.DataColumnChangeEventArgs)
-    Dim str As String = ""
-
     Try
       AggiornaTotaleUVE()
 
@@ -886,8 +864,6 @@ Public Class CLE15ANCO
   End Sub
 
   Public Overridable Sub AfterColUpdateVIGNETI_vs_supvitata(sender As Object, e As System.Data.DataColumnChangeEventArgs)
-    Dim str As String = ""
-
     Try
 
       ' A DOC area already set follows the new planted area, while a zero DOC area stays zero. The
@@ -1061,7 +1037,6 @@ Public Class CLE15ANCO
   ''' Always passes. Derived classes override it to add checks before saving.
   ''' </summary>
   Public Overrides Function TestPreSalva() As Boolean    'Controlli prima di salvare, eseguibili da derivate
-    Dim i As Integer = 0
     Try
       Return True
     Catch ex As Exception

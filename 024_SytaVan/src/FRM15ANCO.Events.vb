@@ -69,7 +69,6 @@ Partial Public Class FRM15ANCO
 
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         Try
-            Dim oCleZoom As New CLE__CLDP
             Me.NTSCallStandardZoom()
         Catch ex As Exception
             GestErr(ex, Me, "")
@@ -128,7 +127,6 @@ Partial Public Class FRM15ANCO
     ''' </summary>
     Public Overridable Sub tlbRecordCancella_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordCancella.ItemClick
         Dim drow As DataRow = Nothing
-        Dim iposition As Integer = 0
 
         Try
             If grvVigneti.Focused = False Then
@@ -136,7 +134,6 @@ Partial Public Class FRM15ANCO
                 Return
             End If
             Cursor = Cursors.WaitCursor
-            iposition = dcVigneti.Position
             If grvVigneti.NTSDeleteRigaCorrente(dcVigneti, True, drow) Then
                 oCleAnco.AggiornaTotaleUVE()
                 grvVigneti.LeftCoord = 0
@@ -457,7 +454,7 @@ Partial Public Class FRM15ANCO
     ''' </summary>
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
         Dim CrpeArg As Object = Nothing
-        Dim SubRep As Integer = 0
+        Dim nRet As Integer = 0
         Dim SelFormula As String = ""
         Dim nI As Integer
 
@@ -537,8 +534,8 @@ Partial Public Class FRM15ANCO
             ' the formula text that gets combined with SelFormula. Each entry gets the same filter
             ' and is run.
             For nI = LBound(CrpeArg, 2) To UBound(CrpeArg, 2)
-                SubRep = oMenu.PESetSelectionFormula(NTSCInt(CrpeArg(0, nI)), CrpeResolveFormula(Me, CStr(CrpeArg(2, nI)), SelFormula))
-                SubRep = oMenu.ReportPEVai(NTSCInt(CrpeArg(0, nI)))
+                nRet = oMenu.PESetSelectionFormula(NTSCInt(CrpeArg(0, nI)), CrpeResolveFormula(Me, CStr(CrpeArg(2, nI)), SelFormula))
+                nRet = oMenu.ReportPEVai(NTSCInt(CrpeArg(0, nI)))
             Next nI
 
         Catch ex As Exception
@@ -558,7 +555,7 @@ Partial Public Class FRM15ANCO
     ''' </summary>
     Public Overridable Sub StampaElenco(ByVal nDestin As Integer)
         Dim CrpeArg As Object
-        Dim SubRep As Integer = 0
+        Dim nRet As Integer = 0
         Dim SelFormula As String = ""
 
         Try
@@ -572,8 +569,8 @@ Partial Public Class FRM15ANCO
 
             Dim nI As Integer
             For nI = LBound(CrpeArg, 2) To UBound(CrpeArg, 2)
-                SubRep = oMenu.PESetSelectionFormula(NTSCInt(CrpeArg(0, nI)), CrpeResolveFormula(Me, CStr(CrpeArg(2, nI)), SelFormula))
-                SubRep = oMenu.ReportPEVai(NTSCInt(CrpeArg(0, nI)))
+                nRet = oMenu.PESetSelectionFormula(NTSCInt(CrpeArg(0, nI)), CrpeResolveFormula(Me, CStr(CrpeArg(2, nI)), SelFormula))
+                nRet = oMenu.ReportPEVai(NTSCInt(CrpeArg(0, nI)))
             Next nI
 
         Catch ex As Exception

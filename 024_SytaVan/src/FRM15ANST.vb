@@ -114,7 +114,6 @@ Partial Public Class FRM15ANST
 
 
     Public Overridable Sub FRM15ANST_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Dim ctlCtrl As Control = Nothing
         Try 'Protected
             'gestione vista di zoom
             If e.KeyCode = Keys.F5 And e.Control = False And e.Alt = False And e.Shift = False Then
@@ -130,7 +129,6 @@ Partial Public Class FRM15ANST
     Public Overridable Sub Zoom()
 
         Dim ctlFocus As Control = Nothing
-        Dim ZSC As New CLE__CLDP
 
         Try 'Protected
 
