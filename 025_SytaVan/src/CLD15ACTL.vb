@@ -158,7 +158,6 @@ Public Class CLD15ACTL
         Dim ret As Boolean
         Dim ciSonoSegnalazioni As Boolean = False
         Dim IDProc As Integer = 0
-        Dim idx As Integer = 0
 
         Try
             If NomeFile > "" Then
@@ -199,9 +198,7 @@ Public Class CLD15ACTL
         Dim ris As Boolean = True
         Dim strSQL As String = ""
         Dim dtMovimenti As New DataTable
-        Dim rwDest As DataTable = New DataTable
         Dim rwS As Stampe
-        Dim dtRighe As DataTable = New DataTable
         Dim numero_campo_1 As Integer = 0
         Dim numero_riga As Integer = 0
         Dim numero_pannello As Integer = 0
@@ -211,7 +208,6 @@ Public Class CLD15ACTL
         Dim tipoprec As String = ""
         Dim DocPrec As Integer = 0
         Dim quantitaPrincipale As Decimal = 0
-        Dim rwArt As DataTable = New DataTable
         Dim AziendaPiva As String = ""
         Dim aziendaCodFisc As String = ""
         Dim contoAzienda As Boolean = False
@@ -683,49 +679,47 @@ Public Class CLD15ACTL
                         myOp.Prodotto = New List(Of cProdotto)
                     End If
 
-                    Dim op As New cProdotto
-                    op.Articolo = anagraPr
-                    op.Posizione = numero_pannello
-                    op.Quantita = quantitaPrincipale
-                    op.Colli = qtacolli
-                    op.QuantitaLogistica = QuantitaInBottiglie(rwO).Item1
+                    Dim prodOp As New cProdotto
+                    prodOp.Articolo = anagraPr
+                    prodOp.Posizione = numero_pannello
+                    prodOp.Quantita = quantitaPrincipale
+                    prodOp.Colli = qtacolli
+                    prodOp.QuantitaLogistica = QuantitaInBottiglie(rwO).Item1
                     ' Articles of the OLI family under GALLEFEN report tm_pesonetto as both the
                     ' quantity and the logistic quantity.
                     If CLN__STD.NTSCStr(rwO("ar_famprod")) = "OLI" AndAlso DatiElab.NomeAzienda = "GALLEFEN" Then
-                        op.QuantitaLogistica = CLN__STD.NTSCDec(rwO("tm_pesonetto"))
-                        op.Quantita = CLN__STD.NTSCDec(rwO("tm_pesonetto"))
+                        prodOp.QuantitaLogistica = CLN__STD.NTSCDec(rwO("tm_pesonetto"))
+                        prodOp.Quantita = CLN__STD.NTSCDec(rwO("tm_pesonetto"))
                     End If
                     ' BELMEFEN derives both quantities from packs. The logistic quantity is colli
                     ' × pieces per pack, and the quantity is colli × unit weight × pieces per
                     ' pack. Example: 3 packs of 12 pieces weighing 0.5 give 36 and 18.
                     If DatiElab.NomeAzienda = "BELMEFEN" Then
-                        op.QuantitaLogistica = CLN__STD.NTSCDec(rwO("mm_colli")) * CLN__STD.NTSCDec(rwO(DatiElab.CampoArticoloPezziConf))
-                        op.Quantita = CLN__STD.NTSCDec(rwO("mm_colli")) * CLN__STD.NTSCDec(rwO(DatiElab.CampoArticoloPeso)) * CLN__STD.NTSCDec(rwO(DatiElab.CampoArticoloPezziConf))
+                        prodOp.QuantitaLogistica = CLN__STD.NTSCDec(rwO("mm_colli")) * CLN__STD.NTSCDec(rwO(DatiElab.CampoArticoloPezziConf))
+                        prodOp.Quantita = CLN__STD.NTSCDec(rwO("mm_colli")) * CLN__STD.NTSCDec(rwO(DatiElab.CampoArticoloPeso)) * CLN__STD.NTSCDec(rwO(DatiElab.CampoArticoloPezziConf))
                     End If
                     'PER ALCOPP VERIFICA SE TUTTI GLI ARTICOLI PRESENTI HANNO IL GRADO ALCOLICO 
                     If DatiElab.TipoDeposito = "ALCOPP" AndAlso DatiElab.NomeAzienda <> "ZENVETO" Then
-                        op.LitriIdrati = CLN__STD.NTSCDec(rwO("mm_misura1"))
-                        op.LitriAnidri = CLN__STD.NTSCDec(rwO("mm_misura2"))
+                        prodOp.LitriIdrati = CLN__STD.NTSCDec(rwO("mm_misura1"))
+                        prodOp.LitriAnidri = CLN__STD.NTSCDec(rwO("mm_misura2"))
                     End If
                     'PER ZENVETO VANNO LE MISURE 1 e 2; CON RIFERIMENTO LA POSIZIONE E' LA RIGA
                     If DatiElab.NomeAzienda = "ZENVETO" Then
                         ' ZENVETO with tm_riferim filled, and ALCOPP with an ARC number, use the
                         ' document row number as the position instead of numero_pannello.
-                        op.LitriIdrati = CLN__STD.NTSCDec(rwO("mm_misura1"))
-                        op.LitriAnidri = CLN__STD.NTSCDec(rwO("mm_misura2"))
+                        prodOp.LitriIdrati = CLN__STD.NTSCDec(rwO("mm_misura1"))
+                        prodOp.LitriAnidri = CLN__STD.NTSCDec(rwO("mm_misura2"))
                         If CLN__STD.NTSCStr(rwO("tm_riferim")).Trim > "" Then
-                            op.Posizione = CLN__STD.NTSCInt(rwO("mm_riga"))
+                            prodOp.Posizione = CLN__STD.NTSCInt(rwO("mm_riga"))
                         End If
                     End If
                     ' pe ALCOPP la posizione e riga
                     If DatiElab.TipoDeposito = "ALCOPP" Then
                         If CLN__STD.NTSCStr(rwO("tm_hhnumeroarc")).Trim > "" Then
-                            op.Posizione = CLN__STD.NTSCInt(rwO("mm_riga"))
+                            prodOp.Posizione = CLN__STD.NTSCInt(rwO("mm_riga"))
                         End If
                     End If
-                    Dim prodottoaggiunto As Boolean = False
-                    myOp.Prodotto.Add(op)
-                    prodottoaggiunto = True
+                    myOp.Prodotto.Add(prodOp)
                     If newOP Then
                         Me.Operazioni.Add(myOp)
                     End If
@@ -931,9 +925,6 @@ Public Class CLD15ACTL
     ''' ZENVETO, BELVEZO, BELMEFEN OLLUDA and ALCOMB settings win over the defaults.
     ''' </summary>
     Public Overridable Sub AggiungeAnagraficaProdotto(ByVal rwO As DataRow, ByVal strDitta As String, TipoArt As String)
-        Dim cpa As String = ""
-        Dim ncp As String = ""
-
         Dim tupla As Tuple(Of String, String, String, String, String, Short, Decimal) = Me.componiIdTelematico(rwO, strDitta)
 
         Dim ap As New cAnagraficaProdotto
@@ -1504,14 +1495,10 @@ Public Class CLD15ACTL
     ''' </summary>
     Public Overridable Function componiIdTelematico(ByVal rwO As DataRow, ByVal strDitta As String, ByRef VinoCertificato As Boolean) As Tuple(Of String, String, String, String, String, Short, Decimal)
         Dim sID As String = CLN__STD.NTSCStr(rwO("ar_codart"))
-        Dim annata As String = ""
-        Dim annat As Integer = 0
         Dim CodiceProdotto As String = CLN__STD.NTSCStr(rwO("mm_codart"))
-        Dim CodDopIgp As String = ""
         Dim strCommodity As String = ""
         Dim strNumCertificato As String = ""
         Dim strNumPartita As String = ""
-        Dim rwCert As DataTable = New DataTable
         Dim strXFineRiga As Short = 0
         Dim quantitaPrincipale As Decimal
 
@@ -1562,8 +1549,6 @@ Public Class CLD15ACTL
     ''' Example: "A1", "T", 1, "X ", 7 and 3 give "A1T1X_7_3".
     ''' </summary>
     Public Overridable Function ComponiPartita(ByVal codart As String, ByVal Tipork As String, ByVal Anno As Integer, ByVal Serie As String, ByVal Numdoc As Integer, ByVal Riga As Integer) As String
-        Dim strSQL As String = ""
-        Dim dtLot As New DataTable
         ComponiPartita = codart
         Try
             ComponiPartita &= Tipork & Anno.ToString & Serie.Trim & "_" & Numdoc.ToString & "_" & Riga.ToString

@@ -4,13 +4,6 @@ Partial Public Class FRM15ACTL
   Inherits FRM__CHIL
 
   Public Overridable Sub Apri()
-    Dim sTipoDocu As String = ""
-    Dim sMvAlfadocu As String = ""
-    Dim sFiltro() As String = Nothing
-    Dim nMvNumdocu As Integer = 0
-    Dim sMsgErr As String = ""
-
-    Dim oTabData As New DataTable()
     Try
       ' The series is upper-cased before the lookup, and an empty series is replaced by a single
       ' space. The change handler is detached around that assignment so that setting the text

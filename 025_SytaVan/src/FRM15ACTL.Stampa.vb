@@ -6,7 +6,6 @@ Partial Public Class FRM15ACTL
   Inherits FRM__CHIL
 
 	Public Overridable Sub tlbZoom_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
-		Dim oControl As Control = Nothing
 		Dim oParam As CLE__CLDP = New CLE__CLDP
 		Dim strAppo As String
 		Try
@@ -186,17 +185,9 @@ Partial Public Class FRM15ACTL
   End Sub
 
   Public Overridable Sub Stampa(ByVal nDestin As Integer)
-    Dim nRet As Integer = 0
-    Dim strSelect As String = ""
-    Dim nCopie As Integer = 0
     Dim strNomeFile As String = ""
     Dim strNomeRpt As String = ""
-    Dim strTitolo As String = ""
-    Dim strTitolo1 As String = ""
-    Dim strTitolo2 As String = ""
     Dim strTitolo3 As String = ""
-    Dim bSort As Boolean = False
-    Dim nCurInitPage As Integer = 0
     Dim strNomeFilePDF As String = ""
     Dim strNomeFileCSV As String = ""
     ' ________________________________________________________ MARK end Dichiarazione Locali
@@ -275,15 +266,8 @@ Partial Public Class FRM15ACTL
 
     Dim nRet As Integer = 0
     Dim strSelect As String = ""
-    Dim nCopie As Integer = 0
     Dim strNomeFile As String = ""
     Dim strNomeRpt As String = ""
-    Dim strTitolo As String = ""
-    Dim strTitolo1 As String = ""
-    Dim strTitolo2 As String = ""
-    Dim strTitolo3 As String = ""
-    Dim bSort As Boolean = False
-    Dim nCurInitPage As Integer = 0
     Dim xMatrice
     ' ________________________________________________________ MARK end Dichiarazione Locali
 

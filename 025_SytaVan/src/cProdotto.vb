@@ -14,8 +14,6 @@ Public Class cProdotto
     Public Property PosizioneReale As Integer
 
     Public Overloads Function Equals(other As cProdotto) As Boolean Implements IEquatable(Of cProdotto).Equals
-        Dim ris As Boolean = True
-
-        Return ris
+        Return True
     End Function
 End Class

@@ -27,7 +27,6 @@ Public Class cTelematicoXml
     ''' EstraeElemento, so validation must run on the file this instance produced.
     ''' </summary>
     Private ReadOnly NomeFile As String = ""
-    Private ReadOnly varieta As List(Of cVarieta)
 
     Public Sub New(ByVal NomefileXML As String)
         NomeFile = NomefileXML
@@ -688,8 +687,6 @@ Public Class cTelematicoXml
     ''' TIPOBIRRA. Descrizione must not be Nothing, since Trim is called on it.
     ''' </summary>
     Private Sub ScriveAnagraficaProdotto(ByVal xw As XmlWriter, NomeElemento As String, ByVal AnagProd As cAnagraficaProdotto)
-        Dim codicevarieta As String = ""
-
         Try
 
             xw.WriteStartElement(NomeElemento)
