@@ -182,11 +182,7 @@ Public Class CLFVEFDIN
         Dim dttVuoti As DataTable = New DataTable
 
         Dim i As Integer
-        Dim Indice As Integer = 0
         Dim prezzoArt As Decimal = 0
-        Dim pesoArt As Decimal = 0
-        Dim dDecPrzvuoto As Integer = 0
-        Dim strTestMetodoClienteAutoVuoti As String = "N"
 
         Try
 
@@ -204,9 +200,6 @@ Public Class CLFVEFDIN
                 For Each dtrVuoti As DataRow In dttVuoti.Rows
 
                     prezzoArt = 0
-                    pesoArt = 0
-                    dDecPrzvuoto = 0
-                    strTestMetodoClienteAutoVuoti = "N"
 
                     ' Reads the customer record again for each balance row. Only charged customers
                     ' get a price; others keep 0.
