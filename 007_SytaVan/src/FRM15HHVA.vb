@@ -319,12 +319,6 @@ Public Class FRM15HHVA
     End Sub
 
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
-
-        ' Dichiarazione delle Variabili
-        Dim clsParams As New CLE__CLDP
-        Dim strSQLWhere As String = ""
-        Dim g_oDatasetToZoom As Object = Nothing
-
         Try
             Call NTSCallStandardZoom()
 
