@@ -116,7 +116,7 @@ Partial Public Class FRM15RVUO
             CLN__STD.GestErr(ex, Me)
         End Try
     End Sub
-    Private Sub eDaConto_Validated(sender As Object, e As System.EventArgs) Handles edAConto.Validating
+    Private Sub edAConto_Validated(sender As Object, e As System.EventArgs) Handles edAConto.Validating
         Dim sDescr As String = ""
         Dim sErrore As String = ""
         Try
@@ -158,7 +158,7 @@ Partial Public Class FRM15RVUO
             CLN__STD.GestErr(ex, Me)
         End Try
     End Sub
-    Private Sub eDaCodart_Validated(sender As Object, e As System.EventArgs) Handles edACodart.Validating
+    Private Sub edACodart_Validated(sender As Object, e As System.EventArgs) Handles edACodart.Validating
         Dim sDescr As String = ""
         Dim sErrore As String = ""
         Try
@@ -350,11 +350,8 @@ Partial Public Class FRM15RVUO
         Dim sRPT As String = ""
         Dim sProvadef As String = ""
         Dim sDescrizione As String = ""
-        Dim sModulo As String = ""
-        Dim sNumdoc As String = ""
         Try
             ValidaLastControl()
-            sModulo = " "
             lbStatus.Text = ""
             sFormula = ""
             Select Case cbTipoStampa.SelectedIndex
