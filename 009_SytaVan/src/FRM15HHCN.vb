@@ -280,10 +280,6 @@ Public Class FRM15HHCN
     End Sub
 
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
-        Dim oCleParam As New CLE__CLDP
-        Dim strReturn As String = ""
-        Dim nRet As Object = Nothing
-
         Try
             NTSCallStandardZoom()
         Catch ex As Exception
