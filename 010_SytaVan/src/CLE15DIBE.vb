@@ -201,7 +201,6 @@ Public Class CLE15DIBE
         End Try
     End Sub
     Public Overrides Sub BeforeColUpdate(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
-        Dim strApp As String = ""
         Try
             Dim ValNew As String = e.ProposedValue.ToString
             ' When the proposed value equals the current one, the column name is queued in
@@ -226,7 +225,6 @@ Public Class CLE15DIBE
         End Try
     End Sub
     Public Overridable Sub BeforeColUpdate_tb_coddibe(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
-        Dim strApp As String = ""
         Try
             Dim dRows() As DataRow
             ' Searches every current row of the table, so any row already holding the proposed
