@@ -89,7 +89,7 @@ Partial Public Class FRM15SCON
         ' The entity is created from BN15SCON/BE15SCON. On failure, Init returns False and the
         ' form is not usable.
         If Not CLN__STD.NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BN15SCON", "BE15SCON", oTmp, sErrore) Then
-            oApp.MsgBoxErr(oApp.Tr(Me, 127791222114375121, "ERRORE in fase di creazione Entity:" & Chr(13) & Chr(10) & "|" & sErrore & "|"))
+            oApp.MsgBoxErr(oApp.Tr(Me, 127791222114375121, "ERRORE in fase di creazione Entity:" & vbCrLf & "|" & sErrore & "|"))
             Return False
         End If
 
@@ -276,10 +276,6 @@ Partial Public Class FRM15SCON
     ''' <remarks></remarks>
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
 
-        Dim oZoomParams As New CLE__CLDP
-        Dim sFiltri As String = ""
-        Dim oValore As Object = Nothing
-
         Try
 
             NTSCallStandardZoom()
@@ -364,7 +360,7 @@ Partial Public Class FRM15SCON
     ''' <remarks></remarks>
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
 
-        Dim ArrayListRpt As Object
+        Dim oRpt As Object
         Dim nStatusReport As Integer = 0
         Dim cFormula As String = ""
 
@@ -444,40 +440,40 @@ Partial Public Class FRM15SCON
 
             End If
 
-            ArrayListRpt = oMenu.ReportPEInit(DittaCorrente, Me, "BS15SCON", cCartella, " ", 0, nDestin, cRPT, False, cTitolo, False)
+            oRpt = oMenu.ReportPEInit(DittaCorrente, Me, "BS15SCON", cCartella, " ", 0, nDestin, cRPT, False, cTitolo, False)
 
             ' Nothing comes back when report initialisation gives no reports, and then nothing is
             ' printed.
-            If ArrayListRpt Is Nothing Then Exit Sub
+            If oRpt Is Nothing Then Exit Sub
 
             ' Row 0 of each column holds the report handle and row 2 is passed to
             ' CrpeResolveFormula. Columns start at 1, so column 0 is never treated as a report.
             ' Every report in the set gets the same selection formula and parameters.
-            For nIndRpt As Integer = 1 To UBound(CType(ArrayListRpt, Array), 2)
-                nStatusReport = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(CType(ArrayListRpt, Array).GetValue(0, nIndRpt)), CrpeResolveFormula(Me, CType(ArrayListRpt, Array).GetValue(2, nIndRpt), cFormula))
+            For nIndRpt As Integer = 1 To UBound(CType(oRpt, Array), 2)
+                nStatusReport = oMenu.PESetSelectionFormula(CLN__STD.NTSCInt(CType(oRpt, Array).GetValue(0, nIndRpt)), CrpeResolveFormula(Me, CType(oRpt, Array).GetValue(2, nIndRpt), cFormula))
 
                 ' The price is passed through CDblSQL so the decimal separator suits the formula
                 ' text.
-                nStatusReport = oMenu.PESetFormula(CLN__STD.NTSCInt(CType(ArrayListRpt, Array).GetValue(0, nIndRpt)), "PREZZOUVA", CLN__STD.CDblSQL(edPrezzoUva.Text))
+                nStatusReport = oMenu.PESetFormula(CLN__STD.NTSCInt(CType(oRpt, Array).GetValue(0, nIndRpt)), "PREZZOUVA", CLN__STD.CDblSQL(edPrezzoUva.Text))
                 ' Formula values are report syntax, so the flag is passed as the literal 'S' or
                 ' 'N' with its quotes.
-                nStatusReport = oMenu.PESetFormula(CLN__STD.NTSCInt(CType(ArrayListRpt, Array).GetValue(0, nIndRpt)), "VALOREMONTEGRADI", IIf(ckValoreMontegradi.Checked, "'S'", "'N'").ToString)
+                nStatusReport = oMenu.PESetFormula(CLN__STD.NTSCInt(CType(oRpt, Array).GetValue(0, nIndRpt)), "VALOREMONTEGRADI", IIf(ckValoreMontegradi.Checked, "'S'", "'N'").ToString)
                 If cbTipoStampa.SelectedIndex = 4 Then
 
                     ' PROGRIGA goes to the report as a quoted string holding one less than the
                     ' entered number, but never below 0. For example, 25 becomes '24', while 1 and
                     ' 0 both become '0'.
                     If CLN__STD.NTSCInt(edProgriga.Text) = 0 Then
-                        nStatusReport = oMenu.PESetFormula(CLN__STD.NTSCInt(CType(ArrayListRpt, Array).GetValue(0, nIndRpt)), "PROGRIGA", "'" & CLN__STD.NTSCInt(edProgriga.Text) & "'")
+                        nStatusReport = oMenu.PESetFormula(CLN__STD.NTSCInt(CType(oRpt, Array).GetValue(0, nIndRpt)), "PROGRIGA", "'" & CLN__STD.NTSCInt(edProgriga.Text) & "'")
                     Else
-                        nStatusReport = oMenu.PESetFormula(CLN__STD.NTSCInt(CType(ArrayListRpt, Array).GetValue(0, nIndRpt)), "PROGRIGA", "'" & CLN__STD.NTSCInt(edProgriga.Text) - 1 & "'")
+                        nStatusReport = oMenu.PESetFormula(CLN__STD.NTSCInt(CType(oRpt, Array).GetValue(0, nIndRpt)), "PROGRIGA", "'" & CLN__STD.NTSCInt(edProgriga.Text) - 1 & "'")
                     End If
 
                 End If
 
                 ' Output goes to the destination passed to ReportPEInit: 0 for screen, 1 for
                 ' printer.
-                nStatusReport = oMenu.ReportPEVai(CLN__STD.NTSCInt(CType(ArrayListRpt, Array).GetValue(0, nIndRpt)))
+                nStatusReport = oMenu.ReportPEVai(CLN__STD.NTSCInt(CType(oRpt, Array).GetValue(0, nIndRpt)))
 
             Next
 
