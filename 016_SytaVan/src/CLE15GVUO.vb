@@ -80,11 +80,7 @@ Public Class CLE15GVUO
     End Function
     Public Function GetData(ByVal Tipork As String, ByVal AnnoDoc As Integer, ByVal SerieDoc As String, ByVal NumDoc As Integer, ByRef ds As DataSet) As Boolean
         Dim bOK As Boolean = False
-        Dim nRigaKey As Integer = 0
         Dim nPrezzo As Decimal = 0
-        Dim nQta_res As Decimal = 0
-        Dim nRigaAppoggioMagaz As Integer = 0
-        Dim bRimanenze As String = "N"
         Dim oMsgEv As NTSEventArgs
         Dim dtrSalvuo As DataRow
         Try
@@ -129,9 +125,6 @@ Public Class CLE15GVUO
 
             For Each dtrSalvuo In dsShared.Tables("SALHHVUO").Rows
                 nPrezzo = 0
-                nQta_res = 0
-                nRigaAppoggioMagaz = 0
-                bRimanenze = "N"
 
                 ' Prices are looked up only when the account is flagged for returnable containers.
                 ' Otherwise sv_prezzo is still written, as 0.
@@ -374,7 +367,7 @@ Public Class CLE15GVUO
         Dim dttConto As New DataTable
         Try
             ' A zero code means no account: the description is cleared and the check passes.
-            If NTSCInt(nCod) <> 0 Then
+            If nCod <> 0 Then
                 If Not oCldGvuo.ValCodiceDb(NTSCStr(nCod), strDittaCorrente, "ANAGRA", "N", strDescrConto, dttConto, "", "", "") Then
                     strErr = oApp.Tr(Me, 128641511137141250, "Codice conto inesistente.")
                     Return False

@@ -57,7 +57,6 @@ Partial Public Class FRM15GVUO
     ''' means the application's current company is used.
     ''' </summary>
     Public Function Init(ByRef Menu As CLE__MENU, ByRef Param As CLE__CLDP, Optional ByVal Ditta As String = "", Optional ByRef SharedControls As CLE__EVNT = Nothing) As Boolean
-        Dim nStato As Integer
         Dim sMsg As String
         Dim oEntity As Object
         sMsg = ""
@@ -121,13 +120,9 @@ Partial Public Class FRM15GVUO
         End Try
     End Sub
     Public Overridable Sub InitControls()
-        Dim nI As Integer
-        Dim oCtl As Control
-
-        oCtl = Me
         ' Paired with the call after the Try, which runs even when setup fails, so the begin/end
         ' init calls stay balanced.
-        InitControlsBeginEndInit(oCtl, False)
+        InitControlsBeginEndInit(Me, False)
         Try
             '' Immagini tool bar
             Try
@@ -189,8 +184,7 @@ Partial Public Class FRM15GVUO
         Catch oEx As Exception
             GestErr(oEx, Me, "")
         End Try
-        oCtl = Me
-        InitControlsBeginEndInit(oCtl, True)
+        InitControlsBeginEndInit(Me, True)
     End Sub
     Public Overridable Sub Bindcontrols()
         Try
@@ -265,7 +259,6 @@ Partial Public Class FRM15GVUO
     ''' Cancel, when the save fails, or on an exception (the default value). Callers stop on False.
     ''' </summary>
     Public Overridable Function Salva(ByVal bStampa As Boolean) As Boolean
-        Dim tmp As Integer
         Try
             ''# Inizio Sottoprogramma Personalizzato NTSScriptExec #Exec# | Enabled=True | Ver=144 | Class=FRM__CHIL
 
@@ -301,12 +294,9 @@ Partial Public Class FRM15GVUO
     Public Overridable Sub tlbApri_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbApri.ItemClick
         Dim nAnnoDoc As Integer = 0
         Dim nNumDoc As Integer = 0
-        Dim nAnnoComp As Integer = 0
-        Dim nNumPag As Integer = 0
         Dim nNumProgr As Integer = 0
         Dim sTipoDoc As String = ""
         Dim sSerieDoc As String = ""
-        Dim sTipocau As String = ""
         Dim sParam As String = ""
         Try
             ' Exits when the grid has no current row, even if a header is loaded, so a document
@@ -324,8 +314,6 @@ Partial Public Class FRM15GVUO
                     sSerieDoc = NTSCStr(.Item("tm_serie"))
                     nNumDoc = NTSCInt(.Item("tm_numdoc"))
                     nNumProgr = 0
-                    sTipocau = sTipoDoc
-                    nNumPag = nNumProgr
                 End With
                 ' Builds the fixed-width open command for the document management form: the year
                 ' is zero-padded to 4 digits, the number to 9, and the progressive is always nine
@@ -430,7 +418,6 @@ Partial Public Class FRM15GVUO
         oMenu.ReportImposta(Me)
     End Sub
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
-        Dim objControl As Control = Nothing
         Dim oZoomParam As New CLE__CLDP
         Dim dttZoom As New DataTable
         Try
@@ -552,13 +539,11 @@ Partial Public Class FRM15GVUO
     End Function
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
         Dim nI As Integer = 0
-        Dim nY As Integer = 0
         Dim nRet As Integer = 0
         Dim sSels As String = ""
         Dim sNumdocagg As String = ""
         Dim sMoreSort As String = ""
         Dim sRptName As String = "BSVEBOLL.rpt"
-        Dim sFileQlb As String = ""
         Dim oParamRep As Object
 
         Try
