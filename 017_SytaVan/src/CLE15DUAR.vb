@@ -220,7 +220,6 @@ Public Class CLE15DUAR
     End Sub
 
     Public Overridable Function BeforeColUpdate_new_codart(sender As Object, e As DataColumnChangeEventArgs) As Boolean
-        Dim strErr As String = ""
         Dim blnret As Boolean = True
         Try
             Dim dsArtico As New DataSet
@@ -260,7 +259,6 @@ Public Class CLE15DUAR
     End Function
 
     Public Overridable Function BeforeColUpdate_new_coddb(sender As Object, e As DataColumnChangeEventArgs) As Boolean
-        Dim strErr As String = ""
         Dim blnret As Boolean = True
         Try
             If e.ProposedValue.ToString.Trim <> "" Then
@@ -277,7 +275,6 @@ Public Class CLE15DUAR
     End Function
 
     Public Overridable Function BeforeColUpdate_new_hhcodviti(sender As Object, e As DataColumnChangeEventArgs) As Boolean
-        Dim strErr As String = ""
         Dim blnret As Boolean = True
         Try
             Dim videscr As String = ""
@@ -325,7 +322,6 @@ Public Class CLE15DUAR
     ''' No checks run here, so this always returns True unless an error is raised.
     ''' </summary>
     Public Overrides Function TestPreSalva() As Boolean
-        Dim i As Integer = 0
         Dim bRet As Boolean = True
         Try
         Catch ex As Exception
@@ -338,10 +334,8 @@ Public Class CLE15DUAR
 
     Public Overridable Function LeggeFatture(ByVal Anno As Integer, ByVal Acconto As String, ByVal DaSocio As Integer, ByVal ASocio As Integer) As Boolean
 
-        Dim i As Integer = 0
         Dim bRet As Boolean = True
         Try
-            Dim errSQL As NTSEventArgs = Nothing
             ' The results are loaded into the shared dataset.
             bRet = oCldTabe.LeggeFatture(strDittaCorrente, Anno, Acconto, DaSocio, ASocio, dsShared)
 

@@ -356,8 +356,6 @@ Partial Public Class FRM15DUAR
     Private Sub grvTabe_InitNewRow(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs) _
         Handles grvTabe.InitNewRow
 
-        Dim View As GridView = CType(sender, GridView)
-
     End Sub
 
 
@@ -456,9 +454,6 @@ Partial Public Class FRM15DUAR
     End Sub
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) _
         Handles tlbZoom.ItemClick
-        Dim oCallParams As New CLE__CLDP
-        Dim sNomeForm As String = ""
-        Dim FormFiglia As Object = Nothing
         Try
             'qui mi baso sullo zoom standard
             MyBase.NTSCallStandardZoom()
@@ -589,7 +584,6 @@ Partial Public Class FRM15DUAR
 
     End Function
     Public Overridable Function Elabora() As Boolean
-        Dim nRispSalva As DialogResult
         Elabora = True
         Try
             'Validazione dell'ultimo controllo che ha avuto il Focus
