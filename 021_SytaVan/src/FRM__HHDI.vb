@@ -70,8 +70,6 @@ Partial Public Class FRM__HHDI
                        Optional ByVal Ditta As String = "", _
                        Optional ByRef SharedControls As CLE__EVNT = Nothing) As Boolean
 
-        Const cThisFunctionName As String = "FRM__HHDI.Init"
-
         Dim ErrMsg As String = ""
         Dim Ent As Object = Nothing
         oMenu = Menu
@@ -111,8 +109,6 @@ Partial Public Class FRM__HHDI
     ' in particolare la descrizione (caption) delle colonne/righe delle Grid
     ' e l'inizializzazione alle Grid
     Public Overridable Sub InitControls()
-
-        Const cThisFunctionName As String = "FRM__HHDI.InitControls"
 
         InitControlsBeginEndInit(Me)
         Try
@@ -321,8 +317,8 @@ Partial Public Class FRM__HHDI
         Try
 
             ' Finestra di dialogo
-            Const nMsg As String = "La procedura aggiorna i codici DOP/IGP dal portale SIAN.{0}Può durare diversi minuti.{1}Sei sicuro di voler proseguire?"
-            Dim nRes As DialogResult = oApp.MsgBoxInfoYesNo_DefNo(String.Format(nMsg, vbNewLine, vbNewLine))
+            Const strMsg As String = "La procedura aggiorna i codici DOP/IGP dal portale SIAN.{0}Può durare diversi minuti.{1}Sei sicuro di voler proseguire?"
+            Dim nRes As DialogResult = oApp.MsgBoxInfoYesNo_DefNo(String.Format(strMsg, vbNewLine, vbNewLine))
             ' The dialog defaults to No, and only an explicit Yes starts the update.
             If nRes <> Windows.Forms.DialogResult.Yes Then Exit Sub
 
