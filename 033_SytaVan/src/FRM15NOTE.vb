@@ -362,7 +362,7 @@ Partial Public Class FRM15NOTE
     End Function
 
     Public Overridable Sub Stampa(ByVal nDestin As Integer)
-        Dim aPrinters As Object
+        Dim oRpt As Object
         Dim sFilePars As String = ""
         Dim sReportName As String = ""
         Dim nRetVal As Integer = 0
@@ -376,18 +376,18 @@ Partial Public Class FRM15NOTE
 
             sFilePars = "BSVICLNT.RPT"
             sReportName = "Note clienti"
-            aPrinters = oMenu.ReportPEInit(oApp.Ditta, Me, "BS15NOTE", "Reports1", " ", 0, nDestin, _
+            oRpt = oMenu.ReportPEInit(oApp.Ditta, Me, "BS15NOTE", "Reports1", " ", 0, nDestin, _
                                              sFilePars, False, sReportName, False)
 
-            If aPrinters Is Nothing Then
+            If oRpt Is Nothing Then
                 Exit Sub
             End If
 
             ' Column 0 of the second dimension is skipped. For each report, row 0 holds the handle
             ' and row 2 the source for its selection formula, which is set before the report runs.
-            For i As Integer = 1 To UBound(aPrinters, 2)
-                nRetVal = oMenu.PESetSelectionFormula(NTSCInt(CType(aPrinters, Array).GetValue(0, i)), CrpeResolveFormula(Me, CStr(CType(aPrinters, Array).GetValue(2, i)), ""))
-                nRetVal = oMenu.ReportPEVai(NTSCInt(CType(aPrinters, Array).GetValue(0, i)))
+            For i As Integer = 1 To UBound(oRpt, 2)
+                nRetVal = oMenu.PESetSelectionFormula(NTSCInt(CType(oRpt, Array).GetValue(0, i)), CrpeResolveFormula(Me, CStr(CType(oRpt, Array).GetValue(2, i)), ""))
+                nRetVal = oMenu.ReportPEVai(NTSCInt(CType(oRpt, Array).GetValue(0, i)))
             Next
 
         Catch ex As Exception
@@ -475,8 +475,6 @@ Partial Public Class FRM15NOTE
     End Sub
 
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
-        Dim aDittaWork As New CLE__CLDP
-
         Try
             NTSCallStandardZoom()
 
