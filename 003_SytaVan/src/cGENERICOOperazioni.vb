@@ -1,6 +1,6 @@
 Public Class cGENERICOOperazioni
     ''' <summary>
-    ''' Holds cGENERICODesignProd1 items and is not created here, so it starts as Nothing.
+    ''' Holds cGENERICOOperazione items and is not created here, so it starts as Nothing.
     ''' </summary>
-    Public Property GENERICOOperazioni As System.Collections.Generic.List(Of cGENERICODesignProd1)
+    Public Property GENERICOOperazioni As System.Collections.Generic.List(Of cGENERICOOperazione)
 End Class
