@@ -20,6 +20,7 @@ Partial Public Class FRM15ANCO
                 If dsAnco.Tables("TABHHSOCI").Rows.Count = 1 Then
                     Me.NTSFormClearDataBinding(Me)
                 End If
+                Dim drCanc As DataRow = DirectCast(dcAnco.Item(dcAnco.Position), DataRowView).Row
                 dcAnco.RemoveAt(dcAnco.Position)
                 If oCleAnco.Salva(True) Then
                     ' If rows remain, the form stays in edit mode. If none remain, a new record is
@@ -32,6 +33,7 @@ Partial Public Class FRM15ANCO
                         SetStato(2)
                     End If
                 Else
+                    If drCanc.RowState = DataRowState.Deleted Then drCanc.RejectChanges()
                     dcAnco.ResetItem(dcAnco.Position)
                     Bindcontrols()
                 End If

@@ -189,6 +189,24 @@ Public Class FRM15ANCOTests
     End Sub
 
     <Fact>
+    Public Sub Cancella_SalvataggioFallito_IlConferenteResta()
+        Sql("DROP TRIGGER IF EXISTS t024_cancella")
+        Sql("CREATE TRIGGER t024_cancella BEFORE DELETE ON tabhhsoci FOR EACH ROW IF OLD.codditt = 'T024' THEN SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'Conferente in uso'; END IF")
+        Try
+            Using f = Apri24001()
+                Risposte(DialogResult.Yes)
+                f.tlbCancella_ItemClick(Nothing, Nothing)
+                Assert.Contains(NTSMessaggi.Mostrati, Function(m) m.Contains("Conferente in uso"))
+                Assert.Equal(DataRowState.Unchanged, f.dsAnco.Tables("TABHHSOCI").Rows.Cast(Of DataRow).Single.RowState)
+                Assert.Equal("Nota", f.edAn_note1.Text)
+            End Using
+        Finally
+            Sql("DROP TRIGGER IF EXISTS t024_cancella")
+        End Try
+        Assert.Equal(1, Sql("SELECT * FROM tabhhsoci WHERE codditt = @d", "@d", Ditta).Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub RigaVigneto_CancellaERipristina_SoloDallaGriglia()
         Using f = Apri24001()
             f.tsSoci.SelectedTabPageIndex = 2
