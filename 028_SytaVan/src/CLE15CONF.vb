@@ -1221,6 +1221,7 @@ Public Class CLE15CONF
       End If
       Return bRes
     Catch ex As Exception
+      bInSalva = False
       GestErr(ex, Me)
       Return False
     End Try

@@ -183,6 +183,35 @@ Public Class FRM15CONFTests
         Assert.Equal(0, Sql("SELECT * FROM analotti WHERE codditt = @d", "@d", Ditta).Rows.Count)
     End Sub
 
+    ''' <summary>A data layer whose save fails with an error of the database.</summary>
+    Private Class CLD15CONFGuasto
+        Inherits CLD15CONF
+        Public Overrides Function SalvaConferimento(ByRef ds As DataSet, ByVal strState As String, ByRef strError As String, ByRef NumMovimento As Integer, ByRef NumMovimentoSupero As Integer, ByRef QtaConf As Decimal, ByRef QtaSupero As Decimal, ByRef ArtConf As String, ByRef ArtSupero As String) As Boolean
+            Throw New InvalidOperationException("Connessione al database interrotta")
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub Salva_ErroreDelDatabase_IControlliDelNettoRestano()
+        Using f = Apri(Of FRM15CONF)()
+            Tasto(f, Keys.F2)
+            Scrivi(f.edcu_conto, "20001")
+            Scrivi(Codart(f), "UVADOC")
+            Scrivi(f.edcu_lordo, "1200")
+            f.oCleConf.oCldConf = New CLD15CONFGuasto
+            f.oCleConf.oCldConf.Init(f.oCleConf.oApp)
+            Risposte(DialogResult.Yes)
+            Tasto(f, Keys.F9)
+            Assert.Contains("Connessione al database interrotta", String.Join(vbLf, NTSMessaggi.Mostrati))
+            Assert.True(f.pnMovimento.Visible)
+            Risposte()
+            Scrivi(f.edcu_netto, "1300")
+            Assert.Contains("Valore non ammesso. La quantità inserita è superiore al residuo.", NTSMessaggi.Mostrati)
+            Assert.Equal(0D, f.edcu_netto.TextDec)
+            Risposte(DialogResult.No)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Salva_SospesoCompletato_SuperoEDocumentiDiCarico()
         Conferimento(1, 1300, 100, 0, 0, "SOSPESO")
