@@ -63,6 +63,9 @@ Public Class CLE15RVUO
 		
 		Try
 			strDittaCorrente = strDitta
+			bOpen = ocldBase.LeggiTabellaSemplice(strDitta, strNomeTabella, ds)
+			If bOpen = False Then Return False
+			dsShared = ds
 			
 			' Each call attaches the column handlers to the shared table again.
 			AddHandler dsShared.Tables(strNomeTabella).ColumnChanging, AddressOf Me.BeforeColUpdate

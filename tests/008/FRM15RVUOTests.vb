@@ -146,4 +146,15 @@ Public Class FRM15RVUOTests
             Assert.Equal(0, Righe("tthhstvuo", lInst) + Righe("tthhstvuor", lInst))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ApriEntita_LeggeLaTabellaDellaDitta()
+        Using f = Apri(Of FRM15RVUO)()
+            Dim ds As New DataSet
+            Assert.True(f.oCleRvuo.Apri(Ditta, ds))
+            Assert.Same(ds, f.oCleRvuo.dsShared)
+            Assert.Equal("Cantina T008", CStr(ds.Tables("TABANAZ").Rows.Cast(Of DataRow).Single()("tb_azrags")))
+            Assert.Empty(NTSMessaggi.Mostrati)
+        End Using
+    End Sub
 End Class
