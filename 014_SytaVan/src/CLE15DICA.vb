@@ -888,7 +888,7 @@ Public Class CLE15DICA
         Try
             ' The carrier type is compared case-insensitively against fixed names. An unknown type
             ' builds no file, and the method still returns True.
-            If TipoSpedizioniere.ToUpper() = "ARCO SPEDIZIONI" AndAlso ControllaParametriSpedizioniere() Then
+            If TipoSpedizioniere.ToUpper() = "ARCO SPEDIZIONI" AndAlso ControllaParametriSpedizioniere(NumeroSpedizioniere) Then
                 Dim strFile As StringBuilder = New System.Text.StringBuilder(5000)
                 If oCldDica.LeggiEtichette(strDittaCorrente, lIIGedisc, dstEtichDisc) Then
 
@@ -959,15 +959,12 @@ Public Class CLE15DICA
                             End If
                         End If
 
-                        ' N0 uses the current culture's group separator. Counts of 1000 or more
-                        ' therefore contain a separator, and the 5-character field is not
-                        ' truncated when longer.
-                        strLine = strLine & CLN__STD.NTSCInt(itm.Item("td_totcoll")).ToString("N0").PadLeft(5, "0")
-                        ' With a comma-decimal culture such as it-IT, removing the comma turns the
-                        ' weight into tenths. For example, 12.5 gives "12,5", then "125", then
-                        ' "0000125". A dot group separator above 999 stays in: 1234.5 gives
-                        ' "01.2345".
-                        strLine = strLine & CLN__STD.NTSCDec(itm.Item("td_peso")).ToString("N1").Replace(",", "").PadLeft(7, "0")
+                        ' Colli are digits without group separator, zero-padded to 5; the field is
+                        ' not truncated when longer.
+                        strLine = strLine & CLN__STD.NTSCInt(itm.Item("td_totcoll")).ToString("0").PadLeft(5, "0")
+                        ' Both separators are removed, so the weight is in tenths whatever the
+                        ' culture. For example, 12.5 gives "0000125" and 1234.5 gives "0012345".
+                        strLine = strLine & CLN__STD.NTSCDec(itm.Item("td_peso")).ToString("N1").Replace(".", "").Replace(",", "").PadLeft(7, "0")
                         strLine = strLine & "".PadRight(5) 'VOLUME
                         strLine = strLine & "".PadRight(3) 'SACCHI
                         strLine = strLine & "".PadRight(11) 'CONTRASSEGNO
@@ -1264,7 +1261,7 @@ Public Class CLE15DICA
             End If
 
             'Dati per le etichette Zust Ambrosetti
-            If TipoSpedizioniere.ToUpper() = "ZUST AMBROSETTI" AndAlso ControllaParametriSpedizioniere() Then
+            If TipoSpedizioniere.ToUpper() = "ZUST AMBROSETTI" AndAlso ControllaParametriSpedizioniere(NumeroSpedizioniere) Then
                 Dim strFile As StringBuilder = New System.Text.StringBuilder(5000)
                 If oCldDica.LeggiEtichetteZust(strDittaCorrente, lIIGedisc, dstEtichDisc) Then
 
@@ -1308,7 +1305,7 @@ Public Class CLE15DICA
                         End If
 
                         strLine = strLine & "".PadRight(16)
-                        strLine = strLine & CLN__STD.NTSCInt(itm.Item("td_totcoll")).ToString("N0").PadLeft(5, "0")
+                        strLine = strLine & CLN__STD.NTSCInt(itm.Item("td_totcoll")).ToString("0").PadLeft(5, "0")
                         ' Here both separators are removed, so 1234.5 under it-IT gives "0012345",
                         ' expressed in tenths.
                         strLine = strLine & CLN__STD.NTSCDec(itm.Item("td_peso")).ToString("N1").Replace(".", "").Replace(",", "").PadLeft(7, "0")
@@ -1440,16 +1437,20 @@ Public Class CLE15DICA
     End Function
 
     ''' <summary>
-    ''' ControllaParametriSpedizioniere checks that the first carrier's client code, authorisation,
+    ''' ControllaParametriSpedizioniere checks that the chosen carrier's client code, authorisation,
     ''' FTP host, folder, user and password are all present. A missing value raises a message and
     ''' returns False.
     ''' </summary>
-    Private Function ControllaParametriSpedizioniere() As Boolean
+    Private Function ControllaParametriSpedizioniere(NumeroSpedizioniere As Integer) As Boolean
         Dim bRet As Boolean = True
         Try
-            ' Only the first carrier's fields are checked, whatever NumeroSpedizioniere is. Empty
-            ' or whitespace-only values stop file generation with a message.
-            If String.IsNullOrWhiteSpace(FileSpedizioniereCodiceCliente) OrElse String.IsNullOrWhiteSpace(FileSpedizioniereAutorizzazione) OrElse String.IsNullOrWhiteSpace(FileSpedizioniereFTP) OrElse String.IsNullOrWhiteSpace(FileSpedizioniereFTPCartella) OrElse String.IsNullOrWhiteSpace(FileSpedizioniereFTPUser) OrElse String.IsNullOrWhiteSpace(FileSpedizioniereFTPPassword) Then
+            ' The fields of the carrier NumeroSpedizioniere are checked. Empty or whitespace-only
+            ' values stop file generation with a message.
+            Dim bMancaParametro As Boolean = String.IsNullOrWhiteSpace(FileSpedizioniereCodiceCliente) OrElse String.IsNullOrWhiteSpace(FileSpedizioniereAutorizzazione) OrElse String.IsNullOrWhiteSpace(FileSpedizioniereFTP) OrElse String.IsNullOrWhiteSpace(FileSpedizioniereFTPCartella) OrElse String.IsNullOrWhiteSpace(FileSpedizioniereFTPUser) OrElse String.IsNullOrWhiteSpace(FileSpedizioniereFTPPassword)
+            If NumeroSpedizioniere = 2 Then
+                bMancaParametro = String.IsNullOrWhiteSpace(FileSpedizioniere2CodiceCliente) OrElse String.IsNullOrWhiteSpace(FileSpedizioniere2Autorizzazione) OrElse String.IsNullOrWhiteSpace(FileSpedizioniere2FTP) OrElse String.IsNullOrWhiteSpace(FileSpedizioniere2FTPCartella) OrElse String.IsNullOrWhiteSpace(FileSpedizioniere2FTPUser) OrElse String.IsNullOrWhiteSpace(FileSpedizioniere2FTPPassword)
+            End If
+            If bMancaParametro Then
                 bRet = False
                 ThrowRemoteEvent(New NTSEventArgs("", "Mancano i parametri per la generazione e la trasmissione del file allo spedizioniere."))
             End If

@@ -300,10 +300,8 @@ Public Class FRM15DICATests
 
     <Fact>
     Public Sub FileSpedizioniere_ScrittoInAscEInviatoAllFtp()
-        For Each o In {({"FileSpedizioniere", "Arco"}), ({"FileSpedizioniereTipo", "ARCO SPEDIZIONI"}), ({"FileSpedizioniereCodiceCliente", "C0001"}), ({"FileSpedizioniereAutorizzazione", "AUT1"}),
-                       ({"FileSpedizioniereFTP", "ftp://127.0.0.1:2121/"}), ({"FileSpedizioniereFTPCartella", "spedizioni"}), ({"FileSpedizioniereFTPUser", "sytavan"}), ({"FileSpedizioniereFTPPassword", "sytavan"})}
-            Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES ('BS15DICA', 'Opzioni', '.', @k, @v)", "@k", o(0), "@v", o(1))
-        Next
+        ImpostaSpedizioniere("FileSpedizioniere", "ARCO SPEDIZIONI", "C0001")
+        Sql("UPDATE testord SET td_totcoll = 1000, td_peso = 1234.5 WHERE codditt = @d AND td_numord = 5", "@d", Ditta)
         Dim prima = IO.Directory.GetFiles(oMenu.App.AscDir, "F*.DAT")
         Using f = Apri12(Apri(Of FRM15DICA)())
             Assert.True(f.ckFileSpedizioniere.Visible)
@@ -313,6 +311,36 @@ Public Class FRM15DICATests
         End Using
         Dim file = IO.Directory.GetFiles(oMenu.App.AscDir, "F*.DAT").Except(prima).Single
         Assert.StartsWith("C0001 AUT1      Bar Bianchi", IO.File.ReadAllText(file))
+        ' After 172 characters of customer, addressee, document and notice: 5 of colli, 7 of weight in tenths.
+        Assert.Equal("010000012345", IO.File.ReadAllText(file).Substring(172, 12))
+        Using w As New Net.WebClient With {.Credentials = New Net.NetworkCredential("sytavan", "sytavan")}
+            Assert.Equal(IO.File.ReadAllBytes(file), w.DownloadData("ftp://127.0.0.1:2121/spedizioni/" & IO.Path.GetFileName(file)))
+        End Using
+    End Sub
+
+    ''' <summary>The settings of a carrier (prefix FileSpedizioniere or FileSpedizioniere2) on the FTP stand-in.</summary>
+    Private Sub ImpostaSpedizioniere(ByVal strChiave As String, ByVal strTipo As String, ByVal strCliente As String)
+        For Each o In {({"", "Vettore"}), ({"Tipo", strTipo}), ({"CodiceCliente", strCliente}), ({"Autorizzazione", "AUT1"}),
+                       ({"FTP", "ftp://127.0.0.1:2121/"}), ({"FTPCartella", "spedizioni"}), ({"FTPUser", "sytavan"}), ({"FTPPassword", "sytavan"})}
+            Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES ('BS15DICA', 'Opzioni', '.', @k, @v)", "@k", strChiave & o(0), "@v", o(1))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub FileSpedizioniere2_SoloConIParametriDelSecondo_ScrittoEInviato()
+        ImpostaSpedizioniere("FileSpedizioniere2", "ZUST AMBROSETTI", "C0002")
+        Sql("UPDATE testord SET td_totcoll = 1000, td_peso = 1234.5 WHERE codditt = @d AND td_numord = 5", "@d", Ditta)
+        Dim prima = IO.Directory.GetFiles(oMenu.App.AscDir, "Z*.DAT")
+        Using f = Apri12(Apri(Of FRM15DICA)())
+            Assert.False(f.ckFileSpedizioniere.Visible)
+            f.ckFileSpedizioniere2.Checked = True
+            Risposte(DialogResult.Yes)
+            f.tlbStampaVideo.PerformClick()
+        End Using
+        Dim file = IO.Directory.GetFiles(oMenu.App.AscDir, "Z*.DAT").Except(prima).Single
+        Dim s As String = IO.File.ReadAllText(file)
+        Assert.StartsWith("C0002 AUT1      Bar Bianchi", s)
+        Assert.Equal("010000012345", s.Substring(172, 12))
         Using w As New Net.WebClient With {.Credentials = New Net.NetworkCredential("sytavan", "sytavan")}
             Assert.Equal(IO.File.ReadAllBytes(file), w.DownloadData("ftp://127.0.0.1:2121/spedizioni/" & IO.Path.GetFileName(file)))
         End Using
