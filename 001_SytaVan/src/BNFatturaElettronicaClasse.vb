@@ -231,6 +231,7 @@ Public Class Fattura
         xw.WriteStartElement("DatiRiepilogo")
         ' Rates are percentages: 22 is written as "22.00".
         xw.WriteElementString("AliquotaIVA", ToXMLDecimal(ele.AliquotaIVA))
+        If ele.Natura <> NaturaEnum.NESSUNA Then xw.WriteElementString("Natura", ele.Natura.ToString)
         xw.WriteElementString("ImponibileImporto", ToXMLDecimal(ele.ImponibileImporto))
         xw.WriteElementString("Imposta", ToXMLDecimal(ele.Imposta))
         xw.WriteElementString("EsigibilitaIVA", ele.EsigibilitaIVA)
@@ -250,6 +251,7 @@ Public Class Fattura
         ' total "1.00".
         xw.WriteElementString("PrezzoTotale", ToXMLDecimal(linea.PrezzoTotale))
         xw.WriteElementString("AliquotaIVA", ToXMLDecimal(linea.AliquotaIVA))
+        If linea.Natura <> NaturaEnum.NESSUNA Then xw.WriteElementString("Natura", linea.Natura.ToString)
         xw.WriteEndElement() 'DettaglioLinee
     End Sub
 

@@ -38,7 +38,7 @@ Public Class CLD15COFA
 
         Dim dsUvaTipo As DataTable
 
-        Dim nSuperficie As Integer
+        Dim nSuperficie As Decimal
         Dim dsScheda As DataTable
         Dim dsLiquidazione As DataTable
         Try
@@ -53,7 +53,7 @@ Public Class CLD15COFA
                 strSQL = strSQL & "FROM movhhconf, artico "
                 ' The account range only narrows type "1"; types "2" and "3" read every
                 ' member.
-                strSQL = strSQL & "WHERE artico.codditt = " & CStrSQL(strDitta) & " AND cu_codart = ar_codart AND cu_anno = " & Anno & " AND cu_conto BETWEEN " & ContoDa & " AND " & ContoA
+                strSQL = strSQL & "WHERE artico.codditt = " & CStrSQL(strDitta) & " AND movhhconf.codditt = artico.codditt AND cu_codart = ar_codart AND cu_anno = " & Anno & " AND cu_conto BETWEEN " & ContoDa & " AND " & ContoA
                 If Qualita <> "T" Then
                     strSQL = strSQL & " AND cu_qualitauva = " & CStrSQL(Qualita)
                 End If
@@ -68,7 +68,7 @@ Public Class CLD15COFA
                 ' Joining anagra drops deliveries whose account has no anagra row.
                 strSQL = "SELECT " & Instid & ", cu_conto, cu_codart, cu_gradouva, cu_qualitauva, an_descr1, an_descr2, ar_descr, SUM(cu_netto) AS Netto "
                 strSQL = strSQL & "FROM movhhconf, artico, anagra "
-                strSQL = strSQL & "WHERE artico.codditt = " & CStrSQL(strDitta) & " AND cu_codart = ar_codart AND cu_conto = an_conto AND cu_anno = " & Anno
+                strSQL = strSQL & "WHERE artico.codditt = " & CStrSQL(strDitta) & " AND movhhconf.codditt = artico.codditt AND anagra.codditt = artico.codditt AND cu_codart = ar_codart AND cu_conto = an_conto AND cu_anno = " & Anno
                 If Qualita <> "T" Then
                     strSQL = strSQL & " AND cu_qualitauva = " & CStrSQL(Qualita)
                 End If
@@ -84,7 +84,7 @@ Public Class CLD15COFA
                 ' quality of one grape for each member.
                 strSQL = "SELECT " & Instid & ", cu_conto, cu_codart, an_descr1, an_descr2, ar_descr, SUM(cu_netto) AS Netto "
                 strSQL = strSQL & "FROM movhhconf, artico, anagra "
-                strSQL = strSQL & "WHERE artico.codditt = " & CStrSQL(strDitta) & " AND cu_codart = ar_codart AND cu_conto = an_conto AND cu_anno = " & Anno
+                strSQL = strSQL & "WHERE artico.codditt = " & CStrSQL(strDitta) & " AND movhhconf.codditt = artico.codditt AND anagra.codditt = artico.codditt AND cu_codart = ar_codart AND cu_conto = an_conto AND cu_anno = " & Anno
                 strSQL = strSQL & " GROUP BY cu_conto, cu_codart, an_descr1, an_descr2, ar_descr;"
             End If
 
@@ -119,9 +119,9 @@ Public Class CLD15COFA
                         nSuperficie = 0
                         If dsLiquidazione.Rows.Count > 0 Then
                             If strTipoPenalita = "D" Then
-                                nSuperficie = NTSCInt(dsLiquidazione.Rows(0)("SupDoc"))
+                                nSuperficie = NTSCDec(dsLiquidazione.Rows(0)("SupDoc"))
                             Else
-                                nSuperficie = NTSCInt(dsLiquidazione.Rows(0)("SupTotale"))
+                                nSuperficie = NTSCDec(dsLiquidazione.Rows(0)("SupTotale"))
                             End If
                         End If
 
@@ -146,11 +146,11 @@ Public Class CLD15COFA
                 ' the loop below are not in it.
                 dsScheda = OpenRecordset(strSQL)
 
-                ' Unlike the per-delivery lookup above, this query has no codditt or
-                ' vs_produttivo filter, so Area adds up every vineyard row of the member and
-                ' grape.
+                ' As in the per-delivery lookup above, only the company's productive vineyard
+                ' rows count, so Area adds up those of the member and grape.
                 strSQL = "SELECT DISTINCT TABHHVISO.vs_conto, TABHHVISO.vs_codiceuva, anagra.an_descr1, anagra.an_descr2, artico.ar_descr, Sum(TABHHVISO.vs_supvitata) AS Area "
-                strSQL = strSQL & "FROM (TABHHVISO INNER JOIN anagra ON TABHHVISO.vs_conto = anagra.an_conto) INNER JOIN artico ON TABHHVISO.vs_codiceuva = artico.ar_codart "
+                strSQL = strSQL & "FROM (TABHHVISO INNER JOIN anagra ON TABHHVISO.codditt = anagra.codditt AND TABHHVISO.vs_conto = anagra.an_conto) INNER JOIN artico ON TABHHVISO.codditt = artico.codditt AND TABHHVISO.vs_codiceuva = artico.ar_codart "
+                strSQL = strSQL & "WHERE TABHHVISO.codditt = " & CStrSQL(strDitta) & " AND TABHHVISO.vs_produttivo = 'S' "
                 strSQL = strSQL & "GROUP BY TABHHVISO.vs_conto, TABHHVISO.vs_codiceuva, anagra.an_descr1, anagra.an_descr2, artico.ar_descr;"
 
                 dsUvaTipo = OpenRecordset(strSQL)
@@ -213,7 +213,7 @@ Public Class CLD15COFA
     Public Overridable Function RitornaContoPrimaRiga(ByVal lTmconto As Integer, ByRef strAnscaden As String, ByVal dbConn As DbConnection) As Integer
         strAnscaden = "S"
         'TEST SE IL CONTO DEL FORNITORE HA ABILITATO LA GESTIONE DELLE SCADENZE 
-        strAnscaden = NTSCStr(GetCampoTabella("ANAGRA", "an_scaden", "an_conto=" & lTmconto, dbConn))
+        strAnscaden = NTSCStr(GetCampoTabella("ANAGRA", "an_scaden", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lTmconto, dbConn))
 
 
         Return lTmconto
@@ -489,8 +489,8 @@ Public Class CLD15COFA
         Wripn = True
 
         Try
-            Dim strparti As String = NTSCStr(GetCampoTabella("ANAGRA", "an_partite", "an_conto=" & lConto, dbConn))
-            Dim strscaden As String = NTSCStr(GetCampoTabella("ANAGRA", "an_scaden", "an_conto=" & lConto, dbConn))
+            Dim strparti As String = NTSCStr(GetCampoTabella("ANAGRA", "an_partite", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
+            Dim strscaden As String = NTSCStr(GetCampoTabella("ANAGRA", "an_scaden", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
             Dim strTipacq As String = NTSCStr(GetCampoTabella("TABCIVA", "tb_tipacq", "tb_codciva=" & nCodIva, dbConn))
             Dim strDescAuc As String = NTSCStr(GetCampoTabella("TABCAUC", "tb_descauc", "tb_codcauc=" & nCausale, dbConn))
 
@@ -635,16 +635,16 @@ Public Class CLD15COFA
         AggScaden = True
 
         Try
-            Dim strScaden As String = NTSCStr(GetCampoTabella("ANAGRA", "an_scaden", "an_conto=" & lConto, dbConn))
-            Dim lcodpaga As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_codpag", "an_conto=" & lConto, dbConn))
+            Dim strScaden As String = NTSCStr(GetCampoTabella("ANAGRA", "an_scaden", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
+            Dim lcodpaga As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_codpag", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
             Dim nTipPaga As Integer = NTSCInt(GetCampoTabella("TABPAGA", "tb_tippaga", "tb_codpaga=" & lcodpaga, dbConn))
-            Dim lcodbanc As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_codbanc", "an_conto=" & lConto, dbConn))
-            Dim strRifRiba As String = NTSCStr(GetCampoTabella("ANAGRA", "an_rifriba", "an_conto=" & lConto, dbConn))
-            Dim nAgente As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_agente", "an_conto=" & lConto, dbConn))
-            Dim nAbi As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_abi", "an_conto=" & lConto, dbConn))
-            Dim nCab As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_cab", "an_conto=" & lConto, dbConn))
-            Dim strBanc1 As String = NTSCStr(GetCampoTabella("ANAGRA", "an_banc1", "an_conto=" & lConto, dbConn))
-            Dim strBanc2 As String = NTSCStr(GetCampoTabella("ANAGRA", "an_banc2", "an_conto=" & lConto, dbConn))
+            Dim lcodbanc As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_codbanc", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
+            Dim strRifRiba As String = NTSCStr(GetCampoTabella("ANAGRA", "an_rifriba", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
+            Dim nAgente As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_agente", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
+            Dim nAbi As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_abi", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
+            Dim nCab As Integer = NTSCInt(GetCampoTabella("ANAGRA", "an_cab", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
+            Dim strBanc1 As String = NTSCStr(GetCampoTabella("ANAGRA", "an_banc1", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
+            Dim strBanc2 As String = NTSCStr(GetCampoTabella("ANAGRA", "an_banc2", "codditt = " & CStrSQL(oApp.Ditta) & " AND an_conto=" & lConto, dbConn))
 
             If strScaden = "S" Then
 
@@ -751,8 +751,8 @@ Public Class CLD15COFA
                     miReg = TestNewDoc(strDitta, NTSCInt(rw("ft_codana")), nTmAnno, nTmnumdoc1, strTmSerie, dbConn)
 
                     ' A document whose partita is already in SCADEN rolls back the whole
-                    ' current batch and jumps to Exit_, so the method still returns True. The
-                    ' text collected in strMAIL is not returned to the caller.
+                    ' current batch and jumps to Exit_, which reports the text collected in
+                    ' strMAIL as an error, so the method returns False.
                     If Not miReg Then
                         strMAIL = strMAIL & "Documento " & TmSerie & nTmnumdoc & " non elaborabile/rielaborabile. Già presenti scadenze e/o saldi di scadenze sulla relativa partita " & vbCrLf
                         If Me.IsInTrans Then
@@ -1213,6 +1213,10 @@ Public Class CLD15COFA
             dbConn.Close()
 
 Exit_:
+            If strMAIL <> "" Then
+                dbConn.Close()
+                Throw New NTSException(strMAIL)
+            End If
             Elabora = True
 
         Catch ex As Exception
@@ -1285,6 +1289,8 @@ Exit_:
         Catch ex As Exception
             GestErr(ex, Me, strSQL)
             ElencoDocumenti = False
+        Finally
+            If dbConn IsNot Nothing Then dbConn.Close()
         End Try
 
     End Function

@@ -38,6 +38,8 @@ Public Class FRM15COFATests
     Public Sub Elabora_FattureRegistrateInPrimaNotaIvaEScadenzeConProtocolliSuccessivi()
         Fattura(2)
         Fattura(3)
+        ' The same account in another company, without due dates, is not read for this one.
+        Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_tipo, an_scaden) VALUES ('T000X', 10011, 'Rossi Mario', 'F', 'N')")
         Using f = Prepara()
             f.edCauFat.NTSTextDB = "10"
             f.edSottoconto.NTSTextDB = "60011"
@@ -50,6 +52,72 @@ Public Class FRM15COFATests
         Assert.Equal({1, 2, 3}, iva.Select(Function(r) NTSCInt(r(2))))
         Assert.Equal(3, Sql("SELECT COUNT(*) FROM scaden WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
         Assert.Equal(New Date(2024, 10, 31), Sql("SELECT ft_datreg FROM hhtestatafatture WHERE codditt = @d", "@d", Ditta).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub Elabora_PartitaGiaInScadenza_ErroreMostratoENienteRegistrato()
+        Fattura(2)
+        Sql("INSERT INTO scaden (codditt, sc_conto, sc_annpar, sc_alfpar, sc_numpar, sc_numrata, sc_integr) VALUES (@d, 10011, 2024, 'A', 2, 1, 'N')", "@d", Ditta)
+        Using f = Prepara()
+            f.edCauFat.NTSTextDB = "10"
+            f.edSottoconto.NTSTextDB = "60011"
+            f.tlbElabora.PerformClick()
+            Assert.DoesNotContain("Elaborazione completata", NTSMessaggi.Mostrati)
+            Assert.Contains(NTSMessaggi.Mostrati, Function(m) m.StartsWith("Documento A2 non elaborabile/rielaborabile"))
+        End Using
+        Assert.Equal(0, NTSCInt(Sql("SELECT COUNT(*) FROM prinot WHERE codditt = @d", "@d", Ditta).Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub ElaboraXML_AliquotaZeroConNatura_NaturaDopoAliquotaInRigaERiepilogo()
+        Dim ft As New Global.SytaVan.Fattura
+        ft.DatiBeniServiziFT.DettaglioLineeFT.Add(New DettaglioFattura With {.NumeroLinea = 1, .Descrizione = "Acconto: 1", .PrezzoUnitario = 100, .AliquotaIVA = 0, .Natura = NaturaEnum.N4})
+        ft.DatiBeniServiziFT.DatiRiepilogoFT.Add(New DatiRiepilogo With {.AliquotaIVA = 0, .Natura = NaturaEnum.N4, .ImponibileImporto = 100})
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "T001natura.xml")
+        Assert.True(ft.ScriviXML(file))
+        Dim x = XDocument.Load(file)
+        For Each el As String In {"DettaglioLinee", "DatiRiepilogo"}
+            Dim natura = x.Descendants(el).Single.Element("AliquotaIVA").ElementsAfterSelf.First
+            Assert.Equal({"Natura", "N4"}, {natura.Name.LocalName, natura.Value})
+        Next
+    End Sub
+
+    ''' <summary>The data class of part 001, keeping the connection it opens.</summary>
+    Private Class CLD15COFAConnessione
+        Inherits CLD15COFA
+        Public Connessione As Common.DbConnection
+        Public Overrides Function ApriDB(Optional ByVal tipo As CLE__APP.DBTIPO = CLE__APP.DBTIPO.DBAZI) As Common.DbConnection
+            Connessione = MyBase.ApriDB(tipo)
+            Return Connessione
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub ElaboraDocumento_ElencoDocumenti_ChiudeLaConnessione()
+        Dim o As New CLD15COFAConnessione
+        o.Init(oMenu.App)
+        Dim ds As New DataSet
+        Assert.True(o.ElencoDocumenti(Ditta, 2024, "1", False, True, New Date(2024, 10, 15), ds))
+        Assert.Equal(1, ds.Tables("HHTESTATAFATTURE").Rows.Count)
+        Assert.Equal(ConnectionState.Closed, o.Connessione.State)
+    End Sub
+
+    <Fact>
+    Public Sub Riepilogo_Tipo3_SoloVignetiProduttiviDellaDittaConSuperficieIntera()
+        For Each t As String In {"tthhkggr", "movhhconf", "tabhhviso"}
+            Sql("DELETE FROM " & t & " WHERE codditt IN (@d, 'T001X')", "@d", Ditta)
+        Next
+        Sql("REPLACE INTO anagra (codditt, an_conto, an_descr1, an_tipo) VALUES ('T001X', 10011, 'Rossi Mario', 'F')")
+        Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr) VALUES (@d, 'UVT1', 'Uva 1'), (@d, 'UVT2', 'Uva 2'), ('T001X', 'UVT1', 'Uva 1'), ('T001X', 'UVT3', 'Uva 3')", "@d", Ditta)
+        Sql("INSERT INTO movhhconf (codditt, cu_anno, cu_numreg, cu_conto, cu_codart, cu_netto) VALUES (@d, 2024, 1, 10011, 'UVT1', 100), ('T001X', 2024, 1, 10011, 'UVT1', 50)", "@d", Ditta)
+        Sql("INSERT INTO tabhhviso (codditt, vs_conto, vs_progr, vs_codiceuva, vs_supvitata, vs_supdoc, vs_produttivo) VALUES (@d, 10011, 1, 'UVT1', 1.5, 1.5, 'S'), (@d, 10011, 2, 'UVT2', 2, 2, 'N'), ('T001X', 10011, 1, 'UVT3', 3, 3, 'S')", "@d", Ditta)
+        Using f = Prepara()
+            f.oCleTabe.CreazioneTabellaRiepilogo("3", 2024, 0, 999999, "T")
+        End Using
+        Dim r = Sql("SELECT tt_conto, tt_codart, tt_grado, tt_netto FROM tthhkggr WHERE codditt = @d", "@d", Ditta)
+        Assert.Equal(1, r.Rows.Count)
+        Assert.Equal({10011D, 1.5D, 100D}, {NTSCDec(r.Rows(0)("tt_conto")), NTSCDec(r.Rows(0)("tt_grado")), NTSCDec(r.Rows(0)("tt_netto"))})
+        Assert.Equal("UVT1", r.Rows(0)("tt_codart"))
     End Sub
 
     <Fact>
