@@ -455,9 +455,9 @@ Public Class CLD15ACTL
 
                     ' This writes one register row for each movement. mm_codart selects the
                     ' register: 2 or 2B go to 1, 4 to 2, F4 to 3 and L00 to 4. The matching
-                    ' ProgrRegistro counter is advanced and becomes the row number. mm_codart must
-                    ' be one of these five codes for the value list to match the fourteen columns.
-                    If DatiElab.TipoDeposito = "OLIMDC" AndAlso DatiElab.NomeAzienda = "GALLEFEN" Then
+                    ' ProgrRegistro counter is advanced and becomes the row number. A movement of
+                    ' any other article belongs to no register and writes no row.
+                    If DatiElab.TipoDeposito = "OLIMDC" AndAlso DatiElab.NomeAzienda = "GALLEFEN" AndAlso {"2", "2B", "4", "F4", "L00"}.Contains(CLN__STD.NTSCStr(rwO("mm_codart"))) Then
                         sb.AppendLine("INSERT INTO [dbo].[TTHHREGACCISE] ([codditt], [tt_registro], [tt_progr], [tt_datmov], [tt_serie], [tt_numdoc], [tt_datdoc], [tt_nominativo], [tt_caricolitri], [tt_caricochili], [tt_scaricolitri], [tt_scaricochili], [tt_scaricolitri2], [tt_scaricochili2])")
                         sb.AppendLine("VALUES (")
                         sb.AppendLine(String.Format("{0}", CLN__STD.CStrSQL(DatiElab.strDitta)))
@@ -1227,7 +1227,7 @@ Public Class CLD15ACTL
             ret &= " '' AS " & DatiElab.CampoTipoDocumento
             ret &= " FROM movmag "
             ret &= " INNER JOIN keymag ON movmag.mm_numdoc = keymag.km_numdoc And movmag.mm_anno = keymag.km_anno And movmag.mm_serie = keymag.km_serie And movmag.mm_tipork = keymag.km_tipork And movmag.mm_riga = keymag.km_riga And movmag.codditt = keymag.codditt"
-            ret &= " INNER JOIN tabcaum ON keymag.km_causale = tabcaum.tb_codcaum"
+            ret &= " INNER JOIN tabcaum ON keymag.km_causale = tabcaum.tb_codcaum And keymag.codditt = tabcaum.codditt"
             ret &= " INNER JOIN artico ON movmag.codditt = artico.codditt And movmag.mm_codart = artico.ar_codart"
             ret &= " INNER JOIN testmag ON movmag.codditt = testmag.codditt And movmag.mm_tipork = testmag.tm_tipork And movmag.mm_anno = testmag.tm_anno And movmag.mm_serie = testmag.tm_serie And movmag.mm_numdoc = testmag.tm_numdoc"
             ret &= " INNER JOIN anagra ON testmag.codditt = anagra.codditt And testmag.tm_conto = anagra.an_conto"
@@ -1241,7 +1241,7 @@ Public Class CLD15ACTL
             ret &= " " & DatiElab.CampoTipoDocumento
             ret &= " FROM movmag "
             ret &= " INNER JOIN keymag ON movmag.mm_numdoc = keymag.km_numdoc And movmag.mm_anno = keymag.km_anno And movmag.mm_serie = keymag.km_serie And movmag.mm_tipork = keymag.km_tipork And movmag.mm_riga = keymag.km_riga And movmag.codditt = keymag.codditt"
-            ret &= " INNER JOIN tabcaum ON keymag.km_causale = tabcaum.tb_codcaum"
+            ret &= " INNER JOIN tabcaum ON keymag.km_causale = tabcaum.tb_codcaum And keymag.codditt = tabcaum.codditt"
             ret &= " INNER JOIN artico ON movmag.codditt = artico.codditt And movmag.mm_codart = artico.ar_codart"
             ret &= " INNER JOIN testmag ON movmag.codditt = testmag.codditt And movmag.mm_tipork = testmag.tm_tipork And movmag.mm_anno = testmag.tm_anno And movmag.mm_serie = testmag.tm_serie And movmag.mm_numdoc = testmag.tm_numdoc"
             ret &= " INNER JOIN anagra ON testmag.codditt = anagra.codditt And testmag.tm_conto = anagra.an_conto"
@@ -1257,7 +1257,7 @@ Public Class CLD15ACTL
             ret &= " artico.* "
             ret &= " FROM movmag"
             ret &= " INNER JOIN keymag ON movmag.mm_numdoc = keymag.km_numdoc And movmag.mm_anno = keymag.km_anno And movmag.mm_serie = keymag.km_serie And movmag.mm_tipork = keymag.km_tipork And movmag.mm_riga = keymag.km_riga And movmag.codditt = keymag.codditt"
-            ret &= " INNER JOIN tabcaum ON keymag.km_causale = tabcaum.tb_codcaum"
+            ret &= " INNER JOIN tabcaum ON keymag.km_causale = tabcaum.tb_codcaum And keymag.codditt = tabcaum.codditt"
             ret &= " INNER JOIN artico ON movmag.codditt = artico.codditt And movmag.mm_codart = artico.ar_codart"
             ret &= " INNER JOIN testmag ON movmag.codditt = testmag.codditt And movmag.mm_tipork = testmag.tm_tipork And movmag.mm_anno = testmag.tm_anno And movmag.mm_serie = testmag.tm_serie And movmag.mm_numdoc = testmag.tm_numdoc"
             ret &= " INNER JOIN tabtpbf ON testmag.tm_tipobf = tabtpbf.tb_codtpbf And testmag.codditt = tabtpbf.codditt"
@@ -1265,14 +1265,17 @@ Public Class CLD15ACTL
 
         ElseIf nomeAzienda = "ZENVETO" Then
             ret = $"SELECT {DatiElab.CampoTipoDocumento}, tm_riferim, tm_note, CASE WHEN tm_tipork='U' THEN 'T' ELSE tm_tipork END AS tm_tipork, tm_anno,"
-            ret &= " CASE WHEN tm_tipork = 'C' THEN 0 ELSE tm_conto END AS tm_conto, tm_datdoc, tm_numdoc, tm_tipobf, tm_numpar, tm_datpar,"
+            ret &= " CASE WHEN tm_tipork = 'C' THEN 0 ELSE tm_conto END AS tm_conto, tm_datdoc, tm_numdoc, tm_tipobf, tm_numpar, ISNULL(tm_datpar, tm_datdoc) AS tm_datpar,"
             ret &= " tm_serie, mm_lotto, CASE WHEN tm_tipork='U' THEN mm_prriga * (-1) ELSE mm_riga END AS mm_riga, mm_codart, mm_ump, mm_descr, mm_quant, mm_colli,"
-            ret &= " tb_esist, km_causale As mm_causale, mm_lotto, mm_note, tm_coddest, tm_pesonetto, an_descr1, mm_misura1, mm_misura2,"
+            ret &= " tb_esist, km_causale As mm_causale, mm_lotto, mm_note, tm_coddest, tm_pesonetto, an_descr1, mm_misura1, mm_misura2, tb_destpbf,"
+            If DatiElab.TipoDeposito = "ALCOPP" Then
+                ret &= $" ISNULL({DatiElab.CampoNumeroDAA}, '') AS tm_hhnumdaa, ISNULL({DatiElab.CampoNumeroARC}, '') AS tm_hhnumeroarc,"
+            End If
             ret &= $" {DatiElab.CampoMovimentoDensita},"
             ret &= " artico.* "
             ret &= " FROM movmag"
             ret &= " INNER JOIN keymag ON movmag.mm_numdoc = keymag.km_numdoc And movmag.mm_anno = keymag.km_anno And movmag.mm_serie = keymag.km_serie And movmag.mm_tipork = keymag.km_tipork And movmag.mm_riga = keymag.km_riga And movmag.codditt = keymag.codditt"
-            ret &= " INNER JOIN tabcaum ON keymag.km_causale = tabcaum.tb_codcaum"
+            ret &= " INNER JOIN tabcaum ON keymag.km_causale = tabcaum.tb_codcaum And keymag.codditt = tabcaum.codditt"
             ret &= " INNER JOIN artico ON movmag.codditt = artico.codditt And movmag.mm_codart = artico.ar_codart"
             ret &= " INNER JOIN testmag ON movmag.codditt = testmag.codditt And movmag.mm_tipork = testmag.tm_tipork And movmag.mm_anno = testmag.tm_anno And movmag.mm_serie = testmag.tm_serie And movmag.mm_numdoc = testmag.tm_numdoc"
             ret &= " INNER JOIN anagra ON testmag.codditt = anagra.codditt And testmag.tm_conto = anagra.an_conto"
@@ -1311,7 +1314,7 @@ Public Class CLD15ACTL
             ret &= " artico.* "
             ret &= " FROM movmag"
             ret &= " INNER JOIN keymag ON movmag.mm_numdoc = keymag.km_numdoc And movmag.mm_anno = keymag.km_anno And movmag.mm_serie = keymag.km_serie And movmag.mm_tipork = keymag.km_tipork And movmag.mm_riga = keymag.km_riga And movmag.codditt = keymag.codditt"
-            ret &= " INNER JOIN tabcaum ON keymag.km_causale = tabcaum.tb_codcaum"
+            ret &= " INNER JOIN tabcaum ON keymag.km_causale = tabcaum.tb_codcaum And keymag.codditt = tabcaum.codditt"
             ret &= " INNER JOIN artico ON movmag.codditt = artico.codditt And movmag.mm_codart = artico.ar_codart"
             ret &= " INNER JOIN testmag ON movmag.codditt = testmag.codditt And movmag.mm_tipork = testmag.tm_tipork And movmag.mm_anno = testmag.tm_anno And movmag.mm_serie = testmag.tm_serie And movmag.mm_numdoc = testmag.tm_numdoc"
             If DatiElab.TipoDeposito = "ALCOAV" Then

@@ -88,6 +88,16 @@ Public Class FRM15ACTLTests
     End Sub
 
     <Fact>
+    Public Sub Elabora_CausaleAncheDiUnAltraDitta_OgniRigaUnaVolta()
+        Sql("REPLACE INTO tabcaum (codditt, tb_codcaum, tb_descaum, tb_esist) VALUES ('T025B', 1, 'Vendita', -1)")
+        Using f = Apri(Of FRM15ACTL)()
+            Periodo(f, "ALCOAV")
+            f.tlbElabora.PerformClick()
+        End Using
+        Assert.Equal(3, XDocument.Load(FileTel).Descendants("RIGA").Count)
+    End Sub
+
+    <Fact>
     Public Sub Elabora_SenzaTipoDeposito_ChiedeDiSceglierlo()
         Using f = Apri(Of FRM15ACTL)()
             Periodo(f, "")
@@ -119,6 +129,37 @@ Public Class FRM15ACTLTests
         End Using
         Assert.Equal(2, XDocument.Load(FileTel).Root.Elements("MOVIMENTO").Count)
     End Sub
+
+    <Fact>
+    Public Sub Elabora_GasolioConArticoloOliSenzaRegistro_ScriveIlFileEIRegistri()
+        Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES ('BS15ACTL', 'Opzioni', '.', 'NomeAzienda', 'GALLEFEN')")
+        Sql("REPLACE INTO artico (codditt, ar_codart, ar_descr, ar_unmis, ar_codnomc, ar_hhtipodeposito, ar_famprod) VALUES (@d, '2', 'Gasolio autotrazione', 'LT', '27102011', 'OLIMDC', 'OLI'), (@d, 'ADDITIVO', 'Additivo gasolio', 'LT', '38111900', 'OLIMDC', 'OLI')", "@d", Ditta)
+        Sql("UPDATE movmag SET mm_codart = '2' WHERE codditt = @d AND mm_numdoc = 1", "@d", Ditta)
+        Sql("UPDATE movmag SET mm_codart = 'ADDITIVO' WHERE codditt = @d AND mm_numdoc = 2", "@d", Ditta)
+        Using f = Apri(Of FRM15ACTL)()
+            Periodo(f, "OLIMDC")
+            f.tlbElabora.PerformClick()
+            Assert.Equal(2, f.lboxOperazioni.Items.Count)
+        End Using
+        Assert.Equal(2, XDocument.Load(FileTel).Root.Elements("MOVIMENTO").Count)
+        Assert.Equal(6, Sql("SELECT * FROM tthhregaccise WHERE codditt = @d", "@d", Ditta).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Elabora_Zenveto_ElencaIDocumentiConIlTipoBolla()
+        Sql("REPLACE INTO hostsettings (prog, sezione, sottosez, chiave, valore) VALUES ('BS15ACTL', 'Opzioni', '.', 'NomeAzienda', 'ZENVETO'), ('BS15ACTL', 'Opzioni', '.', 'CampoNumeroDAA', 'tm_riferim'), ('BS15ACTL', 'Opzioni', '.', 'CampoNumeroARC', 'tm_riferim')")
+        Using f = Apri(Of FRM15ACTL)()
+            Periodo(f, "ALCODC")
+            f.tlbElabora.PerformClick()
+            Assert.Equal({"DDT vendita - 1 del 05/03/2024", "DDT vendita - 2 del 20/03/2024"}, f.lboxOperazioni.Items.Cast(Of String).ToArray)
+            Assert.Equal(2, XDocument.Load(FileTel).Descendants("MOVIMENTO").Count)
+            Periodo(f, "ALCOPP")
+            f.tlbElabora.PerformClick()
+            Assert.Equal({"DDT vendita - 1 del 05/03/2024", "DDT vendita - 2 del 20/03/2024"}, f.lboxOperazioni.Items.Cast(Of String).ToArray)
+        End Using
+        Assert.Equal({"20240305", "20240320"}, XDocument.Load(FileTel).Descendants("MOVIMENTO").Select(Function(m) m.Attribute("DATADOCUMENTO").Value).ToArray)
+    End Sub
+
     Private Sub ApriDocumento(ByVal f As FRM15ACTL, ByVal nNumero As Integer)
         f.cbTipoDoc.SelectedValue = "B"
         f.edAnnoDoc.Text = "2024"
